@@ -1,0 +1,54 @@
+Partial Class frmAcaConfiguration
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnTimeAdd As System.Windows.Forms.Button
+    Friend WithEvents imgTimetableIcon As System.Windows.Forms.ImageList
+    Friend WithEvents lvLevel As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader28 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader10 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents btnLevelRemove As System.Windows.Forms.Button
+    Friend WithEvents btnLevelModify As System.Windows.Forms.Button
+    Friend WithEvents btnLevelAdd As System.Windows.Forms.Button
+    Friend WithEvents imgLevelIcon As System.Windows.Forms.ImageList
+    Friend WithEvents lvCard As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader33 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader37 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents btnCardRemove As System.Windows.Forms.Button
+    Friend WithEvents btnCardModify As System.Windows.Forms.Button
+    Friend WithEvents btnCardAdd As System.Windows.Forms.Button
+    Friend WithEvents imgCreditIcon As System.Windows.Forms.ImageList
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents cboEPPayEtc As System.Windows.Forms.ComboBox
+    Friend WithEvents txtEPPayEtc As System.Windows.Forms.TextBox
+    Friend WithEvents chkEpPayEtc As System.Windows.Forms.CheckBox
+    Friend WithEvents cboEPPayExam As System.Windows.Forms.ComboBox
+    Friend WithEvents txtEPPayExam As System.Windows.Forms.TextBox
+    Friend WithEvents chkEpPayExam As System.Windows.Forms.CheckBox
+    Friend WithEvents cboEPPayTool As System.Windows.Forms.ComboBox
+    Friend WithEvents txtEPPayTool As System.Windows.Forms.TextBox
+    Friend WithEvents chkEpPayTool As System.Windows.Forms.CheckBox
+    Friend WithEvents cboEPPayBook As System.Windows.Forms.ComboBox
+    Friend WithEvents txtEPPayBook As System.Windows.Forms.TextBox
+    Friend WithEvents chkEpPayBook As System.Windows.Forms.CheckBox
+    Friend WithEvents cboEPPay0 As System.Windows.Forms.ComboBox
+    Friend WithEvents chkEpPay0 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtEPPay0 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents chkEPisScore As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEpScore60 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEpScore70 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEpScore80 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEpScore90 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEpScore100 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtEpScore60 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEpScore70 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEpScore80 As System.Windows.Forms.TextBox
+    Friend WithEvents txtEpScore90 As System.Windows.Forms.TextBox
+End Class

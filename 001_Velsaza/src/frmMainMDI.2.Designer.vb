@@ -1,0 +1,61 @@
+Partial Class frmMainMDI
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lvNotice As System.Windows.Forms.ListView
+    Friend WithEvents lvMember As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader9 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents FolderNews As System.Windows.Forms.Label
+    Friend WithEvents FolderMember As System.Windows.Forms.Label
+    Friend WithEvents FolderNotice As System.Windows.Forms.Label
+    Friend WithEvents FolderToday As System.Windows.Forms.Label
+    Friend WithEvents pnlInfoNews As System.Windows.Forms.Panel
+    Friend WithEvents pnlInfoMember As System.Windows.Forms.Panel
+    Friend WithEvents pnlInfoNotice As System.Windows.Forms.Panel
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+    Friend WithEvents Splitter2 As System.Windows.Forms.Splitter
+    Friend WithEvents Splitter3 As System.Windows.Forms.Splitter
+    Friend WithEvents Splitter4 As System.Windows.Forms.Splitter
+    Friend WithEvents lvNews As System.Windows.Forms.ListView
+    Friend WithEvents mnuIsInfoWindow As System.Windows.Forms.MenuItem
+    Friend WithEvents InfoWindow As System.Windows.Forms.Panel
+    Friend WithEvents imgWeather As System.Windows.Forms.ImageList
+    Friend WithEvents iconWeather As System.Windows.Forms.Label
+    Friend WithEvents txtInfoWeather As System.Windows.Forms.Label
+
+    Friend WithEvents mnuAcaEventManager As System.Windows.Forms.MenuItem
+    Friend WithEvents iconMenuAttendList As System.Windows.Forms.PictureBox
+    Friend WithEvents iconMenuUncollect As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolBarButton1 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton2 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton3 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton4 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton5 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton6 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton7 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton8 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton9 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton10 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton11 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton13 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton14 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton17 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton18 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton19 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton20 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBarButton21 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents ToolBar As System.Windows.Forms.ToolBar
+    Friend WithEvents tbbSmsSend As System.Windows.Forms.ToolBarButton
+    Friend WithEvents tbbAttendList As System.Windows.Forms.ToolBarButton
+    Friend WithEvents tbbUncollect As System.Windows.Forms.ToolBarButton
+    Friend WithEvents iconClose As System.Windows.Forms.Label
+    Friend WithEvents iconConfig As System.Windows.Forms.Label
+    Friend WithEvents mnuMemberWeeklySchedule As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuStaReNew As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem28 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuFamilyManager As System.Windows.Forms.MenuItem
+    Friend WithEvents sbpSMS As System.Windows.Forms.StatusBarPanel
+    Friend WithEvents mnuStaPaymentPredict As System.Windows.Forms.MenuItem
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmMainMDI
+    Inherits System.Windows.Forms.Form
+
+End Class

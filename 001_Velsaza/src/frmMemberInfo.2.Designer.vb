@@ -1,0 +1,61 @@
+Partial Class frmMemberInfo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ColumnHeader84 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader85 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader86 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader93 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader94 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lvExampleSchool As System.Windows.Forms.ListView
+    Friend WithEvents cboCounselTeacher As System.Windows.Forms.ComboBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtNickname As System.Windows.Forms.TextBox
+    Friend WithEvents btnViewMap As System.Windows.Forms.Button
+    Friend WithEvents txtAddress As System.Windows.Forms.TextBox
+    Friend WithEvents mnuIsTel2 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuIsMobile1 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuIsMobile2 As System.Windows.Forms.MenuItem
+    Friend WithEvents chMobile1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chMobile2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents btnUncollectModify As System.Windows.Forms.Button
+    Friend WithEvents ucMemberAdd As NControlLibrary.NControlButtons
+    Friend WithEvents ucMemberModify As NControlLibrary.NControlButtons
+    Friend WithEvents ucMemberEnd As NControlLibrary.NControlButtons
+    Friend WithEvents ucMemberRemove As NControlLibrary.NControlButtons
+    Friend WithEvents ucCounsel As NControlLibrary.NControlButtons
+    Friend WithEvents ucPaymentAdd As NControlLibrary.NControlButtons
+    Friend WithEvents ucSubjectAdd As NControlLibrary.NControlButtons
+    Friend WithEvents ucMemberAttend As NControlLibrary.NControlButtons
+    Friend WithEvents ucPoint As NControlLibrary.NControlButtons
+    Friend WithEvents ucPhotoChange As NControlLibrary.NControlButtons
+    Friend WithEvents ucPhoneCall As NControlLibrary.NControlButtons
+    Friend WithEvents ucSMS As NControlLibrary.NControlButtons
+    Friend WithEvents ucClose As NControlLibrary.NControlButtons
+    Friend WithEvents ucAcaHP As NControlLibrary.NControlButtons
+    Friend WithEvents ucMemberCard As NControlLibrary.NControlButtons
+    Friend WithEvents imgSmsIcon As System.Windows.Forms.ImageList
+    Friend WithEvents imgCounselIcon As System.Windows.Forms.ImageList
+    Friend WithEvents ColumnHeader87 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents imgCreditIcon As System.Windows.Forms.ImageList
+    Friend WithEvents chkViewPrice As System.Windows.Forms.CheckBox
+    Friend WithEvents chkViewBookPrice As System.Windows.Forms.CheckBox
+    Friend WithEvents chkViewExamPrice As System.Windows.Forms.CheckBox
+    Friend WithEvents chkViewToolPrice As System.Windows.Forms.CheckBox
+    Friend WithEvents chkViewEtcPrice As System.Windows.Forms.CheckBox
+    Friend WithEvents imgCarIcon As System.Windows.Forms.ImageList
+    Friend WithEvents imgCidIcon As System.Windows.Forms.ImageList
+    Friend WithEvents imgExampleIcon As System.Windows.Forms.ImageList
+    Friend WithEvents imgAttendIcon As System.Windows.Forms.ImageList
+    Friend WithEvents rdoViewExampleSchool As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoViewExampleAcademy As System.Windows.Forms.RadioButton
+    Friend WithEvents imgSubjectIcon As System.Windows.Forms.ImageList
+    Friend WithEvents imgAttendTextIcon As System.Windows.Forms.ImageList
+    Friend WithEvents txtAttDate As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtHomeTime As System.Windows.Forms.TextBox
+    Friend WithEvents lblHomeTime As System.Windows.Forms.Label
+    Friend WithEvents txtAttendTime As System.Windows.Forms.TextBox
+    Friend WithEvents txtAttendDay As System.Windows.Forms.TextBox
+    Friend WithEvents lblAttendTime As System.Windows.Forms.Label
+
+End Class

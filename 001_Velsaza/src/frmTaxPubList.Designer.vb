@@ -1,0 +1,244 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmTaxPubList
+    Inherits System.Windows.Forms.Form
+
+    'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Windows Form 디자이너에 필요합니다.
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents Line As System.Windows.Forms.Label
+    Friend WithEvents pnlToolbar As System.Windows.Forms.Panel
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents btnPrev As System.Windows.Forms.Button
+    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
+    Friend WithEvents ucClose As NControlLibrary.NControlButtons
+    Friend WithEvents dtpRegDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents imgIcon As System.Windows.Forms.ImageList
+    Friend WithEvents lvAcademy As System.Windows.Forms.ListView
+    Friend WithEvents ucWebView As NControlLibrary.NControlButtons
+    Friend WithEvents ucExcelOutPut As NControlLibrary.NControlButtons
+    'NOTE: 다음 프로시저는 Windows Form 디자이너에 필요합니다.
+    '수정하려면 Windows Form 디자이너를 사용하십시오.  
+    '코드 편집기를 사용하여 수정하지 마십시오.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmTaxPubList))
+        Me.Line = New System.Windows.Forms.Label
+        Me.pnlToolbar = New System.Windows.Forms.Panel
+        Me.btnNext = New System.Windows.Forms.Button
+        Me.btnPrev = New System.Windows.Forms.Button
+        Me.dtpRegDate = New System.Windows.Forms.DateTimePicker
+        Me.ucRefresh = New NControlLibrary.NControlButtons
+        Me.ucWebView = New NControlLibrary.NControlButtons
+        Me.ucExcelOutPut = New NControlLibrary.NControlButtons
+        Me.ucClose = New NControlLibrary.NControlButtons
+        Me.lvAcademy = New System.Windows.Forms.ListView
+        Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader4 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader6 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader7 = New System.Windows.Forms.ColumnHeader
+        Me.ColumnHeader8 = New System.Windows.Forms.ColumnHeader
+        Me.imgIcon = New System.Windows.Forms.ImageList(Me.components)
+        Me.pnlToolbar.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Line
+        '
+        Me.Line.BackColor = System.Drawing.SystemColors.Control
+        Me.Line.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.Line.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Line.Location = New System.Drawing.Point(0, 56)
+        Me.Line.Name = "Line"
+        Me.Line.Size = New System.Drawing.Size(928, 2)
+        Me.Line.TabIndex = 3
+        '
+        'pnlToolbar
+        '
+        Me.pnlToolbar.BackColor = System.Drawing.Color.White
+        Me.pnlToolbar.BackgroundImage = CType(resources.GetObject("pnlToolbar.BackgroundImage"), System.Drawing.Image)
+        Me.pnlToolbar.Controls.Add(Me.btnNext)
+        Me.pnlToolbar.Controls.Add(Me.btnPrev)
+        Me.pnlToolbar.Controls.Add(Me.dtpRegDate)
+        Me.pnlToolbar.Controls.Add(Me.ucRefresh)
+        Me.pnlToolbar.Controls.Add(Me.ucWebView)
+        Me.pnlToolbar.Controls.Add(Me.ucExcelOutPut)
+        Me.pnlToolbar.Controls.Add(Me.ucClose)
+        Me.pnlToolbar.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnlToolbar.Location = New System.Drawing.Point(0, 0)
+        Me.pnlToolbar.Name = "pnlToolbar"
+        Me.pnlToolbar.Size = New System.Drawing.Size(928, 56)
+        Me.pnlToolbar.TabIndex = 2
+        '
+        'btnNext
+        '
+        Me.btnNext.BackColor = System.Drawing.SystemColors.Control
+        Me.btnNext.BackgroundImage = CType(resources.GetObject("btnNext.BackgroundImage"), System.Drawing.Image)
+        Me.btnNext.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.btnNext.Location = New System.Drawing.Point(192, 16)
+        Me.btnNext.Name = "btnNext"
+        Me.btnNext.Size = New System.Drawing.Size(40, 24)
+        Me.btnNext.TabIndex = 2
+        '
+        'btnPrev
+        '
+        Me.btnPrev.BackColor = System.Drawing.SystemColors.Control
+        Me.btnPrev.BackgroundImage = CType(resources.GetObject("btnPrev.BackgroundImage"), System.Drawing.Image)
+        Me.btnPrev.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.btnPrev.Location = New System.Drawing.Point(144, 16)
+        Me.btnPrev.Name = "btnPrev"
+        Me.btnPrev.Size = New System.Drawing.Size(40, 24)
+        Me.btnPrev.TabIndex = 1
+        '
+        'dtpRegDate
+        '
+        Me.dtpRegDate.CustomFormat = "yyyy년"
+        Me.dtpRegDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpRegDate.Location = New System.Drawing.Point(16, 18)
+        Me.dtpRegDate.Name = "dtpRegDate"
+        Me.dtpRegDate.Size = New System.Drawing.Size(120, 21)
+        Me.dtpRegDate.TabIndex = 0
+        '
+        'ucRefresh
+        '
+        Me.ucRefresh.ButtonStyle = CType(1, Short)
+        Me.ucRefresh.ButtonText = "새로고침"
+        Me.ucRefresh.Location = New System.Drawing.Point(240, 8)
+        Me.ucRefresh.Name = "ucRefresh"
+        Me.ucRefresh.Size = New System.Drawing.Size(56, 44)
+        Me.ucRefresh.TabIndex = 89
+        '
+        'ucWebView
+        '
+        Me.ucWebView.ButtonStyle = CType(1, Short)
+        Me.ucWebView.ButtonText = "계산서 확인"
+        Me.ucWebView.Location = New System.Drawing.Point(304, 8)
+        Me.ucWebView.Name = "ucWebView"
+        Me.ucWebView.Size = New System.Drawing.Size(56, 44)
+        Me.ucWebView.TabIndex = 87
+        '
+        'ucExcelOutPut
+        '
+        Me.ucExcelOutPut.ButtonStyle = CType(4, Short)
+        Me.ucExcelOutPut.ButtonText = "엑셀변환"
+        Me.ucExcelOutPut.Location = New System.Drawing.Point(368, 8)
+        Me.ucExcelOutPut.Name = "ucExcelOutPut"
+        Me.ucExcelOutPut.Size = New System.Drawing.Size(56, 44)
+        Me.ucExcelOutPut.TabIndex = 87
+        '
+        'ucClose
+        '
+        Me.ucClose.ButtonStyle = CType(4, Short)
+        Me.ucClose.ButtonText = "창 닫기"
+        Me.ucClose.Location = New System.Drawing.Point(432, 8)
+        Me.ucClose.Name = "ucClose"
+        Me.ucClose.Size = New System.Drawing.Size(56, 44)
+        Me.ucClose.TabIndex = 88
+        '
+        'lvAcademy
+        '
+        Me.lvAcademy.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.lvAcademy.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8})
+        Me.lvAcademy.FullRowSelect = True
+        Me.lvAcademy.GridLines = True
+        Me.lvAcademy.HideSelection = False
+        Me.lvAcademy.Location = New System.Drawing.Point(8, 64)
+        Me.lvAcademy.MultiSelect = False
+        Me.lvAcademy.Name = "lvAcademy"
+        Me.lvAcademy.Size = New System.Drawing.Size(912, 488)
+        Me.lvAcademy.SmallImageList = Me.imgIcon
+        Me.lvAcademy.TabIndex = 87
+        Me.lvAcademy.View = System.Windows.Forms.View.Details
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = "일련번호"
+        Me.ColumnHeader1.Width = 120
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = "상태"
+        Me.ColumnHeader2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ColumnHeader2.Width = 80
+        '
+        'ColumnHeader3
+        '
+        Me.ColumnHeader3.Text = "금액"
+        Me.ColumnHeader3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader3.Width = 100
+        '
+        'ColumnHeader4
+        '
+        Me.ColumnHeader4.Text = "세액"
+        Me.ColumnHeader4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ColumnHeader4.Width = 100
+        '
+        'ColumnHeader5
+        '
+        Me.ColumnHeader5.Text = "품목일"
+        Me.ColumnHeader5.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ColumnHeader5.Width = 120
+        '
+        'ColumnHeader6
+        '
+        Me.ColumnHeader6.Text = "작성일"
+        Me.ColumnHeader6.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ColumnHeader6.Width = 120
+        '
+        'ColumnHeader7
+        '
+        Me.ColumnHeader7.Text = "승인일"
+        Me.ColumnHeader7.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ColumnHeader7.Width = 120
+        '
+        'ColumnHeader8
+        '
+        Me.ColumnHeader8.Text = "발급일"
+        Me.ColumnHeader8.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.ColumnHeader8.Width = 120
+        '
+        'imgIcon
+        '
+        Me.imgIcon.ColorDepth = System.Windows.Forms.ColorDepth.Depth16Bit
+        Me.imgIcon.ImageSize = New System.Drawing.Size(18, 18)
+        Me.imgIcon.ImageStream = CType(resources.GetObject("imgIcon.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        Me.imgIcon.TransparentColor = System.Drawing.Color.Transparent
+        '
+        'frmTaxPubList
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.ClientSize = New System.Drawing.Size(928, 558)
+        Me.Controls.Add(Me.lvAcademy)
+        Me.Controls.Add(Me.Line)
+        Me.Controls.Add(Me.pnlToolbar)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frmTaxPubList"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "세금계산서 발급 현황"
+        Me.pnlToolbar.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

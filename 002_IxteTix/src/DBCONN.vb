@@ -1,0 +1,30 @@
+Module DBCONN
+    '외부에 저장되면 안되는 중요한 변수.
+    Dim dbconnID As String = "jkighfdecia`d^]b[Z]^WWZTWSRSOOSTKOHIJNEFBC"
+    Dim dbconnPWD As String = "ddcba`a_][\Z_]W[ZTWSRROOPRKQNHLIEEJB"
+
+    Public dbconnName As String = "VelsazaGuest"
+    Public dbconnServer As String = "203.0.113.10,32881"
+    Dim strHwan As String = "YOUR_DECRYPT_KEY"
+
+    ''' <summary>
+    ''' CreateSubKey creates each missing key and opens it writable, which under LocalMachine needs
+    ''' administrator rights.
+    ''' </summary>
+    Public rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE").CreateSubKey("cytalia").CreateSubKey("에듀그램AM")
+
+    Public rk_login As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE").CreateSubKey("cytalia").CreateSubKey("에듀그램")
+    Public srk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE").CreateSubKey("Microsoft").CreateSubKey("Windows").CreateSubKey("CurrentVersion").CreateSubKey("run")
+
+    Public dbconnFingerDBServer As String = ".\data\FingerDB.mdb"
+
+    Public Function ConnectionString() As String
+        ' Both credentials are decrypted again on every call; Data Source keeps the "server,port"
+        ' form.
+        Return "User ID=" & NControlLibrary.NPASS.ReturnDecrypt(dbconnID, strHwan) & "; Password=" & NControlLibrary.NPASS.ReturnDecrypt(dbconnPWD, strHwan) & "; Initial Catalog=" & dbconnName & "; Data Source=" & dbconnServer
+    End Function
+    Public Function ConnectionFingerDB() As String
+        ' The relative path resolves against the current directory, not the program folder.
+        Return "Provider=Microsoft.Jet.OLEDB.4.0;User ID=Admin;Data Source=" & dbconnFingerDBServer
+    End Function
+End Module
