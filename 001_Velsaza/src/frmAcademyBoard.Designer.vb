@@ -28,14 +28,14 @@ Partial Class frmAcademyBoard
     Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents btnWrite As NControlLibrary.NControlButtons
-    Friend WithEvents btnDelete As NControlLibrary.NControlButtons
-    Friend WithEvents btnModify As NControlLibrary.NControlButtons
+    Friend WithEvents btnWrite As ValreTra.NControlButtons
+    Friend WithEvents btnDelete As ValreTra.NControlButtons
+    Friend WithEvents btnModify As ValreTra.NControlButtons
     Friend WithEvents cboBoardHeader As System.Windows.Forms.ComboBox
     Friend WithEvents txtKeyword As System.Windows.Forms.TextBox
     Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
     Friend WithEvents StatusBar As System.Windows.Forms.StatusBar
-    Friend WithEvents btnView As NControlLibrary.NControlButtons
+    Friend WithEvents btnView As ValreTra.NControlButtons
     Friend WithEvents btnPrev As System.Windows.Forms.Button
     Friend WithEvents btnSearch1 As System.Windows.Forms.Button
     Friend WithEvents btnNext As System.Windows.Forms.Button
@@ -46,8 +46,8 @@ Partial Class frmAcademyBoard
     Friend WithEvents lblStatus4 As System.Windows.Forms.StatusBarPanel
     Friend WithEvents btnToday As System.Windows.Forms.Button
     Friend WithEvents imgBoardIcon As System.Windows.Forms.ImageList
-    Friend WithEvents ucBoardArticleDiv As NControlLibrary.NControlButtons
-    Friend WithEvents btnFileControl As NControlLibrary.NControlButtons
+    Friend WithEvents ucBoardArticleDiv As ValreTra.NControlButtons
+    Friend WithEvents btnFileControl As ValreTra.NControlButtons
 
     '참고: 다음 프로시저는 Windows Form 디자이너에 필요합니다.
     '수정하려면 Windows Form 디자이너를 사용하십시오. 
@@ -55,9 +55,9 @@ Partial Class frmAcademyBoard
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmAcademyBoard))
-        Me.btnWrite = New NControlLibrary.NControlButtons
-        Me.btnDelete = New NControlLibrary.NControlButtons
-        Me.btnModify = New NControlLibrary.NControlButtons
+        Me.btnWrite = New ValreTra.NControlButtons
+        Me.btnDelete = New ValreTra.NControlButtons
+        Me.btnModify = New ValreTra.NControlButtons
         Me.cboTeacher = New System.Windows.Forms.ComboBox
         Me.cboBoardHeader = New System.Windows.Forms.ComboBox
         Me.txtKeyword = New System.Windows.Forms.TextBox
@@ -68,7 +68,7 @@ Partial Class frmAcademyBoard
         Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader6 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader7 = New System.Windows.Forms.ColumnHeader
-        Me.btnView = New NControlLibrary.NControlButtons
+        Me.btnView = New ValreTra.NControlButtons
         Me.StatusBar = New System.Windows.Forms.StatusBar
         Me.lblStatus1 = New System.Windows.Forms.StatusBarPanel
         Me.lblStatus2 = New System.Windows.Forms.StatusBarPanel
@@ -80,8 +80,8 @@ Partial Class frmAcademyBoard
         Me.btnNext = New System.Windows.Forms.Button
         Me.dtpSDate = New System.Windows.Forms.DateTimePicker
         Me.btnToday = New System.Windows.Forms.Button
-        Me.ucBoardArticleDiv = New NControlLibrary.NControlButtons
-        Me.btnFileControl = New NControlLibrary.NControlButtons
+        Me.ucBoardArticleDiv = New ValreTra.NControlButtons
+        Me.btnFileControl = New ValreTra.NControlButtons
         Me.pnlToolbar.SuspendLayout()
         Me.grpOption.SuspendLayout()
         CType(Me.lblStatus1, System.ComponentModel.ISupportInitialize).BeginInit()

@@ -30,7 +30,7 @@ Partial Class frmAdverAdd
     Friend WithEvents btnOK As System.Windows.Forms.Button
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents txtMemo As System.Windows.Forms.TextBox
-    Friend WithEvents usvReport As NControlLibrary.NControlStarValue
+    Friend WithEvents usvReport As ValreTra.NControlStarValue
     Friend WithEvents boxPrice As NControlLibrary.NControlMoneyBox
     'System.Windows.Forms.requires Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -41,7 +41,7 @@ Partial Class frmAdverAdd
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.boxPrice = New NControlLibrary.NControlMoneyBox
         Me.Label4 = New System.Windows.Forms.Label
-        Me.usvReport = New NControlLibrary.NControlStarValue
+        Me.usvReport = New ValreTra.NControlStarValue
         Me.Label7 = New System.Windows.Forms.Label
         Me.txtTarget = New System.Windows.Forms.TextBox
         Me.Label3 = New System.Windows.Forms.Label

@@ -27,21 +27,21 @@ Partial Class frmAllControl
     Friend WithEvents cmSelectAll As System.Windows.Forms.MenuItem
     Friend WithEvents cmUnselectAll As System.Windows.Forms.MenuItem
     Friend WithEvents cmInvertAll As System.Windows.Forms.MenuItem
-    Friend WithEvents ucMemberModify As NControlLibrary.NControlButtons
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberRemove As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberEnd As NControlLibrary.NControlButtons
-    Friend WithEvents ucPaymentAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucSubjectAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucEmailSend As NControlLibrary.NControlButtons
-    Friend WithEvents ucSMS As NControlLibrary.NControlButtons
-    Friend WithEvents ucPhoneCall As NControlLibrary.NControlButtons
-    Friend WithEvents ucDirectMail As NControlLibrary.NControlButtons
-    Friend WithEvents ucExcelOutput As NControlLibrary.NControlButtons
-    Friend WithEvents ucPreview As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
-    Friend WithEvents ucPrint As NControlLibrary.NControlButtons
+    Friend WithEvents ucMemberModify As ValreTra.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
+    Friend WithEvents ucMemberRemove As ValreTra.NControlButtons
+    Friend WithEvents ucMemberAdd As ValreTra.NControlButtons
+    Friend WithEvents ucMemberEnd As ValreTra.NControlButtons
+    Friend WithEvents ucPaymentAdd As ValreTra.NControlButtons
+    Friend WithEvents ucSubjectAdd As ValreTra.NControlButtons
+    Friend WithEvents ucEmailSend As ValreTra.NControlButtons
+    Friend WithEvents ucSMS As ValreTra.NControlButtons
+    Friend WithEvents ucPhoneCall As ValreTra.NControlButtons
+    Friend WithEvents ucDirectMail As ValreTra.NControlButtons
+    Friend WithEvents ucExcelOutput As ValreTra.NControlButtons
+    Friend WithEvents ucPreview As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
+    Friend WithEvents ucPrint As ValreTra.NControlButtons
     Friend WithEvents cboTeacher As System.Windows.Forms.ComboBox
     Friend WithEvents cboClass As System.Windows.Forms.ComboBox
     Friend WithEvents lblClass As System.Windows.Forms.Label
@@ -109,21 +109,21 @@ Partial Class frmAllControl
         Me.cmSelectAll = New System.Windows.Forms.MenuItem
         Me.cmUnselectAll = New System.Windows.Forms.MenuItem
         Me.cmInvertAll = New System.Windows.Forms.MenuItem
-        Me.ucMemberModify = New NControlLibrary.NControlButtons
-        Me.ucRefresh = New NControlLibrary.NControlButtons
-        Me.ucMemberRemove = New NControlLibrary.NControlButtons
-        Me.ucMemberAdd = New NControlLibrary.NControlButtons
-        Me.ucMemberEnd = New NControlLibrary.NControlButtons
-        Me.ucPaymentAdd = New NControlLibrary.NControlButtons
-        Me.ucSubjectAdd = New NControlLibrary.NControlButtons
-        Me.ucEmailSend = New NControlLibrary.NControlButtons
-        Me.ucSMS = New NControlLibrary.NControlButtons
-        Me.ucPhoneCall = New NControlLibrary.NControlButtons
-        Me.ucDirectMail = New NControlLibrary.NControlButtons
-        Me.ucExcelOutput = New NControlLibrary.NControlButtons
-        Me.ucPreview = New NControlLibrary.NControlButtons
-        Me.ucClose = New NControlLibrary.NControlButtons
-        Me.ucPrint = New NControlLibrary.NControlButtons
+        Me.ucMemberModify = New ValreTra.NControlButtons
+        Me.ucRefresh = New ValreTra.NControlButtons
+        Me.ucMemberRemove = New ValreTra.NControlButtons
+        Me.ucMemberAdd = New ValreTra.NControlButtons
+        Me.ucMemberEnd = New ValreTra.NControlButtons
+        Me.ucPaymentAdd = New ValreTra.NControlButtons
+        Me.ucSubjectAdd = New ValreTra.NControlButtons
+        Me.ucEmailSend = New ValreTra.NControlButtons
+        Me.ucSMS = New ValreTra.NControlButtons
+        Me.ucPhoneCall = New ValreTra.NControlButtons
+        Me.ucDirectMail = New ValreTra.NControlButtons
+        Me.ucExcelOutput = New ValreTra.NControlButtons
+        Me.ucPreview = New ValreTra.NControlButtons
+        Me.ucClose = New ValreTra.NControlButtons
+        Me.ucPrint = New ValreTra.NControlButtons
         Me.cboTeacher = New System.Windows.Forms.ComboBox
         Me.cboClass = New System.Windows.Forms.ComboBox
         Me.cboMemberStatus = New System.Windows.Forms.ComboBox

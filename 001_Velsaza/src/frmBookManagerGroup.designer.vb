@@ -20,9 +20,9 @@ Partial Class frmBookManagerGroup
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmBookManagerGroup))
-        Me.btnModify = New NControlLibrary.NControlButtons
-        Me.btnDel = New NControlLibrary.NControlButtons
-        Me.btnAdd = New NControlLibrary.NControlButtons
+        Me.btnModify = New ValreTra.NControlButtons
+        Me.btnDel = New ValreTra.NControlButtons
+        Me.btnAdd = New ValreTra.NControlButtons
         Me.StatusBar = New System.Windows.Forms.StatusBar
         Me.lblStatus1 = New System.Windows.Forms.StatusBarPanel
         Me.lblStatus2 = New System.Windows.Forms.StatusBarPanel
@@ -183,9 +183,9 @@ Partial Class frmBookManagerGroup
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btnModify As NControlLibrary.NControlButtons
-    Friend WithEvents btnDel As NControlLibrary.NControlButtons
-    Friend WithEvents btnAdd As NControlLibrary.NControlButtons
+    Friend WithEvents btnModify As ValreTra.NControlButtons
+    Friend WithEvents btnDel As ValreTra.NControlButtons
+    Friend WithEvents btnAdd As ValreTra.NControlButtons
     Friend WithEvents StatusBar As System.Windows.Forms.StatusBar
     Friend WithEvents lblStatus1 As System.Windows.Forms.StatusBarPanel
     Friend WithEvents lblStatus2 As System.Windows.Forms.StatusBarPanel

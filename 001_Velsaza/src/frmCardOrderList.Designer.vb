@@ -20,11 +20,11 @@ Partial Class frmCardOrderList
     Friend WithEvents lvAcademy As System.Windows.Forms.ListView
     Friend WithEvents Line As System.Windows.Forms.Label
     Friend WithEvents pnlToolbar As System.Windows.Forms.Panel
-    Friend WithEvents ucSmsRecharge As NControlLibrary.NControlButtons
+    Friend WithEvents ucSmsRecharge As ValreTra.NControlButtons
     Friend WithEvents btnNext As System.Windows.Forms.Button
     Friend WithEvents btnPrev As System.Windows.Forms.Button
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
     Friend WithEvents imgIcon As System.Windows.Forms.ImageList
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
@@ -34,10 +34,10 @@ Partial Class frmCardOrderList
     Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
     Friend WithEvents dtpRegDate As System.Windows.Forms.DateTimePicker
-    Friend WithEvents ucFindLogis As NControlLibrary.NControlButtons
-    Friend WithEvents NControlButtons1 As NControlLibrary.NControlButtons
+    Friend WithEvents ucFindLogis As ValreTra.NControlButtons
+    Friend WithEvents NControlButtons1 As ValreTra.NControlButtons
     Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents ucCreditRequest As NControlLibrary.NControlButtons
+    Friend WithEvents ucCreditRequest As ValreTra.NControlButtons
 
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
@@ -55,15 +55,15 @@ Partial Class frmCardOrderList
         Me.imgIcon = New System.Windows.Forms.ImageList(Me.components)
         Me.Line = New System.Windows.Forms.Label
         Me.pnlToolbar = New System.Windows.Forms.Panel
-        Me.NControlButtons1 = New NControlLibrary.NControlButtons
-        Me.ucFindLogis = New NControlLibrary.NControlButtons
-        Me.ucSmsRecharge = New NControlLibrary.NControlButtons
+        Me.NControlButtons1 = New ValreTra.NControlButtons
+        Me.ucFindLogis = New ValreTra.NControlButtons
+        Me.ucSmsRecharge = New ValreTra.NControlButtons
         Me.btnNext = New System.Windows.Forms.Button
         Me.btnPrev = New System.Windows.Forms.Button
         Me.dtpRegDate = New System.Windows.Forms.DateTimePicker
-        Me.ucRefresh = New NControlLibrary.NControlButtons
-        Me.ucClose = New NControlLibrary.NControlButtons
-        Me.ucCreditRequest = New NControlLibrary.NControlButtons
+        Me.ucRefresh = New ValreTra.NControlButtons
+        Me.ucClose = New ValreTra.NControlButtons
+        Me.ucCreditRequest = New ValreTra.NControlButtons
         Me.pnlToolbar.SuspendLayout()
         Me.SuspendLayout()
         '

@@ -39,7 +39,7 @@ Partial Class frmCounselAdd
     Friend WithEvents txtRecenCounsel As System.Windows.Forms.TextBox
     Friend WithEvents cboTeacher As System.Windows.Forms.ComboBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents usvImportant As NControlLibrary.NControlStarValue
+    Friend WithEvents usvImportant As ValreTra.NControlStarValue
     Friend WithEvents cboView As System.Windows.Forms.ComboBox
     Friend WithEvents Label5 As System.Windows.Forms.Label
 
@@ -70,7 +70,7 @@ Partial Class frmCounselAdd
 		Me.btnCancel = New System.Windows.Forms.Button()
 		Me.grpInfo1 = New System.Windows.Forms.GroupBox()
 		Me.Label5 = New System.Windows.Forms.Label()
-		Me.usvImportant = New NControlLibrary.NControlStarValue()
+		Me.usvImportant = New ValreTra.NControlStarValue()
 		Me.Label4 = New System.Windows.Forms.Label()
 		Me.cboTeacher = New System.Windows.Forms.ComboBox()
 		Me.txtResult = New System.Windows.Forms.TextBox()

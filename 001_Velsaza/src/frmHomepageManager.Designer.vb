@@ -15,17 +15,17 @@ Partial Class frmHomepageManager
 
     Friend WithEvents Line As System.Windows.Forms.Label
     Friend WithEvents pnlToolbar As System.Windows.Forms.Panel
-    Friend WithEvents ucMessageRemove As NControlLibrary.NControlButtons
-    Friend WithEvents ucBoardWrite As NControlLibrary.NControlButtons
-    Friend WithEvents ucPrev As NControlLibrary.NControlButtons
-    Friend WithEvents ucDetail As NControlLibrary.NControlButtons
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
-    Friend WithEvents ucMessageWrite As NControlLibrary.NControlButtons
-    Friend WithEvents ucBoardRemove As NControlLibrary.NControlButtons
-    Friend WithEvents ucNext As NControlLibrary.NControlButtons
-    Friend WithEvents ucSMS As NControlLibrary.NControlButtons
-    Friend WithEvents ucPhoneCall As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
+    Friend WithEvents ucMessageRemove As ValreTra.NControlButtons
+    Friend WithEvents ucBoardWrite As ValreTra.NControlButtons
+    Friend WithEvents ucPrev As ValreTra.NControlButtons
+    Friend WithEvents ucDetail As ValreTra.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
+    Friend WithEvents ucMessageWrite As ValreTra.NControlButtons
+    Friend WithEvents ucBoardRemove As ValreTra.NControlButtons
+    Friend WithEvents ucNext As ValreTra.NControlButtons
+    Friend WithEvents ucSMS As ValreTra.NControlButtons
+    Friend WithEvents ucPhoneCall As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
     Friend WithEvents TabControl As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents StatusBar As System.Windows.Forms.StatusBar
@@ -46,17 +46,17 @@ Partial Class frmHomepageManager
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmHomepageManager))
         Me.Line = New System.Windows.Forms.Label
         Me.pnlToolbar = New System.Windows.Forms.Panel
-        Me.ucMessageRemove = New NControlLibrary.NControlButtons
-        Me.ucBoardWrite = New NControlLibrary.NControlButtons
-        Me.ucPrev = New NControlLibrary.NControlButtons
-        Me.ucDetail = New NControlLibrary.NControlButtons
-        Me.ucRefresh = New NControlLibrary.NControlButtons
-        Me.ucMessageWrite = New NControlLibrary.NControlButtons
-        Me.ucBoardRemove = New NControlLibrary.NControlButtons
-        Me.ucNext = New NControlLibrary.NControlButtons
-        Me.ucSMS = New NControlLibrary.NControlButtons
-        Me.ucPhoneCall = New NControlLibrary.NControlButtons
-        Me.ucClose = New NControlLibrary.NControlButtons
+        Me.ucMessageRemove = New ValreTra.NControlButtons
+        Me.ucBoardWrite = New ValreTra.NControlButtons
+        Me.ucPrev = New ValreTra.NControlButtons
+        Me.ucDetail = New ValreTra.NControlButtons
+        Me.ucRefresh = New ValreTra.NControlButtons
+        Me.ucMessageWrite = New ValreTra.NControlButtons
+        Me.ucBoardRemove = New ValreTra.NControlButtons
+        Me.ucNext = New ValreTra.NControlButtons
+        Me.ucSMS = New ValreTra.NControlButtons
+        Me.ucPhoneCall = New ValreTra.NControlButtons
+        Me.ucClose = New ValreTra.NControlButtons
         Me.TabControl = New System.Windows.Forms.TabControl
         Me.TabPage1 = New System.Windows.Forms.TabPage
         Me.lvSubjectCounsel = New System.Windows.Forms.ListView

@@ -46,8 +46,8 @@ Partial Class frmMStaMember
     Friend WithEvents DataColumn20 As System.Data.DataColumn
     Friend WithEvents DataColumn21 As System.Data.DataColumn
     Friend WithEvents DataColumn22 As System.Data.DataColumn
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
     Friend WithEvents DataColumn23 As System.Data.DataColumn
 
     Private components As System.ComponentModel.IContainer
@@ -65,8 +65,8 @@ Partial Class frmMStaMember
         Me.btnAttendNext = New System.Windows.Forms.Button
         Me.btnAttendPrev = New System.Windows.Forms.Button
         Me.cboDiv = New System.Windows.Forms.ComboBox
-        Me.ucClose = New NControlLibrary.NControlButtons
-        Me.ucRefresh = New NControlLibrary.NControlButtons
+        Me.ucClose = New ValreTra.NControlButtons
+        Me.ucRefresh = New ValreTra.NControlButtons
         Me.pbGraph = New System.Windows.Forms.PictureBox
         Me.dsData = New System.Data.DataSet
         Me.dtMonthlyData = New System.Data.DataTable

@@ -18,21 +18,21 @@ Partial Class frmMemberInfo
     Friend WithEvents chMobile1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents chMobile2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents btnUncollectModify As System.Windows.Forms.Button
-    Friend WithEvents ucMemberAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberModify As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberEnd As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberRemove As NControlLibrary.NControlButtons
-    Friend WithEvents ucCounsel As NControlLibrary.NControlButtons
-    Friend WithEvents ucPaymentAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucSubjectAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberAttend As NControlLibrary.NControlButtons
-    Friend WithEvents ucPoint As NControlLibrary.NControlButtons
-    Friend WithEvents ucPhotoChange As NControlLibrary.NControlButtons
-    Friend WithEvents ucPhoneCall As NControlLibrary.NControlButtons
-    Friend WithEvents ucSMS As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
-    Friend WithEvents ucAcaHP As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberCard As NControlLibrary.NControlButtons
+    Friend WithEvents ucMemberAdd As ValreTra.NControlButtons
+    Friend WithEvents ucMemberModify As ValreTra.NControlButtons
+    Friend WithEvents ucMemberEnd As ValreTra.NControlButtons
+    Friend WithEvents ucMemberRemove As ValreTra.NControlButtons
+    Friend WithEvents ucCounsel As ValreTra.NControlButtons
+    Friend WithEvents ucPaymentAdd As ValreTra.NControlButtons
+    Friend WithEvents ucSubjectAdd As ValreTra.NControlButtons
+    Friend WithEvents ucMemberAttend As ValreTra.NControlButtons
+    Friend WithEvents ucPoint As ValreTra.NControlButtons
+    Friend WithEvents ucPhotoChange As ValreTra.NControlButtons
+    Friend WithEvents ucPhoneCall As ValreTra.NControlButtons
+    Friend WithEvents ucSMS As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
+    Friend WithEvents ucAcaHP As ValreTra.NControlButtons
+    Friend WithEvents ucMemberCard As ValreTra.NControlButtons
     Friend WithEvents imgSmsIcon As System.Windows.Forms.ImageList
     Friend WithEvents imgCounselIcon As System.Windows.Forms.ImageList
     Friend WithEvents ColumnHeader87 As System.Windows.Forms.ColumnHeader

@@ -8,24 +8,24 @@ Partial Public Class frmMemberInfo2
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
     Friend WithEvents cboSubjectList As System.Windows.Forms.ComboBox
-    Friend WithEvents ucMemberRemove As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberEnd As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberModify As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucPaymentAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucSubjectAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberAttend As NControlLibrary.NControlButtons
-    Friend WithEvents ucEmailSend As NControlLibrary.NControlButtons
-    Friend WithEvents ucSMS As NControlLibrary.NControlButtons
-    Friend WithEvents ucExcelOutput As NControlLibrary.NControlButtons
-    Friend WithEvents ucPrint As NControlLibrary.NControlButtons
+    Friend WithEvents ucMemberRemove As ValreTra.NControlButtons
+    Friend WithEvents ucMemberEnd As ValreTra.NControlButtons
+    Friend WithEvents ucMemberModify As ValreTra.NControlButtons
+    Friend WithEvents ucMemberAdd As ValreTra.NControlButtons
+    Friend WithEvents ucPaymentAdd As ValreTra.NControlButtons
+    Friend WithEvents ucSubjectAdd As ValreTra.NControlButtons
+    Friend WithEvents ucMemberAttend As ValreTra.NControlButtons
+    Friend WithEvents ucEmailSend As ValreTra.NControlButtons
+    Friend WithEvents ucSMS As ValreTra.NControlButtons
+    Friend WithEvents ucExcelOutput As ValreTra.NControlButtons
+    Friend WithEvents ucPrint As ValreTra.NControlButtons
     Friend WithEvents cboPayDate As System.Windows.Forms.ComboBox
     Friend WithEvents cboBirthDate As System.Windows.Forms.ComboBox
     Friend WithEvents cboTeacher As System.Windows.Forms.ComboBox
     Friend WithEvents cboClass As System.Windows.Forms.ComboBox
     Friend WithEvents cboSchool As System.Windows.Forms.ComboBox
     Friend WithEvents cboLevel As System.Windows.Forms.ComboBox
-    Friend WithEvents ucBillAdd As NControlLibrary.NControlButtons
+    Friend WithEvents ucBillAdd As ValreTra.NControlButtons
     Friend WithEvents TabPage8 As System.Windows.Forms.TabPage
     Friend WithEvents chkOptionBillView As System.Windows.Forms.CheckBox
     Friend WithEvents cboOptionDay As System.Windows.Forms.ComboBox

@@ -29,7 +29,7 @@ Partial Class frmMemberScheduleAdd
     Friend WithEvents lblColorType3 As System.Windows.Forms.Label
     Friend WithEvents lblColorType2 As System.Windows.Forms.Label
     Friend WithEvents lblColorType1 As System.Windows.Forms.Label
-    Friend WithEvents svImportant As NControlLibrary.NControlStarValue
+    Friend WithEvents svImportant As ValreTra.NControlStarValue
     Friend WithEvents btnNext As System.Windows.Forms.Button
     Friend WithEvents btnPrev As System.Windows.Forms.Button
     Friend WithEvents btnRemoveSchedule As System.Windows.Forms.Button
@@ -48,7 +48,7 @@ Partial Class frmMemberScheduleAdd
         Me.lblColorType3 = New System.Windows.Forms.Label()
         Me.lblColorType2 = New System.Windows.Forms.Label()
         Me.lblColorType1 = New System.Windows.Forms.Label()
-        Me.svImportant = New NControlLibrary.NControlStarValue()
+        Me.svImportant = New ValreTra.NControlStarValue()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.txtScheduleContents = New System.Windows.Forms.TextBox()

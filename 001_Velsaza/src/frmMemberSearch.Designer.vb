@@ -1,9 +1,9 @@
 Partial Public Class frmMemberSearch
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents ucPreview As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
-    Friend WithEvents ucPrint As NControlLibrary.NControlButtons
+    Friend WithEvents ucPreview As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
+    Friend WithEvents ucPrint As ValreTra.NControlButtons
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents cboSchool As System.Windows.Forms.ComboBox
     Friend WithEvents tbExtention As System.Windows.Forms.TabPage

@@ -135,18 +135,18 @@ Partial Public Class frmMemberSearch
     Friend WithEvents cboSimpleGrade As System.Windows.Forms.ComboBox
     Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents ucMemberRemove As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberEnd As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberModify As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
-    Friend WithEvents ucPaymentAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucSubjectAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucEmailSend As NControlLibrary.NControlButtons
-    Friend WithEvents ucSMS As NControlLibrary.NControlButtons
-    Friend WithEvents ucPhoneCall As NControlLibrary.NControlButtons
-    Friend WithEvents ucDirectMail As NControlLibrary.NControlButtons
-    Friend WithEvents ucExcelOutput As NControlLibrary.NControlButtons
+    Friend WithEvents ucMemberRemove As ValreTra.NControlButtons
+    Friend WithEvents ucMemberEnd As ValreTra.NControlButtons
+    Friend WithEvents ucMemberModify As ValreTra.NControlButtons
+    Friend WithEvents ucMemberAdd As ValreTra.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
+    Friend WithEvents ucPaymentAdd As ValreTra.NControlButtons
+    Friend WithEvents ucSubjectAdd As ValreTra.NControlButtons
+    Friend WithEvents ucEmailSend As ValreTra.NControlButtons
+    Friend WithEvents ucSMS As ValreTra.NControlButtons
+    Friend WithEvents ucPhoneCall As ValreTra.NControlButtons
+    Friend WithEvents ucDirectMail As ValreTra.NControlButtons
+    Friend WithEvents ucExcelOutput As ValreTra.NControlButtons
 #End Region
 
     ''' <summary>

@@ -24,20 +24,20 @@ Partial Class frmMemberSearch2
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmMemberSearch2))
         Me.Line = New System.Windows.Forms.Label()
         Me.pnlToolbar = New System.Windows.Forms.Panel()
-        Me.ucColumnEdit = New NControlLibrary.NControlButtons()
-        Me.ucMemberModify = New NControlLibrary.NControlButtons()
-        Me.ucRefresh = New NControlLibrary.NControlButtons()
-        Me.ucMemberEnd = New NControlLibrary.NControlButtons()
-        Me.ucPaymentAdd = New NControlLibrary.NControlButtons()
-        Me.ucSubjectAdd = New NControlLibrary.NControlButtons()
-        Me.ucEmailSend = New NControlLibrary.NControlButtons()
-        Me.ucSMS = New NControlLibrary.NControlButtons()
-        Me.ucPhoneCall = New NControlLibrary.NControlButtons()
-        Me.ucDirectMail = New NControlLibrary.NControlButtons()
-        Me.ucExcelOutput = New NControlLibrary.NControlButtons()
-        Me.ucPreview = New NControlLibrary.NControlButtons()
-        Me.ucClose = New NControlLibrary.NControlButtons()
-        Me.ucPrint = New NControlLibrary.NControlButtons()
+        Me.ucColumnEdit = New ValreTra.NControlButtons()
+        Me.ucMemberModify = New ValreTra.NControlButtons()
+        Me.ucRefresh = New ValreTra.NControlButtons()
+        Me.ucMemberEnd = New ValreTra.NControlButtons()
+        Me.ucPaymentAdd = New ValreTra.NControlButtons()
+        Me.ucSubjectAdd = New ValreTra.NControlButtons()
+        Me.ucEmailSend = New ValreTra.NControlButtons()
+        Me.ucSMS = New ValreTra.NControlButtons()
+        Me.ucPhoneCall = New ValreTra.NControlButtons()
+        Me.ucDirectMail = New ValreTra.NControlButtons()
+        Me.ucExcelOutput = New ValreTra.NControlButtons()
+        Me.ucPreview = New ValreTra.NControlButtons()
+        Me.ucClose = New ValreTra.NControlButtons()
+        Me.ucPrint = New ValreTra.NControlButtons()
         Me.tbExt = New System.Windows.Forms.TabControl()
         Me.tbNomal = New System.Windows.Forms.TabPage()
         Me.cboTeacher = New System.Windows.Forms.ComboBox()
@@ -1146,19 +1146,19 @@ Partial Class frmMemberSearch2
     End Sub
     Friend WithEvents Line As System.Windows.Forms.Label
     Friend WithEvents pnlToolbar As System.Windows.Forms.Panel
-    Friend WithEvents ucMemberModify As NControlLibrary.NControlButtons
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberEnd As NControlLibrary.NControlButtons
-    Friend WithEvents ucPaymentAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucSubjectAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucEmailSend As NControlLibrary.NControlButtons
-    Friend WithEvents ucSMS As NControlLibrary.NControlButtons
-    Friend WithEvents ucPhoneCall As NControlLibrary.NControlButtons
-    Friend WithEvents ucDirectMail As NControlLibrary.NControlButtons
-    Friend WithEvents ucExcelOutput As NControlLibrary.NControlButtons
-    Friend WithEvents ucPreview As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
-    Friend WithEvents ucPrint As NControlLibrary.NControlButtons
+    Friend WithEvents ucMemberModify As ValreTra.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
+    Friend WithEvents ucMemberEnd As ValreTra.NControlButtons
+    Friend WithEvents ucPaymentAdd As ValreTra.NControlButtons
+    Friend WithEvents ucSubjectAdd As ValreTra.NControlButtons
+    Friend WithEvents ucEmailSend As ValreTra.NControlButtons
+    Friend WithEvents ucSMS As ValreTra.NControlButtons
+    Friend WithEvents ucPhoneCall As ValreTra.NControlButtons
+    Friend WithEvents ucDirectMail As ValreTra.NControlButtons
+    Friend WithEvents ucExcelOutput As ValreTra.NControlButtons
+    Friend WithEvents ucPreview As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
+    Friend WithEvents ucPrint As ValreTra.NControlButtons
     Friend WithEvents tbExt As System.Windows.Forms.TabControl
     Friend WithEvents tbNomal As System.Windows.Forms.TabPage
     Friend WithEvents cboTeacher As System.Windows.Forms.ComboBox
@@ -1231,7 +1231,7 @@ Partial Class frmMemberSearch2
     Friend WithEvents cmSelectAll As System.Windows.Forms.MenuItem
     Friend WithEvents cmUnselectAll As System.Windows.Forms.MenuItem
     Friend WithEvents cmInvertAll As System.Windows.Forms.MenuItem
-    Friend WithEvents ucColumnEdit As NControlLibrary.NControlButtons
+    Friend WithEvents ucColumnEdit As ValreTra.NControlButtons
     Friend WithEvents DataSet As System.Data.DataSet
     Friend WithEvents DataView As System.Data.DataView
     Friend WithEvents dgridScore As System.Windows.Forms.DataGrid

@@ -28,9 +28,9 @@ Partial Class frmMobileAddressBook
         Me.imgEmoticon = New System.Windows.Forms.ImageList(Me.components)
         Me.Line = New System.Windows.Forms.Label
         Me.pnlToolbar = New System.Windows.Forms.Panel
-        Me.ucClose = New NControlLibrary.NControlButtons
-        Me.ucRefresh = New NControlLibrary.NControlButtons
-        Me.ucMemberAdd = New NControlLibrary.NControlButtons
+        Me.ucClose = New ValreTra.NControlButtons
+        Me.ucRefresh = New ValreTra.NControlButtons
+        Me.ucMemberAdd = New ValreTra.NControlButtons
         Me.grpOption1 = New System.Windows.Forms.GroupBox
         Me.chkSeperate = New System.Windows.Forms.CheckBox
         Me.Label2 = New System.Windows.Forms.Label
@@ -344,7 +344,7 @@ Partial Class frmMobileAddressBook
     Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
     Friend WithEvents saveFileName As System.Windows.Forms.SaveFileDialog
     Friend WithEvents chkSeperate As System.Windows.Forms.CheckBox
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
+    Friend WithEvents ucMemberAdd As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
 End Class

@@ -15,8 +15,8 @@ Partial Class frmNewAutoSmsConfig
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Line As System.Windows.Forms.Label
     Friend WithEvents pnlToolbar As System.Windows.Forms.Panel
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
     Friend WithEvents lvSmsList As System.Windows.Forms.ListView
     Friend WithEvents StatusBar As System.Windows.Forms.StatusBar
     Friend WithEvents StatusBarPanel1 As System.Windows.Forms.StatusBarPanel
@@ -26,10 +26,10 @@ Partial Class frmNewAutoSmsConfig
     Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents ucUnuseSms As NControlLibrary.NControlButtons
-    Friend WithEvents ucUserSms As NControlLibrary.NControlButtons
-    Friend WithEvents ucSmsModify As NControlLibrary.NControlButtons
-    Friend WithEvents ucChargeSms As NControlLibrary.NControlButtons
+    Friend WithEvents ucUnuseSms As ValreTra.NControlButtons
+    Friend WithEvents ucUserSms As ValreTra.NControlButtons
+    Friend WithEvents ucSmsModify As ValreTra.NControlButtons
+    Friend WithEvents ucChargeSms As ValreTra.NControlButtons
     'Windows Form 디자이너에 필요합니다.
     Private components As System.ComponentModel.IContainer
 
@@ -49,12 +49,12 @@ Partial Class frmNewAutoSmsConfig
         Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader()
         Me.Line = New System.Windows.Forms.Label()
         Me.pnlToolbar = New System.Windows.Forms.Panel()
-        Me.ucChargeSms = New NControlLibrary.NControlButtons()
-        Me.ucUnuseSms = New NControlLibrary.NControlButtons()
-        Me.ucUserSms = New NControlLibrary.NControlButtons()
-        Me.ucSmsModify = New NControlLibrary.NControlButtons()
-        Me.ucClose = New NControlLibrary.NControlButtons()
-        Me.ucRefresh = New NControlLibrary.NControlButtons()
+        Me.ucChargeSms = New ValreTra.NControlButtons()
+        Me.ucUnuseSms = New ValreTra.NControlButtons()
+        Me.ucUserSms = New ValreTra.NControlButtons()
+        Me.ucSmsModify = New ValreTra.NControlButtons()
+        Me.ucClose = New ValreTra.NControlButtons()
+        Me.ucRefresh = New ValreTra.NControlButtons()
         Me.StatusBar = New System.Windows.Forms.StatusBar()
         Me.StatusBarPanel1 = New System.Windows.Forms.StatusBarPanel()
         Me.StatusBarPanel2 = New System.Windows.Forms.StatusBarPanel()

@@ -8,16 +8,16 @@ Partial Class frmOverMember
     Friend WithEvents chkEnddate As System.Windows.Forms.CheckBox
     Friend WithEvents btnViewMap As System.Windows.Forms.Button
     Friend WithEvents txtAddress As System.Windows.Forms.TextBox
-    Friend WithEvents ucMemberModify As NControlLibrary.NControlButtons
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberRemove As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberOverModify As NControlLibrary.NControlButtons
-    Friend WithEvents ucSubjectAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucPaymentAdd As NControlLibrary.NControlButtons
-    Friend WithEvents ucSMS As NControlLibrary.NControlButtons
-    Friend WithEvents ucPhoneCall As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
-    Friend WithEvents ucMemberCard As NControlLibrary.NControlButtons
+    Friend WithEvents ucMemberModify As ValreTra.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
+    Friend WithEvents ucMemberRemove As ValreTra.NControlButtons
+    Friend WithEvents ucMemberOverModify As ValreTra.NControlButtons
+    Friend WithEvents ucSubjectAdd As ValreTra.NControlButtons
+    Friend WithEvents ucPaymentAdd As ValreTra.NControlButtons
+    Friend WithEvents ucSMS As ValreTra.NControlButtons
+    Friend WithEvents ucPhoneCall As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
+    Friend WithEvents ucMemberCard As ValreTra.NControlButtons
     Friend WithEvents rdoView2 As System.Windows.Forms.RadioButton
     Friend WithEvents rdoView1 As System.Windows.Forms.RadioButton
     Friend WithEvents imgSubjectIcon As System.Windows.Forms.ImageList
@@ -29,9 +29,9 @@ Partial Class frmOverMember
     Friend WithEvents ColumnHeader37 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader38 As System.Windows.Forms.ColumnHeader
     Friend WithEvents imgEmoticon As System.Windows.Forms.ImageList
-    Friend WithEvents ucSmsDeny As NControlLibrary.NControlButtons
+    Friend WithEvents ucSmsDeny As ValreTra.NControlButtons
     Friend WithEvents btnCardModify As System.Windows.Forms.Button
-    Friend WithEvents ucRefund As NControlLibrary.NControlButtons
+    Friend WithEvents ucRefund As ValreTra.NControlButtons
     Friend WithEvents btnUncollectModify As System.Windows.Forms.Button
     Friend WithEvents tabCounsel As System.Windows.Forms.TabPage
     Friend WithEvents lvCounsel As System.Windows.Forms.ListView
@@ -40,18 +40,18 @@ Partial Class frmOverMember
     Friend WithEvents ColumnHeader39 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader40 As System.Windows.Forms.ColumnHeader
     Friend WithEvents imgCounselIcon As System.Windows.Forms.ImageList
-    Friend WithEvents ucPhotoChange As NControlLibrary.NControlButtons
+    Friend WithEvents ucPhotoChange As ValreTra.NControlButtons
     Friend WithEvents btnSubjectEnd As System.Windows.Forms.Button
     Friend WithEvents btnSubjectChange As System.Windows.Forms.Button
     Friend WithEvents btnSubjectRemove As System.Windows.Forms.Button
     Friend WithEvents btnPayRemove As System.Windows.Forms.Button
     Friend WithEvents btnPayModify As System.Windows.Forms.Button
-    Friend WithEvents ucCounsel As NControlLibrary.NControlButtons
+    Friend WithEvents ucCounsel As ValreTra.NControlButtons
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents cboSubjectList As System.Windows.Forms.ComboBox
-    Friend WithEvents ucExcelOutput As NControlLibrary.NControlButtons
+    Friend WithEvents ucExcelOutput As ValreTra.NControlButtons
     Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents ucMemberUnReg As NControlLibrary.NControlButtons
+    Friend WithEvents ucMemberUnReg As ValreTra.NControlButtons
     Friend WithEvents lvSMS As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader73 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader74 As System.Windows.Forms.ColumnHeader

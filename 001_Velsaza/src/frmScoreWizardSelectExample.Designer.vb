@@ -28,7 +28,7 @@ Partial Class frmScoreWizardSelectExample
     Friend WithEvents imgSubjectIcon As System.Windows.Forms.ImageList
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents lvExample As System.Windows.Forms.ListView
-    Friend WithEvents svExampleDifficulty As NControlLibrary.NControlStarValue
+    Friend WithEvents svExampleDifficulty As ValreTra.NControlStarValue
     Friend WithEvents chkPublicMember As System.Windows.Forms.CheckBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents chkPublicAcademy As System.Windows.Forms.CheckBox
@@ -47,7 +47,7 @@ Partial Class frmScoreWizardSelectExample
         Me.chkPublicMember = New System.Windows.Forms.CheckBox
         Me.Label6 = New System.Windows.Forms.Label
         Me.chkPublicAcademy = New System.Windows.Forms.CheckBox
-        Me.svExampleDifficulty = New NControlLibrary.NControlStarValue
+        Me.svExampleDifficulty = New ValreTra.NControlStarValue
         Me.Label1 = New System.Windows.Forms.Label
         Me.cboExampleDiv = New System.Windows.Forms.ComboBox
         Me.dtpScoreDate = New System.Windows.Forms.DateTimePicker

@@ -23,9 +23,9 @@ Partial Class frmStaMonthlyAttendPay
         Me.btnPrev = New System.Windows.Forms.Button
         Me.dtpAttend = New System.Windows.Forms.DateTimePicker
         Me.cboSubject = New System.Windows.Forms.ComboBox
-        Me.ucRefresh = New NControlLibrary.NControlButtons
-        Me.ucExcelOutput = New NControlLibrary.NControlButtons
-        Me.ucClose = New NControlLibrary.NControlButtons
+        Me.ucRefresh = New ValreTra.NControlButtons
+        Me.ucExcelOutput = New ValreTra.NControlButtons
+        Me.ucClose = New ValreTra.NControlButtons
         Me.lvMember = New System.Windows.Forms.ListView
         Me.ColumnHeader3 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
@@ -346,8 +346,8 @@ Partial Class frmStaMonthlyAttendPay
     Friend WithEvents ColumnHeader20 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader21 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
-    Friend WithEvents ucExcelOutput As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
+    Friend WithEvents ucExcelOutput As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
     Friend WithEvents imgEmoticon As System.Windows.Forms.ImageList
 End Class

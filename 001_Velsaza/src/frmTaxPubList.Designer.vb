@@ -18,8 +18,8 @@ Partial Class frmTaxPubList
     Friend WithEvents pnlToolbar As System.Windows.Forms.Panel
     Friend WithEvents btnNext As System.Windows.Forms.Button
     Friend WithEvents btnPrev As System.Windows.Forms.Button
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
     Friend WithEvents dtpRegDate As System.Windows.Forms.DateTimePicker
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
@@ -31,8 +31,8 @@ Partial Class frmTaxPubList
     Friend WithEvents ColumnHeader8 As System.Windows.Forms.ColumnHeader
     Friend WithEvents imgIcon As System.Windows.Forms.ImageList
     Friend WithEvents lvAcademy As System.Windows.Forms.ListView
-    Friend WithEvents ucWebView As NControlLibrary.NControlButtons
-    Friend WithEvents ucExcelOutPut As NControlLibrary.NControlButtons
+    Friend WithEvents ucWebView As ValreTra.NControlButtons
+    Friend WithEvents ucExcelOutPut As ValreTra.NControlButtons
     'NOTE: 다음 프로시저는 Windows Form 디자이너에 필요합니다.
     '수정하려면 Windows Form 디자이너를 사용하십시오.  
     '코드 편집기를 사용하여 수정하지 마십시오.
@@ -45,10 +45,10 @@ Partial Class frmTaxPubList
         Me.btnNext = New System.Windows.Forms.Button
         Me.btnPrev = New System.Windows.Forms.Button
         Me.dtpRegDate = New System.Windows.Forms.DateTimePicker
-        Me.ucRefresh = New NControlLibrary.NControlButtons
-        Me.ucWebView = New NControlLibrary.NControlButtons
-        Me.ucExcelOutPut = New NControlLibrary.NControlButtons
-        Me.ucClose = New NControlLibrary.NControlButtons
+        Me.ucRefresh = New ValreTra.NControlButtons
+        Me.ucWebView = New ValreTra.NControlButtons
+        Me.ucExcelOutPut = New ValreTra.NControlButtons
+        Me.ucClose = New ValreTra.NControlButtons
         Me.lvAcademy = New System.Windows.Forms.ListView
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader

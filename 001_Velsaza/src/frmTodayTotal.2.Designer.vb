@@ -15,7 +15,7 @@ Partial Class frmTodayTotal
     Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader15 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader16 As System.Windows.Forms.ColumnHeader
-    Friend WithEvents btnPrintSetted As NControlLibrary.NControlButtons
+    Friend WithEvents btnPrintSetted As ValreTra.NControlButtons
     Friend WithEvents txtEtcCount As System.Windows.Forms.TextBox
     Friend WithEvents txtEtcSum As System.Windows.Forms.TextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label

@@ -32,15 +32,15 @@ Partial Class frmTodayTotal
     Friend WithEvents txtCardSum As System.Windows.Forms.TextBox
     Friend WithEvents txtCashCount As System.Windows.Forms.TextBox
     Friend WithEvents txtCardCount As System.Windows.Forms.TextBox
-    Friend WithEvents ucIncomeModify As NControlLibrary.NControlButtons
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
-    Friend WithEvents ucIncomeRemove As NControlLibrary.NControlButtons
-    Friend WithEvents ucInputExpense As NControlLibrary.NControlButtons
-    Friend WithEvents ucInputIncome As NControlLibrary.NControlButtons
-    Friend WithEvents ucExcelOutput As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
-    Friend WithEvents ucPreview As NControlLibrary.NControlButtons
-    Friend WithEvents ucPrint As NControlLibrary.NControlButtons
+    Friend WithEvents ucIncomeModify As ValreTra.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
+    Friend WithEvents ucIncomeRemove As ValreTra.NControlButtons
+    Friend WithEvents ucInputExpense As ValreTra.NControlButtons
+    Friend WithEvents ucInputIncome As ValreTra.NControlButtons
+    Friend WithEvents ucExcelOutput As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
+    Friend WithEvents ucPreview As ValreTra.NControlButtons
+    Friend WithEvents ucPrint As ValreTra.NControlButtons
     Friend WithEvents chkViewIncome As System.Windows.Forms.CheckBox
     Friend WithEvents chkViewOutcome As System.Windows.Forms.CheckBox
     Friend WithEvents Label3 As System.Windows.Forms.Label

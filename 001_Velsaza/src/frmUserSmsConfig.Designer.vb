@@ -28,12 +28,12 @@ Partial Class frmUserSmsConfig
     Friend WithEvents imgSmsType As System.Windows.Forms.ImageList
     Friend WithEvents Line As System.Windows.Forms.Label
     Friend WithEvents pnlToolbar As System.Windows.Forms.Panel
-    Friend WithEvents ucChargeSms As NControlLibrary.NControlButtons
-    Friend WithEvents ucUnuseSms As NControlLibrary.NControlButtons
-    Friend WithEvents ucUserSms As NControlLibrary.NControlButtons
-    Friend WithEvents ucSmsModify As NControlLibrary.NControlButtons
-    Friend WithEvents ucClose As NControlLibrary.NControlButtons
-    Friend WithEvents ucRefresh As NControlLibrary.NControlButtons
+    Friend WithEvents ucChargeSms As ValreTra.NControlButtons
+    Friend WithEvents ucUnuseSms As ValreTra.NControlButtons
+    Friend WithEvents ucUserSms As ValreTra.NControlButtons
+    Friend WithEvents ucSmsModify As ValreTra.NControlButtons
+    Friend WithEvents ucClose As ValreTra.NControlButtons
+    Friend WithEvents ucRefresh As ValreTra.NControlButtons
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
@@ -55,12 +55,12 @@ Partial Class frmUserSmsConfig
         Me.imgSmsType = New System.Windows.Forms.ImageList(Me.components)
         Me.Line = New System.Windows.Forms.Label
         Me.pnlToolbar = New System.Windows.Forms.Panel
-        Me.ucChargeSms = New NControlLibrary.NControlButtons
-        Me.ucUnuseSms = New NControlLibrary.NControlButtons
-        Me.ucUserSms = New NControlLibrary.NControlButtons
-        Me.ucSmsModify = New NControlLibrary.NControlButtons
-        Me.ucClose = New NControlLibrary.NControlButtons
-        Me.ucRefresh = New NControlLibrary.NControlButtons
+        Me.ucChargeSms = New ValreTra.NControlButtons
+        Me.ucUnuseSms = New ValreTra.NControlButtons
+        Me.ucUserSms = New ValreTra.NControlButtons
+        Me.ucSmsModify = New ValreTra.NControlButtons
+        Me.ucClose = New ValreTra.NControlButtons
+        Me.ucRefresh = New ValreTra.NControlButtons
         CType(Me.StatusBarPanel1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.StatusBarPanel2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.StatusBarPanel3, System.ComponentModel.ISupportInitialize).BeginInit()
