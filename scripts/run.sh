@@ -1,0 +1,20 @@
+#!/usr/bin/env bash
+# Builds and starts one program of the suite under the current display:
+#   scripts/run.sh Velsaza|IxteTix|AutoUpdater [arguments...]
+set -e
+ROOT=$(cd "$(dirname "$0")/.." && pwd)
+cd "$ROOT"
+name=${1:?usage: scripts/run.sh Velsaza|IxteTix|AutoUpdater [args]}; shift
+case "$name" in
+  Velsaza) proj=001_Velsaza/src/Velsaza.vbproj ;;
+  IxteTix) proj=002_IxteTix/src/IxteTix.vbproj ;;
+  AutoUpdater) proj=004_AutoUpdater/src/AutoUpdater.vbproj ;;
+  *) echo "unknown program: $name" >&2; exit 2 ;;
+esac
+bash scripts/setup.sh
+dotnet build "$proj" -nologo -v q
+source scripts/services.sh
+export MONO_IOMAP=all
+exe=$(dirname "$proj")/bin/Debug/net48/$name.exe
+cd "$(dirname "$exe")"
+exec mono "$name.exe" "$@"
