@@ -155,7 +155,7 @@ Partial Public Class frmMainMDI
     Friend WithEvents MenuItem26 As System.Windows.Forms.MenuItem
     Friend WithEvents mnuStaSchool As System.Windows.Forms.MenuItem
     Friend WithEvents mnuAdverManager As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuNgramBlog As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuTalnemexBlog As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem27 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem21 As System.Windows.Forms.MenuItem
     Friend WithEvents pnlInfoDate As System.Windows.Forms.Panel

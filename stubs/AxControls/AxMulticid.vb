@@ -1,0 +1,46 @@
+' Stand-in for the caller-ID box's dialer ActiveX (AxMULTICIDLib.AxMulticid).
+' There is no dialer device here: GetDialerType reports one dialer on line 0, DialReady is raised
+' once the control is created on a form, and phoneCall records the dialled number (LastNumber,
+' Dialled) and answers 2, the "ringing" result the callers wait for.
+Namespace AxMULTICIDLib
+    Public Class AxMulticid
+        Inherits Control
+        Implements System.ComponentModel.ISupportInitialize
+
+        Public Event DialReady As EventHandler
+
+        ''' <summary>The designer's saved ActiveX state: accepted and ignored.</summary>
+        Public Property OcxState As AxHost.State
+
+        ''' <summary>The numbers dialled so far, oldest first.</summary>
+        Public ReadOnly Dialled As New System.Collections.Generic.List(Of String)
+
+        Public ReadOnly Property LastNumber As String
+            Get
+                If Dialled.Count = 0 Then Return ""
+                Return Dialled(Dialled.Count - 1)
+            End Get
+        End Property
+
+        Public Function GetDialerType(ByVal BlockNum As Short) As Short
+            If BlockNum = 0 Then Return 1
+            Return 0
+        End Function
+
+        Public Function phoneCall(ByVal strPhoneNum As String) As Short
+            Dialled.Add(strPhoneNum)
+            Return 2
+        End Function
+
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            BeginInvoke(New MethodInvoker(Sub() RaiseEvent DialReady(Me, EventArgs.Empty)))
+        End Sub
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
+    End Class
+End Namespace
