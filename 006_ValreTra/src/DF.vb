@@ -3067,6 +3067,14 @@ Public NotInheritable Class DF
         End If
     End Function
 
+    ''' <summary>
+    ''' An SMS sent for a program rather than an academy (the mobile check): it goes through the same
+    ''' queue, with no academy code and the program title in TR_ETC3.
+    ''' </summary>
+    Public Shared Function fnSmsSend_Ngram(ByVal strConn As SqlConnection, ByVal strProgramTitle As String, ByVal PhoneNumber As String, ByVal Sender As String, ByVal MsgText As String) As Boolean
+        Return fnSmsSend_Talnemex(strConn, "", PhoneNumber, Sender, MsgText, False, Now, strProgramTitle, "", "", "")
+    End Function
+
 #End Region
 
 #Region "icon Finder 관련 함수 모음"

@@ -429,6 +429,21 @@ Public Class NControlCalendar
 
     End Sub
     ''' <summary>
+    ''' The clicked cell becomes the selected one and its date (Tag) the control's date.
+    ''' </summary>
+    Private Sub InCalCellClick(ByVal sender As Object)
+        Dim cell As ucCalendarCell = CType(sender, ucCalendarCell)
+        If cell.fnGetDay = 0 Then Exit Sub
+        If SelectedCell IsNot Nothing Then SelectedCell.fnSetUnSelectedDay()
+        SelectedCell = cell
+        SelectedCell.fnSetSelectedDay()
+        If TypeOf cell.Tag Is Date Then CurrDate = CDate(cell.Tag)
+        RaiseEvent CarCellClick()
+    End Sub
+    Private Sub InCalCellMouseEnter(ByVal sender As Object)
+        RaiseEvent CarCellMouseEnter(sender)
+    End Sub
+    ''' <summary>
     ''' The sender cell is not passed on, so the host event carries no cell or date.
     ''' </summary>
     Private Sub InCalCellDoubleClick(ByVal sender As Object)

@@ -226,6 +226,18 @@ Partial Public Class NControlCalendarMini
         End Try
     End Sub
     Public Event CarCellClick()
+    ''' <summary>
+    ''' The clicked cell becomes the selected one and its day the control's date.
+    ''' </summary>
+    Private Sub InCalCellClick(ByVal sender As Object)
+        Dim cell As ucCalendarMiniCell = CType(sender, ucCalendarMiniCell)
+        If cell.fnGetDay = 0 Then Exit Sub
+        If SelectedCell IsNot Nothing Then SelectedCell.fnSetUnSelectedDay()
+        SelectedCell = cell
+        SelectedCell.fnSetSelectedDay()
+        CurrDate = New Date(CurrDate.Year, CurrDate.Month, cell.fnGetDay)
+        RaiseEvent CarCellClick()
+    End Sub
     Private Sub pnlCalendarContents_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles pnlCalendarContents.SizeChanged
         Call CelendarSizeChange()
     End Sub

@@ -78,6 +78,15 @@ Public Class NControlMiniButton
 
     End Enum
 
+    ''' <summary>
+    ''' The older names for ButtonType; each value is an index of ButonTypeText.
+    ''' </summary>
+    Public Enum ButtonTypes
+        TextNormal = ButonTypeText.TypeSearch
+        ZIP = ButonTypeText.TypeSearch
+        CLOSE = ButonTypeText.TypeClose
+    End Enum
+
     Public Property ButtonType() As Integer
         Get
             Return Buttons

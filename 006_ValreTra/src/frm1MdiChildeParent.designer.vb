@@ -80,7 +80,7 @@ Partial Class frm1MdiChildeParent
         Me.btnSearch.BackColor = System.Drawing.SystemColors.Control
         Me.btnSearch.BackgroundImage = CType(resources.GetObject("btnSearch.BackgroundImage"), System.Drawing.Image)
         Me.btnSearch.ButtonEnabled = True
-        Me.btnSearch.ButtonType = ValreTra.NControlMiniButton.ButtonType.TextNormal
+        Me.btnSearch.ButtonType = ValreTra.NControlMiniButton.ButtonTypes.TextNormal
         Me.btnSearch.ButtonType2 = ValreTra.NControlMiniButton.ButonTypeText.TypeSearch
         Me.btnSearch.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnSearch.Location = New System.Drawing.Point(312, 16)
