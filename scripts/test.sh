@@ -7,4 +7,13 @@ bash scripts/setup.sh
 dotnet build Academy.sln -nologo -v q
 source scripts/services.sh
 export MONO_IOMAP=all
-xvfb-run -a dotnet test Academy.sln --no-build -nologo
+log=$(mktemp)
+set +e
+xvfb-run -a dotnet test Academy.sln --no-build -nologo 2>&1 | tee "$log"
+rc=${PIPESTATUS[0]}
+set -e
+# One plain closing line for all test assemblies.
+passed=$(grep -oE "Passed: +[0-9]+" "$log" | awk '{s+=$2} END {print s+0}')
+failed=$(grep -oE "Failed: +[0-9]+" "$log" | awk '{s+=$2} END {print s+0}')
+echo "Tests: $passed passed, $failed failed"
+exit $rc
