@@ -1,0 +1,19 @@
+#!/usr/bin/env bash
+# Builds the whole suite and runs its tests (under Xvfb, with the services the tests need).
+set -e
+ROOT=$(cd "$(dirname "$0")/.." && pwd)
+cd "$ROOT"
+bash scripts/setup.sh
+dotnet build Academy.sln -nologo -v q
+source scripts/services.sh
+export MONO_IOMAP=all
+log=$(mktemp)
+set +e
+xvfb-run -a dotnet test Academy.sln --no-build -nologo 2>&1 | tee "$log"
+rc=${PIPESTATUS[0]}
+set -e
+# One plain closing line for all test assemblies.
+passed=$(grep -oE "Passed: +[0-9]+" "$log" | awk '{s+=$2} END {print s+0}')
+failed=$(grep -oE "Failed: +[0-9]+" "$log" | awk '{s+=$2} END {print s+0}')
+echo "Tests: $passed passed, $failed failed"
+exit $rc
