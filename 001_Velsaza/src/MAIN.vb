@@ -71,7 +71,7 @@ Module MAIN
 
             Dim xrs As New System.Xml.XmlReaderSettings()
             xrs.DtdProcessing = System.Xml.DtdProcessing.Prohibit
-            Using xr As System.Xml.XmlReader = System.Xml.XmlReader.Create("http://update-server.example/AutoUpdate/Velsaza2007/UpdateList.xml", xrs)
+            Using xr As System.Xml.XmlReader = System.Xml.XmlReader.Create(rk.GetValue("UPDATE_XML", "http://update-server.example/AutoUpdate/Velsaza2007/UpdateList.xml").ToString, xrs)
                 ds.ReadXml(xr)
             End Using
 

@@ -58,7 +58,7 @@ Module MAIN
         Try
             '업데이트 파일 체크
 
-            updateList.ReadXml("http://www.vendor.example/AutoUpdate/Velsaza2007/UpdateList.xml")
+            updateList.ReadXml(DBCONN.rk_login.GetValue("UPDATE_XML", "http://www.vendor.example/AutoUpdate/Velsaza2007/UpdateList.xml").ToString)
             Dim serverStatus As Boolean = True
 
             serverStatus = CType(updateList.Tables("ServerConfig").Rows(0).Item("ServerStatus"), Boolean)
