@@ -12,7 +12,9 @@ Module DBCONN
     Dim dbconnID As String = "<encrypted-db-user>"
     Dim dbconnPWD As String = "<encrypted-db-password>"
     Public dbconnName As String = "VelsazaSolution"
-    Public dbconnServer As String = "203.0.113.10,7288"
+    ' The registry value DB_SERVER (HKLM\SOFTWARE\cytalia\에듀그램) points the library at another server.
+    Private Const strSettingKey As String = "HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램"
+    Public dbconnServer As String = If(Microsoft.Win32.Registry.GetValue(strSettingKey, "DB_SERVER", Nothing), "203.0.113.10,7288")
 
 	'암호화 비밀번호
     Private strHwan As String = "<decryption-key>"
@@ -22,10 +24,13 @@ Module DBCONN
 	'서버에 연결해주는 Connectioin String
     Public Function ConnectionString() As String
         ' User ID and password go through DF.fnReturnDecrypt with strHwan each time this string is
-        ' built, so the stored fields are never used as they stand.
+        ' built, so the stored fields are never used as they stand. The registry values DB_USER and
+        ' DB_PASSWORD, where set, give the account of the server DB_SERVER names instead.
+        Dim strUser As Object = Microsoft.Win32.Registry.GetValue(strSettingKey, "DB_USER", Nothing)
+        Dim strPassword As Object = Microsoft.Win32.Registry.GetValue(strSettingKey, "DB_PASSWORD", Nothing)
         ConnectionString = _
-            "User ID=" & DF.fnReturnDecrypt(dbconnID, strHwan) & _
-            "; Password=" & DF.fnReturnDecrypt(dbconnPWD, strHwan) & _
+            "User ID=" & If(strUser, DF.fnReturnDecrypt(dbconnID, strHwan)) & _
+            "; Password=" & If(strPassword, DF.fnReturnDecrypt(dbconnPWD, strHwan)) & _
             "; Initial Catalog=" & dbconnName & _
             "; Data Source=" & dbconnServer
 	End Function

@@ -1,0 +1,166 @@
+Imports System.Data.SqlClient
+Imports System.Windows.Forms
+Imports ValreTra
+
+' One short test per job of the ValreTra library, through its own code. The database jobs run against
+' the SQL Server stand-in that scripts/test.sh starts (the registry value DB_SERVER points at it).
+Public Class LibraryJobs
+
+    Private Shared ReadOnly Tag As String = Now.ToString("HHmmssfff")
+
+    ' A statement run through the stand-in, to set up or read back what a job wrote.
+    Private Shared Function Sql(ByVal db As String, ByVal text As String) As Object
+        Dim server As Object = Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램", "DB_SERVER", "127.0.0.1,11433")
+        Using conn As New SqlConnection("Data Source=" & server & ";Initial Catalog=" & db & ";User ID=sa;Password=test")
+            conn.Open()
+            Return New SqlCommand(text, conn).ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Function Find(Of T As Control)(ByVal root As Control, ByVal name As String) As T
+        Return CType(root.Controls.Find(name, True)(0), T)
+    End Function
+
+    ' Runs a job that opens a modal form of type F; the form is read and closed once it is shown.
+    Private Shared Function WhileShown(Of F As Form)(ByVal job As Action, ByVal read As Func(Of F, String)) As String
+        Dim result As String = Nothing
+        Dim tmr As New Timer With {.Interval = 200}
+        AddHandler tmr.Tick, Sub()
+                                 For Each frm As Form In Application.OpenForms
+                                     If TypeOf frm Is F Then
+                                         tmr.Stop()
+                                         result = read(CType(frm, F))
+                                         frm.Close()
+                                         Exit For
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+        job()
+        tmr.Stop()
+        Return result
+    End Function
+
+    <Fact>
+    Public Sub ResidentNumberAndEmailRules()
+        Assert.True(DF.fnValidJumin("900101-1234568"))
+        Assert.False(DF.fnValidJumin("900101-1234567"))
+        Assert.True(DF.fnValidEmail("kim@school.co.kr"))
+        Assert.False(DF.fnValidEmail("kim@school"))
+    End Sub
+
+    <Fact>
+    Public Sub LunarDatesAndHolidaysComeFromTheDatabase()
+        Assert.Equal("2024-08-15", DF_DATE.fnGetSol2Lun("2024-09-17"))
+        Assert.Equal("2024-09-17", DF_DATE.fnGetLun2Sol("2024-08-15"))
+        Assert.Equal("R설날", DF_DATE.fnGetHoliday(New Date(2025, 1, 29), False, True))
+    End Sub
+
+    <Fact>
+    Public Sub ZipSearchListsMatchingAddresses()
+        Dim conn As New SqlConnection("Data Source=" & Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램", "DB_SERVER", "") & ";User ID=sa;Password=test")
+        Using frm As New frmZip(conn, "Test", "02", "사당")
+            frm.Show()
+            Dim lv As ListView = Find(Of ListView)(frm, "lvZip")
+            Assert.Equal("156-090", lv.Items(0).Text)
+            lv.Items(0).Selected = True
+            Assert.Equal("서울 동작구 사당동", frm.fnGetAddress)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NewNoticeIsShownOncePerUser()
+        Sql("PJ_TalnemexServerDB", "INSERT INTO Talnemex_Notice (TargetProgram, NoticeTitle, NoticeContents) VALUES ('LIBTEST', 'notice " & Tag & "', 'body')")
+        Dim user As String = "u" & Tag
+        Dim read As Func(Of frmNoticeView, String) = Function(f) Find(Of Label)(f, "txtNoticeTitle").Text
+        Assert.Equal("notice " & Tag, WhileShown(Sub() DF_NOTICE.fnNewNoticeCheck("libtest", user), read))
+        Assert.NotEqual("notice " & Tag, WhileShown(Sub() DF_NOTICE.fnNewNoticeCheck("libtest", user), read))
+    End Sub
+
+    <Fact>
+    Public Sub PollCheckFindsTheOpenPoll()
+        Dim idx As Integer = CInt(Sql("PJ_TalnemexServerDB", "INSERT INTO Poll (TargetProgram, PollTitle, QuestionCount, StartDate, EndDate, PollContents, PollProduct) " & _
+            "VALUES ('LIBPOLL" & Tag & "', 'poll', 1, NOW() - INTERVAL 1 DAY, NOW() + INTERVAL 1 DAY, 'c', ''); SELECT LAST_INSERT_ID()"))
+        Assert.Equal(idx, DF_POLL.fnNewPollCheck("LIBPOLL" & Tag, "u" & Tag))
+    End Sub
+
+    <Fact>
+    Public Sub ErrorReportIsStored()
+        DF.fnErrorReport(False, "LibTest", "1.0", "LibraryJobs", "report " & Tag, "trace", "")
+        Assert.Equal(1, CInt(Sql("VelsazaSolution", "SELECT COUNT(*) FROM Program_ErrorReports WHERE Message = 'report " & Tag & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub JobRequestIsSavedAndListed()
+        Using list As New frmJobRequestList("LIB" & Tag, False, "tester", "t1")
+            list.Show()
+            Dim reg As New frmJobRequestInfoDetailReg("LIB" & Tag, False, "tester", "t1", "frmTest", list)
+            reg.Show()
+            Find(Of TextBox)(reg, "txtTitle").Text = "request " & Tag
+            Find(Of TextBox)(reg, "txtRequest").Text = "please"
+            Find(Of RadioButton)(reg, "rdoTestA").Checked = True
+            Find(Of Button)(reg, "btnOK").PerformClick()
+            Dim lv As ListView = Find(Of ListView)(list, "lvList")
+            Assert.Equal("request " & Tag, lv.Items(0).SubItems(1).Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UpdateListShowsRecentNotes()
+        Sql("VelsazaSolution", "INSERT INTO Program_UpdateInfo (ProgramName, ProgramNameHan, JobDiv, JobTitle, JobContents, UserName) VALUES ('UPD" & Tag & "', '프로그램', 'E', 'fixed', 'text', 'dev')")
+        Using host As New Form
+            Dim uc As New ucUpdateList With {.fnSetProgramName = "UPD" & Tag}
+            host.Controls.Add(uc)
+            host.Show()
+            Assert.Equal("fixed", Find(Of ListView)(uc, "lvUpdateList").Items(0).SubItems(3).Text)
+            Assert.True(uc.fnGetNewUpdateTF)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CalendarClickSelectsTheDayAndShowsHolidays()
+        Using host As New Form With {.Size = New Drawing.Size(800, 600)}
+            Dim cal As New NControlCalendar With {.Dock = DockStyle.Fill}
+            Dim clicked As Boolean = False
+            AddHandler cal.CarCellClick, Sub() clicked = True
+            host.Controls.Add(cal)
+            host.Show()
+            cal.fnSetDate = New Date(2024, 9, 1)
+            Dim cell As ucCalendarCell = Nothing
+            For Each c As ucCalendarCell In Find(Of Panel)(cal, "pnlCalendarContents").Controls.OfType(Of ucCalendarCell)()
+                If c.fnGetDay = 17 Then cell = c
+            Next
+            Assert.Equal("추석", Find(Of Label)(cell, "lblHoliday").Text)
+            cell.GetType().GetMethod("lblHoliday_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cell, {Nothing, EventArgs.Empty})
+            Assert.True(clicked)
+            Assert.Equal(New Date(2024, 9, 17), cal.fnSetDate)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MmsImagePickerListsTheAcademyImages()
+        Using frm As New frmMmsImage
+            frm.Show()
+            Assert.Equal(14, Find(Of ListView)(frm, "lvImage").Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChartDrawsBarsOnThePanel()
+        Using pnl As New Panel With {.Size = New Drawing.Size(400, 300)}
+            Dim chart As New DF_CHART(pnl)
+            chart.fnSetXAxisItemCount = 2
+            chart.fnSetXAxisItemGraphCount = 1
+            chart.fnSetXAxisColumn = {"수강생"}
+            chart.fnSetXAxisHeader = {"1월", "2월"}
+            chart.fnSetXAxisValues = New Single(,) {{10}, {30}}
+            chart.Draw()
+            Dim bmp As Drawing.Bitmap = CType(pnl.BackgroundImage, Drawing.Bitmap)
+            Dim colours As New HashSet(Of Integer)
+            For x As Integer = 0 To bmp.Width - 1 Step 5
+                colours.Add(bmp.GetPixel(x, 200).ToArgb)
+            Next
+            Assert.True(colours.Count > 2)
+        End Using
+    End Sub
+End Class
