@@ -474,24 +474,24 @@ Partial Public Class frmMemberInfo
         Me.AcceptButton = Nothing
     End Sub
 
-    Private Sub txtCode_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtCode_GotFocus(sender As Object, e As EventArgs) Handles txtCode.GotFocus
         ' KeyPreview is switched off so form-level key handling does not see keys typed here.
         ' Leave must turn it back on, or form shortcuts stay off after the box loses focus.
         Me.KeyPreview = False
         Me.AcceptButton = btnSearch1
     End Sub
 
-    Private Sub txtCode_Leave(sender As Object, e As EventArgs)
+    Private Sub txtCode_Leave(sender As Object, e As EventArgs) Handles txtCode.Leave
         Me.KeyPreview = True
         Me.AcceptButton = Nothing
     End Sub
 
-    Private Sub txtName_GotFocus(sender As Object, e As EventArgs)
+    Private Sub txtName_GotFocus(sender As Object, e As EventArgs) Handles txtName.GotFocus
         Me.KeyPreview = False
         Me.AcceptButton = btnSearch2
     End Sub
 
-    Private Sub txtName_Leave(sender As Object, e As EventArgs)
+    Private Sub txtName_Leave(sender As Object, e As EventArgs) Handles txtName.Leave
         Me.KeyPreview = True
         Me.AcceptButton = Nothing
     End Sub

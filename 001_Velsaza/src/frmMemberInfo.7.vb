@@ -347,7 +347,7 @@ Partial Public Class frmMemberInfo
         End Try
     End Sub
 
-    Private Sub btnSearch1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearch1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch1.Click
 
         ' The second argument picks the search field: 0 for the code box, 1 for the name box. The
         ' details are refreshed only when SearchMember returns True.
@@ -358,7 +358,7 @@ Partial Public Class frmMemberInfo
 
     End Sub
 
-    Private Sub btnSearch2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearch2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch2.Click
 
         If SearchMember(txtName.Text, 1) Then
             UpdateMemberInfo()
@@ -367,7 +367,7 @@ Partial Public Class frmMemberInfo
 
     End Sub
 
-    Private Sub txtCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCode.KeyPress
 
         ' AndAlso makes the search run only on Enter, not on every keypress.
         If e.KeyChar = ChrW(Keys.Enter) AndAlso SearchMember(txtCode.Text, 0) Then
@@ -377,7 +377,7 @@ Partial Public Class frmMemberInfo
 
     End Sub
 
-    Private Sub txtName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtName.KeyPress
 
         If e.KeyChar = ChrW(Keys.Enter) AndAlso SearchMember(txtName.Text, 1) Then
             UpdateMemberInfo()

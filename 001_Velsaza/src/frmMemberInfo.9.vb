@@ -95,7 +95,7 @@ Partial Public Class frmMemberInfo
     Private Sub btnLicenseModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLicenseModify.Click
         LicenseModify()
     End Sub
-    Private Sub lvLicense_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvLicense_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvLicense.DoubleClick
         LicenseModify()
     End Sub
     Private Sub LicenseModify()
@@ -333,7 +333,7 @@ Partial Public Class frmMemberInfo
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         End Try
     End Sub
-    Private Sub lvCar_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvCar_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvCar.DoubleClick
         ' A double-click goes through the button handler, so it gets the same permission and
         ' selection checks.
         btnCarModify_Click(sender, e)
@@ -599,7 +599,7 @@ Partial Public Class frmMemberInfo
     Private Sub btnExpireModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExpireModify.Click
         ExpireModify()
     End Sub
-    Private Sub lvExpire_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvExpire_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvExpire.DoubleClick
         ExpireModify()
     End Sub
     Private Sub ExpireModify()

@@ -60,4 +60,56 @@ Partial Public Class frmMemberInfo
     Friend WithEvents btnScorePrev As System.Windows.Forms.Button
     Friend WithEvents ColumnHeader82 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader83 As System.Windows.Forms.ColumnHeader
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents grpPhoneList As System.Windows.Forms.GroupBox
+    Friend WithEvents txtEnddate As System.Windows.Forms.TextBox
+    Friend WithEvents txtRegdate As System.Windows.Forms.TextBox
+    Friend WithEvents lblTel As System.Windows.Forms.Label
+    Friend WithEvents lblEmail As System.Windows.Forms.Label
+    Friend WithEvents txtEmail As System.Windows.Forms.TextBox
+    Friend WithEvents ColumnHeader73 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader74 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader75 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader76 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader44 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader45 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader46 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader47 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader53 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader54 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader55 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader56 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader57 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader58 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader62 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader63 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader64 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader65 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader49 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader67 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader68 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader69 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader70 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader71 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader72 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chCode As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chSex As System.Windows.Forms.ColumnHeader
+    Friend WithEvents chTel As System.Windows.Forms.ColumnHeader
+    Friend WithEvents mnuIsTel As System.Windows.Forms.MenuItem
+    Friend WithEvents DataGridTableStyle9 As System.Windows.Forms.DataGridTableStyle
+    Friend WithEvents grpInfo1 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtJobDiv As System.Windows.Forms.TextBox
+    Friend WithEvents lblLevel As System.Windows.Forms.Label
+    Friend WithEvents txtBirth As System.Windows.Forms.TextBox
+    Friend WithEvents txtJumin As System.Windows.Forms.TextBox
+    Friend WithEvents lblEducard As System.Windows.Forms.Label
+    Friend WithEvents lblBirth As System.Windows.Forms.Label
+    Friend WithEvents lblJumin As System.Windows.Forms.Label
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents lblCode As System.Windows.Forms.Label
+    Friend WithEvents lblStudentDiv As System.Windows.Forms.Label
+    Friend WithEvents lblAddress As System.Windows.Forms.Label
+    Friend WithEvents lblSchoolName As System.Windows.Forms.Label
 End Class

@@ -111,8 +111,8 @@ Partial Public Class frmMemberInfo
     Dim picAttend() As Label = New Label(50) {}
     Dim CurrentIndex As Integer = 0
 
-    Dim MemberCode As String = ""
-    Dim bDetailView As Boolean = False
+    Public MemberCode As String = ""
+    Public bDetailView As Boolean = False
     Dim MemberStatus As Integer = 0                     ' 현재 수강생의 결제 상태 저장    
 
     ' 회원 주소의 지도 상세 보기를 위한 매개 변수

@@ -8,7 +8,7 @@ Partial Public Class frmMemberInfo2
     ''' several rows selected, only the first selected row is used.
     ''' </summary>
     Dim SelectedListView As ListView
-    Private Sub ucMemberEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ucMemberEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucMemberEnd.Click
         Dim MemberCode As String = ""
         If SelectedListView.SelectedItems.Count = 0 Then
             MsgBox("수강생을 먼저 선택하세요.", MsgBoxStyle.Exclamation)
@@ -30,7 +30,7 @@ Partial Public Class frmMemberInfo2
         End Try
     End Sub
 
-    Private Sub ucMemberRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ucMemberRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucMemberRemove.Click
         Dim MemberCode As String = ""
         Dim MemberName As String = ""
         If SelectedListView.SelectedItems.Count = 0 Then
@@ -68,7 +68,7 @@ Partial Public Class frmMemberInfo2
     End Sub
 
 
-    Private Sub ucMemberAttend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ucMemberAttend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucMemberAttend.Click
         If SelectedListView.SelectedItems.Count = 0 Then
             MsgBox("수강생을 먼저 선택하세요.", MsgBoxStyle.Exclamation)
             Exit Sub
@@ -80,7 +80,7 @@ Partial Public Class frmMemberInfo2
         End Try
     End Sub
 
-    Private Sub ucSubjectAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ucSubjectAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucSubjectAdd.Click
         Dim mID As String = ""
         Dim mName As String = ""
         If SelectedListView.SelectedItems.Count = 0 Then
@@ -110,7 +110,7 @@ Partial Public Class frmMemberInfo2
             UpdateMemberListAll()
         End If
     End Sub
-    Private Sub ucPaymentAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ucPaymentAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucPaymentAdd.Click
         Dim MemberCode As String = ""
         If SelectedListView.SelectedItems.Count = 0 Then
             MsgBox("수강생을 먼저 선택하세요.", MsgBoxStyle.Exclamation)
@@ -132,7 +132,7 @@ Partial Public Class frmMemberInfo2
         End Try
     End Sub
 
-    Private Sub ucBillAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ucBillAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucBillAdd.Click
         Dim mID As String = ""
         ' Checked items count as a selection here, so bulk entry can run with no row selected.
         If SelectedListView.SelectedItems.Count = 0 And SelectedListView.CheckedItems.Count = 0 Then
@@ -195,13 +195,13 @@ Partial Public Class frmMemberInfo2
         End Try
     End Sub
 
-    Private Sub ucSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ucSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucSMS.Click
         SendListSms(SelectedListView, Me.Text)
     End Sub
-    Private Sub ucEmailSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ucEmailSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucEmailSend.Click
         SendListEmail(SelectedListView)
     End Sub
-    Private Sub ucExcelOutput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ucExcelOutput_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucExcelOutput.Click
         Try
             Call ChangeExcel2(SelectedListView, Me.Text)
 
@@ -211,7 +211,7 @@ Partial Public Class frmMemberInfo2
         End Try
     End Sub
 
-    Private Sub ucPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ucPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucPrint.Click
         Dim dlg As DialogResult
         Dim pd As New Printing.PrintDocument
 
@@ -247,7 +247,7 @@ Partial Public Class frmMemberInfo2
         End Try
     End Sub
 
-    Private Sub ucClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ucClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucClose.Click
         Me.Close()
     End Sub
 End Class

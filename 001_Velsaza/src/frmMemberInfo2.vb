@@ -32,7 +32,7 @@ Partial Public Class frmMemberInfo2
     Friend WithEvents chkResetPreDate As System.Windows.Forms.CheckBox
     Friend WithEvents cboSubjectGroup As System.Windows.Forms.ComboBox
 
-    Private Sub frmMemberSearch_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmMemberSearch_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         COMMONFUNCTION.fnAddWorking("[실행] " & Me.Text)
 
         Call COMMONFUNCTION.UpdateSubjectGroup(Me.cboSubjectGroup, True)
@@ -94,7 +94,7 @@ Partial Public Class frmMemberInfo2
         UpdateMemberListAll()
     End Sub
 
-    Private Sub HookingInit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub HookingInit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         ' Any mouse movement restarts the idle count toward the lock.
         LOCK_CURRENT_MINUTES = 0
     End Sub

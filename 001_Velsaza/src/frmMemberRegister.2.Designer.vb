@@ -33,4 +33,29 @@ Partial Class frmMemberRegister
     Friend WithEvents lblMemo As System.Windows.Forms.Label
     Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
     Friend WithEvents btnHelpPageView As System.Windows.Forms.Label
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents grpInfo1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblBirth As System.Windows.Forms.Label
+    Friend WithEvents lblJumin As System.Windows.Forms.Label
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents txtCode As System.Windows.Forms.TextBox
+    Friend WithEvents lblCode As System.Windows.Forms.Label
+    Friend WithEvents cboStudentDiv As System.Windows.Forms.ComboBox
+    Friend WithEvents lblStudentDiv As System.Windows.Forms.Label
+    Friend WithEvents grpInfo3 As System.Windows.Forms.GroupBox
+    Friend WithEvents txtAddress1 As System.Windows.Forms.TextBox
+    Friend WithEvents btnSearchZip As System.Windows.Forms.Button
+    Friend WithEvents txtZip As System.Windows.Forms.TextBox
+    Friend WithEvents lblZip As System.Windows.Forms.Label
+    Friend WithEvents txtMobile3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMobile2 As System.Windows.Forms.TextBox
+    Friend WithEvents cboMobile1 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtMobile As System.Windows.Forms.Label
+    Friend WithEvents txtTel3 As System.Windows.Forms.TextBox
+    Friend WithEvents cboTel1 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtTel2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblTel As System.Windows.Forms.Label
 End Class

@@ -391,7 +391,7 @@ Partial Public Class frmMemberRegister
         End If
     End Sub
 
-    Private Sub btnSearchZip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearchZip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchZip.Click
         Try
             WebBrowser1.ObjectForScripting = True
             ' The search page finishes on DaumAddressEnd.asp, where DocumentCompleted reads the

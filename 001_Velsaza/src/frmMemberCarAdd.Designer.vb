@@ -1,0 +1,231 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmMemberCarAdd
+    Inherits System.Windows.Forms.Form
+    'Form은 Dispose를 재정의하여 구성 요소 목록을 정리합니다.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+    'Windows Form 디자이너에 필요합니다.
+    Private components As System.ComponentModel.IContainer
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtCode As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cboCarDiv As System.Windows.Forms.ComboBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtCarName As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents dtpCarTime As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtCarPlace As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtCarWeekday As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtMemo As System.Windows.Forms.TextBox
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+
+    'Windows Form 디자이너를 사용하여 수정할 수 있습니다.
+    '코드 편집기를 사용하여 수정하지 마십시오.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.txtCode = New System.Windows.Forms.TextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.txtName = New System.Windows.Forms.TextBox
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.cboCarDiv = New System.Windows.Forms.ComboBox
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.txtCarName = New System.Windows.Forms.TextBox
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.dtpCarTime = New System.Windows.Forms.DateTimePicker
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.txtCarPlace = New System.Windows.Forms.TextBox
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.txtCarWeekday = New System.Windows.Forms.TextBox
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.txtMemo = New System.Windows.Forms.TextBox
+        Me.btnOK = New System.Windows.Forms.Button
+        Me.btnCancel = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(12, 15)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(96, 16)
+        Me.Label1.Text = "학생번호"
+        '
+        'txtCode
+        '
+        Me.txtCode.Location = New System.Drawing.Point(112, 12)
+        Me.txtCode.Name = "txtCode"
+        Me.txtCode.Size = New System.Drawing.Size(284, 21)
+        Me.txtCode.TabIndex = 1
+        Me.txtCode.ReadOnly = True
+        Me.txtCode.TabStop = False
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(12, 44)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(96, 16)
+        Me.Label2.Text = "학생명"
+        '
+        'txtName
+        '
+        Me.txtName.Location = New System.Drawing.Point(112, 41)
+        Me.txtName.Name = "txtName"
+        Me.txtName.Size = New System.Drawing.Size(284, 21)
+        Me.txtName.TabIndex = 3
+        Me.txtName.ReadOnly = True
+        Me.txtName.TabStop = False
+        '
+        'Label3
+        '
+        Me.Label3.Location = New System.Drawing.Point(12, 73)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(96, 16)
+        Me.Label3.Text = "구분"
+        '
+        'cboCarDiv
+        '
+        Me.cboCarDiv.Location = New System.Drawing.Point(112, 70)
+        Me.cboCarDiv.Name = "cboCarDiv"
+        Me.cboCarDiv.Size = New System.Drawing.Size(284, 21)
+        Me.cboCarDiv.TabIndex = 5
+        Me.cboCarDiv.Items.AddRange(New Object() {"등원", "하원"})
+        '
+        'Label4
+        '
+        Me.Label4.Location = New System.Drawing.Point(12, 102)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(96, 16)
+        Me.Label4.Text = "차량"
+        '
+        'txtCarName
+        '
+        Me.txtCarName.Location = New System.Drawing.Point(112, 99)
+        Me.txtCarName.Name = "txtCarName"
+        Me.txtCarName.Size = New System.Drawing.Size(284, 21)
+        Me.txtCarName.TabIndex = 7
+        '
+        'Label5
+        '
+        Me.Label5.Location = New System.Drawing.Point(12, 131)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(96, 16)
+        Me.Label5.Text = "승차시간"
+        '
+        'dtpCarTime
+        '
+        Me.dtpCarTime.Location = New System.Drawing.Point(112, 128)
+        Me.dtpCarTime.Name = "dtpCarTime"
+        Me.dtpCarTime.Size = New System.Drawing.Size(284, 21)
+        Me.dtpCarTime.TabIndex = 9
+        Me.dtpCarTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpCarTime.CustomFormat = "HH:mm"
+        Me.dtpCarTime.ShowUpDown = True
+        '
+        'Label6
+        '
+        Me.Label6.Location = New System.Drawing.Point(12, 160)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(96, 16)
+        Me.Label6.Text = "승하차 장소"
+        '
+        'txtCarPlace
+        '
+        Me.txtCarPlace.Location = New System.Drawing.Point(112, 157)
+        Me.txtCarPlace.Name = "txtCarPlace"
+        Me.txtCarPlace.Size = New System.Drawing.Size(284, 21)
+        Me.txtCarPlace.TabIndex = 11
+        '
+        'Label7
+        '
+        Me.Label7.Location = New System.Drawing.Point(12, 189)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(96, 16)
+        Me.Label7.Text = "탑승요일"
+        '
+        'txtCarWeekday
+        '
+        Me.txtCarWeekday.Location = New System.Drawing.Point(112, 186)
+        Me.txtCarWeekday.Name = "txtCarWeekday"
+        Me.txtCarWeekday.Size = New System.Drawing.Size(284, 21)
+        Me.txtCarWeekday.TabIndex = 13
+        '
+        'Label8
+        '
+        Me.Label8.Location = New System.Drawing.Point(12, 218)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(96, 16)
+        Me.Label8.Text = "비고"
+        '
+        'txtMemo
+        '
+        Me.txtMemo.Location = New System.Drawing.Point(112, 215)
+        Me.txtMemo.Name = "txtMemo"
+        Me.txtMemo.Size = New System.Drawing.Size(284, 21)
+        Me.txtMemo.TabIndex = 15
+        '
+        'btnOK
+        '
+        Me.btnOK.Location = New System.Drawing.Point(232, 250)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Size = New System.Drawing.Size(80, 26)
+        Me.btnOK.TabIndex = 16
+        Me.btnOK.Text = "확인"
+        '
+        'btnCancel
+        '
+        Me.btnCancel.Location = New System.Drawing.Point(316, 250)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(80, 26)
+        Me.btnCancel.TabIndex = 17
+        Me.btnCancel.Text = "취소"
+        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        '
+        'frmMemberCarAdd
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.ClientSize = New System.Drawing.Size(420, 288)
+        Me.AcceptButton = Me.btnOK
+        Me.CancelButton = Me.btnCancel
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.txtCode)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.txtName)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.cboCarDiv)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.txtCarName)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.dtpCarTime)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.txtCarPlace)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.txtCarWeekday)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.txtMemo)
+        Me.Controls.Add(Me.btnOK)
+        Me.Controls.Add(Me.btnCancel)
+        Me.Font = New System.Drawing.Font("굴림", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(129, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmMemberCarAdd"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "차량 정보"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+End Class
