@@ -52,7 +52,7 @@ Public Class AutoUpdaterTests
 
     Private Sub WriteList(ByVal address As String, ByVal ParamArray rows As String())
         File.WriteAllText(Path.Combine(Served, "UpdateList.xml"), "<ObjectList><ServerConfig><ServerStatus>true</ServerStatus><SetIp>127.0.0.1</SetIp>" &
-            "<SetPort>1433</SetPort></ServerConfig><UpdateConfig><DownloadPath>" & address & "</DownloadPath></UpdateConfig>" & String.Join("", rows) & "</ObjectList>")
+            "<SetPort>11433</SetPort></ServerConfig><UpdateConfig><DownloadPath>" & address & "</DownloadPath></UpdateConfig>" & String.Join("", rows) & "</ObjectList>")
     End Sub
 
     Private Function Row(ByVal name As String, ByVal type As String, ByVal location As String, ByVal version As String, Optional ByVal enabled As String = "true") As String
