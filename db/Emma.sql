@@ -5,6 +5,45 @@ USE `Emma`;
 DELIMITER //
 
 -- ==== start, login and error reports (sql) ====
+-- The SMS queue: each procedure below adds one message; the sending agent (not part of the suite) takes them from here.
+CREATE TABLE em_tran (
+  tran_pr BIGINT AUTO_INCREMENT PRIMARY KEY,
+  tran_phone VARCHAR(20), tran_callback VARCHAR(20),
+  tran_status CHAR(1) NOT NULL DEFAULT '1',
+  tran_date DATETIME, tran_msg VARCHAR(4000),
+  tran_etc1 VARCHAR(100), tran_etc2 VARCHAR(100), tran_etc3 VARCHAR(100),
+  tran_etc4 VARCHAR(100), tran_etc5 VARCHAR(100), tran_etc6 VARCHAR(100),
+  tran_type INT NOT NULL DEFAULT 0,
+  tran_rslt CHAR(1),
+  file_path1 VARCHAR(255),
+  AdminCode VARCHAR(20),
+  RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
+CREATE TABLE TB_Sms_SpamKeyword (
+  Idx INT AUTO_INCREMENT PRIMARY KEY,
+  SpamKeyword VARCHAR(100) NOT NULL
+)//
+-- Velsaza and IxteTix (SMSSEND.SendSms): queues one message and counts it off the academy's remaining SMS.
+CREATE PROCEDURE SP_SEND_SMS_FOR_VELSAZA2007(p_AdminCode VARCHAR(20), p_TR_PHONE VARCHAR(20), p_TR_CALLBACK VARCHAR(20),
+  p_TR_MSG VARCHAR(4000), p_TR_SENDDATE DATETIME, p_TR_ETC1 VARCHAR(100), p_TR_ETC2 VARCHAR(100), p_TR_ETC3 VARCHAR(100),
+  p_TR_ETC4 VARCHAR(100), p_TR_ETC5 VARCHAR(100), p_TR_ETC6 VARCHAR(100), p_MMS_TF BIT, p_FILE_PATH1 VARCHAR(255))
+BEGIN
+  INSERT INTO em_tran(tran_phone, tran_callback, tran_date, tran_msg, tran_etc1, tran_etc2, tran_etc3, tran_etc4, tran_etc5,
+    tran_etc6, tran_type, file_path1, AdminCode)
+  VALUES(p_TR_PHONE, p_TR_CALLBACK, IFNULL(p_TR_SENDDATE, NOW()), p_TR_MSG, p_TR_ETC1, p_TR_ETC2, p_TR_ETC3, p_TR_ETC4,
+    p_TR_ETC5, p_TR_ETC6, IF(IFNULL(p_MMS_TF, 0) = 1, 1, 0), p_FILE_PATH1, p_AdminCode);
+  UPDATE Velsaza.Academy SET SmsRemain = GREATEST(SmsRemain - 1, 0) WHERE AdminCode = p_AdminCode;
+END//
+-- ValreTra (DF.fnSmsSend_Talnemex): queues one message, now or at TR_SENDDATE.
+CREATE PROCEDURE SP_SEND_SMS_FOR_TALNEMEX(p_AdminCode VARCHAR(20), p_TR_PHONE VARCHAR(20), p_TR_CALLBACK VARCHAR(20),
+  p_TR_MSG VARCHAR(4000), p_ReserveTF BIT, p_TR_SENDDATE DATETIME, p_TR_ETC1 VARCHAR(100), p_TR_ETC2 VARCHAR(100),
+  p_TR_ETC3 VARCHAR(100), p_TR_ETC4 VARCHAR(100), p_TR_ETC5 VARCHAR(100), p_TR_ETC6 VARCHAR(100))
+BEGIN
+  INSERT INTO em_tran(tran_phone, tran_callback, tran_date, tran_msg, tran_etc1, tran_etc2, tran_etc3, tran_etc4, tran_etc5,
+    tran_etc6, AdminCode)
+  VALUES(p_TR_PHONE, p_TR_CALLBACK, IF(IFNULL(p_ReserveTF, 0) = 1, p_TR_SENDDATE, NOW()), p_TR_MSG, p_TR_ETC1, p_TR_ETC2,
+    p_TR_ETC3, p_TR_ETC4, p_TR_ETC5, p_TR_ETC6, TRIM(p_AdminCode));
+END//
 
 -- ==== libraries: ValreTra (lib) ====
 

@@ -5,6 +5,100 @@ USE `Velsaza`;
 DELIMITER //
 
 -- ==== start, login and error reports (sql) ====
+-- The academies' administrators (Admin) and the academies (Academy, one database each named by AdminCode).
+-- Status is the academy's billing status: A normal, N basic, B/C fee overdue, F suspended, X ended, Q leaving.
+CREATE TABLE Admin (
+  id VARCHAR(50) NOT NULL PRIMARY KEY,
+  pw VARCHAR(50) NOT NULL,
+  name VARCHAR(50),
+  homepage VARCHAR(200),
+  regdate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
+CREATE TABLE Academy (
+  AdminCode VARCHAR(20) NOT NULL PRIMARY KEY,
+  ID VARCHAR(50) NOT NULL,
+  Aca_Name VARCHAR(100),
+  aca_div VARCHAR(50),
+  Mobile VARCHAR(20),
+  tel VARCHAR(20),
+  fax VARCHAR(20),
+  zip VARCHAR(10),
+  address1 VARCHAR(200),
+  address2 VARCHAR(200),
+  Status CHAR(1) NOT NULL DEFAULT 'N',
+  SmsRemain INT NOT NULL DEFAULT 0,
+  FingerSecurityLevel INT NOT NULL DEFAULT 5,
+  FingerCenterFindTF BIT NOT NULL DEFAULT 1,
+  RegDate DATETIME DEFAULT CURRENT_TIMESTAMP,
+  KEY IX_Academy_ID (ID)
+)//
+-- Which academy a staff login (an academy's Users.id) belongs to.
+CREATE TABLE Users_Used (
+  UserID VARCHAR(50) NOT NULL PRIMARY KEY,
+  AdminCode VARCHAR(20) NOT NULL
+)//
+CREATE TABLE SysLog (
+  Idx INT AUTO_INCREMENT PRIMARY KEY,
+  AdminCode VARCHAR(20), LoginUserID VARCHAR(50), LoginProgram VARCHAR(100), LoginVersion VARCHAR(50),
+  ComputerIP VARCHAR(50), ComputerName VARCHAR(100), ComputerDomainName VARCHAR(100), ComputerOSVersion VARCHAR(200),
+  ComputerCPU VARCHAR(200), ComputerMemory VARCHAR(50),
+  RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
+CREATE TABLE ErrorReport (
+  Idx INT AUTO_INCREMENT PRIMARY KEY,
+  AcaName VARCHAR(100), Sender VARCHAR(200), Message TEXT, Trace TEXT, Reporter VARCHAR(50), Version VARCHAR(100),
+  RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
+-- Administrator login (frmLogin.LoginAdmin): A counts id+password, B gives the name, C counts the academies, D lists them.
+CREATE PROCEDURE SP_GET_LOGIN_A(p_UserID VARCHAR(50), p_Pwd VARCHAR(50))
+BEGIN
+  SELECT COUNT(*) FROM Admin WHERE id = p_UserID AND pw = p_Pwd;
+END//
+CREATE PROCEDURE SP_GET_LOGIN_B(p_UserID VARCHAR(50))
+BEGIN
+  SELECT name FROM Admin WHERE id = p_UserID;
+END//
+CREATE PROCEDURE SP_GET_LOGIN_C(p_UserID VARCHAR(50))
+BEGIN
+  SELECT COUNT(*) FROM Academy WHERE ID = p_UserID;
+END//
+CREATE PROCEDURE SP_GET_LOGIN_D(p_UserID VARCHAR(50))
+BEGIN
+  SELECT AdminCode, Aca_Name AS aca_name, Status FROM Academy WHERE ID = p_UserID;
+END//
+-- Staff login (frmLogin.LoginChecking): A finds the academy of a staff id, E gives the academy's name and status.
+CREATE PROCEDURE SP_GET_USERLOGIN_A(p_UserID VARCHAR(50))
+BEGIN
+  SELECT AdminCode FROM Users_Used WHERE UserID = p_UserID;
+END//
+CREATE PROCEDURE SP_GET_USERLOGIN_E(p_AdminCode VARCHAR(20))
+BEGIN
+  SELECT Aca_Name, Status, FingerSecurityLevel, FingerCenterFindTF FROM Academy WHERE AdminCode = p_AdminCode;
+END//
+CREATE PROCEDURE SP_GET_ACA_STATUS(p_AdminCode VARCHAR(20))
+BEGIN
+  SELECT Status FROM Academy WHERE AdminCode = p_AdminCode;
+END//
+-- The academy's remaining SMS count (main window status bar; sending refuses more messages than this).
+CREATE PROCEDURE SP_GET_REMIND_SMS(p_AdminCode VARCHAR(20))
+BEGIN
+  SELECT SmsRemain FROM Academy WHERE AdminCode = p_AdminCode;
+END//
+CREATE PROCEDURE SP_SET_SYSLOG(p_AdminCode VARCHAR(20), p_LoginUserID VARCHAR(50), p_LoginProgram VARCHAR(100),
+  p_LoginVersion VARCHAR(50), p_ComputerIP VARCHAR(50), p_ComputerName VARCHAR(100), p_ComputerDomainName VARCHAR(100),
+  p_ComputerOSVersion VARCHAR(200), p_ComputerCPU VARCHAR(200), p_ComputerMemory VARCHAR(50))
+BEGIN
+  INSERT INTO SysLog(AdminCode, LoginUserID, LoginProgram, LoginVersion, ComputerIP, ComputerName, ComputerDomainName,
+    ComputerOSVersion, ComputerCPU, ComputerMemory)
+  VALUES(p_AdminCode, p_LoginUserID, p_LoginProgram, p_LoginVersion, p_ComputerIP, p_ComputerName, p_ComputerDomainName,
+    p_ComputerOSVersion, p_ComputerCPU, p_ComputerMemory);
+END//
+CREATE PROCEDURE SP_SET_ERROR_REPORT(p_AcaName VARCHAR(100), p_Sender VARCHAR(200), p_Message TEXT, p_Trace TEXT,
+  p_Reporter VARCHAR(50), p_Version VARCHAR(100))
+BEGIN
+  INSERT INTO ErrorReport(AcaName, Sender, Message, Trace, Reporter, Version)
+  VALUES(p_AcaName, p_Sender, p_Message, p_Trace, p_Reporter, p_Version);
+END//
 
 -- ==== libraries: ValreTra (lib) ====
 

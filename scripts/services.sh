@@ -6,6 +6,58 @@ RUNDIR=${RUNDIR:-/tmp/academy-run}
 mkdir -p "$RUNDIR"
 
 # ---- database: MariaDB, the schema in db/, the SQL Server stand-in, the DB_SERVER setting ----
+# A private MariaDB (data in $RUNDIR/mariadb, unix socket only), loaded with db/*.sql (again whenever db/ changes):
+# one database per SQL Server database, db/academy.sql in VelsazaGuest and DemoAcademy, then db/seed.sql.
+# The SQL Server stand-in (stubs/SqlServer) listens on 127.0.0.1:$SQL_PORT; the registry value DB_SERVER
+# (HKLM\SOFTWARE\cytalia\에듀그램) points the programs at it.
+SQL_PORT=${SQL_PORT:-11433}
+MARIADB_SOCKET=$RUNDIR/mysql.sock
+export SQL_PORT MARIADB_SOCKET
+_mdb() { mariadb --no-defaults --socket="$MARIADB_SOCKET" -uroot "$@"; }
+_sbin() { command -v "$1" || echo "/usr/sbin/$1"; }
+if ! _mdb -e "SELECT 1" >/dev/null 2>&1; then
+  if [ ! -d "$RUNDIR/mariadb/mysql" ]; then
+    "$(_sbin mariadb-install-db)" --no-defaults --user="$(id -un)" --datadir="$RUNDIR/mariadb" --lower-case-table-names=1 \
+      --auth-root-authentication-method=normal --skip-test-db >"$RUNDIR/mariadb-install.log" 2>&1
+  fi
+  setsid "$(_sbin mariadbd)" --no-defaults --user="$(id -un)" --datadir="$RUNDIR/mariadb" --socket="$MARIADB_SOCKET" \
+    --skip-networking --lower-case-table-names=1 --character-set-server=utf8mb4 --collation-server=utf8mb4_general_ci \
+    --sql-mode=NO_ENGINE_SUBSTITUTION --pid-file="$RUNDIR/mariadb.pid" --log-error="$RUNDIR/mariadb.log" \
+    </dev/null >/dev/null 2>&1 &
+  for _ in $(seq 150); do _mdb -e "SELECT 1" >/dev/null 2>&1 && break; sleep 0.2; done
+fi
+_dbsum=$(cat "$ROOT"/db/*.sql | md5sum | cut -c1-32)
+if [ "$(cat "$RUNDIR/db.sum" 2>/dev/null)" != "$_dbsum" ]; then
+  rm -f "$RUNDIR/db.sum"
+  for _d in $(_mdb -N -e "SELECT schema_name FROM information_schema.schemata WHERE schema_name NOT IN ('mysql','information_schema','performance_schema','sys')"); do
+    _mdb -e "DROP DATABASE \`$_d\`"
+  done
+  for _f in "$ROOT"/db/*.sql; do
+    case "$(basename "$_f")" in academy.sql|seed.sql) continue ;; esac
+    _mdb <"$_f" || { echo "services.sh: loading $_f failed" >&2; return 1 2>/dev/null || exit 1; }
+  done
+  for _a in VelsazaGuest DemoAcademy; do
+    _mdb -e "CREATE DATABASE \`$_a\`" && _mdb "$_a" <"$ROOT/db/academy.sql" ||
+      { echo "services.sh: loading db/academy.sql into $_a failed" >&2; return 1 2>/dev/null || exit 1; }
+  done
+  _mdb <"$ROOT/db/seed.sql" || { echo "services.sh: loading db/seed.sql failed" >&2; return 1 2>/dev/null || exit 1; }
+  echo "$_dbsum" >"$RUNDIR/db.sum"
+fi
+_sqldll=$ROOT/stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll
+if [ ! -f "$_sqldll" ] || [ -n "$(find "$ROOT/stubs/SqlServer" \( -name '*.vb' -o -name '*.vbproj' \) -newer "$_sqldll")" ]; then
+  dotnet build "$ROOT/stubs/SqlServer/SqlServer.vbproj" -nologo -v q >"$RUNDIR/sqlserver-build.log" 2>&1 ||
+    { cat "$RUNDIR/sqlserver-build.log" >&2; return 1 2>/dev/null || exit 1; }
+fi
+_sqlid="$_sqldll $(stat -c %Y "$_sqldll") $SQL_PORT"
+if [ "$(cat "$RUNDIR/sqlserver.id" 2>/dev/null)" != "$_sqlid" ] || ! (exec 3<>"/dev/tcp/127.0.0.1/$SQL_PORT") 2>/dev/null; then
+  _pid=$(cat "$RUNDIR/sqlserver.pid" 2>/dev/null)
+  if [ -n "$_pid" ] && kill -0 "$_pid" 2>/dev/null; then kill "$_pid"; sleep 0.5; fi
+  setsid dotnet "$_sqldll" "$SQL_PORT" >"$RUNDIR/sqlserver.log" 2>&1 </dev/null &
+  echo $! >"$RUNDIR/sqlserver.pid"
+  echo "$_sqlid" >"$RUNDIR/sqlserver.id"
+  for _ in $(seq 100); do (exec 3<>"/dev/tcp/127.0.0.1/$SQL_PORT") 2>/dev/null && break; sleep 0.1; done
+fi
+bash "$ROOT/scripts/setreg.sh" DB_SERVER "127.0.0.1,$SQL_PORT"
 
 # ---- update server (AutoUpdater) ----
 # python3's http.server serves $UPDATE_DIR (a copy of stubs/UpdateServer/UpdateList.xml, files published by

@@ -335,6 +335,33 @@ Public Class Translator
 #Region "Expressions"
     ''' <summary>Translates tokens [i0, i1) to MariaDB text. A TOP n in this range becomes a LIMIT at its end.</summary>
     Public Function Xlate(t As List(Of Tok), i0 As Integer, i1 As Integer) As String
+        ' SELECT TOP n ... ORDER BY ... UNION SELECT TOP m ...: each branch keeps its own LIMIT in parentheses.
+        Dim depth As Integer = 0
+        Dim cuts As New List(Of Integer)
+        For j As Integer = i0 To i1 - 1
+            If t(j).Kind = TokKind.LParen Then depth += 1
+            If t(j).Kind = TokKind.RParen Then depth -= 1
+            If depth = 0 AndAlso t(j).Is_("UNION") Then cuts.Add(j)
+        Next
+        If cuts.Count = 0 Then Return XlateBranch(t, i0, i1, Nothing)
+        Dim sb As New StringBuilder
+        Dim s As Integer = i0
+        cuts.Add(i1)
+        For Each c As Integer In cuts
+            Dim hadTop As Boolean = False
+            Dim b As String = XlateBranch(t, s, c, hadTop).Trim
+            sb.Append(If(hadTop, "(" & b & ")", b))
+            If c < i1 Then
+                sb.Append(" UNION ")
+                s = c + 1
+                Dim k As Integer = NextSig(t, s, i1)
+                If k >= 0 AndAlso t(k).Is_("ALL") Then sb.Append("ALL ") : s = k + 1
+            End If
+        Next
+        Return sb.ToString
+    End Function
+
+    Private Function XlateBranch(t As List(Of Tok), i0 As Integer, i1 As Integer, ByRef hadTop As Boolean) As String
         Dim sb As New StringBuilder
         Dim limit As String = Nothing
         Dim lastSig As Tok = Nothing
@@ -443,7 +470,7 @@ Public Class Translator
             lastWasString = emittedString
             i += 1
         End While
-        If limit IsNot Nothing Then sb.Append(" LIMIT ").Append(limit)
+        If limit IsNot Nothing Then sb.Append(" LIMIT ").Append(limit) : hadTop = True
         Return sb.ToString
     End Function
 
