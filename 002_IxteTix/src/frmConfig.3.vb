@@ -364,6 +364,181 @@ Partial Public Class frmConfig
 #End Region
 
 
+#Region "프로그램설정 : frmConfig_Load"
+    ''' <summary>
+    ''' The reverse of btnOK_Click: fills every control from the database and the shared settings.
+    ''' bLoad is set last, so the change handlers that ask or play a sound stay quiet meanwhile.
+    ''' </summary>
+    Private Sub frmConfig_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' 스킨 목록과 사용중인 스킨
+        Try
+            strConn.Open()
+            cmdSQL.CommandText = "SELECT name, file FROM Velsaza..Skins ORDER BY idx "
+            cmdSQL.Parameters.Clear()
+            dtSkins = New DataTable
+            dtSkins.Load(cmdSQL.ExecuteReader)
+            lstSkin.Items.Clear()
+            For Each row As DataRow In dtSkins.Rows
+                lstSkin.Items.Add(row("name").ToString)
+            Next
+            cmdSQL.CommandText = "SELECT skin_title FROM Velsaza..Skins_Use WHERE AdminCode=@AdminCode "
+            cmdSQL.Parameters.Add("@AdminCode", SqlDbType.VarChar).Value = ACADEMY_CODE
+            dr = cmdSQL.ExecuteReader
+            While dr.Read
+                Dim i As Integer = lstSkin.Items.IndexOf(dr("skin_title").ToString)
+                If i >= 0 Then lstSkin.SetItemChecked(i, True)
+            End While
+            dr.Close()
+        Catch ex As Exception
+            ErrorReports(Me.Text & "Load:1", ex.Message, ex.StackTrace)
+        Finally
+            strConn.Close()
+        End Try
+
+        Try
+            ' btnOK reads dtSkins by lstSkin.SelectedIndex, so an entry must be selected.
+            lstSkin.SelectedIndex = lstSkin.Items.IndexOf(SkinsName)
+            If lstSkin.SelectedIndex < 0 AndAlso lstSkin.Items.Count > 0 Then lstSkin.SelectedIndex = 0
+            ' 지문
+            nudFingerSecurityLevel.Value = Math.Min(7, Math.Max(2, FINGER_PRINT_SEQURITYLEVEL))
+            chkFingerCenter.Checked = FINGER_PRINT_CENTERFIND_TF
+            txtFingerDBPath.Text = dbconnFingerDBServer
+            ' 포인트
+            txtPointAttend.Text = Point_Attend.ToString
+            txtPointHome.Text = Point_Home.ToString
+            txtPointDelay.Text = Point_Delay.ToString
+            txtPointEarly.Text = Point_Early.ToString
+            ' 글자
+            txtAttendText.Text = AttendText
+            txtDelayText.Text = DelayText
+            txtHomeText.Text = HomeText
+            txtBirthText.Text = BirthText
+            txtPayText.Text = PayText
+            txtAcademyName.Text = ACADEMY_NAME
+            txtMind.Text = AcaMind
+            txtNotice1.Text = Notice1
+            txtNotice2.Text = Notice2
+            ' 문자서비스, 화면 표시
+            chkAlwaysSMS.Checked = IsAlwaysSMS
+            chkUncollectSMS.Checked = IsUncollectSMS
+            chkCheckPWD.Checked = IsCheckPWD
+            chkViewCardNumber.Checked = IsViewCardNumber
+            chkViewClass.Checked = IS_VIEW_CLASS
+            chkViewPoint.Checked = IS_VIEW_POINT
+            chkViewUncollect.Checked = IS_VIEW_UNCOLLECT
+            chkAutoButtonVisibleTF.Checked = AUTO_BUTTON_VISIBLE_TF
+            chkAbsolutePosition.Checked = IS_ABSOLUTE_POSITION
+            chkIsAttnedWeekCheck.Checked = IS_ATTEND_WEEK_CHECK
+            chkAlertWindowStatus.Checked = IsAlertWindowStatus
+            chkViewPhoto.Checked = SkinsViewPhoto
+            chkViewLevel.Checked = SkinsViewLevel
+            ' 스킨
+            chkRandomSkin.Checked = RandomSkin
+            cboRandomSkinDelay.SelectedIndex = Math.Min(2, Math.Max(0, RandomSkinDelay))
+            chkAcaSkin.Checked = AcaSkin
+            txtAcaFile.Text = AcaSkinFile
+            cboRandomSkinDelay.Enabled = chkRandomSkin.Checked
+            lblRandomSkinDelay2.Enabled = chkRandomSkin.Checked
+            txtAcaFile.Enabled = chkAcaSkin.Checked
+            btnAcaSkinFind.Enabled = chkAcaSkin.Checked
+            Select Case SkinsFontSize
+                Case 7 : cboFontSize.SelectedIndex = 0
+                Case 6 : cboFontSize.SelectedIndex = 1
+                Case 5 : cboFontSize.SelectedIndex = 2
+                Case 4 : cboFontSize.SelectedIndex = 3
+                Case Else : cboFontSize.SelectedIndex = 4
+            End Select
+            cboResolution.SelectedIndex = Math.Min(4, Math.Max(0, IS_RESOLUTION))
+            For Each family As FontFamily In New Drawing.Text.InstalledFontCollection().Families
+                cboTitleFont.Items.Add(family.Name)
+                cboNameFont.Items.Add(family.Name)
+            Next
+            cboTitleFont.SelectedIndex = cboTitleFont.Items.IndexOf(SkinsTitleFont)
+            cboNameFont.SelectedIndex = cboNameFont.Items.IndexOf(SkinsNameFont)
+            colorTitle.BackColor = Color.FromName(SkinsTitleColor)
+            lblTextAcaname.ForeColor = Color.FromName(SkinsTitleColor)
+            colorBack.BackColor = Color.FromName(SkinsNameColor)
+            lblTextName.ForeColor = Color.FromName(SkinsNameColor)
+            lblTextAcaname.Text = ACADEMY_NAME
+            ' CID, 시작
+            chkCID.Checked = CID_SEND
+            txtCIDIP.Text = MAIN.SERVER_IP
+            txtCIDIP.Enabled = chkCID.Checked
+            chkAutoLogin.Checked = CBool(rk.GetValue("AutoLogin", False))
+            chkAutoStart.Checked = srk.GetValue("Velsaza Attend Manager") IsNot Nothing
+            ' 모드
+            rdoAModeBasic.Checked = CBool(rk.GetValue("BasicMode", True))
+            rdoAModeMini.Checked = Not rdoAModeBasic.Checked
+            ' 리더기
+            chkReader1.Checked = AttendReaderType1 > 0
+            rdoCardType1.Checked = AttendReaderType1 = 1
+            cboCardPort.SelectedIndex = Math.Min(14, Math.Max(0, AttendReaderPort1 - 1))
+            chkReader2.Checked = AttendReaderType2 > 0
+            rdoCardType2.Checked = AttendReaderType2 = 1
+            cboCardPort2.SelectedIndex = Math.Min(14, Math.Max(0, AttendReaderPort2 - 1))
+            chkKeyboard.Checked = AttendReaderUseTF3
+            pnlRederType1.Enabled = chkReader1.Checked
+            pnlRederType2.Enabled = chkReader2.Checked
+            pnlRederType3.Enabled = chkKeyboard.Checked
+            cboKeyType.SelectedIndex = Math.Min(4, Math.Max(0, CInt(KeyType)))
+            chkCheckAutoEnter.Checked = IsCheckAutoEnter
+            chkCheckConfirm.Checked = IsCheckConfirm
+            ' 시간
+            Select Case HomeTime
+                Case 10 : cboHomeTime.SelectedIndex = 0
+                Case 20 : cboHomeTime.SelectedIndex = 1
+                Case 60 : cboHomeTime.SelectedIndex = 3
+                Case 120 : cboHomeTime.SelectedIndex = 4
+                Case 180 : cboHomeTime.SelectedIndex = 5
+                Case Else : cboHomeTime.SelectedIndex = 2
+            End Select
+            chkSmsTimeCheck.Checked = SmsTimeCheck
+            dtpTimeBefore.Value = Today.AddHours(TimeBefore Mod 24)
+            dtpTimeAfter.Value = Today.AddHours(TimeAfter Mod 24)
+            dtpTimeBefore.Enabled = SmsTimeCheck
+            dtpTimeAfter.Enabled = SmsTimeCheck
+            chkAttendRuleTimeCheck.Checked = AttendRuleTimeCheck
+            cboAttendRuleTime.SelectedIndex = RuleTimeIndex(AttendRuleTime)
+            cboAttendRuleTime.Enabled = AttendRuleTimeCheck
+            chkHomeRuleTimeCheck.Checked = HomeRuleTimeCheck
+            cboHomeRuleTime.SelectedIndex = RuleTimeIndex(HomeRuleTime)
+            cboHomeRuleTime.Enabled = HomeRuleTimeCheck
+            ' 효과음
+            chkIsEffect.Checked = IsEffect
+            pnlEffect.Enabled = IsEffect
+            chkIsEffectUncollect.Checked = IsEffectUncollect
+            txtAttendFile.Text = AttendFile
+            txtDelayFile.Text = DelayFile
+            txtHomeFile.Text = HomeFile
+            txtEarlyFile.Text = EarlyFile
+            txtUnRegCardFile.Text = UnRegCardFile
+            txtReCheckFile.Text = ReCheckFile
+            txtDupliCheckFile.Text = DupliCheckFile
+            ' 포인트 적립
+            chkIsReservePoint.Checked = IsReservePoint
+            chkIsSubjectDay.Checked = IsSubjectDay
+            chkKeyboardPointTF.Checked = KeyboardPointTF
+        Catch ex As Exception
+            ErrorReports(Me.Text & "Load:2", ex.Message, ex.StackTrace)
+        End Try
+
+        bLoad = True
+    End Sub
+
+    ''' <summary>
+    ''' btnOK maps the list index 0 to 3 to 5, 10, 15 or 20 minutes; this is that map read back.
+    ''' </summary>
+    Private Function RuleTimeIndex(ByVal minutes As Integer) As Integer
+        Select Case minutes
+            Case 10 : Return 1
+            Case 15 : Return 2
+            Case 20 : Return 3
+            Case Else : Return 0
+        End Select
+    End Function
+#End Region
+
+
 #Region "스킨주변색 : lstSkin_SelectedIndexChanged"
     Private Sub lstSkin_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstSkin.SelectedIndexChanged
         Try

@@ -89,7 +89,7 @@ Public Class frmLogin
         End If
 
         '회원 체크 ========================================================
-        Select Case _Status
+        Select Case ACADEMY_STATUS
             Case "A" ' 정상이용증
                 '진행
             Case "B" ' 1달 경과

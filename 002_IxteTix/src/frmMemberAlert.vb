@@ -6,6 +6,14 @@ Partial Public Class frmMemberAlert
         AddHandler Me.Load, AddressOf frmMemberAlert_Load
     End Sub
 
+    ''' <summary>
+    ''' The designer leaves Timer off at its default 100 ms, so the hold and fade start here: 30
+    ''' ticks (3 s) at full opacity, then 20 steps of 0.05 (2 s).
+    ''' </summary>
+    Private Sub frmMemberAlert_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Timer.Start()
+    End Sub
+
     Private Sub Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer.Tick
         Select Case _status
             ' The first 30 ticks only count, keeping full opacity; after that each tick fades
