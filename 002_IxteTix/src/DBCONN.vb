@@ -4,7 +4,7 @@ Module DBCONN
     Dim dbconnPWD As String = "ddcba`a_][\Z_]W[ZTWSRROOPRKQNHLIEEJB"
 
     Public dbconnName As String = "VelsazaGuest"
-    Public dbconnServer As String = "203.0.113.10,32881"
+    Public dbconnServer As String = CStr(If(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램", "DB_SERVER", Nothing), "203.0.113.10,32881"))
     Dim strHwan As String = "YOUR_DECRYPT_KEY"
 
     ''' <summary>

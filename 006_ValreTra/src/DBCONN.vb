@@ -12,7 +12,7 @@ Module DBCONN
     Dim dbconnID As String = "<encrypted-db-user>"
     Dim dbconnPWD As String = "<encrypted-db-password>"
     Public dbconnName As String = "VelsazaSolution"
-    Public dbconnServer As String = "203.0.113.10,7288"
+    Public dbconnServer As String = CStr(If(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램", "DB_SERVER", Nothing), "203.0.113.10,7288"))
 
 	'암호화 비밀번호
     Private strHwan As String = "<decryption-key>"

@@ -1,0 +1,19 @@
+Module DBCONN
+    '외부에 저장되면 안되는 중요한 변수.
+    Dim dbconnID As String = "jkighfdecia`d^]b[Z]^WWZTWSRSOOSTKOHIJNEFBC"
+    Dim dbconnPWD As String = "ddcba`a_][\Z_]W[ZTWSRROOPRKQNHLIEEJB"
+
+    Public dbconnName As String = "VelsazaGuest"
+    ' The registry value DB_SERVER ("server,port") names the database server when it is set.
+    Public dbconnServer As String = CStr(If(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램", "DB_SERVER", Nothing), "203.0.113.10,32881"))
+    Dim strHwan As String = "YOUR_DECRYPT_KEY"
+
+    Public rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE").CreateSubKey("cytalia").CreateSubKey("에듀그램")
+    Public rkAM As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE").CreateSubKey("cytalia").CreateSubKey("에듀그램AM")
+
+    Public dbconnFingerDBServer As String = ".\data\FingerDB.mdb"
+
+    Public Function ConnectionString() As String
+        Return "User ID=" & NControlLibrary.NPASS.ReturnDecrypt(dbconnID, strHwan) & "; Password=" & NControlLibrary.NPASS.ReturnDecrypt(dbconnPWD, strHwan) & "; Initial Catalog=" & dbconnName & "; Data Source=" & dbconnServer
+    End Function
+End Module
