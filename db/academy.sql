@@ -198,6 +198,313 @@ END//
 -- ==== main window, board, FTP, phone (v-main) ====
 
 -- ==== students, payments (v-member) ====
+-- Columns the student and payment screens read and write on the core tables.
+ALTER TABLE Member ADD COLUMN IF NOT EXISTS BirthYear INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS BirthDay VARCHAR(10) NULL,
+  ADD COLUMN IF NOT EXISTS Graduate VARCHAR(20) NULL, ADD COLUMN IF NOT EXISTS Uncollect INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS EndMemo VARCHAR(500) NULL, ADD COLUMN IF NOT EXISTS AttendMemo TEXT NULL,
+  ADD COLUMN IF NOT EXISTS SmsDeny BIT NOT NULL DEFAULT 0//
+ALTER TABLE Subject ADD COLUMN IF NOT EXISTS PriceNum INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS IsAutoPay BIT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS MaxMember INT NOT NULL DEFAULT 0//
+-- A student's courses: PayDate is the next due date; PriceDiv 1 = paid per session (PriceNum sessions left).
+CREATE TABLE IF NOT EXISTS Member_Subject (
+  No INT AUTO_INCREMENT PRIMARY KEY,
+  Code VARCHAR(20) NOT NULL, Status VARCHAR(20) NOT NULL DEFAULT '정상',
+  Subject VARCHAR(100) NOT NULL, SubjectIdx INT NOT NULL DEFAULT 0,
+  Price INT NOT NULL DEFAULT 0, PriceNum INT NOT NULL DEFAULT 0, PriceDiv BIT NOT NULL DEFAULT 0,
+  Teacher VARCHAR(50) NULL, Class VARCHAR(50) NULL, Uncollect INT NOT NULL DEFAULT 0,
+  PayDate DATETIME NULL, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP, EndDate DATETIME NULL, EndMemo VARCHAR(200) NULL,
+  s_group VARCHAR(50) NULL, IsAutoPay BIT NOT NULL DEFAULT 0, SubjectMemo VARCHAR(200) NULL, SubjectAddInfo VARCHAR(200) NULL,
+  KEY IX_Member_Subject_Code (Code)
+)//
+ALTER TABLE Member_Subject ADD COLUMN IF NOT EXISTS SubjectIdx INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS PriceNum INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PriceDiv BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS Uncollect INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS EndMemo VARCHAR(200) NULL, ADD COLUMN IF NOT EXISTS s_group VARCHAR(50) NULL,
+  ADD COLUMN IF NOT EXISTS IsAutoPay BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS SubjectMemo VARCHAR(200) NULL,
+  ADD COLUMN IF NOT EXISTS SubjectAddInfo VARCHAR(200) NULL//
+CREATE TABLE IF NOT EXISTS Member_EtcInfo (Code VARCHAR(20) PRIMARY KEY, Etc1 VARCHAR(200), Etc2 VARCHAR(200), Etc3 VARCHAR(200))//
+-- Payments (tuition, 미납금, 교구비, 원서비, 기타; 환불 rows carry a negative Payment).
+CREATE TABLE IF NOT EXISTS Member_Payment (
+  No INT AUTO_INCREMENT PRIMARY KEY,
+  Code VARCHAR(20) NOT NULL, Jumin VARCHAR(20) NULL, PriceTitle VARCHAR(50) NOT NULL, Subject VARCHAR(100) NULL,
+  RefundSubject VARCHAR(100) NULL, RefundIdx INT NOT NULL DEFAULT 0,
+  PayDiv VARCHAR(20) NULL, PayCard VARCHAR(50) NULL, Payment INT NOT NULL DEFAULT 0,
+  PayYear INT NOT NULL DEFAULT 0, PayMonth INT NOT NULL DEFAULT 0, PayDate DATETIME NOT NULL,
+  StartDate VARCHAR(20) NULL, EndDate VARCHAR(20) NULL, Promotion VARCHAR(200) NULL,
+  CmsIdx INT NOT NULL DEFAULT 0, IsCashReceipt BIT NOT NULL DEFAULT 0, CashReceiptNum INT NOT NULL DEFAULT 0,
+  SubjectIdx INT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP,
+  KEY IX_Member_Payment_Code (Code)
+)//
+-- Books sold or lent to a student (LendDiv 판매/대여; Status becomes 반납/반품).
+CREATE TABLE IF NOT EXISTS Member_BookLending (
+  Idx INT AUTO_INCREMENT PRIMARY KEY,
+  Code VARCHAR(20) NOT NULL, BookTitle VARCHAR(100) NOT NULL, LendDiv VARCHAR(20) NULL, Status VARCHAR(20) NULL,
+  BookPrice INT NOT NULL DEFAULT 0, PayStatus VARCHAR(20) NULL, PayDiv VARCHAR(20) NULL, PayCard VARCHAR(50) NULL,
+  PayDate DATETIME NULL, Memo VARCHAR(200) NULL, CmsIdx INT NOT NULL DEFAULT 0,
+  IsCashReceipt BIT NOT NULL DEFAULT 0, CashReceiptNum INT NOT NULL DEFAULT 0,
+  RegDate DATETIME DEFAULT CURRENT_TIMESTAMP, ReturnDate DATETIME NULL
+)//
+CREATE TABLE IF NOT EXISTS Book (
+  no INT AUTO_INCREMENT PRIMARY KEY, b_title VARCHAR(100) NOT NULL, b_price INT NOT NULL DEFAULT 0,
+  b_stock INT NOT NULL DEFAULT 0, b_isuse BIT NOT NULL DEFAULT 1
+)//
+ALTER TABLE Book ADD COLUMN IF NOT EXISTS b_price INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS b_stock INT NOT NULL DEFAULT 0//
+-- The income/expense ledger (book sales, card deposits...).
+CREATE TABLE IF NOT EXISTS Income (
+  No INT AUTO_INCREMENT PRIMARY KEY, Incomediv VARCHAR(20) NOT NULL, Incometitle VARCHAR(100) NULL,
+  Incomeprice INT NOT NULL DEFAULT 0, expenseprice INT NOT NULL DEFAULT 0, memo VARCHAR(500) NULL, regdate DATETIME NULL
+)//
+-- Cash receipts asked for at payment (CASHTAX.PublishCashTax); DACOM_ERR_CODE is the tax office's answer.
+CREATE TABLE IF NOT EXISTS Member_CashTax (
+  idx INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, IDENTITY_CHECK VARCHAR(30) NULL, Price INT NOT NULL DEFAULT 0,
+  AccountDate VARCHAR(20) NULL, AccountTime VARCHAR(20) NULL, ItemName VARCHAR(100) NULL, Memo VARCHAR(200) NULL,
+  IsSms BIT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP, DACOM_ERR_CODE VARCHAR(10) NULL
+)//
+CREATE TABLE IF NOT EXISTS Member_Photo (Code VARCHAR(20) NOT NULL, Photo LONGBLOB NULL, RegDate DATETIME NULL, KEY IX_Member_Photo (Code))//
+CREATE TABLE IF NOT EXISTS Users_Photo (id VARCHAR(50) NOT NULL, Photo LONGBLOB NULL, RegDate DATETIME NULL, KEY IX_Users_Photo (id))//
+CREATE TABLE IF NOT EXISTS Member_Counsel (
+  no INT AUTO_INCREMENT PRIMARY KEY, code VARCHAR(20) NOT NULL, c_div VARCHAR(50) NULL, c_how VARCHAR(50) NULL,
+  c_counsel TEXT NULL, c_result TEXT NULL, c_teacher VARCHAR(50) NULL, c_isview BIT NOT NULL DEFAULT 1,
+  c_important INT NOT NULL DEFAULT 0, regdate DATETIME NULL, ViewMode CHAR(1) NULL, UserId VARCHAR(50) NULL
+)//
+CREATE TABLE IF NOT EXISTS Member_Family (
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, f_name VARCHAR(50) NULL, f_jumin VARCHAR(20) NULL,
+  f_realation VARCHAR(20) NULL, f_birthday VARCHAR(20) NULL, f_lunar VARCHAR(10) NULL, f_sex VARCHAR(10) NULL,
+  f_mobile VARCHAR(20) NULL, f_jobdiv VARCHAR(50) NULL, f_job VARCHAR(50) NULL, f_grade VARCHAR(20) NULL,
+  f_email VARCHAR(100) NULL, f_memo VARCHAR(200) NULL
+)//
+CREATE TABLE IF NOT EXISTS Member_License (
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, Name VARCHAR(50) NULL, Jumin VARCHAR(20) NULL,
+  LicenseDiv VARCHAR(50) NULL, LicenseTitle VARCHAR(100) NULL, LicenseLevel VARCHAR(50) NULL, LicenseNum VARCHAR(50) NULL,
+  LicensePlace VARCHAR(100) NULL, PubDecide VARCHAR(20) NULL, RegDate DATETIME NULL, TestDate DATETIME NULL,
+  AnnDate DATETIME NULL, PubDate DATETIME NULL, Memo VARCHAR(500) NULL, BonusPointLicense INT NOT NULL DEFAULT 0,
+  BonusEveryPayment BIT NOT NULL DEFAULT 0
+)//
+CREATE TABLE IF NOT EXISTS Member_Car (
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, CarDiv VARCHAR(20) NULL, CarName VARCHAR(50) NULL,
+  CarTime VARCHAR(10) NULL, CarPlace VARCHAR(100) NULL, CarWeekday VARCHAR(50) NULL, Memo VARCHAR(200) NULL
+)//
+-- Leave (연기) and extension (연장): ExpireTerm days pushed onto the due dates.
+CREATE TABLE IF NOT EXISTS Member_Expire (
+  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, ExpireDiv VARCHAR(20) NULL, RegDate DATETIME NULL,
+  Subject VARCHAR(100) NULL, Reason VARCHAR(200) NULL, StartDate DATETIME NULL, EndDate DATETIME NULL,
+  ExpireTerm INT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL
+)//
+-- School (ExampleDiv 0) and academy (1) test scores.
+CREATE TABLE IF NOT EXISTS Member_Example (
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, ExampleDiv INT NOT NULL DEFAULT 0,
+  ExampleSchool VARCHAR(50) NULL, ExampleName VARCHAR(100) NULL, ExampleDate DATETIME NULL,
+  TotalScore DECIMAL(10,2) NOT NULL DEFAULT 0, AvgScore DECIMAL(10,2) NOT NULL DEFAULT 0, Grade VARCHAR(20) NULL,
+  Ranking INT NOT NULL DEFAULT 0, TotalMember INT NOT NULL DEFAULT 0
+)//
+CREATE TABLE IF NOT EXISTS Member_Bill (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, BillDate DATETIME NULL, BillPrice INT NOT NULL DEFAULT 0,
+  IsPrint BIT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL, RegDate DATETIME NULL
+)//
+CREATE TABLE IF NOT EXISTS Member_BillDetail (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, BillIdx INT NOT NULL, OptionDiv VARCHAR(50) NULL, OptionName VARCHAR(100) NULL,
+  Price INT NOT NULL DEFAULT 0, PayYear INT NOT NULL DEFAULT 0, PayMonth INT NOT NULL DEFAULT 0,
+  StartDate DATETIME NULL, EndDate DATETIME NULL, EtcMemo VARCHAR(200) NULL
+)//
+CREATE TABLE IF NOT EXISTS Member_UncollectMemo (
+  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, Memo VARCHAR(500) NULL, UserID VARCHAR(50) NULL, RegDate DATETIME NULL
+)//
+CREATE TABLE IF NOT EXISTS Subject_Plan (
+  no INT AUTO_INCREMENT PRIMARY KEY, p_subject VARCHAR(100) NULL, p_term VARCHAR(20) NULL, p_termdiv VARCHAR(20) NULL,
+  p_title VARCHAR(200) NULL, p_detail TEXT NULL, p_book VARCHAR(100) NULL, p_bookpage VARCHAR(50) NULL, p_homework VARCHAR(200) NULL
+)//
+ALTER TABLE Subject_Plan ADD COLUMN IF NOT EXISTS p_subject VARCHAR(100) NULL//
+CREATE TABLE IF NOT EXISTS Subject_Timetable (
+  no INT AUTO_INCREMENT PRIMARY KEY, subject VARCHAR(100) NOT NULL, d_weekday VARCHAR(10) NULL, d_subjectdetail VARCHAR(100) NULL,
+  d_class VARCHAR(50) NULL, d_teacher VARCHAR(50) NULL, d_timetable INT NOT NULL DEFAULT 0, d_color INT NOT NULL DEFAULT 0
+)//
+-- Daily usage figures (COMMONFUNCTION.GenerateSMS/GeneratePayment/GeneratePoint/GenerateStatic).
+CREATE TABLE IF NOT EXISTS Academy_Static (
+  StaticDate DATETIME NOT NULL PRIMARY KEY, SmsCount INT NOT NULL DEFAULT 0, PaymentThousand INT NOT NULL DEFAULT 0,
+  PointCount INT NOT NULL DEFAULT 0, MemberCount INT NOT NULL DEFAULT 0, UnregCount INT NOT NULL DEFAULT 0, EndCount INT NOT NULL DEFAULT 0
+)//
+CREATE TABLE IF NOT EXISTS CreditCard (CardName VARCHAR(50) PRIMARY KEY, CardRate DECIMAL(5,2) NOT NULL DEFAULT 0)//
+INSERT IGNORE INTO CreditCard (CardName) VALUES ('국민카드'), ('신한카드'), ('삼성카드'), ('BC카드'), ('롯데카드'), ('현대카드')//
+CREATE TABLE IF NOT EXISTS Level (
+  no INT AUTO_INCREMENT PRIMARY KEY, levelname VARCHAR(50) NOT NULL, levelorder INT NOT NULL DEFAULT 0,
+  BonusPointPayment INT NOT NULL DEFAULT 0, BonusPointLicense INT NOT NULL DEFAULT 0
+)//
+
+-- The member list (frmMemberInfo): one row per student and current course; 미납 when a course is owed.
+CREATE OR REPLACE VIEW VW_MEMBER_LIST_A AS
+  SELECT M.No, M.Code, M.Name, M.Nickname AS NickName, M.Level, M.Sex,
+         CASE WHEN M.Status = '정상' AND IFNULL(S.Uncollect, 0) > 0 THEN '미납' ELSE M.Status END AS Status,
+         M.Tel, M.Mobile1, M.Mobile2, M.SchoolName, M.SchoolGrade, IFNULL(S.Subject, '') AS Subject, S.Teacher, S.Class,
+         S.PayDate, M.RegDate, S.SubjectAddInfo, E.Etc1, E.Etc2, E.Etc3
+  FROM Member M
+  LEFT JOIN Member_Subject S ON S.Code = M.Code AND S.Status IN ('정상', '연기')
+  LEFT JOIN Member_EtcInfo E ON E.Code = M.Code//
+-- Payments with the books sold (PriceTitle 교재비, No = Member_BookLending.Idx).
+CREATE OR REPLACE VIEW VW_GET_PAYMENT AS
+  SELECT No, Code, PriceTitle, Subject, PayDiv, PayCard, Payment, PayYear, PayMonth, PayDate, RefundSubject, UserID
+  FROM Member_Payment
+  UNION ALL
+  SELECT Idx, Code, '교재비', BookTitle, PayDiv, PayCard, BookPrice, YEAR(PayDate), MONTH(PayDate), PayDate, '', ''
+  FROM Member_BookLending WHERE PayStatus = '완납'//
+
+CREATE PROCEDURE IF NOT EXISTS SP_GET_LEVEL_LIST()
+BEGIN
+  SELECT levelname FROM Level ORDER BY levelorder, levelname;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_CREDIT_LIST()
+BEGIN
+  SELECT CardName FROM CreditCard ORDER BY CardName;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_MEMBER_INFO(p_Code VARCHAR(20))
+BEGIN
+  SELECT Name, IFNULL(Jumin, '') AS Jumin FROM Member WHERE Code = p_Code;
+END//
+-- The profile of one student (frmOverMember): text values as the screen shows them.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_MEMBER_INFO_DETAIL(p_Code VARCHAR(20))
+BEGIN
+  SELECT M.Name, IFNULL(M.Level, '') AS Level, IFNULL(M.Student, '') AS Student, IFNULL(M.SchoolName, '') AS SchoolName,
+         CAST(IFNULL(NULLIF(M.SchoolGrade, ''), -1) AS SIGNED) + 1 AS SchoolGrade, IFNULL(M.Job, '') AS Job, IFNULL(M.Sex, '') AS Sex,
+         CONCAT(IF(M.BirthYear > 0, CONCAT(M.BirthYear, '/'), ''), IFNULL(M.BirthDay, '')) AS Birth,
+         IF(M.Lunar = 1, '음력', '양력') AS Lunar, M.EduCard, IFNULL(M.Jumin, '') AS Jumin, IFNULL(M.Tel, '') AS Tel,
+         IFNULL(M.Mobile1, '') AS Mobile1, IFNULL(M.Mobile2, '') AS Mobile2, IFNULL(M.EMail, '') AS Email, M.Zip, M.Address1, M.Address2,
+         M.RegDate, M.EndDate, M.Uncollect + IFNULL((SELECT SUM(S.Uncollect) FROM Member_Subject S WHERE S.Code = M.Code), 0) AS Uncollect,
+         M.EndMemo, M.Memo
+  FROM Member M WHERE M.Code = p_Code;
+END//
+-- Finds a student by number (SearchDiv 0) or by name (1): the match count and, for one match, its code.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_SEARCH_MEMBER(p_Keyword VARCHAR(100), p_KeywordCode VARCHAR(20), p_SearchDiv INT, p_AdminUser BIT, p_UserID VARCHAR(50))
+BEGIN
+  SELECT COUNT(*) AS SearchCount, MIN(Code) AS Code FROM Member
+  WHERE (p_SearchDiv = 0 AND (Code = p_KeywordCode OR Code LIKE p_Keyword)) OR (p_SearchDiv <> 0 AND Name LIKE p_Keyword);
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_RECENT_PAYMENT(p_Code VARCHAR(20))
+BEGIN
+  SELECT PriceTitle, Payment, PayDate FROM Member_Payment WHERE Code = p_Code ORDER BY PayDate DESC, No DESC LIMIT 5;
+END//
+-- What a student owes: A other arrears (scalar), E unpaid books, C ended courses still owed, D current courses due.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_MEMBER_UNCOLLECT_A(p_Code VARCHAR(20))
+BEGIN
+  SELECT IFNULL(Uncollect, 0) FROM Member WHERE Code = p_Code;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_MEMBER_UNCOLLECT_E(p_Code VARCHAR(20))
+BEGIN
+  SELECT BookTitle, BookPrice, Idx FROM Member_BookLending WHERE Code = p_Code AND PayStatus = '미납' ORDER BY Idx;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_MEMBER_UNCOLLECT_C(p_Code VARCHAR(20), p_IsAdmin BIT, p_UserID VARCHAR(50))
+BEGIN
+  SELECT No, Subject AS PriceTitle, Uncollect, IFNULL(PayDate, NOW()) AS PayDate, DAY(IFNULL(PayDate, NOW())) AS PayDay,
+         YEAR(IFNULL(PayDate, NOW())) AS PayYear, MONTH(IFNULL(PayDate, NOW())) AS PayMonth
+  FROM Member_Subject WHERE Code = p_Code AND Status = '종료' AND Uncollect <> 0;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_MEMBER_UNCOLLECT_D(p_Code VARCHAR(20), p_IsAdmin BIT, p_UserID VARCHAR(50))
+BEGIN
+  SELECT S.No, S.PriceDiv, IF(S.PriceDiv = 1, GREATEST(IFNULL(J.PriceNum, 0), 1), 1) AS PriceBase, S.Subject AS PriceTitle,
+         S.Price, S.PriceNum, S.PayDate, DAY(S.PayDate) AS PayDay, YEAR(S.PayDate) AS PayYear, MONTH(S.PayDate) AS PayMonth,
+         0 AS isPayedMonth
+  FROM Member_Subject S LEFT JOIN Subject J ON J.Subject = S.Subject
+  WHERE S.Code = p_Code AND S.Status = '정상'
+    AND ((S.PriceDiv = 0 AND S.PayDate < DATE_ADD(CURDATE(), INTERVAL 1 DAY)) OR (S.PriceDiv = 1 AND S.PriceNum <= 0));
+END//
+-- Paying: A clears an ended course, B2 moves a monthly course's due date, C adds sessions, D keeps what is still owed.
+CREATE PROCEDURE IF NOT EXISTS SP_SET_MEMBER_PAYMENT_A(p_Idx INT)
+BEGIN
+  UPDATE Member_Subject SET Uncollect = 0 WHERE No = p_Idx;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_SET_MEMBER_PAYMENT_B2(p_Code VARCHAR(20), p_Subject VARCHAR(100), p_PayDate DATETIME)
+BEGIN
+  UPDATE Member_Subject SET PayDate = p_PayDate,
+         Uncollect = IF(p_PayDate > NOW(), 0, GREATEST(Uncollect - Price, 0))
+  WHERE Code = p_Code AND Subject = p_Subject AND Status = '정상';
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_SET_MEMBER_PAYMENT_C(p_Code VARCHAR(20), p_Subject VARCHAR(100), p_PriceNum INT)
+BEGIN
+  UPDATE Member_Subject SET PriceNum = PriceNum + p_PriceNum, Uncollect = 0
+  WHERE Code = p_Code AND Subject = p_Subject AND Status = '정상';
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_SET_MEMBER_PAYMENT_D(p_Code VARCHAR(20), p_Uncollect INT, p_IsNewCollect BIT)
+BEGIN
+  UPDATE Member SET Uncollect = IF(p_IsNewCollect = 1, p_Uncollect, Uncollect + p_Uncollect) WHERE Code = p_Code;
+END//
+-- A book owed from before is paid: the row is marked and, when paid in full, the ledger gets the income.
+CREATE PROCEDURE IF NOT EXISTS SP_SET_SUBJECT_BOOK_PAY2(p_Idx INT, p_BookPrice INT, p_PayStatus VARCHAR(20), p_PayDiv VARCHAR(20),
+                                                        p_PayCard VARCHAR(50), p_PayDate DATETIME)
+BEGIN
+  UPDATE Member_BookLending SET BookPrice = p_BookPrice, PayStatus = p_PayStatus, PayDiv = p_PayDiv, PayCard = p_PayCard, PayDate = p_PayDate
+  WHERE Idx = p_Idx;
+  IF p_PayStatus = '완납' THEN
+    INSERT INTO Income (Incomediv, Incometitle, Incomeprice, expenseprice, memo, regdate)
+    SELECT '수입', CONCAT('교재 ', IFNULL(LendDiv, '판매')), p_BookPrice, 0, CONCAT(BookTitle, '(', Code, ')'), p_PayDate
+    FROM Member_BookLending WHERE Idx = p_Idx;
+  END IF;
+END//
+-- Deletes a book row (StockAddTF puts the copy back in stock); answers the rows deleted.
+CREATE PROCEDURE IF NOT EXISTS SP_DELETE_Member_Book(p_Idx INT, p_StockAddTF BIT)
+BEGIN
+  IF p_StockAddTF = 1 THEN
+    UPDATE Book SET b_stock = b_stock + 1 WHERE b_title = (SELECT BookTitle FROM Member_BookLending WHERE Idx = p_Idx);
+  END IF;
+  DELETE FROM Member_BookLending WHERE Idx = p_Idx;
+  SELECT ROW_COUNT();
+END//
+-- One receipt line: a payment or a book, with the student.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_MEMBER_PAYMENT(p_Idx INT)
+BEGIN
+  SELECT P.Code, M.Name, CONCAT(IF(M.BirthYear > 0, CONCAT(M.BirthYear, '/'), ''), IFNULL(M.BirthDay, '')) AS Birth,
+         P.PayDate, P.PriceTitle, IFNULL(NULLIF(P.Subject, ''), P.PriceTitle) AS Subject, P.PayMonth,
+         IFNULL(P.StartDate, '') AS StartDate, IFNULL(P.EndDate, '') AS EndDate, P.Payment
+  FROM Member_Payment P JOIN Member M ON M.Code = P.Code WHERE P.No = p_Idx;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_MEMBER_BOOK_LEND(p_Idx INT)
+BEGIN
+  SELECT B.Code, M.Name, CONCAT(IF(M.BirthYear > 0, CONCAT(M.BirthYear, '/'), ''), IFNULL(M.BirthDay, '')) AS Birth,
+         IFNULL(B.PayDate, B.RegDate) AS PayDate, B.BookTitle, B.BookPrice
+  FROM Member_BookLending B JOIN Member M ON M.Code = B.Code WHERE B.Idx = p_Idx;
+END//
+-- The student register (frmMemberSearch): the filters of its panel; Birth as 'MM/dd' with BirthYear apart.
+CREATE PROCEDURE IF NOT EXISTS SP_SELECT_Member_SearchList(p_Status VARCHAR(20), p_s_Group VARCHAR(50), p_subject VARCHAR(100),
+  p_IsAdminTF BIT, p_UserID VARCHAR(50), p_teacher VARCHAR(50), p_class VARCHAR(50), p_level VARCHAR(50), p_student VARCHAR(50),
+  p_SchoolName VARCHAR(100), p_schoolgrade VARCHAR(10), p_sex VARCHAR(10), p_chkRunDate BIT, p_RunDateFrom DATETIME, p_RunDateTo DATETIME,
+  p_chkRegDate BIT, p_RegdateFrom DATETIME, p_regdateTo DATETIME, p_chkEndDate BIT, p_enddateFrom DATETIME, p_enddateTo DATETIME,
+  p_SatrtKey VARCHAR(10), p_EndKey VARCHAR(10))
+BEGIN
+  SELECT DISTINCT M.Code, M.Name, IFNULL(M.BirthDay, '') AS Birth, M.BirthYear, IFNULL(M.Mobile1, '') AS Mobile1, IFNULL(M.Mobile2, '') AS Mobile2,
+         IFNULL(M.Zip, '') AS Zip, IFNULL(M.Address1, '') AS Address1, IFNULL(M.Address2, '') AS Address2, M.RegDate, M.EndDate,
+         M.Status, IFNULL(M.RegReason, '') AS RegReason, IFNULL(M.EndReason, '') AS EndReason, IFNULL(M.EMail, '') AS Email,
+         M.Tel, M.Sex, M.Level, M.SchoolName, M.SchoolGrade, M.Student, M.Nickname AS NickName,
+         IFNULL(E.Etc1, '') AS Etc1, IFNULL(E.Etc2, '') AS Etc2, IFNULL(E.Etc3, '') AS Etc3
+  FROM Member M
+  LEFT JOIN Member_Subject S ON S.Code = M.Code
+  LEFT JOIN Member_EtcInfo E ON E.Code = M.Code
+  WHERE (p_Status = '' OR M.Status = p_Status OR (p_Status = '미납' AND S.Uncollect > 0 AND S.Status = '정상'))
+    AND (p_s_Group = '' OR p_s_Group LIKE '전체%' OR S.s_group = p_s_Group)
+    AND (p_subject = '' OR p_subject LIKE '전체%' OR S.Subject = p_subject)
+    AND (p_teacher = '' OR S.Teacher = p_teacher) AND (p_class = '' OR S.Class = p_class)
+    AND (p_level = '' OR M.Level = p_level) AND (p_student = '' OR M.Student = p_student)
+    AND (p_SchoolName = '' OR M.SchoolName = p_SchoolName)
+    AND (p_schoolgrade IS NULL OR p_schoolgrade = '' OR p_schoolgrade < '0' OR M.SchoolGrade = p_schoolgrade)
+    AND (p_sex = '' OR M.Sex = p_sex)
+    AND (p_chkRunDate = 0 OR (S.RegDate <= p_RunDateTo AND (S.EndDate IS NULL OR S.EndDate >= p_RunDateFrom)))
+    AND (p_chkRegDate = 0 OR M.RegDate BETWEEN p_RegdateFrom AND p_regdateTo)
+    AND (p_chkEndDate = 0 OR M.EndDate BETWEEN p_enddateFrom AND p_enddateTo)
+    AND (IFNULL(p_SatrtKey, '') = '' OR M.Name >= p_SatrtKey) AND (IFNULL(p_EndKey, '') = '' OR M.Name < p_EndKey)
+  ORDER BY M.Name, M.Code;
+END//
+-- Withdrawn students (frmOverMember): by course taken, leaving dates, reason and keyword.
+CREATE PROCEDURE IF NOT EXISTS SP_SELECT_Member_For_OverMember(p_SubjectName VARCHAR(100), p_AllTF BIT, p_LastSubjectTF BIT,
+  p_EndDateStart DATETIME, p_EndDateEnd DATETIME, p_EndReason VARCHAR(200), p_Keyword VARCHAR(100))
+BEGIN
+  SELECT M.Code, M.Name, M.Sex, IFNULL(M.EndReason, '') AS EndReason, M.RegDate, M.EndDate, IFNULL(M.Tel, '') AS Tel,
+         IFNULL(M.Mobile1, '') AS Mobile1, IFNULL(M.Mobile2, '') AS Mobile2, IFNULL(M.Nickname, '') AS NickName,
+         IFNULL(M.Level, '') AS Level, IFNULL(M.EndMemo, '') AS EndMemo
+  FROM Member M
+  WHERE M.Status = '퇴교'
+    AND (IFNULL(p_SubjectName, '') = '' OR EXISTS (SELECT 1 FROM Member_Subject S WHERE S.Code = M.Code AND S.Subject = p_SubjectName
+         AND (p_LastSubjectTF = 0 OR S.No = (SELECT MAX(S2.No) FROM Member_Subject S2 WHERE S2.Code = M.Code))))
+    AND (p_AllTF = 1 OR M.EndDate BETWEEN p_EndDateStart AND p_EndDateEnd)
+    AND (IFNULL(p_EndReason, '') = '' OR M.EndReason = p_EndReason)
+    AND (IFNULL(p_Keyword, '') = '' OR M.Name LIKE CONCAT('%', p_Keyword, '%') OR M.Mobile1 LIKE CONCAT('%', p_Keyword, '%')
+         OR M.Mobile2 LIKE CONCAT('%', p_Keyword, '%'))
+  ORDER BY M.EndDate DESC, M.Code;
+END//
 
 -- ==== settings, staff (v-rest) ====
 

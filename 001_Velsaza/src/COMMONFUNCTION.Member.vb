@@ -24,8 +24,9 @@ Partial Module COMMONFUNCTION
         If Mobile1.Replace("-", "").Length = 0 Then Mobile1 = ""
         If Mobile2.Replace("-", "").Length = 0 Then Mobile2 = ""
         If BirthDay.Replace("/", "").Trim.Length = 0 Then BirthDay = ""
-        Dim Birth As String = BirthDay
-        If BirthYear > 0 AndAlso BirthDay.Length > 0 Then Birth = BirthYear & "/" & BirthDay
+        ' 생년월일(Birth)은 연도와 월/일을 모두 알 때만 날짜로 남긴다.
+        Dim Birth As Object = DBNull.Value
+        If BirthYear > 0 AndAlso IsDate(BirthYear & "/" & BirthDay) Then Birth = CDate(BirthYear & "/" & BirthDay)
         Try
             connDB.Open()
             With comDB.Parameters
@@ -37,8 +38,8 @@ Partial Module COMMONFUNCTION
                 .Add("@Sex", SqlDbType.VarChar).Value = Sex
                 .Add("@BirthYear", SqlDbType.Int).Value = BirthYear
                 .Add("@BirthDay", SqlDbType.VarChar).Value = BirthDay
-                .Add("@Birth", SqlDbType.VarChar).Value = Birth
-                .Add("@Lunar", SqlDbType.VarChar).Value = Lunar
+                .Add("@Birth", SqlDbType.DateTime).Value = Birth
+                .Add("@Lunar", SqlDbType.Bit).Value = (Lunar = "음력")
                 .Add("@Tel", SqlDbType.VarChar).Value = Tel
                 .Add("@Mobile1", SqlDbType.VarChar).Value = Mobile1
                 .Add("@Mobile2", SqlDbType.VarChar).Value = Mobile2
@@ -100,7 +101,7 @@ Partial Module COMMONFUNCTION
         Try
             connDB.Open()
             comDB.Parameters.Add("@Code", SqlDbType.VarChar).Value = Code
-            comDB.CommandText = "SELECT COUNT(*) FROM Member WHERE Code=@Code AND Status='퇴원'"
+            comDB.CommandText = "SELECT COUNT(*) FROM Member WHERE Code=@Code AND Status='퇴교'"
             If CInt(comDB.ExecuteScalar()) = 0 Then Return False
             For Each strTable As String In New String() {"Member_Subject", "Member_Payment", "Member_BookLending", "Member_Counsel", "Member_Family", _
                                                           "Member_Photo", "Member_EtcInfo", "Member_Car", "Member_License", "Member_Expire", "Attend"}
@@ -142,7 +143,7 @@ Partial Module COMMONFUNCTION
             comDB.CommandText = "UPDATE Academy_Static SET " & _
                                 "MemberCount=(SELECT COUNT(*) FROM Member WHERE Status='정상'), " & _
                                 "UnregCount=(SELECT COUNT(*) FROM Member WHERE Status='미등록'), " & _
-                                "EndCount=(SELECT COUNT(*) FROM Member WHERE Status='퇴원') " & _
+                                "EndCount=(SELECT COUNT(*) FROM Member WHERE Status='퇴교') " & _
                                 "WHERE StaticDate=@StaticDate"
             comDB.ExecuteNonQuery()
         Catch ex As Exception

@@ -63,8 +63,8 @@ Partial Public Class frmMemberInfo
         txtGraduate.Text = r("Graduate").ToString
         txtJobDiv.Text = r("Job").ToString
         txtSex.Text = r("Sex").ToString
-        txtBirth.Text = r("Birth").ToString
-        txtLunar.Text = r("Lunar").ToString
+        txtBirth.Text = IIf(Val(r("BirthYear") & "") > 0, r("BirthYear") & "/", "") & r("BirthDay").ToString
+        txtLunar.Text = IIf(CBool(r("Lunar")), "음력", "양력")
         txtEducard.Text = r("EduCard").ToString
         ' 주민번호는 ETC_JUMIN_VIEW가 꺼져 있으면 가린다.
         txtJumin.PasswordChar = IIf(VARS.ETC_JUMIN_VIEW, Nothing, "*"c)

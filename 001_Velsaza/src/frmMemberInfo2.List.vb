@@ -91,7 +91,7 @@ Partial Public Class frmMemberInfo2
             FillList(lvMember3, BaseSelect & strFrom & "WHERE YEAR(M.RegDate)=@Year AND MONTH(M.RegDate)=@Month " & FilterSQL() & "ORDER BY M.RegDate", _
                      Concat(common, New String() {"RegDate"}, tail), Params("@Year", dtpNewDate.Value.Year, "@Month", dtpNewDate.Value.Month))
             ' 월별 퇴원
-            FillList(lvMemberEndList, BaseSelect & strFrom & "WHERE M.Status='퇴원' AND YEAR(M.EndDate)=@Year AND MONTH(M.EndDate)=@Month " & _
+            FillList(lvMemberEndList, BaseSelect & strFrom & "WHERE M.Status='퇴교' AND YEAR(M.EndDate)=@Year AND MONTH(M.EndDate)=@Month " & _
                      IIf(cboEndReason.SelectedIndex > 0, "AND M.EndMemo LIKE @Reason ", "") & FilterSQL() & "ORDER BY M.EndDate", _
                      Concat(common, New String() {"RegDate", "EndMemo", "EndDate"}, tail), Params("@Year", dtpEndMember.Value.Year, "@Month", dtpEndMember.Value.Month, "@Reason", cboEndReason.Text & "%"))
             ' 월별 생일 (BirthDay 'MM/dd')

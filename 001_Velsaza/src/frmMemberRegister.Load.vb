@@ -130,7 +130,7 @@ Partial Public Class frmMemberRegister
                 If Val(dr("BirthYear") & "") > 0 Then cboBirthYear.Text = dr("BirthYear").ToString
                 Dim bd() As String = dr("BirthDay").ToString.Split("/")
                 If bd.Length = 2 Then txtBirthMonth.Text = bd(0) : txtBirthDay.Text = bd(1)
-                cboLunar.Text = dr("Lunar").ToString
+                cboLunar.SelectedIndex = IIf(CBool(dr("Lunar")), 1, 0)
                 SplitPhone(dr("Tel").ToString, cboTel1, txtTel2, txtTel3)
                 SplitPhone(dr("Mobile1").ToString, cboMobile1, txtMobile2, txtMobile3)
                 SplitPhone(dr("Mobile2").ToString, cboPMobile1, txtPMobile2, txtPMobile3)

@@ -8,23 +8,24 @@ Public Class frmMemberRegisterEnd
 
     Private Sub frmMemberRegisterEnd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         txtCode.Text = MemberCode
-        For Each r As DataRow In fnMemberTable("SELECT Name, Status, EndDate, EndMemo FROM Member WHERE Code=@Code", "@Code", MemberCode).Rows
+        For Each r As DataRow In fnMemberTable("SELECT DISTINCT EndReason FROM Member WHERE EndReason<>'' ORDER BY EndReason").Rows
+            If Not cboEndReason.Items.Contains(r("EndReason").ToString) Then cboEndReason.Items.Add(r("EndReason").ToString)
+        Next
+        For Each r As DataRow In fnMemberTable("SELECT Name, Status, EndDate, EndReason, EndMemo FROM Member WHERE Code=@Code", "@Code", MemberCode).Rows
             txtName.Text = r("Name").ToString
-            isEnded = (r("Status").ToString = "퇴원")
+            isEnded = (r("Status").ToString = "퇴교")
             If isEnded Then
                 If IsDate(r("EndDate")) Then dtpEndDate.Value = CDate(r("EndDate"))
-                Dim memo() As String = r("EndMemo").ToString.Split(New String() {" / "}, 2, StringSplitOptions.None)
-                cboEndReason.Text = memo(0)
-                If memo.Length > 1 Then txtEndMemo.Text = memo(1)
+                cboEndReason.Text = r("EndReason").ToString
+                txtEndMemo.Text = r("EndMemo").ToString
             End If
         Next
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
         If cboEndReason.Text.Trim.Length = 0 Then MsgBox("퇴원사유를 입력하세요.", MsgBoxStyle.Exclamation) : cboEndReason.Focus() : Exit Sub
-        Dim strMemo As String = cboEndReason.Text.Trim & IIf(txtEndMemo.Text.Trim.Length > 0, " / " & txtEndMemo.Text.Trim, "")
-        fnMemberExec("UPDATE Member SET Status='퇴원', EndDate=@EndDate, EndMemo=@EndMemo WHERE Code=@Code", _
-                     "@EndDate", dtpEndDate.Value.Date, "@EndMemo", strMemo, "@Code", MemberCode)
+        fnMemberExec("UPDATE Member SET Status='퇴교', EndDate=@EndDate, EndReason=@EndReason, EndMemo=@EndMemo WHERE Code=@Code", _
+                     "@EndDate", dtpEndDate.Value.Date, "@EndReason", cboEndReason.Text.Trim, "@EndMemo", txtEndMemo.Text.Trim, "@Code", MemberCode)
         If Not isEnded Then
             fnMemberExec("UPDATE Member_Subject SET Status='종료', EndDate=@EndDate, EndMemo=@EndMemo WHERE Code=@Code AND Status IN ('정상', '연기')", _
                          "@EndDate", dtpEndDate.Value.Date, "@EndMemo", cboEndReason.Text.Trim, "@Code", MemberCode)

@@ -34,7 +34,7 @@ Public Class frmMemberSubjectAdd
                          "@Teacher", r("Teacher"), "@Class", r("Class"), "@Uncollect", IIf(dtpPayDate.Value.Date <= Now.Date And Not CBool(r("PriceDiv")), r("Price"), 0), _
                          "@PayDate", dtpPayDate.Value.Date, "@s_group", r("s_group"), "@IsAutoPay", r("IsAutoPay"), "@PriceDiv", r("PriceDiv"))
         Next
-        fnMemberExec("UPDATE Member SET Status='정상' WHERE Code=@Code AND Status IN ('미등록', '퇴원')", "@Code", MemberCode)
+        fnMemberExec("UPDATE Member SET Status='정상' WHERE Code=@Code AND Status IN ('미등록', '퇴교')", "@Code", MemberCode)
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 End Class

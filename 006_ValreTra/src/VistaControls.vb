@@ -534,6 +534,7 @@ Public Class VistaControls
         End Sub
 
         Public Enum ColorType As Integer
+            Normal = 0
             Blue = 1
             Gray = 2
         End Enum
