@@ -50,12 +50,20 @@ if [ ! -f "$_sqldll" ] || [ -n "$(find "$ROOT/stubs/SqlServer" \( -name '*.vb' -
 fi
 _sqlid="$_sqldll $(stat -c %Y "$_sqldll") $SQL_PORT"
 if [ "$(cat "$RUNDIR/sqlserver.id" 2>/dev/null)" != "$_sqlid" ] || ! (exec 3<>"/dev/tcp/127.0.0.1/$SQL_PORT") 2>/dev/null; then
-  _pid=$(cat "$RUNDIR/sqlserver.pid" 2>/dev/null)
+  _pid=$(cat "$RUNDIR/sqlserver.pid" 2>/dev/null || true)
   if [ -n "$_pid" ] && kill -0 "$_pid" 2>/dev/null; then kill "$_pid"; sleep 0.5; fi
   setsid dotnet "$_sqldll" "$SQL_PORT" >"$RUNDIR/sqlserver.log" 2>&1 </dev/null &
   echo $! >"$RUNDIR/sqlserver.pid"
   echo "$_sqlid" >"$RUNDIR/sqlserver.id"
-  for _ in $(seq 100); do (exec 3<>"/dev/tcp/127.0.0.1/$SQL_PORT") 2>/dev/null && break; sleep 0.1; done
+  for _ in $(seq 150); do
+    grep -q "listening" "$RUNDIR/sqlserver.log" 2>/dev/null && break
+    kill -0 "$(cat "$RUNDIR/sqlserver.pid")" 2>/dev/null || break
+    sleep 0.1
+  done
+  if ! grep -q "listening" "$RUNDIR/sqlserver.log" 2>/dev/null; then
+    echo "services.sh: the SQL Server stand-in did not start (port $SQL_PORT in use?)" >&2; cat "$RUNDIR/sqlserver.log" >&2
+    rm -f "$RUNDIR/sqlserver.id"; return 1 2>/dev/null || exit 1
+  fi
 fi
 bash "$ROOT/scripts/setreg.sh" DB_SERVER "127.0.0.1,$SQL_PORT"
 
