@@ -277,7 +277,7 @@ Public Class clsListViewPrint
                         ev.Graphics.DrawImage(VARS.PRINT_LOGO_S, 5, 5, 20, 20)
                     End If
                     If VARS.PRINT_LOGO_L IsNot Nothing Then
-                        ev.Graphics.DrawImage(VARS.PRINT_LOGO_L, XYPOS_CENTER - 60.0, 45.0, 120, 120)
+                        ev.Graphics.DrawImage(VARS.PRINT_LOGO_L, CSng(XYPOS_CENTER - 60.0), 45.0F, 120.0F, 120.0F)
                     End If
                 End If
                 '출력한 페이지가 없을경우 제목출력

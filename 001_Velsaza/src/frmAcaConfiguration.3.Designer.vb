@@ -29,6 +29,7 @@ Partial Class frmAcaConfiguration
     Friend WithEvents pnlConfig11 As System.Windows.Forms.Panel
     Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
     Friend WithEvents lblBradarexHP As System.Windows.Forms.Label
+    Friend WithEvents lblHomskoolHP As System.Windows.Forms.Label
     Friend WithEvents grpPrivacy As System.Windows.Forms.GroupBox
     Friend WithEvents cboAutoMemberRemove As System.Windows.Forms.ComboBox
     Friend WithEvents chkAutoMemberRemove As System.Windows.Forms.CheckBox

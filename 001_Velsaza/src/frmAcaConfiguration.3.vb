@@ -12,7 +12,7 @@ Partial Public Class frmAcaConfiguration
     ''' The load runs in separate Try blocks, so a failure in list setup, data loading or option
     ''' loading does not stop the later steps. The grids are loaded after the connection is closed.
     ''' </summary>
-    Private Sub frmAcaConfiguration_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub frmAcaConfiguration_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         fnAddWorking("[실행] " & Me.Text)
         Me.Size = New Size(872, 616)
         Dim intMemberCnt As Integer
@@ -483,11 +483,11 @@ Partial Public Class frmAcaConfiguration
     ''' Each mouse event routed here resets LOCK_CURRENT_MINUTES to 0, so counting restarts from the
     ''' last activity.
     ''' </summary>
-    Private Sub HookingInit(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub HookingInit(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         LOCK_CURRENT_MINUTES = 0
     End Sub
 
-    Private Sub lvConfig_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvConfig_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvConfig.SelectedIndexChanged
         ' SelectedIndexChanged also fires when the selection is cleared. In that case nothing is
         ' hidden, and the last panel stays visible.
         If lvConfig.SelectedItems.Count = 0 Then Exit Sub

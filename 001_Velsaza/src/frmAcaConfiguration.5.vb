@@ -314,7 +314,7 @@ Partial Public Class frmAcaConfiguration
         End Try
     End Sub
 
-    Private Sub lvTeacher_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub lvTeacher_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvTeacher.DoubleClick
         Call btnModify_Click(Nothing, Nothing)
     End Sub
 
@@ -350,7 +350,7 @@ Partial Public Class frmAcaConfiguration
         Call fnViewWebPage("http://www.vendor.example")
     End Sub
 
-    Private Sub lblBradarexHP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblBradarexHP.Click
+    Private Sub lblBradarexHP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblBradarexHP.Click, lblHomskoolHP.Click
         Call fnViewWebPage("http://www.partner.example")
     End Sub
 

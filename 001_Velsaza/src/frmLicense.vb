@@ -187,7 +187,7 @@ Public Class frmLicense
 
             ' Points are added only after the stored procedure succeeds. If it throws, control
             ' jumps to Catch and no points are given.
-            If chkPointDepot1.Checked Then COMMONFUNCTION.AddPoint(MemberCode, txtBonusPointLicense.Text, "자격증 보너스", Now())
+            If chkPointDepot1.Checked Then COMMONFUNCTION.AddPoint(MemberCode, CInt(Val(txtBonusPointLicense.Text)), "자격증 보너스", Now())
 
             If Idx = 0 Then
                 ShowMsg("자격증 정보가 등록되었습니다.", 2)

@@ -592,9 +592,9 @@ Partial Public Class frmRegister
     End Sub
 
     Private Sub btnMobileAuth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim objFrm As New frmMobileAuth
+        Dim objFrm As New frmMobileAuth(strConn, Application.ProductName)
         If objFrm.ShowDialog = DialogResult.OK Then
-            txtMobile.Text = objFrm._Mobile
+            txtMobile.Text = objFrm.fnGetMobile()
             txtMobile.Enabled = False
             btnMobileAuth.Enabled = False
         End If

@@ -73,7 +73,7 @@ Partial Public Class frmUserAdd2
         End Try
     End Sub
 
-    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
         If txtName.Text.Length = 0 Then
             MsgBox("이름을 입력하세요.", MsgBoxStyle.Exclamation)
@@ -344,7 +344,7 @@ Partial Public Class frmUserAdd2
 
     End Sub
 
-    Private Sub btnCardModify_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnCardModify_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCardModify.Click
         Dim dr As MsgBoxResult
 
         If ATTEND_CHECK And FINGER_PRINT Then
@@ -403,7 +403,7 @@ Partial Public Class frmUserAdd2
     End Sub
 
 
-    Private Sub btnSearchZip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSearchZip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchZip.Click
         Try
             WebBrowser1.ObjectForScripting = True
             WebBrowser1.Url = New System.Uri("http://www.address-service.example/AddressService/Service/DaumAddress.asp")

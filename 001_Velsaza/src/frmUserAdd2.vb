@@ -5,7 +5,7 @@ Imports NControlLibrary
 Partial Public Class frmUserAdd2
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmUserAdd2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmUserAdd2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '작업로그
         COMMONFUNCTION.fnAddWorking("[실행] " & Me.Text)
@@ -425,7 +425,7 @@ Partial Public Class frmUserAdd2
         End Try
     End Sub
 
-    Private Sub HookingInit(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub HookingInit(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         VARS.LOCK_CURRENT_MINUTES = 0
     End Sub
 End Class

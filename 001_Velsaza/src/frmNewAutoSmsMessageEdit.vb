@@ -1,0 +1,85 @@
+Imports System.Data.SqlClient
+
+''' <summary>
+''' Edits one automatic message (its send time and text) of the student table SMS or, with
+''' SmsUserDiv, of the staff table SMS_User; the row is the one whose SmsDiv is given.
+''' </summary>
+Public Class frmNewAutoSmsMessageEdit
+    Inherits System.Windows.Forms.Form
+
+    Public SmsDiv As String = ""
+    Public SmsUserDiv As Boolean = False
+
+    Dim strConn As New SqlConnection(DBCONN.ConnectionString)
+    Dim cmdSQL As SqlCommand = strConn.CreateCommand
+    Friend WithEvents dtpSendTime As New DateTimePicker
+    Friend WithEvents txtSendText As New TextBox
+    Friend WithEvents lblByte As New Label
+    Friend WithEvents btnOK As New Button
+    Friend WithEvents btnCancel As New Button
+
+    Public Sub New()
+        MyBase.New()
+        Text = "자동 문자 수정"
+        FormBorderStyle = Windows.Forms.FormBorderStyle.FixedDialog
+        MaximizeBox = False : MinimizeBox = False
+        StartPosition = FormStartPosition.CenterParent
+        ClientSize = New Size(300, 250)
+        dtpSendTime.Format = DateTimePickerFormat.Custom : dtpSendTime.CustomFormat = "HH:mm" : dtpSendTime.ShowUpDown = True
+        dtpSendTime.SetBounds(10, 10, 90, 21)
+        txtSendText.Multiline = True : txtSendText.SetBounds(10, 40, 280, 150)
+        lblByte.SetBounds(10, 196, 120, 20)
+        btnOK.Text = "확인" : btnOK.SetBounds(134, 216, 75, 25)
+        btnCancel.Text = "취소" : btnCancel.SetBounds(215, 216, 75, 25) : btnCancel.DialogResult = Windows.Forms.DialogResult.Cancel
+        Controls.AddRange(New Control() {dtpSendTime, txtSendText, lblByte, btnOK, btnCancel})
+        AcceptButton = btnOK : CancelButton = btnCancel
+    End Sub
+
+    Private ReadOnly Property TableName() As String
+        Get
+            Return IIf(SmsUserDiv, "SMS_User", "SMS")
+        End Get
+    End Property
+
+    Private Sub frmNewAutoSmsMessageEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            strConn.Open()
+            cmdSQL.CommandText = "SELECT SendTime, SendText FROM " & TableName & " WHERE SmsDiv=@SmsDiv "
+            cmdSQL.Parameters.Clear()
+            cmdSQL.Parameters.Add("@SmsDiv", SqlDbType.VarChar).Value = SmsDiv
+            Dim dr As SqlDataReader = cmdSQL.ExecuteReader()
+            If dr.Read() Then
+                If Not IsDBNull(dr("SendTime")) Then dtpSendTime.Value = CDate(dr("SendTime"))
+                txtSendText.Text = dr("SendText").ToString
+            End If
+            dr.Close()
+        Catch ex As Exception
+            ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+        Finally
+            strConn.Close()
+        End Try
+    End Sub
+
+    Private Sub txtSendText_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSendText.TextChanged
+        lblByte.Text = System.Text.Encoding.GetEncoding(949).GetByteCount(txtSendText.Text) & " Byte"
+    End Sub
+
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        If txtSendText.Text.Trim.Length = 0 Then MsgBox("문자 내용을 입력하세요.", MsgBoxStyle.Exclamation) : Exit Sub
+        Try
+            strConn.Open()
+            cmdSQL.CommandText = "UPDATE " & TableName & " SET SendTime=@SendTime, SendText=@SendText WHERE SmsDiv=@SmsDiv "
+            cmdSQL.Parameters.Clear()
+            cmdSQL.Parameters.Add("@SendTime", SqlDbType.DateTime).Value = dtpSendTime.Value
+            cmdSQL.Parameters.Add("@SendText", SqlDbType.VarChar).Value = txtSendText.Text
+            cmdSQL.Parameters.Add("@SmsDiv", SqlDbType.VarChar).Value = SmsDiv
+            cmdSQL.ExecuteNonQuery()
+            fnAddWorking("자동 문자 수정(" & SmsDiv & ")")
+            DialogResult = Windows.Forms.DialogResult.OK
+        Catch ex As Exception
+            ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+        Finally
+            strConn.Close()
+        End Try
+    End Sub
+End Class
