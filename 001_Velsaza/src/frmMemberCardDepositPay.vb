@@ -1,37 +1,27 @@
-Imports System.Data.SqlClient
+Imports NControlLibrary
 
 ''' <summary>
-''' Payment of a student's card deposit: the amount is added to Member.EduregDeposit and written
-''' to the Income ledger (the reverse of the deposit refund in frmMemberCardModify).
+''' 출입 카드 보증금 납부: Member.EduregDeposit에 넣고 입출금 내역(Income)에 수입으로 남긴다.
 ''' </summary>
 Public Class frmMemberCardDepositPay
-    Inherits frmConfigItemAdd
-
     Public MemberCode As String = ""
 
-    Public Sub New()
-        MyBase.New()
-        Define("보증금 입금", "Income", "No", New String() {"Incomeprice;보증금;N;1", "memo;메모;T;0"})
+    Private Sub frmMemberCardDepositPay_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        txtCode.Text = MemberCode
+        For Each r As DataRow In fnMemberTable("SELECT Name FROM Member WHERE Code=@Code", "@Code", MemberCode).Rows
+            txtName.Text = r("Name").ToString
+        Next
+        cboPayDiv.SelectedIndex = 0
     End Sub
 
-    Protected Overrides Function ExtraValues() As Dictionary(Of String, Object)
-        Dim d As New Dictionary(Of String, Object)
-        d("Incomediv") = "수입"
-        d("Incometitle") = "보증금 입금"
-        d("expenseprice") = 0
-        d("regdate") = Now
-        Return d
-    End Function
-
-    Protected Overrides Function CheckValues() As Boolean
-        If Val(Box("Incomeprice").Text) <= 0 Then MsgBox("보증금을 입력하세요.", MsgBoxStyle.Exclamation) : Return False
-        If Box("memo").Text.Length = 0 Then Box("memo").Text = MemberCode & " 학생의 보증금 입금"
-        Return True
-    End Function
-
-    Protected Overrides Sub AfterSave(ByVal cmd As SqlCommand)
-        cmd.CommandText = "UPDATE Member SET EduregDeposit = ISNULL(EduregDeposit, 0) + @Incomeprice WHERE code=@code "
-        cmd.Parameters.Add("@code", SqlDbType.VarChar).Value = MemberCode
-        cmd.ExecuteNonQuery()
+    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        If Not IsNumeric(txtDeposit.Text.Replace(",", "")) OrElse NPASS.FormatInteger(txtDeposit.Text) <= 0 Then
+            MsgBox("보증금을 입력하세요.", MsgBoxStyle.Exclamation) : txtDeposit.Focus() : Exit Sub
+        End If
+        Dim deposit As Integer = NPASS.FormatInteger(txtDeposit.Text)
+        fnMemberExec("UPDATE Member SET EduregDeposit=@Deposit WHERE Code=@Code", "@Deposit", deposit, "@Code", MemberCode)
+        fnMemberExec("INSERT INTO Income(Incomediv, Incometitle, Incomeprice, expenseprice, memo, regdate) VALUES('수입', '보증금 납부', @Price, 0, @Memo, @RegDate)", _
+                     "@Price", deposit, "@Memo", txtName.Text & "(" & MemberCode & ")학생의 보증금 납부(" & cboPayDiv.Text & ")", "@RegDate", dtpPayDate.Value)
+        Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 End Class
