@@ -466,10 +466,20 @@ CREATE PROCEDURE IF NOT EXISTS SP_SELECT_Member_SearchList(p_Status VARCHAR(20),
   p_chkRegDate BIT, p_RegdateFrom DATETIME, p_regdateTo DATETIME, p_chkEndDate BIT, p_enddateFrom DATETIME, p_enddateTo DATETIME,
   p_SatrtKey VARCHAR(10), p_EndKey VARCHAR(10))
 BEGIN
+  -- The initial-letter buttons pass a consonant range (ㄱ..ㄴ): names from 가 up to (not incl.) 나.
+  DECLARE v_i INT DEFAULT LOCATE(IFNULL(p_SatrtKey, ''), 'ㄱㄴㄷㄹㅁㅂㅅㅇㅈㅊㅋㅌㅍㅎ');
+  DECLARE v_j INT DEFAULT LOCATE(IFNULL(p_EndKey, ''), 'ㄱㄴㄷㄹㅁㅂㅅㅇㅈㅊㅋㅌㅍㅎ');
+  DECLARE v_from VARCHAR(10) DEFAULT IFNULL(p_SatrtKey, '');
+  DECLARE v_to VARCHAR(10) DEFAULT IFNULL(p_EndKey, '');
+  IF v_i > 0 AND v_from <> '' THEN SET v_from = SUBSTRING('가나다라마바사아자차카타파하', v_i, 1); END IF;
+  IF v_j > 0 AND v_to <> '' THEN SET v_to = SUBSTRING('가나다라마바사아자차카타파하', v_j, 1);
+  ELSEIF v_i > 0 AND v_from <> '' THEN SET v_to = '힣힣'; END IF;
   SELECT DISTINCT M.Code, M.Name, IFNULL(M.BirthDay, '') AS Birth, M.BirthYear, IFNULL(M.Mobile1, '') AS Mobile1, IFNULL(M.Mobile2, '') AS Mobile2,
          IFNULL(M.Zip, '') AS Zip, IFNULL(M.Address1, '') AS Address1, IFNULL(M.Address2, '') AS Address2, M.RegDate, M.EndDate,
          M.Status, IFNULL(M.RegReason, '') AS RegReason, IFNULL(M.EndReason, '') AS EndReason, IFNULL(M.EMail, '') AS Email,
-         M.Tel, M.Sex, M.Level, M.SchoolName, M.SchoolGrade, M.Student, M.Nickname AS NickName,
+         IFNULL(M.Tel, '') AS Tel, IFNULL(M.Sex, '') AS Sex, IFNULL(M.Level, '') AS Level, IFNULL(M.SchoolName, '') AS SchoolName,
+         CAST(IFNULL(NULLIF(M.SchoolGrade, ''), -1) AS SIGNED) AS SchoolGrade, IFNULL(M.Student, '') AS Student,
+         IFNULL(M.Nickname, '') AS NickName, IFNULL(M.Jumin, '') AS Jumin,
          IFNULL(E.Etc1, '') AS Etc1, IFNULL(E.Etc2, '') AS Etc2, IFNULL(E.Etc3, '') AS Etc3
   FROM Member M
   LEFT JOIN Member_Subject S ON S.Code = M.Code
@@ -485,7 +495,7 @@ BEGIN
     AND (p_chkRunDate = 0 OR (S.RegDate <= p_RunDateTo AND (S.EndDate IS NULL OR S.EndDate >= p_RunDateFrom)))
     AND (p_chkRegDate = 0 OR M.RegDate BETWEEN p_RegdateFrom AND p_regdateTo)
     AND (p_chkEndDate = 0 OR M.EndDate BETWEEN p_enddateFrom AND p_enddateTo)
-    AND (IFNULL(p_SatrtKey, '') = '' OR M.Name >= p_SatrtKey) AND (IFNULL(p_EndKey, '') = '' OR M.Name < p_EndKey)
+    AND (v_from = '' OR M.Name >= v_from) AND (v_to = '' OR M.Name < v_to)
   ORDER BY M.Name, M.Code;
 END//
 -- Withdrawn students (frmOverMember): by course taken, leaving dates, reason and keyword.
