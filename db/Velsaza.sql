@@ -147,6 +147,13 @@ END//
 -- ==== main window, board, FTP, phone (v-main) ====
 
 -- ==== students, payments (v-member) ====
+-- Whether an academy's receipts carry its logo and seal (PRINT_RECEIPT, PRINT_RECEIPT_ALL): on unless set off.
+ALTER TABLE Academy ADD COLUMN IF NOT EXISTS PrintOrNotLogo BIT NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS PrintOrNotDojang BIT NOT NULL DEFAULT 1//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_PRINT_RECEIPT(p_AdminCode VARCHAR(20))
+BEGIN
+  SELECT PrintOrNotLogo, PrintOrNotDojang FROM Academy WHERE AdminCode = p_AdminCode;
+END//
 
 -- ==== settings, staff (v-rest) ====
 

@@ -89,3 +89,17 @@ if [ -f "$ROOT/scripts/setreg.sh" ]; then bash "$ROOT/scripts/setreg.sh" UPDATE_
 # ---- mail (SMTP) ----
 
 # ---- printer (CUPS PDF) ----
+# CUPS with printer-driver-cups-pdf: the default printer "PDF" writes every print job as a PDF file into $PDF_DIR
+# (cups-pdf's Out directory); Mono's printing finds it through libcups.
+PDF_DIR=${PDF_DIR:-$RUNDIR/pdf}
+mkdir -p "$PDF_DIR" && chmod 1777 "$PDF_DIR"
+if [ -w /etc/cups/cups-pdf.conf ] && ! grep -qx "Out $PDF_DIR" /etc/cups/cups-pdf.conf; then
+  sed -i -e "s#^Out .*#Out $PDF_DIR#" -e "s#^\#*AnonDirName .*#AnonDirName $PDF_DIR#" /etc/cups/cups-pdf.conf
+fi
+if ! lpstat -r 2>/dev/null | grep -q "is running"; then
+  "$(_sbin cupsd)" >/dev/null 2>&1 || true
+  for _ in $(seq 50); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.1; done
+fi
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null || true
+[ "$(lpstat -d 2>/dev/null | sed "s/.*: //")" = PDF ] || lpadmin -d PDF 2>/dev/null || true
+export PDF_DIR
