@@ -84,7 +84,7 @@ ALTER TABLE Member ADD COLUMN IF NOT EXISTS Jumin VARCHAR(20) NULL,
   ADD COLUMN IF NOT EXISTS Mobile1 VARCHAR(20) NULL, ADD COLUMN IF NOT EXISTS Mobile2 VARCHAR(20) NULL,
   ADD COLUMN IF NOT EXISTS Level VARCHAR(20) NULL, ADD COLUMN IF NOT EXISTS Status VARCHAR(10) NULL//
 ALTER TABLE Users ADD COLUMN IF NOT EXISTS EduCard VARCHAR(20) NULL, ADD COLUMN IF NOT EXISTS RealCard VARCHAR(20) NULL,
-  ADD COLUMN IF NOT EXISTS Mobile1 VARCHAR(20) NULL, ADD COLUMN IF NOT EXISTS Mobile2 VARCHAR(20) NULL//
+  ADD COLUMN IF NOT EXISTS Mobile VARCHAR(20) NULL//
 
 -- Login: the SMS templates into Sms() and SMS_USER().
 CREATE PROCEDURE IF NOT EXISTS SP_GET_SMSCFG()
@@ -121,10 +121,13 @@ CREATE PROCEDURE IF NOT EXISTS SP_GET_SMS_HOME(IN p_Code VARCHAR(20))
 BEGIN
   SELECT Name, IFNULL(Mobile1, '') AS Mobile1, IFNULL(Mobile2, '') AS Mobile2 FROM Member WHERE Code = p_Code;
 END//
--- SMSSEND.AutoSendSms_User_Attend/_Home (staff).
+-- SMSSEND.AutoSendSms_User_Attend/_Home (staff): Mobile2 (always sent) is the academy's number,
+-- Mobile1 (sent with sendreceive 1) the staff member's own.
 CREATE PROCEDURE IF NOT EXISTS SP_GET_SMS_USER_ATTEND(IN p_UserID VARCHAR(30), IN p_AdminCode VARCHAR(30))
 BEGIN
-  SELECT Name, IFNULL(Mobile1, '') AS Mobile1, IFNULL(Mobile2, '') AS Mobile2 FROM Users WHERE Id = p_UserID;
+  SELECT Name, IFNULL(Mobile, '') AS Mobile1,
+         IFNULL((SELECT Tel FROM Velsaza.Academy WHERE AdminCode = p_AdminCode LIMIT 1), '') AS Mobile2
+    FROM Users WHERE Id = p_UserID;
 END//
 -- Adds (or takes) points: one history row per change.
 CREATE PROCEDURE IF NOT EXISTS SP_SET_POINT2(IN p_Code VARCHAR(20), IN p_Reserve VARCHAR(100), IN p_RePoint INT,
