@@ -4,7 +4,8 @@ Module DBCONN
     Dim dbconnPWD As String = "ddcba`a_][\Z_]W[ZTWSRROOPRKQNHLIEEJB"
 
     Public dbconnName As String = "VelsazaGuest"
-    Public dbconnServer As String = "203.0.113.10,32881"
+    ' The registry value DB_SERVER (HKLM\SOFTWARE\cytalia\에듀그램) points at this machine's database server.
+    Public dbconnServer As String = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE").CreateSubKey("cytalia").CreateSubKey("에듀그램").GetValue("DB_SERVER", "203.0.113.10,32881").ToString
     Dim strHwan As String = "YOUR_DECRYPT_KEY"
 
     ''' <summary>
@@ -21,7 +22,14 @@ Module DBCONN
     Public Function ConnectionString() As String
         ' Both credentials are decrypted again on every call; Data Source keeps the "server,port"
         ' form.
-        Return "User ID=" & NControlLibrary.NPASS.ReturnDecrypt(dbconnID, strHwan) & "; Password=" & NControlLibrary.NPASS.ReturnDecrypt(dbconnPWD, strHwan) & "; Initial Catalog=" & dbconnName & "; Data Source=" & dbconnServer
+        ' The builder quotes each value, so a credential holding ';', quotes or control characters
+        ' still gives a string SqlConnection accepts.
+        Dim builder As New SqlClient.SqlConnectionStringBuilder
+        builder.UserID = NControlLibrary.NPASS.ReturnDecrypt(dbconnID, strHwan)
+        builder.Password = NControlLibrary.NPASS.ReturnDecrypt(dbconnPWD, strHwan)
+        builder.InitialCatalog = dbconnName
+        builder.DataSource = dbconnServer
+        Return builder.ConnectionString
     End Function
     Public Function ConnectionFingerDB() As String
         ' The relative path resolves against the current directory, not the program folder.

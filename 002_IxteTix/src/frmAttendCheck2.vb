@@ -592,16 +592,6 @@ Public Class frmAttendCheck2
                     If Not IsDBNull(rd("EndTime")) Then endTime = CDate(rd("EndTime"))
                 End If
                 rd.Close()
-                If IS_VIEW_CLASS Then
-                    cmd.CommandText = "SELECT Subject FROM Member_Subject WHERE Code=@Code AND Status='정상' "
-                    rd = cmd.ExecuteReader
-                    Dim subjects As New List(Of String)
-                    While rd.Read
-                        subjects.Add(rd(0).ToString)
-                    End While
-                    rd.Close()
-                    info.ClassText = String.Join(", ", subjects.ToArray)
-                End If
             End If
         Catch ex As Exception
             ErrorReports(Me.Name & ":CheckPerson(" & code & ")", ex.Message, ex.StackTrace)
@@ -609,6 +599,21 @@ Public Class frmAttendCheck2
             info.Kind = CHECK_ERROR
             Return info
         End Try
+
+        ' 강의실 표시: the classes the student attends (nothing shown when they cannot be read).
+        If kind = CHECK_MEMBER AndAlso IS_VIEW_CLASS Then
+            Try
+                cmd.CommandText = "SELECT Subject FROM Member_Subject WHERE Code=@Code AND Status='정상' "
+                Dim rd As SqlDataReader = cmd.ExecuteReader
+                Dim subjects As New List(Of String)
+                While rd.Read
+                    subjects.Add(rd(0).ToString)
+                End While
+                rd.Close()
+                info.ClassText = String.Join(", ", subjects.ToArray)
+            Catch ex As Exception
+            End Try
+        End If
 
         Try
             ' 중복 체크

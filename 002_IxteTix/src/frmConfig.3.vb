@@ -548,7 +548,8 @@ Partial Public Class frmConfig
                 ' The preview changes only when the skin file exists under the Skins folder;
                 ' otherwise the previous image stays.
                 If File.Exists(Application.StartupPath & "\Skins\" & dtSkins.Rows(lstSkin.SelectedIndex).Item("File")) Then
-                    picPreviewSkin.Image = Image.FromFile(Application.StartupPath & "\Skins\" & dtSkins.Rows(lstSkin.SelectedIndex).Item("File"))
+                    ' Read through File, which follows the backslash path on every system.
+                    picPreviewSkin.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(Application.StartupPath & "\Skins\" & dtSkins.Rows(lstSkin.SelectedIndex).Item("File"))))
                 End If
             End If
 
