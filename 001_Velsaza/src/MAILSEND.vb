@@ -51,7 +51,7 @@ Module MAILSEND
                 frmMail.chkSmsAlert2.Enabled = False
             End If
             If frmMail.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                ShowMsg("e-메일 전송중입니다. 잠시만 기다려 주세요.")
+                ShowMsg("e-메일 전송중입니다. 잠시만 기다려 주세요.", -1)
 
                 MailTitle = frmMail.txtMailTitle.Text
                 AttachFile = frmMail.txtMailAttach.Text

@@ -263,24 +263,32 @@ Module MAIN
             ErrorReports("MAIN5:디렉토리 생성 실패", ex.Message, ex.StackTrace)
         End Try
 
-        fLogin = New frmLogin()
         fStarter.Cursor = Cursors.Default
         fStarter.Hide()
 
-        fLogin.AutoLogin = rk.GetValue("IS_AUTO_LOGIN", False)
+        ' A logout (frmMainMDI.IsLogout) shows the login again.
+        Dim isLogout As Boolean = False
+        Do
+            fLogin = New frmLogin()
+            fLogin.AutoLogin = rk.GetValue("IS_AUTO_LOGIN", False) And Not isLogout
 
-        If fLogin.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            If fLogin.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 
-            Dim fMain As New frmMainMDI()
-            fMain.ShowDialog()
+                Dim fMain As New frmMainMDI()
+                fMain.ShowDialog()
+                isLogout = fMain.IsLogout
 
 
-            If SERVER_SOCKET_OPEN Then
-                SendData("DISCONNECT")
+                If SERVER_SOCKET_OPEN Then
+                    SendData("DISCONNECT")
+                    SERVER_SOCKET_OPEN = False
+                End If
+
+                fnAddWorking("프로그램 종료")
+            Else
+                isLogout = False
             End If
-
-            fnAddWorking("프로그램 종료")
-        End If
+        Loop While isLogout
 
     End Sub
 

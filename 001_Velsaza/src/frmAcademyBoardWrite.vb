@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports NControlLibrary
 Imports System.IO
 Public Class frmAcademyBoardWrite
     Inherits frmAnParentShowDialog
@@ -376,11 +377,11 @@ Public Class frmAcademyBoardWrite
     ''' </summary>
     Private Sub fnlFtpEvent(ByVal strLocalName As String, ByVal strDBName As String, ByVal intErrorCode As Integer)
         btnOK.Enabled = True
-        If intErrorCode <> 0 Then
-            MsgBox("파일 전송중 오류가 발생하였습니다", MsgBoxStyle.Exclamation)
-        ElseIf intErrorCode = -404 Then
+        If intErrorCode = -404 Then
             fnFileUpdated_Complite(intIdx, "", "", 0)
             '마직막 파일 다운로드후 0건의 파일 다운로드건에 대한 첨부파일 정보 초기화
+            MsgBox("파일 전송중 오류가 발생하였습니다", MsgBoxStyle.Exclamation)
+        ElseIf intErrorCode <> 0 Then
             MsgBox("파일 전송중 오류가 발생하였습니다", MsgBoxStyle.Exclamation)
         Else
             COMMONFUNCTION.ShowMsg("파일 전송이 완료되었습니다.", 2)

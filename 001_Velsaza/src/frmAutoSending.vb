@@ -9,6 +9,14 @@ Public Class frmAutoSending
         AddHandler Load, AddressOf frmAutoSending_Load
     End Sub
 
+    ''' <summary>Placed at the screen's lower right; starts the fade and, with the SMS effect on, the sound.</summary>
+    Private Sub frmAutoSending_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim area As Rectangle = Screen.PrimaryScreen.WorkingArea
+        Location = New Point(area.Right - Width - 8, area.Bottom - Height - 8)
+        Timer.Enabled = True
+        If VARS.IS_AUTO_SMS_EFFECT Then SoundCall(0)
+    End Sub
+
     Private Sub frmAutoSending_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
 
     End Sub

@@ -10,7 +10,7 @@ Public Class frmBookManagerGroup
     Dim intCurrentIdx As Integer = -1
 
 #Region "폼 로드"
-    Private Sub frmLoad_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmLoad_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load, btnRefresh.Click
         ' intCurrentIdx is still -1 here, so the first load selects no row.
         lfnUpdateList(Me.lvList, Me.intCurrentIdx)
     End Sub

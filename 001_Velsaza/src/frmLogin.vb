@@ -34,7 +34,7 @@ Public Class frmLogin
 
         '패스워드 저장
         chkIsPwdSave.Checked = CBool(DBCONN.rk.GetValue("LOGIN_PW_SAVE", False))
-        If chkIsIDsave.Checked AndAlso txtUserPwd.Text.Length = 0 Then
+        If chkIsPwdSave.Checked AndAlso txtUserPwd.Text.Length = 0 Then
             txtUserPwd.Text = CStr(DBCONN.rk.GetValue("LOGIN_PW", ""))
         End If
 
@@ -156,6 +156,8 @@ Public Class frmLogin
         If Not CheckingCurrentTime() Then
             Exit Sub
         End If
+
+        VARS.LOGIN_USER_PWD = txtUserPwd.Text
 
         '로그기록 - 로그인 기록 작성
         Call COMMONFUNCTION.WritingSystemLog(VARS.ACADEMY_CODE, VARS.LOGIN_USER_ID, strhostname)
@@ -384,6 +386,17 @@ Public Class frmLogin
 #End Region
 
 #Region "취소/손님 버튼"
+
+    ''' <summary>
+    ''' 손님접속: the guest academy (VelsazaGuest) without an account; the program runs in its
+    ''' guest mode (no SMS, simulated calls).
+    ''' </summary>
+    Private Sub btnGuest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGuest.Click
+        VARS.IS_GUEST_USER = True
+        VARS.ACADEMY_CODE = "VelsazaGuest"
+        DBCONN.dbconnName = VARS.ACADEMY_CODE
+        Me.DialogResult = DialogResult.OK
+    End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
 

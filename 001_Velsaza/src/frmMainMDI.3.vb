@@ -206,7 +206,7 @@ Partial Public Class frmMainMDI
     End Sub
 
     Private Sub mnuAcaHP_Click(ByVal sender As System.Object, _
-                               ByVal e As System.EventArgs)
+                               ByVal e As System.EventArgs) Handles mnuAcaHP.Click
         ' Guest users get the vendor site instead of ACADEMY_HOMEPAGE.
         If IS_GUEST_USER Then
             fnViewWebPage("http://vendor-soft.example")

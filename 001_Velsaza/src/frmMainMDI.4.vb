@@ -275,7 +275,7 @@ Partial Public Class frmMainMDI
         End Select
     End Sub
 
-    Private Sub iconMenuAttend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuAttend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuAttend.Click
         Call StartAttendManger()
     End Sub
 
@@ -293,11 +293,11 @@ Partial Public Class frmMainMDI
         End Try
     End Sub
 
-    Private Sub iconMenuMemInfo1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuMemInfo1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuMemInfo1.Click
         Call mnuMemberInfo_Click(sender, e)
     End Sub
 
-    Private Sub iconMenuMemInfo2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuMemInfo2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuMemInfo2.Click
         Call mnuMemberInfo2_Click(sender, e)
     End Sub
 
@@ -305,11 +305,11 @@ Partial Public Class frmMainMDI
         Call mnuMemberTable_Click(sender, e)
     End Sub
 
-    Private Sub iconMenuSchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuSchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuSchedule.Click
         Call mnuSchedule_Click(sender, e)
     End Sub
 
-    Private Sub iconMenuScoreManager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuScoreManager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuScoreManager.Click
         Call mnuScoreManage_Click(sender, e)
     End Sub
 
@@ -321,11 +321,11 @@ Partial Public Class frmMainMDI
         Call mnuSmsListSend_Click(sender, e)
     End Sub
 
-    Private Sub iconMenuSMSList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuSMSList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuSMSList.Click
         Call mnuSmsList_Click(sender, e)
     End Sub
 
-    Private Sub iconMenuCID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuCID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuCID.Click
         Call mnuPhoneCIDList_Click(sender, e)
     End Sub
 
@@ -337,37 +337,37 @@ Partial Public Class frmMainMDI
         Call mnuStaUncollect_Click(sender, e)
     End Sub
 
-    Private Sub iconMenuConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuConfig.Click
         Call mnuConfig_Click(sender, e)
     End Sub
 
-    Private Sub iconMenuLogOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuLogOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuLogOff.Click
         Call mnuLogout_Click(sender, e)
     End Sub
 
-    Private Sub iconMenuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuExit.Click
         Call mnuExit_Click(sender, e)
     End Sub
 #Region "MOUSE OVER MENU HIGHLIGHT"
-    Private Sub iconMenuAttend_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuAttend_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuAttend.MouseEnter
         ' imgIcon and imgIconOver must keep the same index order. Each icon uses the same index in
         ' both lists: 0 to 12 and 16 to 17 for the normal icons, and 14 and 15 for the schedule
         ' and counsel alternates.
         Me.iconMenuAttend.Image = Me.imgIconOver.Images(0)
     End Sub
-    Private Sub iconMenuAttend_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuAttend_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuAttend.MouseLeave
         Me.iconMenuAttend.Image = Me.imgIcon.Images(0)
     End Sub
-    Private Sub iconMenuMemInfo1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuMemInfo1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuMemInfo1.MouseEnter
         Me.iconMenuMemInfo1.Image = Me.imgIconOver.Images(2)
     End Sub
-    Private Sub iconMenuMemInfo1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuMemInfo1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuMemInfo1.MouseLeave
         Me.iconMenuMemInfo1.Image = Me.imgIcon.Images(2)
     End Sub
-    Private Sub iconMenuMemInfo2_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuMemInfo2_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuMemInfo2.MouseEnter
         Me.iconMenuMemInfo2.Image = Me.imgIconOver.Images(3)
     End Sub
-    Private Sub iconMenuMemInfo2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuMemInfo2_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuMemInfo2.MouseLeave
         Me.iconMenuMemInfo2.Image = Me.imgIcon.Images(3)
     End Sub
     Private Sub iconMenuTable_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuTable.MouseEnter
@@ -376,7 +376,7 @@ Partial Public Class frmMainMDI
     Private Sub iconMenuTable_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuTable.MouseLeave
         Me.iconMenuTable.Image = Me.imgIcon.Images(4)
     End Sub
-    Private Sub iconMenuSchedule_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuSchedule_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuSchedule.MouseEnter
         ' When IsScheduleNew is set, both hover states use index 14 instead of 5, so the alternate
         ' image survives mouse enter and leave.
         If Me.IsScheduleNew = False Then
@@ -385,17 +385,17 @@ Partial Public Class frmMainMDI
             Me.iconMenuSchedule.Image = Me.imgIconOver.Images(14)
         End If
     End Sub
-    Private Sub iconMenuSchedule_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuSchedule_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuSchedule.MouseLeave
         If Me.IsScheduleNew = False Then
             Me.iconMenuSchedule.Image = Me.imgIcon.Images(5)
         Else
             Me.iconMenuSchedule.Image = Me.imgIcon.Images(14)
         End If
     End Sub
-    Private Sub iconMenuScoreManager_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuScoreManager_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuScoreManager.MouseEnter
         Me.iconMenuScoreManager.Image = Me.imgIconOver.Images(6)
     End Sub
-    Private Sub iconMenuScoreManager_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuScoreManager_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuScoreManager.MouseLeave
         Me.iconMenuScoreManager.Image = Me.imgIcon.Images(6)
     End Sub
     Private Sub iconCounselManager_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconCounselManager.MouseEnter
@@ -419,16 +419,16 @@ Partial Public Class frmMainMDI
     Private Sub iconMenuSMSListSend_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuSMSListSend.MouseLeave
         Me.iconMenuSMSListSend.Image = Me.imgIcon.Images(1)
     End Sub
-    Private Sub iconMenuSMSList_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuSMSList_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuSMSList.MouseEnter
         Me.iconMenuSMSList.Image = Me.imgIconOver.Images(8)
     End Sub
-    Private Sub iconMenuSMSList_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuSMSList_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuSMSList.MouseLeave
         Me.iconMenuSMSList.Image = Me.imgIcon.Images(8)
     End Sub
-    Private Sub iconMenuCID_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuCID_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuCID.MouseEnter
         Me.iconMenuCID.Image = Me.imgIconOver.Images(9)
     End Sub
-    Private Sub iconMenuCID_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuCID_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuCID.MouseLeave
         Me.iconMenuCID.Image = Me.imgIcon.Images(9)
     End Sub
 
@@ -445,22 +445,22 @@ Partial Public Class frmMainMDI
         Me.iconMenuUncollect.Image = Me.imgIcon.Images(17)
     End Sub
 
-    Private Sub iconMenuConfig_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuConfig_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuConfig.MouseEnter
         Me.iconMenuConfig.Image = Me.imgIconOver.Images(10)
     End Sub
-    Private Sub iconMenuConfig_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuConfig_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuConfig.MouseLeave
         Me.iconMenuConfig.Image = Me.imgIcon.Images(10)
     End Sub
-    Private Sub iconMenuLogOff_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuLogOff_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuLogOff.MouseEnter
         Me.iconMenuLogOff.Image = Me.imgIconOver.Images(11)
     End Sub
-    Private Sub iconMenuLogOff_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuLogOff_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuLogOff.MouseLeave
         Me.iconMenuLogOff.Image = Me.imgIcon.Images(11)
     End Sub
-    Private Sub iconMenuExit_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuExit_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuExit.MouseEnter
         Me.iconMenuExit.Image = Me.imgIconOver.Images(12)
     End Sub
-    Private Sub iconMenuExit_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iconMenuExit_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iconMenuExit.MouseLeave
         Me.iconMenuExit.Image = Me.imgIcon.Images(12)
     End Sub
 #End Region

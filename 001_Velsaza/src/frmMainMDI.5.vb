@@ -255,7 +255,7 @@ Partial Public Class frmMainMDI
 		Try
 			'게시물구분일 경우
 			If lvToday.SelectedItems(0).SubItems(2).Text = "B" Then
-				Dim flg As New frmAcademyBoardView(CType(lvToday.SelectedItems(0).SubItems(2).Text, Integer))
+				Dim flg As New frmAcademyBoardView(CType(lvToday.SelectedItems(0).SubItems(3).Text, Integer))
 				Select Case flg.ShowDialog()
 					Case DialogResult.OK
 

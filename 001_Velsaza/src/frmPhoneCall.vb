@@ -66,6 +66,12 @@ Public Class frmPhoneCall
     End Sub
 
     Private Sub btnCall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCall.Click
+        ' One call at a time: the button comes back after the Timer (5 s) or a failed dial.
+        If isClick OrElse s_Telnumber.Length = 0 Then Exit Sub
+        isClick = True
+        btnCall.Enabled = False
+        Timer.Start()
+        Call AxMulticid_DialReady(AxMulticid2, EventArgs.Empty)
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click

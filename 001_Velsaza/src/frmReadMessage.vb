@@ -118,4 +118,26 @@ Public Class frmReadMessage
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Deletes the note on one side: the receiver's (asReceiver) or the sender's copy. The row goes
+    ''' once both sides have deleted it.
+    ''' </summary>
+    Private Sub RemoveMemo(ByVal intIdx As Integer, ByVal asReceiver As Boolean)
+        Try
+            If MsgBox("쪽지를 삭제하시겠습니까?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+            strConn.Open()
+            cmdSQL.CommandText = IIf(asReceiver, "UPDATE Board_Message SET to_del=1 WHERE no=@idx ", "UPDATE Board_Message SET from_del=1 WHERE no=@idx ") & _
+                                 "; DELETE FROM Board_Message WHERE no=@idx AND to_del=1 AND from_del=1 "
+            With cmdSQL.Parameters
+                .Clear()
+                .Add("@idx", SqlDbType.Int).Value = intIdx
+            End With
+            cmdSQL.ExecuteNonQuery()
+        Catch ex As Exception
+            ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+        Finally
+            strConn.Close()
+        End Try
+    End Sub
 End Class

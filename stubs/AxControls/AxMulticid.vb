@@ -1,7 +1,7 @@
 ' Stand-in for the caller-ID box's dialer ActiveX (AxMULTICIDLib.AxMulticid).
-' There is no dialer device here: GetDialerType reports one dialer on line 0, DialReady is raised
-' once the control is created on a form, and phoneCall records the dialled number (LastNumber,
-' Dialled) and answers 2, the "ringing" result the callers wait for.
+' There is no dialer device here: GetDialerType reports one dialer on line 0, phoneCall records the
+' dialled number (LastNumber, Dialled) and answers 2, the "ringing" result the callers wait for.
+' DialReady (the handset being lifted on the real box) is never raised: no handset here.
 Namespace AxMULTICIDLib
     Public Class AxMulticid
         Inherits Control
@@ -31,11 +31,6 @@ Namespace AxMULTICIDLib
             Dialled.Add(strPhoneNum)
             Return 2
         End Function
-
-        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
-            MyBase.OnHandleCreated(e)
-            BeginInvoke(New MethodInvoker(Sub() RaiseEvent DialReady(Me, EventArgs.Empty)))
-        End Sub
 
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
