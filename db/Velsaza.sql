@@ -149,5 +149,86 @@ END//
 -- ==== students, payments (v-member) ====
 
 -- ==== settings, staff (v-rest) ====
+-- Academy settings (frmAcaConfiguration): the academy's profile, company, pay-master and options.
+ALTER TABLE Academy ADD COLUMN IF NOT EXISTS Email VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS AcaPDName VARCHAR(50) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS Homepage VARCHAR(200) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS CompanyTitle VARCHAR(100) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS CompanyName VARCHAR(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS CompanyNum VARCHAR(20) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS CompanyCondition VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS CompanyItem VARCHAR(100) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS CompanyAddress VARCHAR(200) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS PayMasterName VARCHAR(50) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS PayMasterEmail VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS PayMasterMobile VARCHAR(20) NOT NULL DEFAULT '--',
+  ADD COLUMN IF NOT EXISTS AdminReport BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS AdminSmsReport BIT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PrintReceiptDiv INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS ReceiptName BIT NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS TextMent VARCHAR(500) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS MemberLimit INT NOT NULL DEFAULT 100,
+  ADD COLUMN IF NOT EXISTS EtcTitle1 VARCHAR(50) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS EtcTitle2 VARCHAR(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS EtcTitle3 VARCHAR(50) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS OnlineCommTF BIT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS UseNoticeTF BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS UseEventTF BIT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS UseBoardTF BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS UseAttendTF BIT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS UseScoreTF BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS UseSupLessonTF BIT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS UseHomeworkTF BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS UseCounselTF BIT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS UsePointTF BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS UseProgressTF BIT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS DacomID VARCHAR(50) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS DacomTitle VARCHAR(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS DacomName VARCHAR(50) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS BusinessNum VARCHAR(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS DacomDate VARCHAR(20) NOT NULL DEFAULT ''//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_ACA_INFO_NEW(p_AdminCode VARCHAR(20))
+BEGIN
+  SELECT A.Status, IFNULL(M.name, '') AS Name, A.ID, A.Email, IFNULL(A.Mobile, '') AS Mobile, IFNULL(A.Aca_Name, '') AS AcaName,
+         A.AcaPDName, IFNULL(A.tel, '--') AS Tel, IFNULL(A.fax, '--') AS Fax, IFNULL(A.zip, '') AS Zip,
+         IFNULL(A.address1, '') AS Address1, IFNULL(A.address2, '') AS Address2, A.Homepage,
+         A.CompanyTitle, A.CompanyName, A.CompanyNum, A.CompanyCondition, A.CompanyItem, A.CompanyAddress,
+         A.PayMasterName, A.PayMasterEmail, A.PayMasterMobile, A.AdminReport, A.AdminSmsReport, A.PrintReceiptDiv, A.ReceiptName,
+         A.TextMent, A.MemberLimit, A.RegDate, A.EtcTitle1, A.EtcTitle2, A.EtcTitle3, A.OnlineCommTF,
+         A.UseNoticeTF, A.UseEventTF, A.UseBoardTF, A.UseAttendTF, A.UseScoreTF, A.UseSupLessonTF, A.UseHomeworkTF,
+         A.UseCounselTF, A.UsePointTF, A.UseProgressTF, A.DacomID, A.DacomTitle, A.DacomName, A.BusinessNum, A.DacomDate
+    FROM Academy A LEFT JOIN Admin M ON M.id = A.ID
+   WHERE A.AdminCode = p_AdminCode;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_SET_ACA_INFO_NEW(p_AdminCode VARCHAR(20), p_Name VARCHAR(50), p_Email VARCHAR(100), p_Mobile VARCHAR(20),
+  p_AcaName VARCHAR(100), p_AcaPDName VARCHAR(50), p_Tel VARCHAR(20), p_Fax VARCHAR(20), p_Zip VARCHAR(10), p_Address1 VARCHAR(200),
+  p_Address2 VARCHAR(200), p_Homepage VARCHAR(200), p_CompanyTitle VARCHAR(100), p_CompanyName VARCHAR(50), p_CompanyNum VARCHAR(20),
+  p_CompanyCondition VARCHAR(100), p_CompanyItem VARCHAR(100), p_CompanyAddress VARCHAR(200), p_PayMasterName VARCHAR(50),
+  p_PayMasterEmail VARCHAR(100), p_PayMasterMobile VARCHAR(20), p_AdminReport BIT, p_AdminSmsReport BIT, p_PrintReceiptDiv INT,
+  p_ReceiptName BIT, p_TextMent VARCHAR(500), p_EtcTitle1 VARCHAR(50), p_EtcTitle2 VARCHAR(50), p_EtcTitle3 VARCHAR(50),
+  p_OnlineCommTF BIT, p_UseNoticeTF BIT, p_UseEventTF BIT, p_UseBoardTF BIT, p_UseAttendTF BIT, p_UseScoreTF BIT,
+  p_UseSupLessonTF BIT, p_UseHomeworkTF BIT, p_UseCounselTF BIT, p_UsePointTF BIT, p_UseProgressTF BIT)
+BEGIN
+  UPDATE Academy SET Email = p_Email, Mobile = p_Mobile, Aca_Name = p_AcaName, AcaPDName = p_AcaPDName, tel = p_Tel, fax = p_Fax,
+         zip = p_Zip, address1 = p_Address1, address2 = p_Address2, Homepage = p_Homepage, CompanyTitle = p_CompanyTitle,
+         CompanyName = p_CompanyName, CompanyNum = p_CompanyNum, CompanyCondition = p_CompanyCondition, CompanyItem = p_CompanyItem,
+         CompanyAddress = p_CompanyAddress, PayMasterName = p_PayMasterName, PayMasterEmail = p_PayMasterEmail,
+         PayMasterMobile = p_PayMasterMobile, AdminReport = p_AdminReport, AdminSmsReport = p_AdminSmsReport,
+         PrintReceiptDiv = p_PrintReceiptDiv, ReceiptName = p_ReceiptName, TextMent = p_TextMent, EtcTitle1 = p_EtcTitle1,
+         EtcTitle2 = p_EtcTitle2, EtcTitle3 = p_EtcTitle3, OnlineCommTF = p_OnlineCommTF, UseNoticeTF = p_UseNoticeTF,
+         UseEventTF = p_UseEventTF, UseBoardTF = p_UseBoardTF, UseAttendTF = p_UseAttendTF, UseScoreTF = p_UseScoreTF,
+         UseSupLessonTF = p_UseSupLessonTF, UseHomeworkTF = p_UseHomeworkTF, UseCounselTF = p_UseCounselTF,
+         UsePointTF = p_UsePointTF, UseProgressTF = p_UseProgressTF
+   WHERE AdminCode = p_AdminCode;
+  UPDATE Admin M JOIN Academy A ON M.id = A.ID SET M.name = p_Name WHERE A.AdminCode = p_AdminCode;
+END//
+-- Staff ids barred from logging in from outside the academy (frmUserAdd2).
+CREATE TABLE IF NOT EXISTS Users_OutLogin (
+  AdminCode VARCHAR(20) NOT NULL, UserID VARCHAR(50) NOT NULL
+)//
+-- Requests the academy sends the vendor: service termination, CMS auto-debit, equipment orders, SMS credit.
+CREATE TABLE IF NOT EXISTS Academy_ServiceOver (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, AdminCode VARCHAR(20) NOT NULL, Reason VARCHAR(500), RegDate DATETIME
+)//
+CREATE TABLE IF NOT EXISTS Academy_AutoBanking (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, AdminCode VARCHAR(20) NOT NULL, BankName VARCHAR(50), AccountNum VARCHAR(50),
+  AccountName VARCHAR(50), BirthNum VARCHAR(20), RegDate DATETIME
+)//
+CREATE TABLE IF NOT EXISTS Academy_OrderInfo (
+  OrderIdx INT AUTO_INCREMENT PRIMARY KEY, AdminCode VARCHAR(20) NOT NULL, OrderStatus CHAR(1) NOT NULL DEFAULT 'A',
+  SellLogisDiv VARCHAR(50) NOT NULL DEFAULT '', SellLogisNum VARCHAR(50) NOT NULL DEFAULT '', PayMethod VARCHAR(20),
+  CreditNum VARCHAR(50) NOT NULL DEFAULT '', RegDate DATETIME
+)//
+CREATE TABLE IF NOT EXISTS Academy_OrderInfo_Detail (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, OrderIdx INT NOT NULL, GoodsTitle VARCHAR(100), GoodsAmount INT NOT NULL DEFAULT 0,
+  GoodsPrice INT NOT NULL DEFAULT 0
+)//
+CREATE TABLE IF NOT EXISTS Academy_SmsCharge (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, AdminCode VARCHAR(20) NOT NULL, SmsAmount INT NOT NULL DEFAULT 0, PayMethod VARCHAR(20),
+  Status CHAR(1) NOT NULL DEFAULT 'A', RegDate DATETIME
+)//
 
 DELIMITER ;

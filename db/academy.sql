@@ -200,5 +200,168 @@ END//
 -- ==== students, payments (v-member) ====
 
 -- ==== settings, staff (v-rest) ====
+-- Settings lists (frmAcaConfiguration and its dialogs), staff accounts (frmUserAdd2), statistics.
+CREATE TABLE IF NOT EXISTS Teacher (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  name VARCHAR(50) NOT NULL, major VARCHAR(100) NOT NULL DEFAULT '', mobile VARCHAR(20) NOT NULL DEFAULT '',
+  islogin BIT NOT NULL DEFAULT 0
+)//
+CREATE TABLE IF NOT EXISTS Class (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  Class VARCHAR(50) NOT NULL, ClassDetail VARCHAR(200) NOT NULL DEFAULT ''
+)//
+CREATE TABLE IF NOT EXISTS Level (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  levelorder INT NOT NULL DEFAULT 0, levelname VARCHAR(50) NOT NULL,
+  BonusPointPayment INT NOT NULL DEFAULT 0, BonusPointLicense INT NOT NULL DEFAULT 0, LevelDetail VARCHAR(200) NOT NULL DEFAULT ''
+)//
+CREATE TABLE IF NOT EXISTS Example (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  ExampleName VARCHAR(100) NOT NULL, ClassDiv VARCHAR(20) NOT NULL DEFAULT '', ClassNum VARCHAR(10) NOT NULL DEFAULT '',
+  subject1 VARCHAR(50) NOT NULL DEFAULT '', subject2 VARCHAR(50) NOT NULL DEFAULT '', subject3 VARCHAR(50) NOT NULL DEFAULT '',
+  subject4 VARCHAR(50) NOT NULL DEFAULT '', subject5 VARCHAR(50) NOT NULL DEFAULT '', subject6 VARCHAR(50) NOT NULL DEFAULT '',
+  subject7 VARCHAR(50) NOT NULL DEFAULT '', subject8 VARCHAR(50) NOT NULL DEFAULT '', subject9 VARCHAR(50) NOT NULL DEFAULT '',
+  subject10 VARCHAR(50) NOT NULL DEFAULT ''
+)//
+CREATE TABLE IF NOT EXISTS ExampleSchool (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  ExampleName VARCHAR(100) NOT NULL,
+  subject1 VARCHAR(50) NOT NULL DEFAULT '', subject2 VARCHAR(50) NOT NULL DEFAULT '', subject3 VARCHAR(50) NOT NULL DEFAULT '',
+  subject4 VARCHAR(50) NOT NULL DEFAULT '', subject5 VARCHAR(50) NOT NULL DEFAULT '', subject6 VARCHAR(50) NOT NULL DEFAULT '',
+  subject7 VARCHAR(50) NOT NULL DEFAULT '', subject8 VARCHAR(50) NOT NULL DEFAULT '', subject9 VARCHAR(50) NOT NULL DEFAULT '',
+  subject10 VARCHAR(50) NOT NULL DEFAULT ''
+)//
+CREATE TABLE IF NOT EXISTS Car (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  car_div VARCHAR(50) NOT NULL, car_num VARCHAR(50) NOT NULL DEFAULT '', car_driver VARCHAR(50) NOT NULL DEFAULT '',
+  car_mobile VARCHAR(20) NOT NULL DEFAULT '--',
+  point1 VARCHAR(100) NOT NULL DEFAULT '', point2 VARCHAR(100) NOT NULL DEFAULT '', point3 VARCHAR(100) NOT NULL DEFAULT '',
+  point4 VARCHAR(100) NOT NULL DEFAULT '',
+  pointtime1 VARCHAR(10) NOT NULL DEFAULT '', pointtime2 VARCHAR(10) NOT NULL DEFAULT '', pointtime3 VARCHAR(10) NOT NULL DEFAULT '',
+  pointtime4 VARCHAR(10) NOT NULL DEFAULT ''
+)//
+-- One period of a timetable division (timeorder 0 = 1교시).
+CREATE TABLE IF NOT EXISTS Timetable (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  timediv VARCHAR(50) NOT NULL, timeorder INT NOT NULL, timestart DATETIME NOT NULL, timeend DATETIME NOT NULL,
+  TimeDivIdx INT NOT NULL DEFAULT 0
+)//
+CREATE TABLE IF NOT EXISTS Timetable_TimeDiv (
+  Idx INT AUTO_INCREMENT PRIMARY KEY,
+  TimeDivName VARCHAR(50) NOT NULL
+)//
+INSERT INTO Timetable_TimeDiv(Idx, TimeDivName) SELECT * FROM (SELECT 1, '시간표 구성 #1' UNION ALL SELECT 2, '시간표 구성 #2'
+  UNION ALL SELECT 3, '시간표 구성 #3' UNION ALL SELECT 4, '시간표 구성 #4' UNION ALL SELECT 5, '시간표 구성 #5'
+  UNION ALL SELECT 6, '시간표 구성 #6' UNION ALL SELECT 7, '시간표 구성 #7') t WHERE NOT EXISTS (SELECT 1 FROM Timetable_TimeDiv)//
+CREATE TABLE IF NOT EXISTS Subject_Timetable (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  subject VARCHAR(100) NOT NULL, d_subjectdetail VARCHAR(100) NOT NULL DEFAULT '', d_class VARCHAR(50) NOT NULL DEFAULT '',
+  d_teacher VARCHAR(50) NOT NULL DEFAULT '', d_timetable INT NOT NULL DEFAULT 0, d_color VARCHAR(30) NOT NULL DEFAULT 'White',
+  d_weekday VARCHAR(10) NOT NULL DEFAULT ''
+)//
+CREATE TABLE IF NOT EXISTS CreditCard (
+  Idx INT AUTO_INCREMENT PRIMARY KEY,
+  CardName VARCHAR(50) NOT NULL, CardRate FLOAT NOT NULL DEFAULT 0, UseCount INT NOT NULL DEFAULT 0,
+  OrderNumber INT NOT NULL DEFAULT 0
+)//
+CREATE TABLE IF NOT EXISTS Income_AccountDiv (
+  Idx INT AUTO_INCREMENT PRIMARY KEY,
+  IncomeTF BIT NOT NULL DEFAULT 1, AccountText VARCHAR(100) NOT NULL, DefaultTF BIT NOT NULL DEFAULT 0,
+  OrderNumber INT NOT NULL DEFAULT 0
+)//
+CREATE TABLE IF NOT EXISTS DiscountProgram (
+  Idx INT AUTO_INCREMENT PRIMARY KEY,
+  ProgramName VARCHAR(100) NOT NULL, DiscountDiv VARCHAR(5) NOT NULL DEFAULT '%', DiscountPrice FLOAT NOT NULL DEFAULT 0,
+  CutTF BIT NOT NULL DEFAULT 0, PriceOnlyTF BIT NOT NULL DEFAULT 0, OrderNumber INT NOT NULL DEFAULT 0
+)//
+CREATE TABLE IF NOT EXISTS SavedMessage (
+  No INT AUTO_INCREMENT PRIMARY KEY,
+  s_div VARCHAR(50) NOT NULL DEFAULT '', s_title VARCHAR(100) NOT NULL DEFAULT '', s_message VARCHAR(2000) NOT NULL DEFAULT '',
+  OrderNumber INT NOT NULL DEFAULT 0
+)//
+CREATE TABLE IF NOT EXISTS Permission (
+  p_name VARCHAR(50) NOT NULL PRIMARY KEY
+)//
+INSERT IGNORE INTO Permission(p_name) VALUES('관리자'), ('선생님'), ('직원')//
+CREATE TABLE IF NOT EXISTS Users_SubjectPermission (
+  UserID VARCHAR(50) NOT NULL, SubjectPermissionCode INT NOT NULL
+)//
+CREATE TABLE IF NOT EXISTS Users_Timetable (
+  id VARCHAR(50) NOT NULL PRIMARY KEY,
+  WeekSun BIT NOT NULL DEFAULT 0, StartSun DATETIME, EndSun DATETIME, WeekMon BIT NOT NULL DEFAULT 0, StartMon DATETIME, EndMon DATETIME,
+  WeekTue BIT NOT NULL DEFAULT 0, StartTue DATETIME, EndTue DATETIME, WeekWed BIT NOT NULL DEFAULT 0, StartWed DATETIME, EndWed DATETIME,
+  WeekThu BIT NOT NULL DEFAULT 0, StartThu DATETIME, EndThu DATETIME, WeekFri BIT NOT NULL DEFAULT 0, StartFri DATETIME, EndFri DATETIME,
+  WeekSat BIT NOT NULL DEFAULT 0, StartSat DATETIME, EndSat DATETIME
+)//
+-- Career (c_div '경력') and licence (c_div '자격증') rows of a staff member.
+CREATE TABLE IF NOT EXISTS Users_Career (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  id VARCHAR(50) NOT NULL, c_div VARCHAR(10) NOT NULL, c_title VARCHAR(100) NOT NULL,
+  c_sdate DATETIME, c_edate DATETIME, c_class VARCHAR(50) NOT NULL DEFAULT '', c_business VARCHAR(50) NOT NULL DEFAULT '',
+  c_salay VARCHAR(50) NOT NULL DEFAULT '', l_level VARCHAR(50) NOT NULL DEFAULT '', l_regdate DATETIME, l_publish VARCHAR(100) NOT NULL DEFAULT ''
+)//
+CREATE TABLE IF NOT EXISTS Users_Photo (
+  id VARCHAR(50) NOT NULL PRIMARY KEY, Photo LONGBLOB
+)//
+CREATE TABLE IF NOT EXISTS SupLesson (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  supdiv VARCHAR(10), subject VARCHAR(100), teacher VARCHAR(50), supdate DATETIME
+)//
+CREATE TABLE IF NOT EXISTS Member_Counsel (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  code INT, c_teacher VARCHAR(50), regdate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
+CREATE TABLE IF NOT EXISTS MonthlyData (
+  s_year INT NOT NULL, s_month INT NOT NULL,
+  s_newmem INT NOT NULL DEFAULT 0, s_endmem INT NOT NULL DEFAULT 0, s_allmem INT NOT NULL DEFAULT 0,
+  s_man INT NOT NULL DEFAULT 0, s_woman INT NOT NULL DEFAULT 0,
+  a_point INT NOT NULL DEFAULT 0, a_sms INT NOT NULL DEFAULT 0, a_payment INT NOT NULL DEFAULT 0,
+  PRIMARY KEY (s_year, s_month)
+)//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_CLASS_LIST()
+BEGIN
+  SELECT Class, ClassDetail, no FROM Class ORDER BY Class;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_LEVEL_LIST()
+BEGIN
+  SELECT levelname, levelorder, no FROM Level ORDER BY levelorder;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_CREDIT_LIST()
+BEGIN
+  SELECT CardName, CardRate, UseCount, Idx FROM CreditCard ORDER BY OrderNumber, Idx;
+END//
+-- @Idx > 0: that entry; else the entries of @IncomeTF (1 income, 0 expense), or all when it is -1/NULL.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_Imcome_AccountDiv(p_Idx INT, p_IncomeTF INT)
+BEGIN
+  SELECT Idx, IncomeTF, AccountText, DefaultTF FROM Income_AccountDiv
+   WHERE (IFNULL(p_Idx, 0) > 0 AND Idx = p_Idx)
+      OR (IFNULL(p_Idx, 0) <= 0 AND (IFNULL(p_IncomeTF, -1) = -1 OR IncomeTF = p_IncomeTF))
+   ORDER BY IncomeTF DESC, OrderNumber, Idx;
+END//
+-- Adds (@Idx 0) or renames an entry; returns its Idx, or -4 when the name is taken.
+CREATE PROCEDURE IF NOT EXISTS SP_INSERT_Imcome_AccountDiv(p_Idx INT, p_IncomeTF BIT, p_AccountText VARCHAR(100))
+BEGIN
+  IF EXISTS (SELECT 1 FROM Income_AccountDiv WHERE AccountText = p_AccountText AND IncomeTF = p_IncomeTF AND Idx <> IFNULL(p_Idx, 0)) THEN
+    SELECT -4;
+  ELSEIF IFNULL(p_Idx, 0) = 0 THEN
+    INSERT INTO Income_AccountDiv(IncomeTF, AccountText, OrderNumber)
+      SELECT p_IncomeTF, p_AccountText, IFNULL(MAX(OrderNumber), 0) + 1 FROM Income_AccountDiv;
+    SELECT LAST_INSERT_ID();
+  ELSE
+    UPDATE Income_AccountDiv SET IncomeTF = p_IncomeTF, AccountText = p_AccountText WHERE Idx = p_Idx;
+    SELECT p_Idx;
+  END IF;
+END//
+-- Swaps the order numbers of two rows of a settings list (the table and column names come from the program).
+CREATE PROCEDURE IF NOT EXISTS SP_3000_CMD_ORDER_SWAP_QUERY(p_TableName VARCHAR(50), p_KeyName VARCHAR(50), p_OrderName VARCHAR(50), p_Idx INT, p_TarIdx INT)
+BEGIN
+  SET @q = CONCAT('UPDATE ', p_TableName, ' a JOIN ', p_TableName, ' b ON a.', p_KeyName, ' = ? AND b.', p_KeyName, ' = ? ',
+                  'SET a.', p_OrderName, ' = b.', p_OrderName, ', b.', p_OrderName, ' = a.', p_OrderName);
+  SET @i = p_Idx;
+  SET @t = p_TarIdx;
+  PREPARE s FROM @q;
+  EXECUTE s USING @i, @t;
+  DEALLOCATE PREPARE s;
+END//
 
 DELIMITER ;
