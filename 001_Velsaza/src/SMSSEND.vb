@@ -277,6 +277,12 @@ Module SMSSEND
         Finally
             DB.Close()
         End Try
+        If runningCount > 0 Then
+            ' The fading "SMS 자동 발송" notice (with its sound when IS_AUTO_SMS_EFFECT).
+            Dim frm As New frmAutoSending
+            frm.lblMsg.Text = runningCount & "건의 SMS가 자동 발송되었습니다."
+            frm.Show()
+        End If
         Return runningCount
     End Function
 #End Region
