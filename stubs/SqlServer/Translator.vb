@@ -387,12 +387,7 @@ Public Class Translator
                         sb.Append(tk.Text)
                     End If
                 Case TokKind.SysVar
-                    Select Case tk.Text.ToUpperInvariant
-                        Case "@@IDENTITY" : sb.Append("LAST_INSERT_ID()")
-                        Case "@@ROWCOUNT" : sb.Append("ROW_COUNT()")
-                        Case "@@ERROR" : sb.Append("0")
-                        Case Else : sb.Append(tk.Text)
-                    End Select
+                    sb.Append(If(tk.Text.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase), "LAST_INSERT_ID()", tk.Text))
                 Case TokKind.Op
                     If tk.Text = "+" Then
                         Dim nx As Integer = NextSig(t, i + 1, i1)
@@ -446,8 +441,14 @@ Public Class Translator
                         lastWasString = emittedString
                         Continue While
                     End If
-                    ' db..table, db.dbo.table, dbo.table
+                    ' db..table, db.dbo.table, dbo.table; db..SYSOBJECTS lists the database's tables
                     Dim d1 As Integer = i + 1
+                    If d1 + 2 < i1 AndAlso t(d1).Kind = TokKind.Dot AndAlso t(d1 + 1).Kind = TokKind.Dot AndAlso t(d1 + 2).Is_("SYSOBJECTS") Then
+                        sb.Append("(SELECT TABLE_NAME AS NAME, 'U' AS TYPE FROM information_schema.TABLES WHERE TABLE_SCHEMA='" & Unquote(tk.Text).ToLowerInvariant & "') AS SYSOBJECTS")
+                        i = d1 + 3
+                        lastSig = t(d1 + 2)
+                        Continue While
+                    End If
                     If d1 + 2 < i1 AndAlso t(d1).Kind = TokKind.Dot AndAlso t(d1 + 1).Kind = TokKind.Dot AndAlso t(d1 + 2).Kind = TokKind.Ident Then
                         sb.Append(tk.Text).Append(".")
                         i = d1 + 2
@@ -501,12 +502,11 @@ Public Class Translator
     End Function
 
     Private Shared ReadOnly Funcs As New HashSet(Of String) From {
-        "ISNULL", "GETDATE", "GETUTCDATE", "SYSDATETIME", "CONVERT", "CAST", "DATEADD", "DATEDIFF", "DATEPART",
-        "LEN", "DATALENGTH", "CHARINDEX", "NEWID", "SCOPE_IDENTITY", "IDENT_CURRENT", "REPLICATE", "IIF",
-        "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER", "STR"}
+        "ISNULL", "GETDATE", "CONVERT", "CAST", "DATEADD", "DATEDIFF", "LEN", "CHARINDEX", "SCOPE_IDENTITY",
+        "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER"}
 
     Private Shared ReadOnly StringFuncs As New HashSet(Of String) From {
-        "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER", "STR", "REPLICATE"}
+        "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER"}
 
     Private Shared Function DatePart(part As String) As String
         Select Case Unquote(part).ToUpperInvariant
@@ -518,7 +518,6 @@ Public Class Translator
             Case "MI", "N", "MINUTE" : Return "MINUTE"
             Case "SS", "S", "SECOND" : Return "SECOND"
             Case "MS", "MILLISECOND" : Return "MILLISECOND"
-            Case "DW", "WEEKDAY" : Return "WEEKDAY"
             Case Else : Return "DAY"
         End Select
     End Function
@@ -575,7 +574,7 @@ Public Class Translator
         If ct = "BIT" Then Return "((" & x & ")<>0)"
         If ct IsNot Nothing Then Return "CAST(" & x & " AS " & ct & ")"
         Dim fmt As String = If(style Is Nothing, Nothing, StyleFormat(style))
-        Dim s As String = If(fmt Is Nothing, "CAST(" & x & " AS CHAR)", "DATE_FORMAT(" & x & ", '" & fmt & "')")
+        Dim s As String = If(fmt Is Nothing, "CAST(" & x & " AS CHAR)", If(fmt.StartsWith("%H"), "TIME_FORMAT(", "DATE_FORMAT(") & x & ", '" & fmt & "')")
         If fmt IsNot Nothing AndAlso fmt.EndsWith("%f") Then s = "LEFT(" & s & ", CHAR_LENGTH(" & s & ")-3)"
         If charLen IsNot Nothing Then s = "LEFT(" & s & ", " & charLen & ")"
         Return s
@@ -588,16 +587,10 @@ Public Class Translator
             Case "ISNULL"
                 isString = a.Count > 1 AndAlso a(1).StartsWith("'")
                 Return "IFNULL(" & String.Join(", ", a) & ")"
-            Case "GETDATE", "SYSDATETIME" : Return "NOW(3)"
-            Case "GETUTCDATE" : Return "UTC_TIMESTAMP(3)"
-            Case "NEWID" : Return "UUID()"
-            Case "SCOPE_IDENTITY", "IDENT_CURRENT" : Return "LAST_INSERT_ID()"
+            Case "GETDATE" : Return "NOW(3)"
+            Case "SCOPE_IDENTITY" : Return "LAST_INSERT_ID()"
             Case "LEN" : Return "CHAR_LENGTH(RTRIM(" & arg0 & "))"
-            Case "DATALENGTH" : Return "LENGTH(" & arg0 & ")"
             Case "CHARINDEX" : Return "LOCATE(" & String.Join(", ", a) & ")"
-            Case "REPLICATE" : Return "REPEAT(" & String.Join(", ", a) & ")"
-            Case "IIF" : Return "IF(" & String.Join(", ", a) & ")"
-            Case "STR" : Return "CAST(" & arg0 & " AS CHAR)"
             Case "CONVERT"
                 Return ConvertTo(arg0, a(1), If(a.Count > 2, a(2), Nothing), isString)
             Case "CAST"
@@ -607,7 +600,6 @@ Public Class Translator
             Case "DATEADD"
                 Dim unit As String = DatePart(arg0)
                 If unit = "MILLISECOND" Then Return "DATE_ADD(" & a(2) & ", INTERVAL (" & a(1) & ")*1000 MICROSECOND)"
-                If unit = "WEEKDAY" Then unit = "DAY"
                 Return "DATE_ADD(" & a(2) & ", INTERVAL (" & a(1) & ") " & unit & ")"
             Case "DATEDIFF"
                 ' SQL Server counts the boundaries crossed between the two dates.
@@ -622,13 +614,6 @@ Public Class Translator
                     Case "SECOND" : Return "TIMESTAMPDIFF(SECOND, " & x & ", " & y & ")"
                     Case "MILLISECOND" : Return "(TIMESTAMPDIFF(MICROSECOND, " & x & ", " & y & ") DIV 1000)"
                     Case Else : Return "DATEDIFF(" & y & ", " & x & ")"
-                End Select
-            Case "DATEPART"
-                Select Case DatePart(arg0)
-                    Case "WEEKDAY" : Return "DAYOFWEEK(" & a(1) & ")"
-                    Case "MILLISECOND" : Return "(MICROSECOND(" & a(1) & ") DIV 1000)"
-                    Case "DAY" : Return "DAYOFMONTH(" & a(1) & ")"
-                    Case Else : Return DatePart(arg0) & "(" & a(1) & ")"
                 End Select
         End Select
         Return name & "(" & String.Join(", ", a) & ")"
