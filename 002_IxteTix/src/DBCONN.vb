@@ -4,8 +4,7 @@ Module DBCONN
     Dim dbconnPWD As String = "ddcba`a_][\Z_]W[ZTWSRROOPRKQNHLIEEJB"
 
     Public dbconnName As String = "VelsazaGuest"
-    ' The registry value DB_SERVER (HKLM\SOFTWARE\cytalia\에듀그램) points at this machine's database server.
-    Public dbconnServer As String = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE").CreateSubKey("cytalia").CreateSubKey("에듀그램").GetValue("DB_SERVER", "203.0.113.10,32881").ToString
+    Public dbconnServer As String = CStr(If(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램", "DB_SERVER", Nothing), "203.0.113.10,32881"))
     Dim strHwan As String = "YOUR_DECRYPT_KEY"
 
     ''' <summary>
