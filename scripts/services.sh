@@ -68,19 +68,21 @@ fi
 bash "$ROOT/scripts/setreg.sh" DB_SERVER "127.0.0.1,$SQL_PORT"
 
 # ---- update server (AutoUpdater) ----
-# python3's http.server serves $UPDATE_DIR (a copy of stubs/UpdateServer/UpdateList.xml, files published by
-# scripts/publish-update.sh under files/) on 127.0.0.1:$UPDATE_PORT; the registry value UPDATE_XML points the programs at it.
+# python3's http.server serves $UPDATE_DIR (a copy of stubs/UpdateServer/UpdateList.xml whose SetIp/SetPort name the
+# SQL Server stand-in, files published by scripts/publish-update.sh under files/) on 127.0.0.1:$UPDATE_PORT;
+# the registry value UPDATE_XML points the programs at it.
 UPDATE_PORT=${UPDATE_PORT:-8731}
 UPDATE_DIR=${UPDATE_DIR:-$RUNDIR/update}
 mkdir -p "$UPDATE_DIR/files"
-[ -f "$UPDATE_DIR/UpdateList.xml" ] ||
-  sed "s#127.0.0.1:8731/#127.0.0.1:$UPDATE_PORT/#" "$ROOT/stubs/UpdateServer/UpdateList.xml" >"$UPDATE_DIR/UpdateList.xml"
+[ -f "$UPDATE_DIR/UpdateList.xml" ] || cp "$ROOT/stubs/UpdateServer/UpdateList.xml" "$UPDATE_DIR/"
+sed -i -e "s#http://127.0.0.1:[0-9]*/files/#http://127.0.0.1:$UPDATE_PORT/files/#" \
+  -e "s#<SetPort>[0-9]*</SetPort>#<SetPort>${SQL_PORT:-11433}</SetPort>#" "$UPDATE_DIR/UpdateList.xml"
 if ! (exec 3<>"/dev/tcp/127.0.0.1/$UPDATE_PORT") 2>/dev/null; then
   setsid /usr/bin/python3 -m http.server "$UPDATE_PORT" --bind 127.0.0.1 --directory "$UPDATE_DIR" \
     >"$RUNDIR/update-server.log" 2>&1 </dev/null &
   for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$UPDATE_PORT") 2>/dev/null && break; sleep 0.1; done
 fi
-if [ -f "$ROOT/scripts/setreg.sh" ]; then bash "$ROOT/scripts/setreg.sh" UPDATE_XML "http://127.0.0.1:$UPDATE_PORT/UpdateList.xml"; fi
+bash "$ROOT/scripts/setreg.sh" UPDATE_XML "http://127.0.0.1:$UPDATE_PORT/UpdateList.xml"
 
 # ---- CID manager stand-in ----
 
