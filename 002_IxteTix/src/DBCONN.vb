@@ -21,7 +21,14 @@ Module DBCONN
     Public Function ConnectionString() As String
         ' Both credentials are decrypted again on every call; Data Source keeps the "server,port"
         ' form.
-        Return "User ID=" & NControlLibrary.NPASS.ReturnDecrypt(dbconnID, strHwan) & "; Password=" & NControlLibrary.NPASS.ReturnDecrypt(dbconnPWD, strHwan) & "; Initial Catalog=" & dbconnName & "; Data Source=" & dbconnServer
+        ' The builder quotes each value, so a credential holding ';', quotes or control characters
+        ' still gives a string SqlConnection accepts.
+        Dim builder As New SqlClient.SqlConnectionStringBuilder
+        builder.UserID = NControlLibrary.NPASS.ReturnDecrypt(dbconnID, strHwan)
+        builder.Password = NControlLibrary.NPASS.ReturnDecrypt(dbconnPWD, strHwan)
+        builder.InitialCatalog = dbconnName
+        builder.DataSource = dbconnServer
+        Return builder.ConnectionString
     End Function
     Public Function ConnectionFingerDB() As String
         ' The relative path resolves against the current directory, not the program folder.
