@@ -230,5 +230,45 @@ CREATE TABLE IF NOT EXISTS Academy_SmsCharge (
   Idx INT AUTO_INCREMENT PRIMARY KEY, AdminCode VARCHAR(20) NOT NULL, SmsAmount INT NOT NULL DEFAULT 0, PayMethod VARCHAR(20),
   Status CHAR(1) NOT NULL DEFAULT 'A', RegDate DATETIME
 )//
+-- Sign-up wizard (frmRegister): fee plans, SMS bundles, sales codes and the registration itself.
+CREATE TABLE IF NOT EXISTS Talnemex_FeePolicy (
+  PriceCode CHAR(2) NOT NULL PRIMARY KEY, PriceTitle VARCHAR(50) NOT NULL, MemberLimit INT NOT NULL DEFAULT 0,
+  BasePrice INT NOT NULL DEFAULT 0, SmsPrice FLOAT NOT NULL DEFAULT 0
+)//
+INSERT IGNORE INTO Talnemex_FeePolicy VALUES('01', '기본형 (학생 100명)', 100, 20000, 20), ('02', '확장형 (학생 300명)', 300, 40000, 18)//
+CREATE TABLE IF NOT EXISTS Talnemex_FeeSmsPolicy (
+  SmsCode CHAR(2) NOT NULL PRIMARY KEY, SmsTitle VARCHAR(50) NOT NULL, DefaultSmsAmount INT NOT NULL DEFAULT 0,
+  DiscountPrice INT NOT NULL DEFAULT 0
+)//
+INSERT IGNORE INTO Talnemex_FeeSmsPolicy VALUES('00', '기본 문자 없음', 0, 0), ('01', '문자 500건', 500, 0), ('02', '문자 1000건', 1000, 1000)//
+CREATE TABLE IF NOT EXISTS SalesInfo_User (
+  InputCode CHAR(6) NOT NULL PRIMARY KEY, CompanyTitle VARCHAR(100) NOT NULL, UserName VARCHAR(50) NOT NULL
+)//
+CREATE PROCEDURE IF NOT EXISTS SP_SALESINFO_USER_INPUTCODE_CHECK(p_InputCode CHAR(6))
+BEGIN
+  SELECT CompanyTitle, UserName FROM SalesInfo_User WHERE InputCode = p_InputCode;
+END//
+-- New academy with its administrator; the AdminCode is the administrator's id. Returns 1, or 0 when the id is taken.
+CREATE PROCEDURE IF NOT EXISTS SP_SET_ACADEMY_REGISTER(p_ID VARCHAR(50), p_Pwd VARCHAR(50), p_Name VARCHAR(50), p_Email VARCHAR(100),
+  p_Mobile VARCHAR(20), p_AcaName VARCHAR(100), p_AcaPDName VARCHAR(50), p_AcaDiv VARCHAR(50), p_Tel VARCHAR(20), p_Fax VARCHAR(20),
+  p_Zip VARCHAR(10), p_Address1 VARCHAR(200), p_Address2 VARCHAR(200), p_Homepage VARCHAR(200), p_CompanyNum VARCHAR(20),
+  p_CompanyTitle VARCHAR(100), p_CompanyName VARCHAR(50), p_CompanyCondition VARCHAR(100), p_CompanyItem VARCHAR(100),
+  p_CompanyAddress VARCHAR(200), p_PayMasterName VARCHAR(50), p_PayMasterEmail VARCHAR(100), p_PayMasterMobile VARCHAR(20),
+  p_MemberLimit INT, p_AdminReport BIT, p_AdminSmsReport BIT, p_SalesCode VARCHAR(10))
+BEGIN
+  IF EXISTS (SELECT 1 FROM Admin WHERE id = p_ID) OR EXISTS (SELECT 1 FROM Users_Used WHERE UserID = p_ID)
+     OR EXISTS (SELECT 1 FROM Academy WHERE AdminCode = p_ID) THEN
+    SELECT 0;
+  ELSE
+    INSERT INTO Admin(id, pw, name, homepage) VALUES(p_ID, p_Pwd, p_Name, p_Homepage);
+    INSERT INTO Academy(AdminCode, ID, Aca_Name, aca_div, Mobile, tel, fax, zip, address1, address2, Status, Email, AcaPDName, Homepage,
+                        CompanyTitle, CompanyName, CompanyNum, CompanyCondition, CompanyItem, CompanyAddress, PayMasterName,
+                        PayMasterEmail, PayMasterMobile, AdminReport, AdminSmsReport, MemberLimit)
+      VALUES(p_ID, p_ID, p_AcaName, p_AcaDiv, p_Mobile, p_Tel, p_Fax, p_Zip, p_Address1, p_Address2, 'N', p_Email, p_AcaPDName, p_Homepage,
+             p_CompanyTitle, p_CompanyName, p_CompanyNum, p_CompanyCondition, p_CompanyItem, p_CompanyAddress, p_PayMasterName,
+             p_PayMasterEmail, p_PayMasterMobile, p_AdminReport, p_AdminSmsReport, IFNULL(p_MemberLimit, 0));
+    SELECT 1;
+  END IF;
+END//
 
 DELIMITER ;

@@ -58,7 +58,7 @@ Partial Public Class frmRegister
         AcceptButton = Nothing
     End Sub
 
-    Private Sub chkAgreement_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkAgreement_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkAgreement.CheckedChanged
         If chkAgreement.Checked Then
             btnNext.Enabled = True
         Else
@@ -74,11 +74,11 @@ Partial Public Class frmRegister
         End If
     End Sub
 
-    Private Sub txtID_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtID_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtID.TextChanged
         IsValidID = False
     End Sub
 
-    Private Sub txtJumin_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtJumin_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtJumin.Leave
         Dim strX As String = ""
         If txtJumin.Text.Length > 0 Then
             strX = txtJumin.Text.Replace("-", "")
@@ -94,7 +94,7 @@ Partial Public Class frmRegister
         End If
     End Sub
 
-    Private Sub txtMail_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtMail_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMail.Leave
         If txtMail.Text.Length > 0 Then
             If Not IsValidEmail(txtMail.Text) Then
                 MsgBox("올바른 이메일 양식이 아닙니다.", MsgBoxStyle.Exclamation)
@@ -134,57 +134,57 @@ Partial Public Class frmRegister
         End If
     End Sub
 
-    Private Sub cboAcaDiv_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboAcaDiv_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAcaDiv.SelectedIndexChanged
         If Not FormLoadComplete Then Exit Sub
         AcaSkin = CType(cboAcaDiv.SelectedItem, clsMyList).CodeData
     End Sub
 
-    Private Sub txtBusiness1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBusiness1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBusiness1.TextChanged
         If txtBusiness1.Text.Length = 3 Then
             txtBusiness2.Focus()
         End If
     End Sub
 
-    Private Sub txtBusiness2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBusiness2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBusiness2.TextChanged
         If txtBusiness2.Text.Length = 2 Then
             txtBusiness3.Focus()
         End If
     End Sub
 
-    Private Sub txtBusiness3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBusiness3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBusiness3.TextChanged
         If txtBusiness3.Text.Length = 5 Then
             cboAcaDiv.Focus()
         End If
     End Sub
 
-    Private Sub cboTel1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboTel1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboTel1.SelectedIndexChanged
         cboFax1.SelectedIndex = cboTel1.SelectedIndex
         txtTel2.Focus()
     End Sub
 
-    Private Sub txtTel2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtTel2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTel2.TextChanged
         If txtTel2.Text.Length = 4 Then
             txtTel3.Focus()
         End If
     End Sub
 
-    Private Sub txtTel3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtTel3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTel3.TextChanged
         If txtTel3.Text.Length = 4 Then
             cboFax1.Focus()
         End If
     End Sub
 
-    Private Sub cboFax1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cboFax1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboFax1.SelectedIndexChanged
         txtFax2.Focus()
     End Sub
 
-    Private Sub txtFax2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtFax2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFax2.TextChanged
         If txtFax2.Text.Length = 4 Then
             txtFax3.Focus()
         End If
     End Sub
 
-    Private Sub txtFax3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtFax3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFax3.TextChanged
         If txtFax3.Text.Length = 4 Then
             btnSearchZip.Focus()
         End If
@@ -530,15 +530,15 @@ Partial Public Class frmRegister
         Return Msg
     End Function
 
-    Private Sub txtName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtName.TextChanged
         btnRealName.Enabled = True
     End Sub
 
-    Private Sub txtJumin_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtJumin_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtJumin.TextChanged
         btnRealName.Enabled = True
     End Sub
 
-    Private Sub btnRealName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRealName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRealName.Click
         If txtName.Text.Length = 0 Then
             MsgBox("사용자의 이름을 입력하세요.", MsgBoxStyle.Exclamation)
             txtName.Focus()
@@ -591,7 +591,7 @@ Partial Public Class frmRegister
         End Try
     End Sub
 
-    Private Sub btnMobileAuth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMobileAuth_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMobileAuth.Click
         Dim objFrm As New frmMobileAuth(strConn, Application.ProductName)
         If objFrm.ShowDialog = DialogResult.OK Then
             txtMobile.Text = objFrm.fnGetMobile()

@@ -106,7 +106,7 @@ Partial Public Class frmRegister
 #End Region
 
 #Region "취소 메뉴 --------------"
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         ' From step 9 on, a click does nothing and no prompt appears.
         If FormStepNum < 9 Then
             If MsgBox("정말로 학원 등록을 취소하시겠습니까?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
