@@ -623,7 +623,7 @@ Public Class Translator
     Public Shared Function Literal(v As Object) As String
         If v Is Nothing OrElse TypeOf v Is DBNull Then Return "NULL"
         If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
-        If TypeOf v Is DateTime Then Return "'" & CDate(v).ToString("yyyy-MM-dd HH:mm:ss.ffffff", CultureInfo.InvariantCulture) & "'"
+        If TypeOf v Is DateTime Then Return "CAST('" & CDate(v).ToString("yyyy-MM-dd HH:mm:ss.ffffff", CultureInfo.InvariantCulture) & "' AS DATETIME(6))"
         If TypeOf v Is TimeSpan Then Return "'" & CType(v, TimeSpan).ToString("c", CultureInfo.InvariantCulture) & "'"
         If TypeOf v Is Byte() Then
             Dim b As Byte() = CType(v, Byte())
