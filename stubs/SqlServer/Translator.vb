@@ -167,7 +167,7 @@ Public Class Translator
         Return result
     End Function
 
-    Private Shared ReadOnly Starters As String() = {"SELECT", "INSERT", "UPDATE", "DELETE", "EXEC", "EXECUTE", "SET", "DECLARE", "USE", "BEGIN", "COMMIT", "ROLLBACK", "IF", "PRINT", "CREATE", "DROP", "TRUNCATE", "ALTER"}
+    Private Shared ReadOnly Starters As String() = {"SELECT", "INSERT", "UPDATE", "DELETE", "EXEC", "EXECUTE", "SET", "USE"}
 
     Private Shared Function Split(toks As List(Of Tok)) As List(Of List(Of Tok))
         Dim parts As New List(Of List(Of Tok))
@@ -197,8 +197,6 @@ Public Class Translator
                     cont = head = "UPDATE" AndAlso Not seenSet
                 ElseIf w = "UPDATE" OrElse w = "DELETE" Then
                     cont = prevSig IsNot Nothing AndAlso (prevSig.Is_("ON") OrElse prevSig.Is_("FOR"))
-                ElseIf w = "BEGIN" OrElse w = "COMMIT" OrElse w = "ROLLBACK" Then
-                    cont = False
                 End If
                 If Not cont Then startNew = True
                 If startNew Then
@@ -237,13 +235,10 @@ Public Class Translator
                 Return st
             Case "SET"
                 Dim k As Integer = NextSig(t, f + 1)
-                If k >= 0 AndAlso t(k).Kind = TokKind.Ident AndAlso Not t(k).Is_("TRANSACTION") Then
+                If k >= 0 AndAlso t(k).Kind = TokKind.Ident Then
                     st.Action = "SKIP"
                     Return st
                 End If
-            Case "BEGIN", "COMMIT", "ROLLBACK"
-                st.Sql = If(w = "BEGIN", "START TRANSACTION", w)
-                Return st
             Case "EXEC", "EXECUTE"
                 Return TranslateExec(t, f + 1)
         End Select
