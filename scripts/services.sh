@@ -6,21 +6,83 @@ RUNDIR=${RUNDIR:-/tmp/academy-run}
 mkdir -p "$RUNDIR"
 
 # ---- database: MariaDB, the schema in db/, the SQL Server stand-in, the DB_SERVER setting ----
+# A private MariaDB (data in $RUNDIR/mariadb, unix socket only), loaded with db/*.sql (again whenever db/ changes):
+# one database per SQL Server database, db/academy.sql in VelsazaGuest and DemoAcademy, then db/seed.sql.
+# The SQL Server stand-in (stubs/SqlServer) listens on 127.0.0.1:$SQL_PORT; the registry value DB_SERVER
+# (HKLM\SOFTWARE\cytalia\에듀그램) points the programs at it.
+SQL_PORT=${SQL_PORT:-11433}
+MARIADB_SOCKET=$RUNDIR/mysql.sock
+export SQL_PORT MARIADB_SOCKET
+_mdb() { mariadb --no-defaults --socket="$MARIADB_SOCKET" -uroot "$@"; }
+_sbin() { command -v "$1" || echo "/usr/sbin/$1"; }
+if ! _mdb -e "SELECT 1" >/dev/null 2>&1; then
+  if [ ! -d "$RUNDIR/mariadb/mysql" ]; then
+    "$(_sbin mariadb-install-db)" --no-defaults --user="$(id -un)" --datadir="$RUNDIR/mariadb" --lower-case-table-names=1 \
+      --auth-root-authentication-method=normal --skip-test-db >"$RUNDIR/mariadb-install.log" 2>&1
+  fi
+  setsid "$(_sbin mariadbd)" --no-defaults --user="$(id -un)" --datadir="$RUNDIR/mariadb" --socket="$MARIADB_SOCKET" \
+    --skip-networking --lower-case-table-names=1 --character-set-server=utf8mb4 --collation-server=utf8mb4_general_ci \
+    --sql-mode=NO_ENGINE_SUBSTITUTION --pid-file="$RUNDIR/mariadb.pid" --log-error="$RUNDIR/mariadb.log" \
+    </dev/null >/dev/null 2>&1 &
+  for _ in $(seq 150); do _mdb -e "SELECT 1" >/dev/null 2>&1 && break; sleep 0.2; done
+fi
+_dbsum=$(cat "$ROOT"/db/*.sql | md5sum | cut -c1-32)
+if [ "$(cat "$RUNDIR/db.sum" 2>/dev/null)" != "$_dbsum" ]; then
+  rm -f "$RUNDIR/db.sum"
+  for _d in $(_mdb -N -e "SELECT schema_name FROM information_schema.schemata WHERE schema_name NOT IN ('mysql','information_schema','performance_schema','sys')"); do
+    _mdb -e "DROP DATABASE \`$_d\`"
+  done
+  for _f in "$ROOT"/db/*.sql; do
+    case "$(basename "$_f")" in academy.sql|seed.sql) continue ;; esac
+    _mdb <"$_f" || { echo "services.sh: loading $_f failed" >&2; return 1 2>/dev/null || exit 1; }
+  done
+  for _a in VelsazaGuest DemoAcademy; do
+    _mdb -e "CREATE DATABASE \`$_a\`" && _mdb "$_a" <"$ROOT/db/academy.sql" ||
+      { echo "services.sh: loading db/academy.sql into $_a failed" >&2; return 1 2>/dev/null || exit 1; }
+  done
+  _mdb <"$ROOT/db/seed.sql" || { echo "services.sh: loading db/seed.sql failed" >&2; return 1 2>/dev/null || exit 1; }
+  echo "$_dbsum" >"$RUNDIR/db.sum"
+fi
+_sqldll=$ROOT/stubs/SqlServer/bin/Debug/net10.0/SqlServer.dll
+if [ ! -f "$_sqldll" ] || [ -n "$(find "$ROOT/stubs/SqlServer" \( -name '*.vb' -o -name '*.vbproj' \) -newer "$_sqldll")" ]; then
+  dotnet build "$ROOT/stubs/SqlServer/SqlServer.vbproj" -nologo -v q >"$RUNDIR/sqlserver-build.log" 2>&1 ||
+    { cat "$RUNDIR/sqlserver-build.log" >&2; return 1 2>/dev/null || exit 1; }
+fi
+_sqlid="$_sqldll $(stat -c %Y "$_sqldll") $SQL_PORT"
+if [ "$(cat "$RUNDIR/sqlserver.id" 2>/dev/null)" != "$_sqlid" ] || ! (exec 3<>"/dev/tcp/127.0.0.1/$SQL_PORT") 2>/dev/null; then
+  _pid=$(cat "$RUNDIR/sqlserver.pid" 2>/dev/null || true)
+  if [ -n "$_pid" ] && kill -0 "$_pid" 2>/dev/null; then kill "$_pid"; sleep 0.5; fi
+  setsid dotnet "$_sqldll" "$SQL_PORT" >"$RUNDIR/sqlserver.log" 2>&1 </dev/null &
+  echo $! >"$RUNDIR/sqlserver.pid"
+  echo "$_sqlid" >"$RUNDIR/sqlserver.id"
+  for _ in $(seq 150); do
+    grep -q "listening" "$RUNDIR/sqlserver.log" 2>/dev/null && break
+    kill -0 "$(cat "$RUNDIR/sqlserver.pid")" 2>/dev/null || break
+    sleep 0.1
+  done
+  if ! grep -q "listening" "$RUNDIR/sqlserver.log" 2>/dev/null; then
+    echo "services.sh: the SQL Server stand-in did not start (port $SQL_PORT in use?)" >&2; cat "$RUNDIR/sqlserver.log" >&2
+    rm -f "$RUNDIR/sqlserver.id"; return 1 2>/dev/null || exit 1
+  fi
+fi
+bash "$ROOT/scripts/setreg.sh" DB_SERVER "127.0.0.1,$SQL_PORT"
 
 # ---- update server (AutoUpdater) ----
-# python3's http.server serves $UPDATE_DIR (a copy of stubs/UpdateServer/UpdateList.xml, files published by
-# scripts/publish-update.sh under files/) on 127.0.0.1:$UPDATE_PORT; the registry value UPDATE_XML points the programs at it.
+# python3's http.server serves $UPDATE_DIR (a copy of stubs/UpdateServer/UpdateList.xml whose SetIp/SetPort name the
+# SQL Server stand-in, files published by scripts/publish-update.sh under files/) on 127.0.0.1:$UPDATE_PORT;
+# the registry value UPDATE_XML points the programs at it.
 UPDATE_PORT=${UPDATE_PORT:-8731}
 UPDATE_DIR=${UPDATE_DIR:-$RUNDIR/update}
 mkdir -p "$UPDATE_DIR/files"
-[ -f "$UPDATE_DIR/UpdateList.xml" ] || sed -e "s#127.0.0.1:8731/#127.0.0.1:$UPDATE_PORT/#" \
-  -e "s#<SetPort>1433<#<SetPort>${SQL_PORT:-1433}<#" "$ROOT/stubs/UpdateServer/UpdateList.xml" >"$UPDATE_DIR/UpdateList.xml"
+[ -f "$UPDATE_DIR/UpdateList.xml" ] || cp "$ROOT/stubs/UpdateServer/UpdateList.xml" "$UPDATE_DIR/"
+sed -i -e "s#http://127.0.0.1:[0-9]*/files/#http://127.0.0.1:$UPDATE_PORT/files/#" \
+  -e "s#<SetPort>[0-9]*</SetPort>#<SetPort>${SQL_PORT:-11433}</SetPort>#" "$UPDATE_DIR/UpdateList.xml"
 if ! (exec 3<>"/dev/tcp/127.0.0.1/$UPDATE_PORT") 2>/dev/null; then
   setsid /usr/bin/python3 -m http.server "$UPDATE_PORT" --bind 127.0.0.1 --directory "$UPDATE_DIR" \
     >"$RUNDIR/update-server.log" 2>&1 </dev/null &
   for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$UPDATE_PORT") 2>/dev/null && break; sleep 0.1; done
 fi
-if [ -f "$ROOT/scripts/setreg.sh" ]; then bash "$ROOT/scripts/setreg.sh" UPDATE_XML "http://127.0.0.1:$UPDATE_PORT/UpdateList.xml"; fi
+bash "$ROOT/scripts/setreg.sh" UPDATE_XML "http://127.0.0.1:$UPDATE_PORT/UpdateList.xml"
 
 # ---- CID manager stand-in ----
 
@@ -29,3 +91,17 @@ if [ -f "$ROOT/scripts/setreg.sh" ]; then bash "$ROOT/scripts/setreg.sh" UPDATE_
 # ---- mail (SMTP) ----
 
 # ---- printer (CUPS PDF) ----
+# CUPS with printer-driver-cups-pdf: the default printer "PDF" writes every print job as a PDF file into $PDF_DIR
+# (cups-pdf's Out directory); Mono's printing finds it through libcups.
+PDF_DIR=${PDF_DIR:-$RUNDIR/pdf}
+mkdir -p "$PDF_DIR" && chmod 1777 "$PDF_DIR"
+if [ -w /etc/cups/cups-pdf.conf ] && ! grep -qx "Out $PDF_DIR" /etc/cups/cups-pdf.conf; then
+  sed -i -e "s#^Out .*#Out $PDF_DIR#" -e "s#^\#*AnonDirName .*#AnonDirName $PDF_DIR#" /etc/cups/cups-pdf.conf
+fi
+if ! lpstat -r 2>/dev/null | grep -q "is running"; then
+  "$(_sbin cupsd)" >/dev/null 2>&1 || true
+  for _ in $(seq 50); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.1; done
+fi
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null || true
+[ "$(lpstat -d 2>/dev/null | sed "s/.*: //")" = PDF ] || lpadmin -d PDF 2>/dev/null || true
+export PDF_DIR

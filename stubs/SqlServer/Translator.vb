@@ -167,7 +167,7 @@ Public Class Translator
         Return result
     End Function
 
-    Private Shared ReadOnly Starters As String() = {"SELECT", "INSERT", "UPDATE", "DELETE", "EXEC", "EXECUTE", "SET", "DECLARE", "USE", "BEGIN", "COMMIT", "ROLLBACK", "IF", "PRINT", "CREATE", "DROP", "TRUNCATE", "ALTER"}
+    Private Shared ReadOnly Starters As String() = {"SELECT", "INSERT", "UPDATE", "DELETE", "EXEC", "EXECUTE", "SET", "USE"}
 
     Private Shared Function Split(toks As List(Of Tok)) As List(Of List(Of Tok))
         Dim parts As New List(Of List(Of Tok))
@@ -197,8 +197,6 @@ Public Class Translator
                     cont = head = "UPDATE" AndAlso Not seenSet
                 ElseIf w = "UPDATE" OrElse w = "DELETE" Then
                     cont = prevSig IsNot Nothing AndAlso (prevSig.Is_("ON") OrElse prevSig.Is_("FOR"))
-                ElseIf w = "BEGIN" OrElse w = "COMMIT" OrElse w = "ROLLBACK" Then
-                    cont = False
                 End If
                 If Not cont Then startNew = True
                 If startNew Then
@@ -237,13 +235,10 @@ Public Class Translator
                 Return st
             Case "SET"
                 Dim k As Integer = NextSig(t, f + 1)
-                If k >= 0 AndAlso t(k).Kind = TokKind.Ident AndAlso Not t(k).Is_("TRANSACTION") Then
+                If k >= 0 AndAlso t(k).Kind = TokKind.Ident Then
                     st.Action = "SKIP"
                     Return st
                 End If
-            Case "BEGIN", "COMMIT", "ROLLBACK"
-                st.Sql = If(w = "BEGIN", "START TRANSACTION", w)
-                Return st
             Case "EXEC", "EXECUTE"
                 Return TranslateExec(t, f + 1)
         End Select
@@ -335,6 +330,33 @@ Public Class Translator
 #Region "Expressions"
     ''' <summary>Translates tokens [i0, i1) to MariaDB text. A TOP n in this range becomes a LIMIT at its end.</summary>
     Public Function Xlate(t As List(Of Tok), i0 As Integer, i1 As Integer) As String
+        ' SELECT TOP n ... ORDER BY ... UNION SELECT TOP m ...: each branch keeps its own LIMIT in parentheses.
+        Dim depth As Integer = 0
+        Dim cuts As New List(Of Integer)
+        For j As Integer = i0 To i1 - 1
+            If t(j).Kind = TokKind.LParen Then depth += 1
+            If t(j).Kind = TokKind.RParen Then depth -= 1
+            If depth = 0 AndAlso t(j).Is_("UNION") Then cuts.Add(j)
+        Next
+        If cuts.Count = 0 Then Return XlateBranch(t, i0, i1, Nothing)
+        Dim sb As New StringBuilder
+        Dim s As Integer = i0
+        cuts.Add(i1)
+        For Each c As Integer In cuts
+            Dim hadTop As Boolean = False
+            Dim b As String = XlateBranch(t, s, c, hadTop).Trim
+            sb.Append(If(hadTop, "(" & b & ")", b))
+            If c < i1 Then
+                sb.Append(" UNION ")
+                s = c + 1
+                Dim k As Integer = NextSig(t, s, i1)
+                If k >= 0 AndAlso t(k).Is_("ALL") Then sb.Append("ALL ") : s = k + 1
+            End If
+        Next
+        Return sb.ToString
+    End Function
+
+    Private Function XlateBranch(t As List(Of Tok), i0 As Integer, i1 As Integer, ByRef hadTop As Boolean) As String
         Dim sb As New StringBuilder
         Dim limit As String = Nothing
         Dim lastSig As Tok = Nothing
@@ -360,12 +382,7 @@ Public Class Translator
                         sb.Append(tk.Text)
                     End If
                 Case TokKind.SysVar
-                    Select Case tk.Text.ToUpperInvariant
-                        Case "@@IDENTITY" : sb.Append("LAST_INSERT_ID()")
-                        Case "@@ROWCOUNT" : sb.Append("ROW_COUNT()")
-                        Case "@@ERROR" : sb.Append("0")
-                        Case Else : sb.Append(tk.Text)
-                    End Select
+                    sb.Append(If(tk.Text.Equals("@@IDENTITY", StringComparison.OrdinalIgnoreCase), "LAST_INSERT_ID()", tk.Text))
                 Case TokKind.Op
                     If tk.Text = "+" Then
                         Dim nx As Integer = NextSig(t, i + 1, i1)
@@ -419,8 +436,14 @@ Public Class Translator
                         lastWasString = emittedString
                         Continue While
                     End If
-                    ' db..table, db.dbo.table, dbo.table
+                    ' db..table, db.dbo.table, dbo.table; db..SYSOBJECTS lists the database's tables
                     Dim d1 As Integer = i + 1
+                    If d1 + 2 < i1 AndAlso t(d1).Kind = TokKind.Dot AndAlso t(d1 + 1).Kind = TokKind.Dot AndAlso t(d1 + 2).Is_("SYSOBJECTS") Then
+                        sb.Append("(SELECT TABLE_NAME AS NAME, 'U' AS TYPE FROM information_schema.TABLES WHERE TABLE_SCHEMA='" & Unquote(tk.Text).ToLowerInvariant & "') AS SYSOBJECTS")
+                        i = d1 + 3
+                        lastSig = t(d1 + 2)
+                        Continue While
+                    End If
                     If d1 + 2 < i1 AndAlso t(d1).Kind = TokKind.Dot AndAlso t(d1 + 1).Kind = TokKind.Dot AndAlso t(d1 + 2).Kind = TokKind.Ident Then
                         sb.Append(tk.Text).Append(".")
                         i = d1 + 2
@@ -443,7 +466,7 @@ Public Class Translator
             lastWasString = emittedString
             i += 1
         End While
-        If limit IsNot Nothing Then sb.Append(" LIMIT ").Append(limit)
+        If limit IsNot Nothing Then sb.Append(" LIMIT ").Append(limit) : hadTop = True
         Return sb.ToString
     End Function
 
@@ -474,12 +497,11 @@ Public Class Translator
     End Function
 
     Private Shared ReadOnly Funcs As New HashSet(Of String) From {
-        "ISNULL", "GETDATE", "GETUTCDATE", "SYSDATETIME", "CONVERT", "CAST", "DATEADD", "DATEDIFF", "DATEPART",
-        "LEN", "DATALENGTH", "CHARINDEX", "NEWID", "SCOPE_IDENTITY", "IDENT_CURRENT", "REPLICATE", "IIF",
-        "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER", "STR"}
+        "ISNULL", "GETDATE", "CONVERT", "CAST", "DATEADD", "DATEDIFF", "LEN", "CHARINDEX", "SCOPE_IDENTITY",
+        "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER"}
 
     Private Shared ReadOnly StringFuncs As New HashSet(Of String) From {
-        "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER", "STR", "REPLICATE"}
+        "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER"}
 
     Private Shared Function DatePart(part As String) As String
         Select Case Unquote(part).ToUpperInvariant
@@ -491,7 +513,6 @@ Public Class Translator
             Case "MI", "N", "MINUTE" : Return "MINUTE"
             Case "SS", "S", "SECOND" : Return "SECOND"
             Case "MS", "MILLISECOND" : Return "MILLISECOND"
-            Case "DW", "WEEKDAY" : Return "WEEKDAY"
             Case Else : Return "DAY"
         End Select
     End Function
@@ -548,7 +569,7 @@ Public Class Translator
         If ct = "BIT" Then Return "((" & x & ")<>0)"
         If ct IsNot Nothing Then Return "CAST(" & x & " AS " & ct & ")"
         Dim fmt As String = If(style Is Nothing, Nothing, StyleFormat(style))
-        Dim s As String = If(fmt Is Nothing, "CAST(" & x & " AS CHAR)", "DATE_FORMAT(" & x & ", '" & fmt & "')")
+        Dim s As String = If(fmt Is Nothing, "CAST(" & x & " AS CHAR)", If(fmt.StartsWith("%H"), "TIME_FORMAT(", "DATE_FORMAT(") & x & ", '" & fmt & "')")
         If fmt IsNot Nothing AndAlso fmt.EndsWith("%f") Then s = "LEFT(" & s & ", CHAR_LENGTH(" & s & ")-3)"
         If charLen IsNot Nothing Then s = "LEFT(" & s & ", " & charLen & ")"
         Return s
@@ -561,16 +582,10 @@ Public Class Translator
             Case "ISNULL"
                 isString = a.Count > 1 AndAlso a(1).StartsWith("'")
                 Return "IFNULL(" & String.Join(", ", a) & ")"
-            Case "GETDATE", "SYSDATETIME" : Return "NOW(3)"
-            Case "GETUTCDATE" : Return "UTC_TIMESTAMP(3)"
-            Case "NEWID" : Return "UUID()"
-            Case "SCOPE_IDENTITY", "IDENT_CURRENT" : Return "LAST_INSERT_ID()"
+            Case "GETDATE" : Return "NOW(3)"
+            Case "SCOPE_IDENTITY" : Return "LAST_INSERT_ID()"
             Case "LEN" : Return "CHAR_LENGTH(RTRIM(" & arg0 & "))"
-            Case "DATALENGTH" : Return "LENGTH(" & arg0 & ")"
             Case "CHARINDEX" : Return "LOCATE(" & String.Join(", ", a) & ")"
-            Case "REPLICATE" : Return "REPEAT(" & String.Join(", ", a) & ")"
-            Case "IIF" : Return "IF(" & String.Join(", ", a) & ")"
-            Case "STR" : Return "CAST(" & arg0 & " AS CHAR)"
             Case "CONVERT"
                 Return ConvertTo(arg0, a(1), If(a.Count > 2, a(2), Nothing), isString)
             Case "CAST"
@@ -580,7 +595,6 @@ Public Class Translator
             Case "DATEADD"
                 Dim unit As String = DatePart(arg0)
                 If unit = "MILLISECOND" Then Return "DATE_ADD(" & a(2) & ", INTERVAL (" & a(1) & ")*1000 MICROSECOND)"
-                If unit = "WEEKDAY" Then unit = "DAY"
                 Return "DATE_ADD(" & a(2) & ", INTERVAL (" & a(1) & ") " & unit & ")"
             Case "DATEDIFF"
                 ' SQL Server counts the boundaries crossed between the two dates.
@@ -596,13 +610,6 @@ Public Class Translator
                     Case "MILLISECOND" : Return "(TIMESTAMPDIFF(MICROSECOND, " & x & ", " & y & ") DIV 1000)"
                     Case Else : Return "DATEDIFF(" & y & ", " & x & ")"
                 End Select
-            Case "DATEPART"
-                Select Case DatePart(arg0)
-                    Case "WEEKDAY" : Return "DAYOFWEEK(" & a(1) & ")"
-                    Case "MILLISECOND" : Return "(MICROSECOND(" & a(1) & ") DIV 1000)"
-                    Case "DAY" : Return "DAYOFMONTH(" & a(1) & ")"
-                    Case Else : Return DatePart(arg0) & "(" & a(1) & ")"
-                End Select
         End Select
         Return name & "(" & String.Join(", ", a) & ")"
     End Function
@@ -611,7 +618,7 @@ Public Class Translator
     Public Shared Function Literal(v As Object) As String
         If v Is Nothing OrElse TypeOf v Is DBNull Then Return "NULL"
         If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
-        If TypeOf v Is DateTime Then Return "'" & CDate(v).ToString("yyyy-MM-dd HH:mm:ss.ffffff", CultureInfo.InvariantCulture) & "'"
+        If TypeOf v Is DateTime Then Return "CAST('" & CDate(v).ToString("yyyy-MM-dd HH:mm:ss.ffffff", CultureInfo.InvariantCulture) & "' AS DATETIME(6))"
         If TypeOf v Is TimeSpan Then Return "'" & CType(v, TimeSpan).ToString("c", CultureInfo.InvariantCulture) & "'"
         If TypeOf v Is Byte() Then
             Dim b As Byte() = CType(v, Byte())
