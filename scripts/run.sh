@@ -9,6 +9,7 @@ case "$name" in
   Velsaza) proj=001_Velsaza/src/Velsaza.vbproj ;;
   IxteTix) proj=002_IxteTix/src/IxteTix.vbproj ;;
   AutoUpdater) proj=004_AutoUpdater/src/AutoUpdater.vbproj ;;
+  Showcase) proj=examples/Showcase/Showcase.vbproj ;;
   *) echo "unknown program: $name" >&2; exit 2 ;;
 esac
 bash scripts/setup.sh

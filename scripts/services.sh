@@ -89,6 +89,23 @@ bash "$ROOT/scripts/setreg.sh" UPDATE_XML "http://127.0.0.1:$UPDATE_PORT/UpdateL
 # ---- FTP server ----
 
 # ---- mail (SMTP) ----
+# Debian's aiosmtpd keeps every message it receives in the maildir $MAIL_DIR (new/); the registry values
+# SMTP_SERVER/SMTP_PORT/SMTP_PASSWORD point ValreTra's DF_EMAIL at it. DB_USER/DB_PASSWORD give ValreTra's DBCONN
+# an account for the stand-in (which checks none).
+SMTP_PORT=${SMTP_PORT:-2525}
+MAIL_DIR=${MAIL_DIR:-$RUNDIR/mail}
+mkdir -p "$MAIL_DIR/new" "$MAIL_DIR/cur" "$MAIL_DIR/tmp"
+if ! (exec 3<>"/dev/tcp/127.0.0.1/$SMTP_PORT") 2>/dev/null; then
+  setsid /usr/bin/python3 -m aiosmtpd -n -l "127.0.0.1:$SMTP_PORT" -c aiosmtpd.handlers.Mailbox "$MAIL_DIR" \
+    >"$RUNDIR/smtp.log" 2>&1 </dev/null &
+  for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$SMTP_PORT") 2>/dev/null && break; sleep 0.1; done
+fi
+bash "$ROOT/scripts/setreg.sh" SMTP_SERVER 127.0.0.1
+bash "$ROOT/scripts/setreg.sh" SMTP_PORT "$SMTP_PORT"
+bash "$ROOT/scripts/setreg.sh" SMTP_PASSWORD stand-in
+bash "$ROOT/scripts/setreg.sh" DB_USER sa
+bash "$ROOT/scripts/setreg.sh" DB_PASSWORD stand-in
+export MAIL_DIR
 
 # ---- printer (CUPS PDF) ----
 # CUPS with printer-driver-cups-pdf: the default printer "PDF" writes every print job as a PDF file into $PDF_DIR

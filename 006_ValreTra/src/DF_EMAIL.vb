@@ -31,8 +31,12 @@ Public Class DF_EMAIL
                            , ByVal strBody As String _
                            , ByVal strAttach As String) As Boolean
 
-        Return fnSendMail("mw-001.cafe24.com", 25 _
-                       , "mailer@sender.example", DF.fnReturnDecrypt("ENCRYPTED_PASSWORD_PLACEHOLDER", "DECRYPT_KEY_PLACEHOLDER") _
+        ' The registry values SMTP_SERVER, SMTP_PORT and SMTP_PASSWORD (HKLM\SOFTWARE\cytalia\에듀그램) point
+        ' the default account at another mail server.
+        Dim strKey As String = "HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램"
+        Return fnSendMail(If(Microsoft.Win32.Registry.GetValue(strKey, "SMTP_SERVER", Nothing), "mw-001.cafe24.com") _
+                       , CInt(If(Microsoft.Win32.Registry.GetValue(strKey, "SMTP_PORT", Nothing), 25)) _
+                       , "mailer@sender.example", If(Microsoft.Win32.Registry.GetValue(strKey, "SMTP_PASSWORD", Nothing), DF.fnReturnDecrypt("ENCRYPTED_PASSWORD_PLACEHOLDER", "DECRYPT_KEY_PLACEHOLDER")) _
                        , strTo, strAddAddress, strFrom, strSubject, strBody, strAttach)
 
     End Function

@@ -146,6 +146,31 @@ Public Class LibraryJobs
     End Sub
 
     <Fact>
+    Public Sub MailReachesTheServer()
+        Assert.True(DF_EMAIL.fnSendMail("parent@school.co.kr", "academy@school.co.kr", "mail " & Tag, "<b>안녕하세요</b>", ""))
+        Dim folder As String = Environment.GetEnvironmentVariable("MAIL_DIR")
+        Assert.Contains(IO.Directory.GetFiles(IO.Path.Combine(folder, "new")), Function(f) IO.File.ReadAllText(f).Contains("parent@school.co.kr"))
+    End Sub
+
+    <Fact>
+    Public Sub ListIsPrintedOnTheDefaultPrinter()
+        ' The default printer is CUPS-PDF, writing into PDF_DIR (scripts/services.sh).
+        Dim folder As String = Environment.GetEnvironmentVariable("PDF_DIR")
+        Dim before As Integer = IO.Directory.GetFiles(folder).Length
+        Using lv As New ListView With {.View = View.Details}
+            lv.Columns.Add("이름", 100)
+            lv.Items.Add("홍길동")
+            Dim prn As New DF_LIST_PRINT("수강생 목록", "2024-09", "2024-09-17", False, "", lv, 30)
+            prn.sbPriceDocumnetDirect()
+        End Using
+        For i As Integer = 1 To 50
+            If IO.Directory.GetFiles(folder).Length > before Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+        Assert.True(IO.Directory.GetFiles(folder).Length > before)
+    End Sub
+
+    <Fact>
     Public Sub ChartDrawsBarsOnThePanel()
         Using pnl As New Panel With {.Size = New Drawing.Size(400, 300)}
             Dim chart As New DF_CHART(pnl)
