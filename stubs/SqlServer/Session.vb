@@ -26,18 +26,24 @@ Public Class Session
                 Dim msg As Byte() = TdsReader.ReadMessage(_stream, type, status)
                 If msg Is Nothing Then Exit Do
                 Dim w As New TdsWriter
-                If (status And &H18) <> 0 AndAlso _db IsNot Nothing Then UseDatabase(w, _loginDatabase)
-                Select Case type
-                    Case 18 : PreLogin(w)
-                    Case 16
-                        If Not Login(w, msg) Then w.Send(_stream, _packetSize) : Exit Do
-                    Case 1 : Batch(w, msg)
-                    Case 3 : Rpc(w, msg)
-                    Case 6 : w.Done(&HFD, &H20, 0, 0)
-                    Case Else
-                        w.Message(True, 50000, 16, "Unsupported TDS request " & type)
-                        w.Done(&HFD, 2, 0, 0)
-                End Select
+                Try
+                    If (status And &H18) <> 0 AndAlso _db IsNot Nothing Then UseDatabase(w, _loginDatabase)
+                    Select Case type
+                        Case 18 : PreLogin(w)
+                        Case 16
+                            If Not Login(w, msg) Then w.Send(_stream, _packetSize) : Exit Do
+                        Case 1 : Batch(w, msg)
+                        Case 3 : Rpc(w, msg)
+                        Case 6 : w.Done(&HFD, &H20, 0, 0)
+                        Case Else
+                            Throw New NotSupportedException("TDS request " & type)
+                    End Select
+                Catch ex As Exception When Not TypeOf ex Is IOException AndAlso type <> 16 AndAlso type <> 18
+                    Console.WriteLine("  error: " & ex.ToString)
+                    w = New TdsWriter
+                    w.Message(True, 50000, 16, ex.Message)
+                    w.Done(&HFD, 2, 0, 0)
+                End Try
                 w.Send(_stream, _packetSize)
             Loop
         Catch ex As IOException
