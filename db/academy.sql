@@ -334,10 +334,14 @@ CREATE TABLE IF NOT EXISTS Level (
 
 -- The member list (frmMemberInfo): one row per student and current course; 미납 when a course is owed.
 CREATE OR REPLACE VIEW VW_MEMBER_LIST_A AS
-  SELECT M.No, M.Code, M.Name, M.Nickname AS NickName, M.Level, M.Sex,
+  SELECT M.No, CAST(M.Code AS CHAR) AS Code, M.Name, IFNULL(M.Nickname, '') AS NickName, IFNULL(M.Level, '') AS Level,
+         IFNULL(M.Sex, '') AS Sex,
          CASE WHEN M.Status = '정상' AND IFNULL(S.Uncollect, 0) > 0 THEN '미납' ELSE M.Status END AS Status,
-         M.Tel, M.Mobile1, M.Mobile2, M.SchoolName, M.SchoolGrade, IFNULL(S.Subject, '') AS Subject, S.Teacher, S.Class,
-         S.PayDate, M.RegDate, S.SubjectAddInfo, E.Etc1, E.Etc2, E.Etc3
+         IFNULL(M.Tel, '') AS Tel, IFNULL(M.Mobile1, '') AS Mobile1, IFNULL(M.Mobile2, '') AS Mobile2,
+         IFNULL(M.SchoolName, '') AS SchoolName, CAST(IFNULL(NULLIF(M.SchoolGrade, ''), -1) AS SIGNED) AS SchoolGrade,
+         IFNULL(S.Subject, '') AS Subject, IFNULL(S.Teacher, '') AS Teacher, IFNULL(S.Class, '') AS Class,
+         S.PayDate, M.RegDate, IFNULL(S.SubjectAddInfo, '') AS SubjectAddInfo,
+         IFNULL(E.Etc1, '') AS Etc1, IFNULL(E.Etc2, '') AS Etc2, IFNULL(E.Etc3, '') AS Etc3
   FROM Member M
   LEFT JOIN Member_Subject S ON S.Code = M.Code AND S.Status IN ('정상', '연기')
   LEFT JOIN Member_EtcInfo E ON E.Code = M.Code//
@@ -477,7 +481,7 @@ BEGIN
   IF v_i > 0 AND v_from <> '' THEN SET v_from = SUBSTRING('가나다라마바사아자차카타파하', v_i, 1); END IF;
   IF v_j > 0 AND v_to <> '' THEN SET v_to = SUBSTRING('가나다라마바사아자차카타파하', v_j, 1);
   ELSEIF v_i > 0 AND v_from <> '' THEN SET v_to = '힣힣'; END IF;
-  SELECT DISTINCT M.Code, M.Name, IFNULL(M.BirthDay, '') AS Birth, M.BirthYear, IFNULL(M.Mobile1, '') AS Mobile1, IFNULL(M.Mobile2, '') AS Mobile2,
+  SELECT DISTINCT CAST(M.Code AS CHAR) AS Code, M.Name, IFNULL(M.BirthDay, '') AS Birth, M.BirthYear, IFNULL(M.Mobile1, '') AS Mobile1, IFNULL(M.Mobile2, '') AS Mobile2,
          IFNULL(M.Zip, '') AS Zip, IFNULL(M.Address1, '') AS Address1, IFNULL(M.Address2, '') AS Address2, M.RegDate, M.EndDate,
          M.Status, IFNULL(M.RegReason, '') AS RegReason, IFNULL(M.EndReason, '') AS EndReason, IFNULL(M.EMail, '') AS Email,
          IFNULL(M.Tel, '') AS Tel, IFNULL(M.Sex, '') AS Sex, IFNULL(M.Level, '') AS Level, IFNULL(M.SchoolName, '') AS SchoolName,
@@ -505,7 +509,7 @@ END//
 CREATE PROCEDURE IF NOT EXISTS SP_SELECT_Member_For_OverMember(p_SubjectName VARCHAR(100), p_AllTF BIT, p_LastSubjectTF BIT,
   p_EndDateStart DATETIME, p_EndDateEnd DATETIME, p_EndReason VARCHAR(200), p_Keyword VARCHAR(100))
 BEGIN
-  SELECT M.Code, M.Name, M.Sex, IFNULL(M.EndReason, '') AS EndReason, M.RegDate, M.EndDate, IFNULL(M.Tel, '') AS Tel,
+  SELECT CAST(M.Code AS CHAR) AS Code, M.Name, IFNULL(M.Sex, '') AS Sex, IFNULL(M.EndReason, '') AS EndReason, M.RegDate, M.EndDate, IFNULL(M.Tel, '') AS Tel,
          IFNULL(M.Mobile1, '') AS Mobile1, IFNULL(M.Mobile2, '') AS Mobile2, IFNULL(M.Nickname, '') AS NickName,
          IFNULL(M.Level, '') AS Level, IFNULL(M.EndMemo, '') AS EndMemo
   FROM Member M
