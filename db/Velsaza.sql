@@ -145,6 +145,14 @@ END//
 
 
 -- ==== main window, board, FTP, phone (v-main) ====
+-- The academy's FTP storage for board attachments (bytes used of the quota; 100 MB each by default).
+ALTER TABLE Academy_PayInfo ADD COLUMN IF NOT EXISTS FtpUseByte BIGINT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS FtpTotalByte BIGINT NOT NULL DEFAULT 104857600//
+CREATE PROCEDURE IF NOT EXISTS SP_SELECT_Academy_PayInfo_For_Academy(p_AdminCode VARCHAR(20))
+BEGIN
+  INSERT IGNORE INTO Academy_PayInfo(AdminCode) VALUES(p_AdminCode);
+  SELECT FtpUseByte, FtpTotalByte FROM Academy_PayInfo WHERE AdminCode = p_AdminCode;
+END//
 
 -- ==== students, payments (v-member) ====
 

@@ -196,6 +196,193 @@ END//
 
 
 -- ==== main window, board, FTP, phone (v-main) ====
+-- Schedules and the main window's memo (Schedule): the info panel lists today's rows, MemoSave adds '메모' rows.
+CREATE TABLE IF NOT EXISTS Schedule (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  sch_div VARCHAR(20) NOT NULL DEFAULT '', sch_image INT NOT NULL DEFAULT 0, sch_title VARCHAR(200) NOT NULL DEFAULT '',
+  sch_date DATETIME NULL, sch_contents TEXT NULL, sch_phone VARCHAR(20) NOT NULL DEFAULT '',
+  sch_issms BIT NOT NULL DEFAULT 0, sch_alert INT NOT NULL DEFAULT 0, id VARCHAR(50) NULL, idopen BIT NOT NULL DEFAULT 0,
+  r_enddate DATETIME NULL, r_unlimited BIT NOT NULL DEFAULT 0, r_value1 INT NOT NULL DEFAULT 0,
+  r_value2 INT NOT NULL DEFAULT 0, r_value3 INT NOT NULL DEFAULT 0, r_div VARCHAR(10) NOT NULL DEFAULT ''
+)//
+-- The phone book and the call log (caller-ID pop-up, frmCallingAdd, frmPhoneCall, frmPhoneBookList).
+CREATE TABLE IF NOT EXISTS Phonebook (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  p_Office VARCHAR(100) NOT NULL DEFAULT '', p_phone VARCHAR(20) NOT NULL DEFAULT '',
+  p_Tel VARCHAR(20) NOT NULL DEFAULT '', p_fax VARCHAR(20) NOT NULL DEFAULT ''
+)//
+CREATE TABLE IF NOT EXISTS Phonebook_List (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  p_div CHAR(1) NOT NULL DEFAULT 'R', p_phone VARCHAR(20) NOT NULL DEFAULT '', p_title VARCHAR(100) NOT NULL DEFAULT '',
+  p_code VARCHAR(20) NOT NULL DEFAULT '', p_calldate DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP,
+  p_receiver VARCHAR(50) NOT NULL DEFAULT '',
+  p_collection1 BIT NOT NULL DEFAULT 0, p_collection2 BIT NOT NULL DEFAULT 0, p_collection3 BIT NOT NULL DEFAULT 0,
+  p_collection4 BIT NOT NULL DEFAULT 0, p_collection5 BIT NOT NULL DEFAULT 0, p_collection6 BIT NOT NULL DEFAULT 0,
+  p_memo TEXT NOT NULL DEFAULT '', p_line INT NOT NULL DEFAULT 0
+)//
+-- Notes between staff (frmSendMessage, frmReadMessage); each side deletes its own copy.
+CREATE TABLE IF NOT EXISTS Board_Message (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  to_id VARCHAR(50) NOT NULL, to_nickname VARCHAR(50) NOT NULL DEFAULT '',
+  from_id VARCHAR(50) NOT NULL, from_nickname VARCHAR(50) NOT NULL DEFAULT '',
+  b_message TEXT NOT NULL, b_read BIT NOT NULL DEFAULT 0, b_readdate DATETIME NULL,
+  regdate DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP,
+  to_del BIT NOT NULL DEFAULT 0, from_del BIT NOT NULL DEFAULT 0
+)//
+-- The staff board: posts, topics, comments (frmAcademyBoard and its dialogs).
+CREATE TABLE IF NOT EXISTS Aca_Board_Article_Header (
+  ArticleHeaderIdx INT AUTO_INCREMENT PRIMARY KEY,
+  HeaderText VARCHAR(50) NOT NULL
+)//
+CREATE TABLE IF NOT EXISTS Aca_Board_Article (
+  ArticleIdx INT AUTO_INCREMENT PRIMARY KEY,
+  ArticleHeaderIdx INT NULL, ArticleTitle VARCHAR(200) NOT NULL DEFAULT '', ArticleContents TEXT NULL,
+  NotifyTF BIT NOT NULL DEFAULT 0, SecretTF BIT NOT NULL DEFAULT 0, Password VARCHAR(50) NOT NULL DEFAULT '',
+  UserID VARCHAR(50) NOT NULL DEFAULT '', UserName VARCHAR(50) NOT NULL DEFAULT '',
+  FileName VARCHAR(200) NOT NULL DEFAULT '', FileFtpName VARCHAR(100) NOT NULL DEFAULT '',
+  FileSize INT NOT NULL DEFAULT 0, FileTF BIT NOT NULL DEFAULT 0, ReadCount INT NOT NULL DEFAULT 0,
+  RegDate DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP
+)//
+CREATE TABLE IF NOT EXISTS Aca_Board_Comment (
+  CommentIdx INT AUTO_INCREMENT PRIMARY KEY,
+  ArticleIdx INT NOT NULL, UserID VARCHAR(50) NOT NULL DEFAULT '', UserName VARCHAR(50) NOT NULL DEFAULT '',
+  Comment VARCHAR(200) NOT NULL DEFAULT '', RegDate DATETIME NOT NULL DEFAULT CURRENT_TIMESTAMP
+)//
+INSERT INTO Aca_Board_Article_Header(HeaderText) SELECT '공지' FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM Aca_Board_Article_Header)//
+-- The month's posts: topic 0 and an empty writer mean all; the keyword is looked for in title and text.
+CREATE PROCEDURE IF NOT EXISTS SP_SELECT_Aca_Board_Article_List(p_ArticleHeaderIdx INT, p_StartDate DATETIME, p_EndDate DATETIME,
+  p_SearchUserID VARCHAR(50), p_UserID VARCHAR(50), p_Keyword VARCHAR(100))
+BEGIN
+  SELECT IFNULL(H.HeaderText, '') HeaderText, A.ArticleTitle, A.UserName, A.UserID, A.RegDate, A.NotifyTF Notify, A.SecretTF,
+    A.FileTF, (SELECT COUNT(*) FROM Aca_Board_Comment C WHERE C.ArticleIdx = A.ArticleIdx) CommentCount, A.ReadCount, A.ArticleIdx
+  FROM Aca_Board_Article A LEFT JOIN Aca_Board_Article_Header H ON A.ArticleHeaderIdx = H.ArticleHeaderIdx
+  WHERE A.RegDate >= p_StartDate AND A.RegDate < p_EndDate
+    AND (IFNULL(p_ArticleHeaderIdx, 0) = 0 OR A.ArticleHeaderIdx = p_ArticleHeaderIdx)
+    AND (IFNULL(p_SearchUserID, '') = '' OR A.UserID = p_SearchUserID)
+    AND (IFNULL(p_Keyword, '') = '' OR A.ArticleTitle LIKE CONCAT('%', p_Keyword, '%') OR A.ArticleContents LIKE CONCAT('%', p_Keyword, '%'))
+  ORDER BY A.NotifyTF DESC, A.ArticleIdx DESC;
+END//
+-- Deletes a post (its writer, or an administrator even with comments): >0 done, -4 has comments, 0 not allowed.
+-- The attachment's size is given back to the academy's FTP quota.
+CREATE PROCEDURE IF NOT EXISTS SP_DELETE_Aca_Board_Article(p_ArticleIdx INT, p_AdminTF BIT, p_UserID VARCHAR(50), p_AdminCode VARCHAR(20))
+BEGIN
+  DECLARE v_owner VARCHAR(50) DEFAULT NULL;
+  DECLARE v_size INT DEFAULT 0;
+  SELECT UserID, FileSize INTO v_owner, v_size FROM Aca_Board_Article WHERE ArticleIdx = p_ArticleIdx;
+  IF v_owner IS NULL OR (IFNULL(p_AdminTF, 0) = 0 AND v_owner <> p_UserID) THEN
+    SELECT 0;
+  ELSEIF IFNULL(p_AdminTF, 0) = 0 AND EXISTS (SELECT 1 FROM Aca_Board_Comment WHERE ArticleIdx = p_ArticleIdx) THEN
+    SELECT -4;
+  ELSE
+    DELETE FROM Aca_Board_Comment WHERE ArticleIdx = p_ArticleIdx;
+    DELETE FROM Aca_Board_Article WHERE ArticleIdx = p_ArticleIdx;
+    UPDATE Velsaza.Academy_PayInfo SET FtpUseByte = GREATEST(FtpUseByte - v_size, 0) WHERE AdminCode = p_AdminCode;
+    SELECT p_ArticleIdx;
+  END IF;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_SELECT_Aca_Board_Article_Header()
+BEGIN
+  SELECT HeaderText, ArticleHeaderIdx FROM Aca_Board_Article_Header ORDER BY ArticleHeaderIdx;
+END//
+-- Adds (index 0) or renames a topic; gives its index.
+CREATE PROCEDURE IF NOT EXISTS SP_INSERT_Aca_Board_Article_Header(p_ArticleHeaderIdx INT, p_HeaderText VARCHAR(50))
+BEGIN
+  IF IFNULL(p_ArticleHeaderIdx, 0) = 0 THEN
+    INSERT INTO Aca_Board_Article_Header(HeaderText) VALUES(p_HeaderText);
+    SELECT LAST_INSERT_ID();
+  ELSE
+    UPDATE Aca_Board_Article_Header SET HeaderText = p_HeaderText WHERE ArticleHeaderIdx = p_ArticleHeaderIdx;
+    SELECT p_ArticleHeaderIdx;
+  END IF;
+END//
+-- Removes a topic; its posts stay, without a topic.
+CREATE PROCEDURE IF NOT EXISTS SP_DELETE_Aca_Board_Article_Header(p_ArticleHeaderIdx INT)
+BEGIN
+  UPDATE Aca_Board_Article SET ArticleHeaderIdx = NULL WHERE ArticleHeaderIdx = p_ArticleHeaderIdx;
+  DELETE FROM Aca_Board_Article_Header WHERE ArticleHeaderIdx = p_ArticleHeaderIdx;
+  SELECT ROW_COUNT();
+END//
+-- The year's posts that hold an attachment (attachment storage dialog).
+CREATE PROCEDURE IF NOT EXISTS SP_SELECT_Aca_Board_Article_List_For_File(p_StartDate DATETIME, p_EndDate DATETIME, p_UserID VARCHAR(50))
+BEGIN
+  SELECT IFNULL(H.HeaderText, '') HeaderText, A.ArticleTitle, A.UserName, A.UserID, A.RegDate, A.NotifyTF Notify, A.SecretTF,
+    A.FileTF, (SELECT COUNT(*) FROM Aca_Board_Comment C WHERE C.ArticleIdx = A.ArticleIdx) CommentCount, A.ReadCount, A.ArticleIdx,
+    A.FileName, A.FileSize
+  FROM Aca_Board_Article A LEFT JOIN Aca_Board_Article_Header H ON A.ArticleHeaderIdx = H.ArticleHeaderIdx
+  WHERE A.FileTF = 1 AND A.RegDate >= p_StartDate AND A.RegDate < p_EndDate
+  ORDER BY A.ArticleIdx DESC;
+END//
+-- Records (or clears) a post's attachment against the academy's FTP quota: the index, or -55 when it does not fit.
+CREATE PROCEDURE IF NOT EXISTS SP_UPDATE_Aca_Board_Article_Attach(p_ArticleIdx INT, p_FileName VARCHAR(200), p_FileFtpName VARCHAR(100),
+  p_FileTF BIT, p_FileSize INT, p_AdminCode VARCHAR(20))
+BEGIN
+  DECLARE v_old INT DEFAULT 0;
+  DECLARE v_use BIGINT DEFAULT 0;
+  DECLARE v_total BIGINT DEFAULT 0;
+  INSERT IGNORE INTO Velsaza.Academy_PayInfo(AdminCode) VALUES(p_AdminCode);
+  SELECT FileSize INTO v_old FROM Aca_Board_Article WHERE ArticleIdx = p_ArticleIdx;
+  SELECT FtpUseByte, FtpTotalByte INTO v_use, v_total FROM Velsaza.Academy_PayInfo WHERE AdminCode = p_AdminCode;
+  IF v_use - IFNULL(v_old, 0) + IFNULL(p_FileSize, 0) > v_total THEN
+    SELECT -55;
+  ELSE
+    UPDATE Aca_Board_Article SET FileName = IFNULL(p_FileName, ''), FileFtpName = IFNULL(p_FileFtpName, ''),
+      FileTF = IFNULL(p_FileTF, 0), FileSize = IFNULL(p_FileSize, 0) WHERE ArticleIdx = p_ArticleIdx;
+    UPDATE Velsaza.Academy_PayInfo SET FtpUseByte = GREATEST(FtpUseByte - IFNULL(v_old, 0) + IFNULL(p_FileSize, 0), 0)
+      WHERE AdminCode = p_AdminCode;
+    SELECT p_ArticleIdx;
+  END IF;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_SELECT_Aca_Board_Article_One(p_ArticleIdx INT)
+BEGIN
+  SELECT ArticleTitle, UserName, UserID UserId, ArticleContents, NotifyTF, SecretTF, FileName, FileFtpName, FileSize, ArticleHeaderIdx
+  FROM Aca_Board_Article WHERE ArticleIdx = p_ArticleIdx;
+END//
+-- Writes a post (index 0) or saves its writer's edit; gives the post's index (0 when the edit is not the writer's).
+CREATE PROCEDURE IF NOT EXISTS SP_INSERT_Aca_Board_Article(p_ArticleIdx INT, p_ArticleTitle VARCHAR(200), p_ArticleContents TEXT,
+  p_NotifyTF BIT, p_SecretTF BIT, p_Password VARCHAR(50), p_UserID VARCHAR(50), p_UserName VARCHAR(50), p_ArticleHeaderIdx INT)
+BEGIN
+  IF IFNULL(p_ArticleIdx, 0) = 0 THEN
+    INSERT INTO Aca_Board_Article(ArticleHeaderIdx, ArticleTitle, ArticleContents, NotifyTF, SecretTF, Password, UserID, UserName)
+    VALUES(p_ArticleHeaderIdx, p_ArticleTitle, p_ArticleContents, IFNULL(p_NotifyTF, 0), IFNULL(p_SecretTF, 0), IFNULL(p_Password, ''),
+      p_UserID, p_UserName);
+    SELECT LAST_INSERT_ID();
+  ELSE
+    UPDATE Aca_Board_Article SET ArticleHeaderIdx = p_ArticleHeaderIdx, ArticleTitle = p_ArticleTitle, ArticleContents = p_ArticleContents,
+      NotifyTF = IFNULL(p_NotifyTF, 0), SecretTF = IFNULL(p_SecretTF, 0), Password = IFNULL(p_Password, '')
+    WHERE ArticleIdx = p_ArticleIdx AND UserID = p_UserID;
+    SELECT IF(ROW_COUNT() > 0 OR EXISTS (SELECT 1 FROM Aca_Board_Article WHERE ArticleIdx = p_ArticleIdx AND UserID = p_UserID), p_ArticleIdx, 0);
+  END IF;
+END//
+-- The board's writer list: the academy's administrator, then its staff (id, name).
+CREATE PROCEDURE IF NOT EXISTS SP_SELECT_User_ForCombo(p_AdminCode VARCHAR(20))
+BEGIN
+  SELECT A.ID, IFNULL(M.name, A.ID) FROM Velsaza.Academy A LEFT JOIN Velsaza.Admin M ON A.ID = M.id WHERE A.AdminCode = p_AdminCode;
+  SELECT id, name FROM Users ORDER BY name;
+END//
+-- Textbook groups (frmBookManagerGroup): all, or one by index.
+CREATE TABLE IF NOT EXISTS Book_Group (
+  BookGroupIdx INT AUTO_INCREMENT PRIMARY KEY,
+  BookGroup VARCHAR(100) NOT NULL
+)//
+CREATE PROCEDURE IF NOT EXISTS SP_SELECT_Book_Group(p_Idx INT)
+BEGIN
+  SELECT BookGroup, BookGroupIdx FROM Book_Group WHERE IFNULL(p_Idx, 0) = 0 OR BookGroupIdx = p_Idx ORDER BY BookGroup;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_INSERT_Book_Group(p_Idx INT, p_BookGroup VARCHAR(100))
+BEGIN
+  IF IFNULL(p_Idx, 0) = 0 THEN
+    INSERT INTO Book_Group(BookGroup) VALUES(p_BookGroup);
+    SELECT LAST_INSERT_ID();
+  ELSE
+    UPDATE Book_Group SET BookGroup = p_BookGroup WHERE BookGroupIdx = p_Idx;
+    SELECT p_Idx;
+  END IF;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_DELETE_Book_Group(p_idx INT)
+BEGIN
+  DELETE FROM Book_Group WHERE BookGroupIdx = p_idx;
+  SELECT ROW_COUNT();
+END//
 
 -- ==== students, payments (v-member) ====
 -- Columns the student and payment screens read and write on the core tables.

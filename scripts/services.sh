@@ -85,6 +85,16 @@ if [ -f "$ROOT/scripts/setreg.sh" ]; then bash "$ROOT/scripts/setreg.sh" UPDATE_
 # ---- CID manager stand-in ----
 
 # ---- FTP server ----
+# Debian's pyftpdlib (stubs/FtpServer/ftp_server.py, any login) serves $FTP_DIR on 127.0.0.1:$FTP_PORT for the board's
+# attachments and the photo uploads; the registry value FTP_SERVER points the programs' FtpConnection at it.
+FTP_PORT=${FTP_PORT:-2121}
+FTP_DIR=${FTP_DIR:-$RUNDIR/ftp}
+mkdir -p "$FTP_DIR"
+if ! (exec 3<>"/dev/tcp/127.0.0.1/$FTP_PORT") 2>/dev/null; then
+  setsid /usr/bin/python3 "$ROOT/stubs/FtpServer/ftp_server.py" "$FTP_PORT" "$FTP_DIR" >"$RUNDIR/ftp-server.log" 2>&1 </dev/null &
+  for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$FTP_PORT") 2>/dev/null && break; sleep 0.1; done
+fi
+bash "$ROOT/scripts/setreg.sh" FTP_SERVER "127.0.0.1:$FTP_PORT"
 
 # ---- mail (SMTP) ----
 

@@ -14,6 +14,13 @@ Module DBCONN
     Public dbconnFingerDBServer As String = ".\data\FingerDB.mdb"
 
     Public Function ConnectionString() As String
-        Return "User ID=" & NControlLibrary.NPASS.ReturnDecrypt(dbconnID, strHwan) & "; Password=" & NControlLibrary.NPASS.ReturnDecrypt(dbconnPWD, strHwan) & "; Initial Catalog=" & dbconnName & "; Data Source=" & dbconnServer
+        ' The builder quotes each value, so a decrypted credential holding ';' or quotes still gives a
+        ' string SqlConnection accepts (as 002's DBCONN).
+        Dim builder As New SqlClient.SqlConnectionStringBuilder
+        builder.UserID = NControlLibrary.NPASS.ReturnDecrypt(dbconnID, strHwan)
+        builder.Password = NControlLibrary.NPASS.ReturnDecrypt(dbconnPWD, strHwan)
+        builder.InitialCatalog = dbconnName
+        builder.DataSource = dbconnServer
+        Return builder.ConnectionString
     End Function
 End Module
