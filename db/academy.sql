@@ -196,6 +196,22 @@ END//
 
 
 -- ==== main window, board, FTP, phone (v-main) ====
+-- COMMONFUNCTION's subject and teacher lists: all subjects (administrator) or the user's permitted ones, with their group.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_SUBJECT_LIST_A()
+BEGIN
+  SELECT Subject, IFNULL(s_group, '') g_Name FROM Subject ORDER BY Subject;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_SUBJECT_LIST_B(p_UserID VARCHAR(50))
+BEGIN
+  SELECT S.Subject, IFNULL(S.s_group, '') g_Name FROM Subject S
+  WHERE EXISTS (SELECT 1 FROM Users U WHERE U.id = p_UserID AND U.AllSubjectTF = 1)
+     OR EXISTS (SELECT 1 FROM Users_SubjectPermission P WHERE P.UserID = p_UserID AND P.SubjectPermissionCode = S.No)
+  ORDER BY S.Subject;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_TEACHER_LIST()
+BEGIN
+  SELECT name FROM Teacher ORDER BY name;
+END//
 -- Schedules and the main window's memo (Schedule): the info panel lists today's rows, MemoSave adds '메모' rows.
 CREATE TABLE IF NOT EXISTS Schedule (
   no INT AUTO_INCREMENT PRIMARY KEY,

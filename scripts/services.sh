@@ -74,7 +74,8 @@ UPDATE_PORT=${UPDATE_PORT:-8731}
 UPDATE_DIR=${UPDATE_DIR:-$RUNDIR/update}
 mkdir -p "$UPDATE_DIR/files"
 [ -f "$UPDATE_DIR/UpdateList.xml" ] ||
-  sed "s#127.0.0.1:8731/#127.0.0.1:$UPDATE_PORT/#" "$ROOT/stubs/UpdateServer/UpdateList.xml" >"$UPDATE_DIR/UpdateList.xml"
+  sed -e "s#127.0.0.1:8731/#127.0.0.1:$UPDATE_PORT/#" -e "s#<SetPort>11433<#<SetPort>$SQL_PORT<#" \
+    "$ROOT/stubs/UpdateServer/UpdateList.xml" >"$UPDATE_DIR/UpdateList.xml"
 if ! (exec 3<>"/dev/tcp/127.0.0.1/$UPDATE_PORT") 2>/dev/null; then
   setsid /usr/bin/python3 -m http.server "$UPDATE_PORT" --bind 127.0.0.1 --directory "$UPDATE_DIR" \
     >"$RUNDIR/update-server.log" 2>&1 </dev/null &

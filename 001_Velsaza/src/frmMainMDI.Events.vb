@@ -151,22 +151,11 @@ Partial Public Class frmMainMDI
                 End If
             End Using
 
-            '영수증 로고, 직인
-            cmd.CommandType = CommandType.StoredProcedure
-            cmd.CommandText = "Velsaza..SP_GET_PRINT_RECEIPT"
-            Using dr As SqlDataReader = cmd.ExecuteReader
-                If dr.Read Then
-                    Dim logo As String = Application.StartupPath & "\data\ReceiptLogo.jpg"
-                    Dim dojang As String = Application.StartupPath & "\data\ReceiptDojang.jpg"
-                    If CBool(dr("PrintOrNotLogo")) AndAlso IO.File.Exists(logo) Then PRINT_RECEIPT_LOGO_IMAGE = Image.FromFile(logo)
-                    If CBool(dr("PrintOrNotDojang")) AndAlso IO.File.Exists(dojang) Then PRINT_RECEIPT_DOJANG_IMAGE = Image.FromFile(dojang)
-                End If
-            End Using
-
             'SMS 설정 (SMS(0)은 비어 있는 사용 안 함 항목)
             SMS(0).SMSSendDiv = "" : SMS(0).SMSUserOrNot = True
             SMS_USER(0).SMSSendDiv = "" : SMS_USER(0).SMSUserOrNot = True
             cmd.Parameters.Clear()
+            cmd.CommandType = CommandType.StoredProcedure
             cmd.CommandText = "SP_GET_SMSCFG"
             Dim i As Short = 1
             Using dr As SqlDataReader = cmd.ExecuteReader
@@ -215,6 +204,28 @@ Partial Public Class frmMainMDI
                     i += 1S
                 End While
             End Using
+        Catch ex As Exception
+            ErrorReports(Me.Text & ":LoadAcademyConfig", ex.Message, ex.StackTrace)
+        Finally
+            conn.Close()
+        End Try
+
+        Try
+            conn.Open()
+            cmd.Parameters.Clear()
+            cmd.Parameters.Add("@AdminCode", SqlDbType.VarChar).Value = ACADEMY_CODE
+            '영수증 로고, 직인
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.CommandText = "Velsaza..SP_GET_PRINT_RECEIPT"
+            Using dr As SqlDataReader = cmd.ExecuteReader
+                If dr.Read Then
+                    Dim logo As String = Application.StartupPath & "\data\ReceiptLogo.jpg"
+                    Dim dojang As String = Application.StartupPath & "\data\ReceiptDojang.jpg"
+                    If CBool(dr("PrintOrNotLogo")) AndAlso IO.File.Exists(logo) Then PRINT_RECEIPT_LOGO_IMAGE = Image.FromFile(logo)
+                    If CBool(dr("PrintOrNotDojang")) AndAlso IO.File.Exists(dojang) Then PRINT_RECEIPT_DOJANG_IMAGE = Image.FromFile(dojang)
+                End If
+            End Using
+
         Catch ex As Exception
             ErrorReports(Me.Text & ":LoadAcademyConfig", ex.Message, ex.StackTrace)
         Finally
