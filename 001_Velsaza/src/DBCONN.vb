@@ -14,8 +14,8 @@ Module DBCONN
     Public dbconnFingerDBServer As String = ".\data\FingerDB.mdb"
 
     Public Function ConnectionString() As String
-        ' The builder quotes each value, so a decrypted credential holding ';' or quotes still gives a
-        ' string SqlConnection accepts (as 002's DBCONN).
+        ' The builder quotes each value, so a credential holding ';', quotes or control characters
+        ' still gives a string SqlConnection accepts.
         Dim builder As New SqlClient.SqlConnectionStringBuilder
         builder.UserID = NControlLibrary.NPASS.ReturnDecrypt(dbconnID, strHwan)
         builder.Password = NControlLibrary.NPASS.ReturnDecrypt(dbconnPWD, strHwan)
