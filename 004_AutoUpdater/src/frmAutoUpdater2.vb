@@ -260,7 +260,7 @@ Public Class frmAutoUpdater2
     Private Sub EndUpdateProcess()
         Try
             If DBCONN.LAST_PROCESS.Length > 0 Then
-                System.Diagnostics.Process.Start(Application.StartupPath & "\" & DBCONN.LAST_PROCESS, "-A")
+                System.Diagnostics.Process.Start(IO.Path.Combine(Application.StartupPath, DBCONN.LAST_PROCESS), "-A")
             End If
         Catch ex As Exception
             MsgBox(DBCONN.PROJECT_NAME & " 실행을 할 수 없습니다." & vbCrLf & "확인 후 다시 시작하여 주세요.", MsgBoxStyle.Exclamation)
