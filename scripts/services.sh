@@ -89,5 +89,36 @@ bash "$ROOT/scripts/setreg.sh" UPDATE_XML "http://127.0.0.1:$UPDATE_PORT/UpdateL
 # ---- FTP server ----
 
 # ---- mail (SMTP) ----
+# Debian's aiosmtpd keeps every message it receives in the maildir $MAIL_DIR (new/); the registry values
+# SMTP_SERVER/SMTP_PORT/SMTP_PASSWORD point ValreTra's DF_EMAIL at it. DB_USER/DB_PASSWORD give ValreTra's DBCONN
+# an account for the stand-in (which checks none).
+SMTP_PORT=${SMTP_PORT:-2525}
+MAIL_DIR=${MAIL_DIR:-$RUNDIR/mail}
+mkdir -p "$MAIL_DIR/new" "$MAIL_DIR/cur" "$MAIL_DIR/tmp"
+if ! (exec 3<>"/dev/tcp/127.0.0.1/$SMTP_PORT") 2>/dev/null; then
+  setsid /usr/bin/python3 -m aiosmtpd -n -l "127.0.0.1:$SMTP_PORT" -c aiosmtpd.handlers.Mailbox "$MAIL_DIR" \
+    >"$RUNDIR/smtp.log" 2>&1 </dev/null &
+  for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$SMTP_PORT") 2>/dev/null && break; sleep 0.1; done
+fi
+bash "$ROOT/scripts/setreg.sh" SMTP_SERVER 127.0.0.1
+bash "$ROOT/scripts/setreg.sh" SMTP_PORT "$SMTP_PORT"
+bash "$ROOT/scripts/setreg.sh" SMTP_PASSWORD stand-in
+bash "$ROOT/scripts/setreg.sh" DB_USER sa
+bash "$ROOT/scripts/setreg.sh" DB_PASSWORD stand-in
+export MAIL_DIR
 
 # ---- printer (CUPS PDF) ----
+# CUPS with printer-driver-cups-pdf: the default printer "PDF" writes every print job as a PDF file into $PDF_DIR
+# (cups-pdf's Out directory); Mono's printing finds it through libcups.
+PDF_DIR=${PDF_DIR:-$RUNDIR/pdf}
+mkdir -p "$PDF_DIR" && chmod 1777 "$PDF_DIR"
+if [ -w /etc/cups/cups-pdf.conf ] && ! grep -qx "Out $PDF_DIR" /etc/cups/cups-pdf.conf; then
+  sed -i -e "s#^Out .*#Out $PDF_DIR#" -e "s#^\#*AnonDirName .*#AnonDirName $PDF_DIR#" /etc/cups/cups-pdf.conf
+fi
+if ! lpstat -r 2>/dev/null | grep -q "is running"; then
+  "$(_sbin cupsd)" >/dev/null 2>&1 || true
+  for _ in $(seq 50); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.1; done
+fi
+lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null || true
+[ "$(lpstat -d 2>/dev/null | sed "s/.*: //")" = PDF ] || lpadmin -d PDF 2>/dev/null || true
+export PDF_DIR
