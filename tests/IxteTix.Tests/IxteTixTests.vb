@@ -1,0 +1,161 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports System.Reflection
+Imports IxteTix
+
+' IxteTix's jobs through its own code, against the demo academy (DemoAcademy) that scripts/services.sh loads
+' and serves through the SQL Server stand-in. Each test adds its own students (codes 2901-2903) and removes
+' them, their attendance rows and their queued SMS afterwards. IxteTix's modules are Friend: they are reached
+' by reflection, as the program's own forms reach them.
+Public Class IxteTixTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Kiosk As [Assembly] = GetType(frmAttendCheck2).Assembly
+    Private Const Keyboard As Integer = 1 ' VARS.HOWTO_KEYBOARD: a number typed at the kiosk
+    Private ReadOnly FingerDir As String = Path.Combine(Path.GetTempPath(), "IxteTix.Tests." & Guid.NewGuid().ToString("N"))
+
+    Private Shared Function Field(ByVal moduleName As String, ByVal name As String) As FieldInfo
+        Return Kiosk.GetType("IxteTix." & moduleName).GetField(name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static)
+    End Function
+
+    Private Shared Function Invoke(ByVal moduleName As String, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return Kiosk.GetType("IxteTix." & moduleName).GetMethod(name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static).Invoke(Nothing, args)
+    End Function
+
+    Private Shared Sub Run(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object)
+        target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
+    End Sub
+
+    Private Shared Function Sql(ByVal text As String) As Object
+        Using cn As New SqlConnection(CStr(Invoke("DBCONN", "ConnectionString")))
+            cn.Open()
+            Return New SqlCommand(text, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    Public Sub New()
+        Field("VARS", "ACADEMY_CODE").SetValue(Nothing, "DemoAcademy")
+        Field("DBCONN", "dbconnName").SetValue(Nothing, "DemoAcademy")
+        Field("VARS", "LOGIN_USER_ID").SetValue(Nothing, "teacher1")
+        Field("VARS", "KeyType").SetValue(Nothing, 0S)
+        Field("VARS", "HomeTime").SetValue(Nothing, 30S)
+        ' What Sub Main reads from the registry before the login, with its defaults.
+        For Each setting As String() In {New String() {"SkinsTitleColor", "black"}, New String() {"SkinsNameColor", "black"},
+                                          New String() {"SkinsTitleFont", "돋움"}, New String() {"SkinsNameFont", "돋움"},
+                                          New String() {"SkinsName", "스마트출결 기본스킨"}, New String() {"SkinsFile", "esk_default.jpg"},
+                                          New String() {"AttendText", "안녕!"}, New String() {"HomeText", "안녕히!"}}
+            Field("VARS", setting(0)).SetValue(Nothing, setting(1))
+        Next
+        Dispose()
+        Sql("INSERT INTO Member(Code, Name, Status, Jumin, Mobile1, Mobile2) VALUES " &
+            "(2901, '시험학생', '정상', '000101-3990001', '010-8888-0001', '010-9999-0001'), " &
+            "(2902, '지문학생', '정상', '000102-4990002', '010-8888-0002', '010-9999-0002')")
+        ' The SMS templates, as the login loads them.
+        Run(New frmLogin, "UpdateLog")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Sql("DELETE FROM Attend WHERE Code IN (2901, 2902); DELETE FROM FingerPrints WHERE IdentityNO IN " &
+            "(SELECT No FROM Member WHERE Code IN (2901, 2902)); DELETE FROM Member WHERE Code IN (2901, 2902); " &
+            "DELETE FROM Emma..em_tran WHERE tran_etc4 IN ('2901', '2902')")
+        If Directory.Exists(FingerDir) Then Directory.Delete(FingerDir, True)
+    End Sub
+
+    <Fact>
+    Public Sub TypedNumberRecordsArrivalAndQueuesParentSms()
+        Dim screen As New frmAttendCheck2
+        screen.CheckNumber("3990001", Keyboard)
+        Assert.Equal("출석", Sql("SELECT AttendResult FROM Attend WHERE Code=2901 AND AttendDiv=0"))
+        Dim sms As String = CStr(Sql("SELECT tran_msg FROM Emma..em_tran WHERE tran_etc4='2901' AND tran_phone='010-9999-0001'"))
+        Assert.StartsWith("시험학생 학생이 ", sms)
+        Assert.EndsWith("에 등원하였습니다.", sms)
+    End Sub
+
+    <Fact>
+    Public Sub NumberMatchingNoOneIsRefused()
+        Dim before As Integer = CInt(Sql("SELECT COUNT(*) FROM Attend"))
+        Dim screen As New frmAttendCheck2
+        screen.CheckNumber("3990999", Keyboard)
+        Assert.Equal(before, CInt(Sql("SELECT COUNT(*) FROM Attend")))
+    End Sub
+
+    <Fact>
+    Public Sub CheckAfterHomeTimeIsLeavingAndARepeatIsNotRecorded()
+        Sql("INSERT INTO Attend(Code, Attend, AttendDiv, AttendResult) VALUES(2901, DATEADD(minute, -40, GETDATE()), 0, '출석')")
+        Dim screen As New frmAttendCheck2
+        screen.CheckNumber("3990001", Keyboard)
+        screen.CheckNumber("3990001", Keyboard)
+        Assert.Equal("귀가", Sql("SELECT AttendResult FROM Attend WHERE Code=2901 AND AttendDiv=1"))
+        Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM Attend WHERE Code=2901")))
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Emma..em_tran WHERE tran_etc4='2901' AND tran_etc3='귀가'")))
+    End Sub
+
+    <Fact>
+    Public Sub FingerprintRecordsArrival()
+        ' The finger: a grey pattern saved as an image; registering it stores the scanner's template.
+        Directory.CreateDirectory(FingerDir)
+        Environment.SetEnvironmentVariable("FINGER_SCAN_DIR", FingerDir)
+        Dim finger As New Bitmap(64, 80)
+        For y As Integer = 0 To 79
+            For x As Integer = 0 To 63
+                Dim g As Integer = ((x * 7) Xor (y * 13)) And 255
+                finger.SetPixel(x, y, Color.FromArgb(g, g, g))
+            Next
+        Next
+        finger.Save(Path.Combine(FingerDir, "a.png"))
+        Dim manager As New Suprema.UFScannerManager(Nothing)
+        manager.Init()
+        Dim template(384) As Byte, size As Integer, quality As Integer
+        manager.Scanners(0).CaptureSingleImage()
+        manager.Scanners(0).Extract(template, size, quality)
+        Using cn As New SqlConnection(CStr(Invoke("DBCONN", "ConnectionString")))
+            cn.Open()
+            Dim cmd As New SqlCommand("INSERT INTO FingerPrints(IdentityNO, MemberDiv, FingerImage1, FingerImage2) " &
+                                      "SELECT No, 'M', @T, @T FROM Member WHERE Code=2902", cn)
+            cmd.Parameters.Add("@T", SqlDbType.VarBinary).Value = template
+            cmd.ExecuteNonQuery()
+        End Using
+
+        finger.Save(Path.Combine(FingerDir, "b.png"))
+        Dim screen As New frmAttendCheck2
+        Run(screen, "InitFinger")
+        Run(screen, "tmrFinger_Tick", screen, EventArgs.Empty)
+        Assert.Equal("출석", Sql("SELECT AttendResult FROM Attend WHERE Code=2902 AND AttendDiv=0"))
+    End Sub
+
+    <Fact>
+    Public Sub ConfigLoadsTheSettingsAndSavesThem()
+        Field("VARS", "KeyType").SetValue(Nothing, 2S)
+        Field("VARS", "HomeTime").SetValue(Nothing, 60S)
+        Dim config As New frmConfig
+        config.Show()
+        Dim keyType As ComboBox = CType(config.Controls.Find("cboKeyType", True)(0), ComboBox)
+        Assert.Equal(2, keyType.SelectedIndex)
+        Assert.Equal(3, CType(config.Controls.Find("cboHomeTime", True)(0), ComboBox).SelectedIndex)
+        keyType.SelectedIndex = 4
+        CType(config.Controls.Find("btnOK", True)(0), Button).PerformClick()
+        Assert.Equal(4S, Field("VARS", "KeyType").GetValue(Nothing))
+        Assert.Equal("4", CType(Field("DBCONN", "rk").GetValue(Nothing), Microsoft.Win32.RegistryKey).GetValue("KeyType").ToString)
+        config.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ArrivalPopupFadesAndClosesByItself()
+        Dim alert As New frmMemberAlert
+        alert.Show()
+        Dim until As DateTime = Now.AddSeconds(10)
+        While Not alert.IsDisposed AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Assert.True(alert.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub Sol2LunGivesALunarDateCDateReads()
+        ' 2024-02-10 was the lunar new year; AutoSendSms_User_Birthday passes the result through CDate.
+        Dim lunar As String = CStr(Invoke("COMMONFUNCTION", "sol2lun", 2024, 2, 10))
+        Assert.Equal(#1/1/2024#, CDate(lunar))
+    End Sub
+
+End Class
