@@ -23,11 +23,15 @@ Public Class LibraryJobs
 
     ' Runs a job that opens a modal form of type F; the form is read and closed once it is shown.
     Private Shared Function WhileShown(Of F As Form)(ByVal job As Action, ByVal read As Func(Of F, String)) As String
+        Return WhileShown(Of F)(job, read, Function(frm) True)
+    End Function
+
+    Private Shared Function WhileShown(Of F As Form)(ByVal job As Action, ByVal read As Func(Of F, String), ByVal match As Func(Of Form, Boolean)) As String
         Dim result As String = Nothing
         Dim tmr As New Timer With {.Interval = 200}
         AddHandler tmr.Tick, Sub()
                                  For Each frm As Form In Application.OpenForms
-                                     If TypeOf frm Is F Then
+                                     If TypeOf frm Is F AndAlso match(frm) Then
                                          tmr.Stop()
                                          result = read(CType(frm, F))
                                          frm.Close()
@@ -168,6 +172,57 @@ Public Class LibraryJobs
             Threading.Thread.Sleep(200)
         Next
         Assert.True(IO.Directory.GetFiles(folder).Length > before)
+    End Sub
+
+    <Fact>
+    Public Sub MobileCheckSendsTheCodeBySms()
+        Dim phone As String = "010-9" & Tag.Substring(0, 3) & "-" & Tag.Substring(3, 4)
+        Dim conn As New SqlConnection("Data Source=" & Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램", "DB_SERVER", "") & ";User ID=sa;Password=test")
+        Using frm As New frmMobileAuth(conn, "LibTest")
+            frm.Show()
+            Find(Of NControlPhoneValue)(frm, "txtPhone").Text = phone
+            Dim shown As String = WhileShown(Of Form)(Sub() Find(Of Button)(frm, "btnAuthSend").PerformClick(), Function(f) f.Text, Function(f) f IsNot frm)
+            Assert.Equal("LibTest", shown)
+        End Using
+        Assert.Contains("인증번호", CStr(Sql("Emma", "SELECT tran_msg FROM em_tran WHERE tran_phone = '" & phone & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub KeyboardComposesHangul()
+        Using host As New Form
+            Dim kb As New NControlKeyboard
+            Dim tb As New TextBox
+            host.Controls.Add(kb)
+            host.Controls.Add(tb)
+            host.Show()
+            kb.fnSetTextBox = tb
+            kb.fnSetKeyTypeHangleTF = True
+            Dim click As Reflection.MethodInfo = kb.GetType().GetMethod("lblKey1_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            For Each jamo As String In {"ㅎ", "ㅏ", "ㄴ"}
+                Dim key As Label = AllLabels(kb).First(Function(l) TypeOf l.Tag Is CodeItems AndAlso CType(l.Tag, CodeItems).ToString = jamo)
+                click.Invoke(kb, {key, EventArgs.Empty})
+            Next
+            Assert.Equal("한", tb.Text)
+        End Using
+    End Sub
+
+    Private Shared Iterator Function AllLabels(ByVal root As Control) As IEnumerable(Of Label)
+        For Each c As Control In root.Controls
+            If TypeOf c Is Label Then Yield CType(c, Label)
+            For Each l As Label In AllLabels(c)
+                Yield l
+            Next
+        Next
+    End Function
+
+    <Fact>
+    Public Sub MapViewOpensTheRoadViewPage()
+        InternetExplorer.Application.LastAddress = ""
+        Using frm As New frmViewMap("서울 동작구 사당동", "1번지")
+            frm.Show()
+            frm.GetType().GetMethod("btnViewDoad_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+        End Using
+        Assert.Contains("DaumMap.asp?ViewDiv=R&Address=서울 동작구 사당동1번지", InternetExplorer.Application.LastAddress)
     End Sub
 
     <Fact>
