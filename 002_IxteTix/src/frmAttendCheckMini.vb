@@ -33,6 +33,7 @@ Public Class frmAttendCheckMini
         lblInputHelp.Location = New Point(196, 12)
         lblInputHelp.Width = 220
         lblInputHelp.TextAlign = ContentAlignment.MiddleLeft
+        lblInputHelp.Font = New Font(lblInputHelp.Font.FontFamily, 9)
     End Sub
 
     ''' <summary>No skin in mini mode.</summary>
@@ -61,7 +62,10 @@ Public Class frmAttendCheckMini
         alert.lblMemberName.Text = info.Name
         alert.picStatus.ImageIndex = -1
         alert.picStatus.Text = info.Result
-        If IsAlertWindowStatus Then alert.picStatus.Text &= IIf(info.Uncollect, "/미납", "/정상")
+        If IsAlertWindowStatus Then
+            alert.lblMemberName.Font = New Font(alert.lblMemberName.Font.FontFamily, 9, FontStyle.Bold)
+            alert.lblMemberName.Text = info.Name & IIf(info.Uncollect, "(미납)", "(정상)")
+        End If
         If SkinsViewPhoto Then alert.picMemberPhoto.Image = ReturnMemberPhoto(info.Code)
         alert.picViewAttend.Visible = info.AttendDiv = 0
         alert.picViewHome.Visible = info.AttendDiv = 1

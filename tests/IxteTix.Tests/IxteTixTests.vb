@@ -46,6 +46,8 @@ Public Class IxteTixTests
                                           New String() {"AttendText", "안녕!"}, New String() {"HomeText", "안녕히!"}}
             Field("VARS", setting(0)).SetValue(Nothing, setting(1))
         Next
+        ' What the login reads: the CID manager on this machine.
+        Field("MAIN", "SERVER_IP").SetValue(Nothing, "127.0.0.1")
         Dispose()
         Sql("INSERT INTO Member(Code, Name, Status, Jumin, Mobile1, Mobile2) VALUES " &
             "(2901, '시험학생', '정상', '000101-3990001', '010-8888-0001', '010-9999-0001'), " &
