@@ -55,4 +55,6 @@ END//
 
 -- ==== settings, staff (v-rest) ====
 
+-- ==== main menu screens: SMS, mail, phone book, accounting, attendance, statistics, tools, help (v-menu-a) ====
+
 DELIMITER ;

@@ -286,4 +286,6 @@ BEGIN
   END IF;
 END//
 
+-- ==== main menu screens: SMS, mail, phone book, accounting, attendance, statistics, tools, help (v-menu-a) ====
+
 DELIMITER ;

@@ -891,4 +891,13 @@ BEGIN
   DEALLOCATE PREPARE s;
 END//
 
+-- ==== main menu screens: SMS, mail, phone book, accounting, attendance, statistics, tools, help (v-menu-a) ====
+-- Work logs (frmBizLogAdd writes, frmBizLogAgree acknowledges, frmBizLogDetail and the main window's notice list read).
+CREATE TABLE IF NOT EXISTS Users_BizLog (
+  no INT AUTO_INCREMENT PRIMARY KEY,
+  id VARCHAR(50) NOT NULL, bizdiv VARCHAR(20) NOT NULL DEFAULT '', bizid VARCHAR(50) NOT NULL DEFAULT '',
+  bizdate DATETIME NULL, bizcontents TEXT NULL, bizplan TEXT NULL, bizrecogn VARCHAR(20) NULL,
+  bizrecognid VARCHAR(50) NULL, bizfeedback TEXT NULL, BizFeedDate DATETIME NULL
+)//
+
 DELIMITER ;

@@ -1,0 +1,186 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmSmsList
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents pnlTop As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dtpStart As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpEnd As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtKeyword As System.Windows.Forms.TextBox
+    Friend WithEvents btnSearch As System.Windows.Forms.Button
+    Friend WithEvents btnExcel As System.Windows.Forms.Button
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents lblCount As System.Windows.Forms.Label
+    Friend WithEvents lvList As System.Windows.Forms.ListView
+    Friend WithEvents lvList_col0 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lvList_col1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lvList_col2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lvList_col3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lvList_col4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lvList_col5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lvList_col6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lvList_col7 As System.Windows.Forms.ColumnHeader
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.pnlTop = New System.Windows.Forms.Panel
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.dtpStart = New System.Windows.Forms.DateTimePicker
+        Me.dtpEnd = New System.Windows.Forms.DateTimePicker
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.txtKeyword = New System.Windows.Forms.TextBox
+        Me.btnSearch = New System.Windows.Forms.Button
+        Me.btnExcel = New System.Windows.Forms.Button
+        Me.btnClose = New System.Windows.Forms.Button
+        Me.lblCount = New System.Windows.Forms.Label
+        Me.lvList = New System.Windows.Forms.ListView
+        Me.lvList_col0 = New System.Windows.Forms.ColumnHeader
+        Me.lvList_col1 = New System.Windows.Forms.ColumnHeader
+        Me.lvList_col2 = New System.Windows.Forms.ColumnHeader
+        Me.lvList_col3 = New System.Windows.Forms.ColumnHeader
+        Me.lvList_col4 = New System.Windows.Forms.ColumnHeader
+        Me.lvList_col5 = New System.Windows.Forms.ColumnHeader
+        Me.lvList_col6 = New System.Windows.Forms.ColumnHeader
+        Me.lvList_col7 = New System.Windows.Forms.ColumnHeader
+        Me.SuspendLayout()
+        '
+        'pnlTop
+        '
+        Me.pnlTop.Location = New System.Drawing.Point(0, 0)
+        Me.pnlTop.Name = "pnlTop"
+        Me.pnlTop.Size = New System.Drawing.Size(760, 36)
+        Me.pnlTop.TabIndex = 0
+        Me.pnlTop.Dock = System.Windows.Forms.DockStyle.Top
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(8, 10)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(40, 20)
+        Me.Label1.TabIndex = 1
+        Me.Label1.Text = "기간"
+        '
+        'dtpStart
+        '
+        Me.dtpStart.Location = New System.Drawing.Point(50, 7)
+        Me.dtpStart.Name = "dtpStart"
+        Me.dtpStart.Size = New System.Drawing.Size(110, 21)
+        Me.dtpStart.TabIndex = 2
+        Me.dtpStart.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        '
+        'dtpEnd
+        '
+        Me.dtpEnd.Location = New System.Drawing.Point(166, 7)
+        Me.dtpEnd.Name = "dtpEnd"
+        Me.dtpEnd.Size = New System.Drawing.Size(110, 21)
+        Me.dtpEnd.TabIndex = 3
+        Me.dtpEnd.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(284, 10)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(40, 20)
+        Me.Label2.TabIndex = 4
+        Me.Label2.Text = "검색"
+        '
+        'txtKeyword
+        '
+        Me.txtKeyword.Location = New System.Drawing.Point(326, 7)
+        Me.txtKeyword.Name = "txtKeyword"
+        Me.txtKeyword.Size = New System.Drawing.Size(120, 21)
+        Me.txtKeyword.TabIndex = 5
+        '
+        'btnSearch
+        '
+        Me.btnSearch.Location = New System.Drawing.Point(452, 6)
+        Me.btnSearch.Name = "btnSearch"
+        Me.btnSearch.Size = New System.Drawing.Size(60, 24)
+        Me.btnSearch.TabIndex = 6
+        Me.btnSearch.Text = "조회"
+        '
+        'btnExcel
+        '
+        Me.btnExcel.Location = New System.Drawing.Point(620, 6)
+        Me.btnExcel.Name = "btnExcel"
+        Me.btnExcel.Size = New System.Drawing.Size(60, 24)
+        Me.btnExcel.TabIndex = 7
+        Me.btnExcel.Text = "엑셀"
+        '
+        'btnClose
+        '
+        Me.btnClose.Location = New System.Drawing.Point(690, 6)
+        Me.btnClose.Name = "btnClose"
+        Me.btnClose.Size = New System.Drawing.Size(60, 24)
+        Me.btnClose.TabIndex = 8
+        Me.btnClose.Text = "닫기"
+        '
+        'lblCount
+        '
+        Me.lblCount.Location = New System.Drawing.Point(0, 438)
+        Me.lblCount.Name = "lblCount"
+        Me.lblCount.Size = New System.Drawing.Size(760, 22)
+        Me.lblCount.TabIndex = 9
+        Me.lblCount.Dock = System.Windows.Forms.DockStyle.Bottom
+        '
+        'lvList
+        '
+        Me.lvList.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.lvList_col0, Me.lvList_col1, Me.lvList_col2, Me.lvList_col3, Me.lvList_col4, Me.lvList_col5, Me.lvList_col6, Me.lvList_col7})
+        Me.lvList.Location = New System.Drawing.Point(0, 36)
+        Me.lvList.Name = "lvList"
+        Me.lvList.Size = New System.Drawing.Size(760, 402)
+        Me.lvList.TabIndex = 10
+        Me.lvList.FullRowSelect = True
+        Me.lvList.GridLines = True
+        Me.lvList.HideSelection = False
+        Me.lvList.View = System.Windows.Forms.View.Details
+        Me.lvList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lvList_col0.Text = "발송일시"
+        Me.lvList_col0.Width = 130
+        Me.lvList_col1.Text = "받는번호"
+        Me.lvList_col1.Width = 100
+        Me.lvList_col2.Text = "보내는번호"
+        Me.lvList_col2.Width = 100
+        Me.lvList_col3.Text = "내용"
+        Me.lvList_col3.Width = 250
+        Me.lvList_col4.Text = "구분"
+        Me.lvList_col4.Width = 70
+        Me.lvList_col5.Text = "학생번호"
+        Me.lvList_col5.Width = 70
+        Me.lvList_col6.Text = "발송자"
+        Me.lvList_col6.Width = 70
+        Me.lvList_col7.Text = "상태"
+        Me.lvList_col7.Width = 50
+        '
+        'frmSmsList
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
+        Me.ClientSize = New System.Drawing.Size(760, 460)
+        Me.Controls.Add(Me.lvList)
+        Me.Controls.Add(Me.lblCount)
+        Me.pnlTop.Controls.Add(Me.btnClose)
+        Me.pnlTop.Controls.Add(Me.btnExcel)
+        Me.pnlTop.Controls.Add(Me.btnSearch)
+        Me.pnlTop.Controls.Add(Me.txtKeyword)
+        Me.pnlTop.Controls.Add(Me.Label2)
+        Me.pnlTop.Controls.Add(Me.dtpEnd)
+        Me.pnlTop.Controls.Add(Me.dtpStart)
+        Me.pnlTop.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.pnlTop)
+        Me.Name = "frmSmsList"
+        Me.Text = "문자 발송 내역"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
+End Class
