@@ -899,5 +899,77 @@ CREATE TABLE IF NOT EXISTS Users_BizLog (
   bizdate DATETIME NULL, bizcontents TEXT NULL, bizplan TEXT NULL, bizrecogn VARCHAR(20) NULL,
   bizrecognid VARCHAR(50) NULL, bizfeedback TEXT NULL, BizFeedDate DATETIME NULL
 )//
+-- Mails sent to students (COMMONFUNCTION.SendMail records each through SP_SET_MAIL; the mail list shows the latest).
+CREATE TABLE IF NOT EXISTS Member_Mail (
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NULL, Email VARCHAR(100) NULL, m_Title VARCHAR(200) NULL,
+  m_Attach VARCHAR(255) NULL, m_Main TEXT NULL, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
+CREATE PROCEDURE IF NOT EXISTS SP_SET_MAIL(p_Code VARCHAR(20), p_Email VARCHAR(100), p_m_Title VARCHAR(200), p_m_Attach VARCHAR(255), p_m_Main TEXT)
+BEGIN
+  INSERT INTO Member_Mail(Code, Email, m_Title, m_Attach, m_Main) VALUES(p_Code, p_Email, p_m_Title, p_m_Attach, p_m_Main);
+END//
+-- Numbers that refused the academy's texts (frmSmsDeny); SMSSEND sends nothing to them.
+CREATE TABLE IF NOT EXISTS SmsDeny (
+  no INT AUTO_INCREMENT PRIMARY KEY, Phone VARCHAR(20) NOT NULL, Memo VARCHAR(200) NULL, RegDate DATETIME NULL, KEY IX_SmsDeny_Phone (Phone)
+)//
+-- What each permission group may do (frmPermission; the main window reads them at login into VARS.PERMIT_*).
+ALTER TABLE Permission ADD COLUMN IF NOT EXISTS p_level INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS p_sms BIT NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS p_email BIT NOT NULL DEFAULT 1, ADD COLUMN IF NOT EXISTS p_excel BIT NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS p_print BIT NOT NULL DEFAULT 1, ADD COLUMN IF NOT EXISTS p_attend BIT NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS p_membermemo BIT NOT NULL DEFAULT 1, ADD COLUMN IF NOT EXISTS p_subjectmodify BIT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS p_memberpay BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS p_payment BIT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS p_paymodify BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS p_overmember BIT NOT NULL DEFAULT 0//
+-- Monthly figures behind frmMStaMember's charts; SP_SET_MONTHLYDATA records a month from the students, Academy_Static
+-- (daily SMS, payment in thousands, points) and the payments; the chart screen records the current month when it opens.
+ALTER TABLE MonthlyData ADD COLUMN IF NOT EXISTS s_elementary INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS s_middle INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS s_high INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS s_univ INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS s_etc INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS s_0th INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS s_10th INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS s_20th INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS s_30th INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS s_40th INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS s_50higher INT NOT NULL DEFAULT 0//
+CREATE OR REPLACE PROCEDURE SP_SET_MONTHLYDATA(p_Year INT, p_Month INT)
+BEGIN
+  DECLARE d1 DATETIME DEFAULT STR_TO_DATE(CONCAT(p_Year, '-', p_Month, '-01'), '%Y-%m-%d');
+  DECLARE d2 DATETIME DEFAULT DATE_ADD(d1, INTERVAL 1 MONTH);
+  REPLACE INTO MonthlyData(s_year, s_month, s_newmem, s_endmem, s_allmem, s_man, s_woman, s_elementary, s_middle, s_high, s_univ, s_etc,
+    s_0th, s_10th, s_20th, s_30th, s_40th, s_50higher, a_point, a_sms, a_payment)
+  SELECT p_Year, p_Month,
+    (SELECT COUNT(*) FROM Member WHERE RegDate >= d1 AND RegDate < d2),
+    (SELECT COUNT(*) FROM Member WHERE EndDate >= d1 AND EndDate < d2),
+    COUNT(*), IFNULL(SUM(Sex = '남자'), 0), IFNULL(SUM(Sex = '여자'), 0),
+    IFNULL(SUM(SchoolGrade LIKE '초%'), 0), IFNULL(SUM(SchoolGrade LIKE '중%'), 0), IFNULL(SUM(SchoolGrade LIKE '고%'), 0),
+    IFNULL(SUM(SchoolGrade LIKE '대%'), 0),
+    IFNULL(SUM(IFNULL(SchoolGrade, '') NOT LIKE '초%' AND IFNULL(SchoolGrade, '') NOT LIKE '중%' AND IFNULL(SchoolGrade, '') NOT LIKE '고%' AND IFNULL(SchoolGrade, '') NOT LIKE '대%'), 0),
+    IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 < 10), 0), IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 BETWEEN 10 AND 19), 0),
+    IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 BETWEEN 20 AND 29), 0), IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 BETWEEN 30 AND 39), 0),
+    IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 BETWEEN 40 AND 49), 0), IFNULL(SUM(Birth IS NULL OR YEAR(d1) - YEAR(Birth) + 1 >= 50), 0),
+    (SELECT IFNULL(SUM(PointCount), 0) FROM Academy_Static WHERE StaticDate >= d1 AND StaticDate < d2),
+    (SELECT IFNULL(SUM(SmsCount), 0) FROM Academy_Static WHERE StaticDate >= d1 AND StaticDate < d2),
+    (SELECT IFNULL(SUM(Payment), 0) DIV 1000 FROM Member_Payment WHERE PayDate >= d1 AND PayDate < d2)
+  FROM Member WHERE Status IN ('정상', '미납', '연기');
+END//
+-- The close-out's ledger (frmTodayTotal): the Income rows (IDiv I) and the students' payments (IDiv P; refunds as expense).
+CREATE OR REPLACE VIEW VW_GET_INCOME AS
+  SELECT I.No, '' AS Code, '' AS Name, I.Incomediv AS IncomeDiv, IFNULL(I.Incometitle, '') AS IncomeTitle, IFNULL(I.memo, '') AS IncomeDetail,
+    I.Incomeprice AS IncomePrice, I.expenseprice AS ExpensePrice, '현금 결제' AS PayDiv, '' AS CardName, 0 AS CardRate,
+    IFNULL(I.memo, '') AS Memo, I.regdate AS RegDate, 'I' AS IDiv, 0 AS CashReceiptTF, 0 AS CashTaxIdx
+  FROM Income I
+  UNION ALL
+  SELECT P.No, P.Code, IFNULL(M.Name, ''), IF(P.Payment < 0, '지출', '수입'), P.PriceTitle, IFNULL(P.Subject, ''),
+    GREATEST(P.Payment, 0), GREATEST(-P.Payment, 0), IFNULL(P.PayDiv, '현금 결제'), IFNULL(P.PayCard, ''),
+    IFNULL((SELECT C.CardRate FROM CreditCard C WHERE C.CardName = P.PayCard LIMIT 1), 0),
+    IFNULL(P.Promotion, ''), P.PayDate, 'P', P.IsCashReceipt, P.CashReceiptNum
+  FROM Member_Payment P LEFT JOIN Member M ON M.Code = P.Code//
+CREATE OR REPLACE VIEW VW_CASH_TAX AS SELECT idx AS Idx, IFNULL(DACOM_ERR_CODE, '') AS DACOM_ERR_CODE FROM Member_CashTax//
+-- Per class on one day: students, students who joined that day, students who arrived.
+CREATE OR REPLACE PROCEDURE SP_GET_STA_TOTAL(p_SDate DATETIME)
+BEGIN
+  SELECT S.Subject,
+    (SELECT COUNT(*) FROM Member_Subject MS WHERE MS.Subject = S.Subject AND MS.Status IN ('정상', '연기')) AS MemberCount,
+    (SELECT COUNT(*) FROM Member_Subject MS WHERE MS.Subject = S.Subject AND DATE(MS.RegDate) = DATE(p_SDate)) AS NewCount,
+    (SELECT COUNT(DISTINCT A.Code) FROM Attend A JOIN Member_Subject MS ON MS.Code = A.Code
+      WHERE MS.Subject = S.Subject AND MS.Status IN ('정상', '연기') AND A.AttendDiv = 0 AND DATE(A.Attend) = DATE(p_SDate)) AS AttendCount
+  FROM Subject S ORDER BY S.Subject;
+END//
 
 DELIMITER ;

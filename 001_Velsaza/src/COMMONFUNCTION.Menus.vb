@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The main window's statistics and tools menus: when the academy asks for it (CHECK_PWD_STATIC,
-''' CHECK_PWD_TOOL, set in frmAcaConfiguration) each item first asks the logged-in user's password.
+''' CHECK_PWD_TOOL, set in frmAcaConfiguration) each item first asks the logged-in user's password;
+''' and the SMS deny list SMSSEND consults.
 ''' </summary>
 Partial Module COMMONFUNCTION
 
@@ -45,6 +46,22 @@ Partial Module COMMONFUNCTION
         If txt.Text = VARS.LOGIN_USER_PWD Then Return True
         MsgBox("비밀번호가 일치하지 않습니다.", MsgBoxStyle.Exclamation)
         Return False
+    End Function
+
+    ''' <summary>True when the number is on the academy's SMS deny list (SmsDeny, frmSmsDeny).</summary>
+    Function IsSmsDenied(ByVal phone As String) As Boolean
+        Dim conn As New SqlClient.SqlConnection(DBCONN.ConnectionString)
+        Dim cmd As SqlClient.SqlCommand = conn.CreateCommand
+        Try
+            conn.Open()
+            cmd.CommandText = "SELECT COUNT(*) FROM SmsDeny WHERE Phone=@Phone"
+            cmd.Parameters.Add("@Phone", SqlDbType.VarChar).Value = phone.Replace("-", "")
+            Return CInt(cmd.ExecuteScalar) > 0
+        Catch ex As Exception
+            Return False
+        Finally
+            conn.Close()
+        End Try
     End Function
 
 End Module

@@ -374,10 +374,13 @@ Partial Module COMMONFUNCTION
             With mail
                 .Fields.Add("http://schemas.microsoft.com/cdo/configuration/smtpauthenticate", 1)
                 .Fields.Add("http://schemas.microsoft.com/cdo/configuration/sendusername", "mailer@academy-mail.example")
-                .Fields.Add("http://schemas.microsoft.com/cdo/configuration/sendpassword", NControlLibrary.NPASS.ReturnDecrypt("<SMTP_PASSWORD_ENCRYPTED>", "<ENCRYPTION_KEY>"))
+                ' The registry values SMTP_SERVER, SMTP_PORT and SMTP_PASSWORD (as for ValreTra's DF_EMAIL) point
+                ' the mail at another server; without them the written server is used.
+                .Fields.Add("http://schemas.microsoft.com/cdo/configuration/sendpassword", If(DBCONN.rk.GetValue("SMTP_PASSWORD", Nothing), NControlLibrary.NPASS.ReturnDecrypt("<SMTP_PASSWORD_ENCRYPTED>", "<ENCRYPTION_KEY>")))
                 .Fields.Add("http://schemas.microsoft.com/cdo/configuration/sendusing", 2)
-                .Fields.Add("http://schemas.microsoft.com/cdo/configuration/smtpserver", "mw-001.cafe24.com")
-                .Fields.Add("http://schemas.microsoft.com/cdo/configuration/smtpserverport", 25)
+                SmtpMail.SmtpServer = CStr(DBCONN.rk.GetValue("SMTP_SERVER", "mw-001.cafe24.com"))
+                .Fields.Add("http://schemas.microsoft.com/cdo/configuration/smtpserver", SmtpMail.SmtpServer)
+                .Fields.Add("http://schemas.microsoft.com/cdo/configuration/smtpserverport", CInt(DBCONN.rk.GetValue("SMTP_PORT", 25)))
                 .To = _to
                 .From = _from
                 .BodyFormat = MailFormat.Html

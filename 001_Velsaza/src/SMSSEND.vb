@@ -41,6 +41,7 @@ Module SMSSEND
         If VARS.TIME_SINK_TF = False Then Return False
         If VARS.IS_GUEST_USER = True Then Return False
         If phone Is Nothing OrElse phone.Length < 6 Then Return False
+        If COMMONFUNCTION.IsSmsDenied(phone) Then Return False
 
         Dim ADMIN As New SqlConnection(DBCONN.ConnectionString)
         Dim cmAdmin As SqlCommand = ADMIN.CreateCommand

@@ -15,6 +15,9 @@ Public Class frmMStaMember
 
     Private Sub frmMStaMember_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call fnAddWorking("[실행] 월별 통계 좌료 - 인원 현황")
+        ' The current month's figures are recorded (MonthlyData) before the chart reads them.
+        fnMemberExec("EXEC SP_SET_MONTHLYDATA @Year, @Month", "@Year", Today.Year, "@Month", Today.Month)
+        If cboDiv.SelectedIndex < 0 Then cboDiv.SelectedIndex = 0
         Call UpdateData()
     End Sub
     Private Sub frmMStaMember_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize

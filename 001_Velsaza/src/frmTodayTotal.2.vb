@@ -492,7 +492,7 @@ Partial Public Class frmTodayTotal
         Call UpdateLstMembers()
     End Sub
 
-    Private Sub chkViewIncome_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkViewIncome.Click
+    Private Sub chkViewIncome_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkViewIncome.Click, chkViewOutcome.Click
         ' At least one of income and expense stays selected. Clearing both re-checks expense.
         If chkViewIncome.Checked = False And chkViewOutcome.Checked = False Then
             chkViewOutcome.Checked = True
