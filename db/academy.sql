@@ -899,5 +899,109 @@ CREATE TABLE IF NOT EXISTS Users_BizLog (
   bizdate DATETIME NULL, bizcontents TEXT NULL, bizplan TEXT NULL, bizrecogn VARCHAR(20) NULL,
   bizrecognid VARCHAR(50) NULL, bizfeedback TEXT NULL, BizFeedDate DATETIME NULL
 )//
+-- ==== academy work, student lists, study: menus of issues 9 and 10 (v-menu-b) ====
+-- Advertising records (frmAdverAdd).
+CREATE TABLE IF NOT EXISTS AcaAdver (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, AdverTitle VARCHAR(200) NOT NULL DEFAULT '', AdverDiv VARCHAR(50) NOT NULL DEFAULT '',
+  AdverTarget VARCHAR(100) NOT NULL DEFAULT '', AdverPrice INT NOT NULL DEFAULT 0, AdverReport VARCHAR(500) NOT NULL DEFAULT '',
+  Memo VARCHAR(500) NOT NULL DEFAULT '', RegDate DATETIME NULL
+)//
+-- Academy events and their photos (frmAcaEventPhotoAdd keeps AcaEvent_Photo rows of one EventIdx).
+CREATE TABLE IF NOT EXISTS AcaEvent (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, EventTitle VARCHAR(200) NOT NULL, EventDate DATETIME NULL, EventEndDate DATETIME NULL,
+  EventContents VARCHAR(2000) NOT NULL DEFAULT '', RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
+CREATE TABLE IF NOT EXISTS AcaEvent_Photo (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, EventIdx INT NOT NULL, FileName VARCHAR(200) NOT NULL, WebFileName VARCHAR(200) NOT NULL
+)//
+-- The homepage box (frmHomepageManager): messages from students and parents, the academy's notes and posts.
+CREATE TABLE IF NOT EXISTS Homepage_Message (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, MsgDiv VARCHAR(10) NOT NULL DEFAULT '받은쪽지', Code VARCHAR(20) NOT NULL DEFAULT '',
+  SenderName VARCHAR(50) NOT NULL DEFAULT '', Phone VARCHAR(20) NOT NULL DEFAULT '', Title VARCHAR(200) NOT NULL DEFAULT '',
+  Contents VARCHAR(2000) NOT NULL DEFAULT '', RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
+-- A student's own online id (student id manager, online link list).
+ALTER TABLE Member ADD COLUMN IF NOT EXISTS WebID VARCHAR(50) NULL, ADD COLUMN IF NOT EXISTS WebPwd VARCHAR(50) NULL//
+-- A student's diary (frmMemberScheduleAdd, the weekly schedule list): one entry per student and day.
+CREATE TABLE IF NOT EXISTS Member_Schedule (
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, ScheduleDate DATETIME NOT NULL,
+  ScheduleContents VARCHAR(1000) NOT NULL DEFAULT '', BackgroundColor VARCHAR(20) NOT NULL DEFAULT '', ImportantGrade INT NOT NULL DEFAULT 0
+)//
+CREATE PROCEDURE IF NOT EXISTS SP_SET_MEMBER_SCHEDULE(p_Code VARCHAR(20), p_ScheduleDate DATETIME, p_ScheduleContents VARCHAR(1000),
+  p_BackgroundColor VARCHAR(20), p_ImportantGrade INT)
+BEGIN
+  DELETE FROM Member_Schedule WHERE Code = p_Code AND DATE(ScheduleDate) = DATE(p_ScheduleDate);
+  INSERT INTO Member_Schedule(Code, ScheduleDate, ScheduleContents, BackgroundColor, ImportantGrade)
+    VALUES(p_Code, p_ScheduleDate, p_ScheduleContents, p_BackgroundColor, p_ImportantGrade);
+  SELECT 1;
+END//
+-- Level changes (frmMemberLevelUp writes one row per change).
+CREATE TABLE IF NOT EXISTS Member_Level (
+  no INT AUTO_INCREMENT PRIMARY KEY, code VARCHAR(20) NOT NULL, levelupdown VARCHAR(10) NOT NULL DEFAULT '',
+  levelname VARCHAR(50) NOT NULL DEFAULT '', leveldate DATETIME NULL, levelreason VARCHAR(200) NOT NULL DEFAULT ''
+)//
+-- Homework and prizes of a student; supplementary lessons name the student too.
+CREATE TABLE IF NOT EXISTS Member_Homework (
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, Subject VARCHAR(100) NOT NULL DEFAULT '',
+  HomeworkTitle VARCHAR(200) NOT NULL DEFAULT '', HomeworkDate DATETIME NULL, EndDate DATETIME NULL,
+  DoneTF BIT NOT NULL DEFAULT 0, Memo VARCHAR(500) NOT NULL DEFAULT ''
+)//
+CREATE TABLE IF NOT EXISTS Member_Prize (
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, PrizeTitle VARCHAR(200) NOT NULL DEFAULT '',
+  PrizeDiv VARCHAR(50) NOT NULL DEFAULT '', PrizeDate DATETIME NULL, PrizeOrgan VARCHAR(100) NOT NULL DEFAULT '', Memo VARCHAR(500) NOT NULL DEFAULT ''
+)//
+CREATE TABLE IF NOT EXISTS SupLesson (
+  no INT AUTO_INCREMENT PRIMARY KEY, supdiv VARCHAR(10), subject VARCHAR(100), teacher VARCHAR(50), supdate DATETIME
+)//
+ALTER TABLE SupLesson ADD COLUMN IF NOT EXISTS Code VARCHAR(20) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS supmemo VARCHAR(500) NOT NULL DEFAULT ''//
+-- Counselling records (frmCounselAdd): one row read by its no; saving inserts (idx 0) or updates,
+-- sets the student's next counselling reservation and answers a positive number.
+CREATE PROCEDURE IF NOT EXISTS SP_SELECT_Member_Counsel(p_idx VARCHAR(20))
+BEGIN
+  SELECT c_div, c_how, c_teacher, regdate, IFNULL(c_counsel, '') AS c_counsel, IFNULL(c_result, '') AS c_result,
+         c_important, c_isview, IFNULL(ViewMode, 'A') AS ViewMode, IFNULL(UserId, '') AS UserID
+    FROM Member_Counsel WHERE no = p_idx;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_INSERT_Member_Counsel(p_code VARCHAR(20), p_idx INT, p_c_div VARCHAR(50), p_c_how VARCHAR(50),
+  p_c_counsel TEXT, p_c_result TEXT, p_c_teacher VARCHAR(50), p_c_isview BIT, p_c_important INT, p_regdate DATETIME,
+  p_counselreserve BIT, p_counseldate DATETIME, p_UserID VARCHAR(50), p_ViewMode VARCHAR(5))
+BEGIN
+  IF p_idx = 0 THEN
+    INSERT INTO Member_Counsel(code, c_div, c_how, c_counsel, c_result, c_teacher, c_isview, c_important, regdate, ViewMode, UserId)
+      VALUES(p_code, p_c_div, p_c_how, p_c_counsel, p_c_result, p_c_teacher, p_c_isview, p_c_important, p_regdate, p_ViewMode, p_UserID);
+    SET p_idx = LAST_INSERT_ID();
+  ELSE
+    UPDATE Member_Counsel SET c_div = p_c_div, c_how = p_c_how, c_counsel = p_c_counsel, c_result = p_c_result, c_teacher = p_c_teacher,
+           c_isview = p_c_isview, c_important = p_c_important, regdate = p_regdate, ViewMode = p_ViewMode WHERE no = p_idx;
+  END IF;
+  UPDATE Member SET CounselReserve = p_counselreserve, CounselDate = p_counseldate WHERE Code = p_code;
+  SELECT p_idx;
+END//
+-- A student's certificate (frmLicense): read by its no, saved as a new row (Idx 0) or over that row.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_MEMBER_INFO_LICENSE(p_Idx INT)
+BEGIN
+  SELECT IFNULL(LicenseDiv, '') AS LicenseDiv, IFNULL(PubDecide, '') AS PubDecide, IFNULL(LicenseNum, '') AS LicenseNum,
+         IFNULL(LicenseTitle, '') AS LicenseTitle, IFNULL(LicenseLevel, '') AS LicenseLevel, IFNULL(LicensePlace, '') AS LicensePlace,
+         IFNULL(RegDate, NOW()) AS RegDate, IFNULL(TestDate, NOW()) AS TestDate, IFNULL(AnnDate, NOW()) AS AnnDate,
+         IFNULL(PubDate, NOW()) AS PubDate, IFNULL(Memo, '') AS Memo, BonusPointLicense, BonusEveryPayment
+    FROM Member_License WHERE no = p_Idx;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_SET_MEMBER_LICENSE(p_Idx INT, p_Code VARCHAR(20), p_Name VARCHAR(50), p_Jumin VARCHAR(20),
+  p_LicenseDiv VARCHAR(50), p_LicenseTitle VARCHAR(100), p_LicenseLevel VARCHAR(50), p_LicenseNum VARCHAR(50),
+  p_LicensePlace VARCHAR(100), p_PubDecide VARCHAR(20), p_RegDate DATETIME, p_TestDate DATETIME, p_AnnDate DATETIME,
+  p_PubDate DATETIME, p_Memo VARCHAR(500), p_BonusPointLicense INT, p_BonusEveryPayment BIT)
+BEGIN
+  IF p_Idx = 0 THEN
+    INSERT INTO Member_License(Code, Name, Jumin, LicenseDiv, LicenseTitle, LicenseLevel, LicenseNum, LicensePlace, PubDecide,
+                               RegDate, TestDate, AnnDate, PubDate, Memo, BonusPointLicense, BonusEveryPayment)
+      VALUES(p_Code, p_Name, p_Jumin, p_LicenseDiv, p_LicenseTitle, p_LicenseLevel, p_LicenseNum, p_LicensePlace, p_PubDecide,
+             p_RegDate, p_TestDate, p_AnnDate, p_PubDate, p_Memo, p_BonusPointLicense, p_BonusEveryPayment);
+  ELSE
+    UPDATE Member_License SET Name = p_Name, Jumin = p_Jumin, LicenseDiv = p_LicenseDiv, LicenseTitle = p_LicenseTitle,
+           LicenseLevel = p_LicenseLevel, LicenseNum = p_LicenseNum, LicensePlace = p_LicensePlace, PubDecide = p_PubDecide,
+           RegDate = p_RegDate, TestDate = p_TestDate, AnnDate = p_AnnDate, PubDate = p_PubDate, Memo = p_Memo,
+           BonusPointLicense = p_BonusPointLicense, BonusEveryPayment = p_BonusEveryPayment WHERE no = p_Idx;
+  END IF;
+END//
 
 DELIMITER ;
