@@ -134,6 +134,11 @@ Public Class frmAcademicsList
         Return False
     End Function
 
+    ''' <summary>Removes the selected row (True: removed).</summary>
+    Protected Overridable Function DeleteRow(ByVal r As DataRow) As Boolean
+        Return fnMemberExec(DeleteSQL, "@Idx", r(0)) > 0
+    End Function
+
     ''' <summary>Opens a settings-style editor on row idx (0 adds).</summary>
     Protected Function EditWith(ByVal frm As frmConfigItemAdd, ByVal idx As Integer) As Boolean
         frm.Idx = idx
@@ -187,7 +192,7 @@ Public Class frmAcademicsList
         Dim r As DataRow = SelectedRow("삭제할 항목")
         If r Is Nothing Then Exit Sub
         If MsgBox("선택한 항목(" & lvList.SelectedItems(0).Text & ")을 삭제하시겠습니까?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
-        If fnMemberExec(DeleteSQL, "@Idx", r(0)) > 0 Then
+        If DeleteRow(r) Then
             fnAddWorking(Text & " 삭제(" & lvList.SelectedItems(0).Text & ")")
             UpdateList()
         End If

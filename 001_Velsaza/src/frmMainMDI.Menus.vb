@@ -8,8 +8,7 @@ Partial Public Class frmMainMDI
 #Region " Academy work, lessons "
     Private Sub mnuSchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSchedule.Click
         Try
-            Dim frm As New frmNewScheduleAdd
-            If frm.ShowDialog = DialogResult.OK Then RefreshInfoWin()
+            AddUniqueForm(Me, New frmScheduleManager)
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         End Try
@@ -17,8 +16,7 @@ Partial Public Class frmMainMDI
 
     Private Sub mnuBizLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBizLog.Click
         Try
-            Dim frm As New frmBizLogAdd
-            If frm.ShowDialog = DialogResult.OK Then RefreshInfoWin()
+            AddUniqueForm(Me, New frmBizLogList)
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         End Try
@@ -34,19 +32,18 @@ Partial Public Class frmMainMDI
 
     Private Sub mnuCounselManager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCounselManager.Click
         Try
-            Dim frmFind As New frmDuplicateName
-            frmFind.Text = "상담할 학생 검색"
-            If frmFind.ShowDialog <> DialogResult.OK Then Exit Sub
-            Dim frm As New frmCounselAdd
-            frm.MemberCode = frmFind.MemberCode
-            frm.ShowDialog()
+            AddUniqueForm(Me, New frmCounselManager)
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         End Try
     End Sub
 
     Private Sub mnuScoreManage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuScoreManage.Click
-        CallScoreWizard()
+        Try
+            AddUniqueForm(Me, New frmScoreManager)
+        Catch ex As Exception
+            ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+        End Try
     End Sub
 #End Region
 
