@@ -10,7 +10,6 @@ Partial Public Class frmMainMDI
 
     ''' <summary>Set by mnuLogout_Click: MAIN shows the login again after this window closes.</summary>
     Public IsLogout As Boolean = False
-    Private IsClosingConfirmed As Boolean = False
 
 #Region " Load / Closing "
     Private Sub frmMainMDI_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -76,8 +75,9 @@ Partial Public Class frmMainMDI
         End Try
     End Sub
 
-    Private Sub frmMainMDI_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        If Not IsLogout AndAlso Not IsClosingConfirmed Then
+    Private Sub frmMainMDI_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' The exit reservation and the lock screen end the program through Application.Exit: no question then.
+        If Not IsLogout AndAlso e.CloseReason <> CloseReason.ApplicationExitCall Then
             If fnMessageBox(MessageType.MsgClose, "") = False Then
                 e.Cancel = True
                 Exit Sub
