@@ -129,16 +129,31 @@ Public Class IxteTixTests
     Public Sub ConfigLoadsTheSettingsAndSavesThem()
         Field("VARS", "KeyType").SetValue(Nothing, 2S)
         Field("VARS", "HomeTime").SetValue(Nothing, 60S)
+        ' Saving writes the kiosk's settings: they are put back afterwards.
+        Dim rk As Microsoft.Win32.RegistryKey = CType(Field("DBCONN", "rk").GetValue(Nothing), Microsoft.Win32.RegistryKey)
+        Dim saved As New Dictionary(Of String, Object)
+        For Each name As String In rk.GetValueNames()
+            saved(name) = rk.GetValue(name)
+        Next
         Dim config As New frmConfig
-        config.Show()
-        Dim keyType As ComboBox = CType(config.Controls.Find("cboKeyType", True)(0), ComboBox)
-        Assert.Equal(2, keyType.SelectedIndex)
-        Assert.Equal(3, CType(config.Controls.Find("cboHomeTime", True)(0), ComboBox).SelectedIndex)
-        keyType.SelectedIndex = 4
-        CType(config.Controls.Find("btnOK", True)(0), Button).PerformClick()
-        Assert.Equal(4S, Field("VARS", "KeyType").GetValue(Nothing))
-        Assert.Equal("4", CType(Field("DBCONN", "rk").GetValue(Nothing), Microsoft.Win32.RegistryKey).GetValue("KeyType").ToString)
-        config.Close()
+        Try
+            config.Show()
+            Dim keyType As ComboBox = CType(config.Controls.Find("cboKeyType", True)(0), ComboBox)
+            Assert.Equal(2, keyType.SelectedIndex)
+            Assert.Equal(3, CType(config.Controls.Find("cboHomeTime", True)(0), ComboBox).SelectedIndex)
+            keyType.SelectedIndex = 4
+            CType(config.Controls.Find("btnOK", True)(0), Button).PerformClick()
+            Assert.Equal(4S, Field("VARS", "KeyType").GetValue(Nothing))
+            Assert.Equal("4", rk.GetValue("KeyType").ToString)
+        Finally
+            config.Close()
+            For Each name As String In rk.GetValueNames()
+                If Not saved.ContainsKey(name) Then rk.DeleteValue(name)
+            Next
+            For Each pair As KeyValuePair(Of String, Object) In saved
+                rk.SetValue(pair.Key, pair.Value)
+            Next
+        End Try
     End Sub
 
     <Fact>
