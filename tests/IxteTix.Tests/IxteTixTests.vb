@@ -157,6 +157,37 @@ Public Class IxteTixTests
     End Sub
 
     <Fact>
+    Public Sub LoginRefusesASuspendedAcademy()
+        ' The academy's billing status as this test's own call sets it: F (suspended) is refused.
+        Sql("UPDATE Velsaza..Academy SET Status='F' WHERE AdminCode='DemoAcademy'")
+        Dim login As New frmLogin
+        Dim messages As New List(Of String)
+        ' The login's message box is answered as a user would: its text is kept and it is closed.
+        Dim answer As New Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                        If f.GetType().Name = "MessageBoxForm" Then
+                                            messages.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & f.Text)
+                                            f.Close()
+                                        End If
+                                    Next
+                                End Sub
+        Try
+            login.Show()
+            CType(login.Controls.Find("txtUserID", True)(0), TextBox).Text = "demoadmin"
+            CType(login.Controls.Find("txtUserPwd", True)(0), TextBox).Text = "demo1234"
+            answer.Start()
+            Run(login, "Login")
+            Assert.NotEqual(DialogResult.OK, login.DialogResult)
+            Assert.Equal(1, messages.Count)
+        Finally
+            answer.Stop()
+            login.Close()
+            Sql("UPDATE Velsaza..Academy SET Status='B' WHERE AdminCode='DemoAcademy'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ArrivalPopupFadesAndClosesByItself()
         Dim alert As New frmMemberAlert
         alert.Show()
