@@ -46,6 +46,8 @@ Public Class IxteTixTests
                                           New String() {"AttendText", "안녕!"}, New String() {"HomeText", "안녕히!"}}
             Field("VARS", setting(0)).SetValue(Nothing, setting(1))
         Next
+        ' What the login reads: the CID manager on this machine.
+        Field("MAIN", "SERVER_IP").SetValue(Nothing, "127.0.0.1")
         Dispose()
         Sql("INSERT INTO Member(Code, Name, Status, Jumin, Mobile1, Mobile2) VALUES " &
             "(2901, '시험학생', '정상', '000101-3990001', '010-8888-0001', '010-9999-0001'), " &
@@ -127,16 +129,62 @@ Public Class IxteTixTests
     Public Sub ConfigLoadsTheSettingsAndSavesThem()
         Field("VARS", "KeyType").SetValue(Nothing, 2S)
         Field("VARS", "HomeTime").SetValue(Nothing, 60S)
+        ' Saving writes the kiosk's settings: they are put back afterwards.
+        Dim rk As Microsoft.Win32.RegistryKey = CType(Field("DBCONN", "rk").GetValue(Nothing), Microsoft.Win32.RegistryKey)
+        Dim saved As New Dictionary(Of String, Object)
+        For Each name As String In rk.GetValueNames()
+            saved(name) = rk.GetValue(name)
+        Next
         Dim config As New frmConfig
-        config.Show()
-        Dim keyType As ComboBox = CType(config.Controls.Find("cboKeyType", True)(0), ComboBox)
-        Assert.Equal(2, keyType.SelectedIndex)
-        Assert.Equal(3, CType(config.Controls.Find("cboHomeTime", True)(0), ComboBox).SelectedIndex)
-        keyType.SelectedIndex = 4
-        CType(config.Controls.Find("btnOK", True)(0), Button).PerformClick()
-        Assert.Equal(4S, Field("VARS", "KeyType").GetValue(Nothing))
-        Assert.Equal("4", CType(Field("DBCONN", "rk").GetValue(Nothing), Microsoft.Win32.RegistryKey).GetValue("KeyType").ToString)
-        config.Close()
+        Try
+            config.Show()
+            Dim keyType As ComboBox = CType(config.Controls.Find("cboKeyType", True)(0), ComboBox)
+            Assert.Equal(2, keyType.SelectedIndex)
+            Assert.Equal(3, CType(config.Controls.Find("cboHomeTime", True)(0), ComboBox).SelectedIndex)
+            keyType.SelectedIndex = 4
+            CType(config.Controls.Find("btnOK", True)(0), Button).PerformClick()
+            Assert.Equal(4S, Field("VARS", "KeyType").GetValue(Nothing))
+            Assert.Equal("4", rk.GetValue("KeyType").ToString)
+        Finally
+            config.Close()
+            For Each name As String In rk.GetValueNames()
+                If Not saved.ContainsKey(name) Then rk.DeleteValue(name)
+            Next
+            For Each pair As KeyValuePair(Of String, Object) In saved
+                rk.SetValue(pair.Key, pair.Value)
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LoginRefusesASuspendedAcademy()
+        ' The academy's billing status as this test's own call sets it: F (suspended) is refused.
+        Sql("UPDATE Velsaza..Academy SET Status='F' WHERE AdminCode='DemoAcademy'")
+        Dim login As New frmLogin
+        Dim messages As New List(Of String)
+        ' The login's message box is answered as a user would: its text is kept and it is closed.
+        Dim answer As New Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                        If f.GetType().Name = "MessageBoxForm" Then
+                                            messages.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & f.Text)
+                                            f.Close()
+                                        End If
+                                    Next
+                                End Sub
+        Try
+            login.Show()
+            CType(login.Controls.Find("txtUserID", True)(0), TextBox).Text = "demoadmin"
+            CType(login.Controls.Find("txtUserPwd", True)(0), TextBox).Text = "demo1234"
+            answer.Start()
+            Run(login, "Login")
+            Assert.NotEqual(DialogResult.OK, login.DialogResult)
+            Assert.Equal(1, messages.Count)
+        Finally
+            answer.Stop()
+            login.Close()
+            Sql("UPDATE Velsaza..Academy SET Status='B' WHERE AdminCode='DemoAcademy'")
+        End Try
     End Sub
 
     <Fact>
