@@ -140,7 +140,7 @@ Module MAIN
         If bFileUpdateCheck = True Then
             Try
                 If System.IO.File.Exists(Application.StartupPath & "\AutoUpdater.exe") Then
-                    System.Diagnostics.Process.Start(Application.StartupPath & "\AutoUpdater.exe")
+                    System.Diagnostics.Process.Start(IO.Path.Combine(Application.StartupPath, "AutoUpdater.exe"))
                     End
                 Else
                     MsgBox("자동 업데이트를 실행할 수 없습니다." & vbNewLine & "누리솔루션 홈페이지에서 최신 버전을 다운로드 받아 새로 설치하시기 바랍니다.", MsgBoxStyle.Information)

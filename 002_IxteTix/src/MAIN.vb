@@ -118,7 +118,7 @@ Module MAIN
         If needToUpdate Then
             Try
                 If IO.File.Exists(Application.StartupPath & "\AutoUpdater.exe") Then
-                    System.Diagnostics.Process.Start(Application.StartupPath & "\AutoUpdater.exe", "-AM")
+                    System.Diagnostics.Process.Start(IO.Path.Combine(Application.StartupPath, "AutoUpdater.exe"), "-AM")
                     End
                 Else
                     MsgBox("자동 업데이트를 실행할 수 없습니다." & ControlChars.CrLf & "노바소프트 홈페이지에서 최신 버전을 다운로드 받아 새로 설치하시기 바랍니다.", MsgBoxStyle.Information)
