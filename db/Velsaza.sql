@@ -115,18 +115,16 @@ CREATE TABLE IF NOT EXISTS Skins_Use (
   skin_title VARCHAR(50) NOT NULL,
   PRIMARY KEY (AdminCode, skin_title)
 )//
--- Points per check and fingerprint settings, per academy (frmConfig saves them, login reads them).
+-- Points per check, per academy (frmConfig saves them, the login reads them).
 CREATE TABLE IF NOT EXISTS Academy_PayInfo (
   AdminCode VARCHAR(30) PRIMARY KEY
 )//
 ALTER TABLE Academy_PayInfo ADD COLUMN IF NOT EXISTS PointAttend INT NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS PointHome INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS PointDelay INT NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS PointEarly INT NOT NULL DEFAULT 0//
-CREATE TABLE IF NOT EXISTS Academy_EtcInfo (
-  AdminCode VARCHAR(30) PRIMARY KEY
-)//
-ALTER TABLE Academy_EtcInfo ADD COLUMN IF NOT EXISTS FingerSecurityLevel TINYINT NOT NULL DEFAULT 5,
-  ADD COLUMN IF NOT EXISTS FingerCenterFindTF BIT NOT NULL DEFAULT 1//
+-- The fingerprint settings frmConfig saves are the academy's own, which the login reads (SP_GET_USERLOGIN_E).
+CREATE OR REPLACE VIEW Academy_EtcInfo AS
+  SELECT AdminCode, FingerSecurityLevel, FingerCenterFindTF FROM Academy//
 -- The program version each academy last ran.
 CREATE TABLE IF NOT EXISTS Academy_ManagedInfo (
   AdminCode VARCHAR(30) PRIMARY KEY,
@@ -140,6 +138,7 @@ BEGIN
 END//
 CREATE PROCEDURE IF NOT EXISTS SP_GET_POINT(IN p_AdminCode VARCHAR(30))
 BEGIN
+  INSERT IGNORE INTO Academy_PayInfo (AdminCode) VALUES (p_AdminCode);
   SELECT PointAttend, PointHome, PointDelay, PointEarly FROM Academy_PayInfo WHERE AdminCode = p_AdminCode;
 END//
 

@@ -142,10 +142,13 @@ Public Class IxteTixTests
             Assert.Equal(2, keyType.SelectedIndex)
             Assert.Equal(3, CType(config.Controls.Find("cboHomeTime", True)(0), ComboBox).SelectedIndex)
             keyType.SelectedIndex = 4
+            config.Controls.Find("txtPointAttend", True)(0).Text = "3"
             CType(config.Controls.Find("btnOK", True)(0), Button).PerformClick()
             Assert.Equal(4S, Field("VARS", "KeyType").GetValue(Nothing))
             Assert.Equal("4", rk.GetValue("KeyType").ToString)
+            Assert.Equal(3, CInt(Sql("SELECT PointAttend FROM Velsaza..Academy_PayInfo WHERE AdminCode='DemoAcademy'")))
         Finally
+            Sql("UPDATE Velsaza..Academy_PayInfo SET PointAttend=0 WHERE AdminCode='DemoAcademy'")
             config.Close()
             For Each name As String In rk.GetValueNames()
                 If Not saved.ContainsKey(name) Then rk.DeleteValue(name)
