@@ -1,0 +1,116 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports Velsaza
+
+' The list windows of the academy-work, student and study menus (frmAcademics.*.vb) with the dialogs they
+' open, against the demo academy (DemoAcademy). Each test removes what it adds.
+Public Class AcademicsTests
+    Implements IDisposable
+
+    Private Shared ReadOnly App As [Assembly] = GetType(frmMainMDI).Assembly
+    Private Const Tag As String = "Academics.Tests"
+
+    Private Shared Sub SetVar(ByVal moduleName As String, ByVal name As String, ByVal value As Object)
+        App.GetType("Velsaza." & moduleName).GetField(name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, value)
+    End Sub
+
+    Private Shared Function Sql(ByVal text As String) As Object
+        Dim cs As String = CStr(App.GetType("Velsaza.DBCONN").GetMethod("ConnectionString", Type.EmptyTypes).Invoke(Nothing, Nothing))
+        Using cn As New SqlConnection(cs)
+            cn.Open()
+            Return New SqlCommand(text, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Sub Run(ByVal target As Object, ByVal name As String)
+        target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {Nothing, EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Member(ByVal target As Object, ByVal name As String) As Object
+        Dim prop As PropertyInfo = target.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        If prop IsNot Nothing Then Return prop.GetValue(target)
+        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.FlattenHierarchy).GetValue(target)
+    End Function
+
+    ''' <summary>The shown rows of a list window after its query ran.</summary>
+    Private Shared Function Rows(ByVal frm As frmAcademicsList) As DataRowCollection
+        frm.UpdateList()
+        Return CType(GetType(frmAcademicsList).GetField("ListTable", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DataTable).Rows
+    End Function
+
+    Public Sub New()
+        SetVar("VARS", "ACADEMY_CODE", "DemoAcademy")
+        SetVar("DBCONN", "dbconnName", "DemoAcademy")
+        SetVar("VARS", "LOGIN_USER_ID", "demoadmin")
+        SetVar("VARS", "LOGIN_USER_NAME", "데모 원장")
+        Dispose()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Sql("DELETE FROM Schedule WHERE sch_title='" & Tag & "'; DELETE FROM Member_Counsel WHERE c_counsel='" & Tag & "'; " &
+            "DELETE FROM Member_Example WHERE ExampleName='" & Tag & "'; DELETE FROM Homepage_Message WHERE Title='" & Tag & "'; " &
+            "DELETE FROM Users_BizLog WHERE bizcontents='" & Tag & "'; DELETE FROM Member_License WHERE LicenseTitle='" & Tag & "'")
+    End Sub
+
+    <Fact>
+    Public Sub ScheduleListShowsOpenScheduleAndRemovesIt()
+        Sql("INSERT INTO Schedule(sch_div, sch_title, sch_date, id, idopen) VALUES('일정', '" & Tag & "', GETDATE(), 'teacher1', 1)")
+        Dim frm As New frmScheduleManager
+        Dim r As DataRow = Rows(frm).Cast(Of DataRow).Single(Function(x) x("제목").ToString = Tag)
+        Assert.Equal("teacher1", r("작성자").ToString)
+        frm.GetType().BaseType.GetMethod("DeleteRow", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {r})
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Schedule WHERE sch_title='" & Tag & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub OrderedWorkIsAcknowledgedByItsReceiver()
+        Sql("INSERT INTO Users_BizLog(id, bizdiv, bizid, bizdate, bizcontents, bizrecogn) VALUES('teacher1', '업무 지시', 'demoadmin', GETDATE(), '" & Tag & "', '미수신')")
+        Dim r As DataRow = Rows(New frmBizLogList).Cast(Of DataRow).Single(Function(x) x("업무내용").ToString = Tag)
+        Dim agree As New frmBizLogAgree
+        agree.idx = CInt(r("no"))
+        Run(agree, "frmBizLogAdd_Load")
+        Run(agree, "btnOK_Click")
+        r = Rows(New frmBizLogList).Cast(Of DataRow).Single(Function(x) x("업무내용").ToString = Tag)
+        Assert.NotEqual("미수신", r("확인").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub CounselWrittenInItsDialogShowsInTheCounselList()
+        Dim frm As New frmCounselAdd
+        frm.MemberCode = "2001"
+        Run(frm, "frmCounselAdd_Load")
+        CType(Member(frm, "txtCounsel"), TextBox).Text = Tag
+        Run(frm, "btnOK_Click")
+        Dim r As DataRow = Rows(New frmCounselManager).Cast(Of DataRow).Single(Function(x) x("상담내용").ToString = Tag)
+        Assert.Equal("김민준", r("학생명").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub ScoreRankOrdersAnExamsStudents()
+        Sql("INSERT INTO Member_Example(Code, ExampleDiv, ExampleName, ExampleDate, TotalScore) VALUES('2001', 1, '" & Tag & "', GETDATE(), 70), " &
+            "('2002', 1, '" & Tag & "', GETDATE(), 95)")
+        Dim ranked = Rows(New frmScoreRank).Cast(Of DataRow).Where(Function(x) x("시험").ToString = Tag).ToList
+        Assert.Equal("이서연", ranked(0)("학생명").ToString)
+        Assert.Equal(1, CInt(ranked(0)("석차")))
+        Assert.Equal(2, CInt(ranked(1)("석차")))
+    End Sub
+
+    <Fact>
+    Public Sub LicenseIsSavedAndReadBack()
+        Dim frm As New frmLicense
+        frm.MemberCode = "2002"
+        Run(frm, "frmLicense_Load")
+        CType(Member(frm, "cboLicenseTitle"), ComboBox).Text = Tag
+        Run(frm, "btnOK_Click")
+        Assert.Equal("2002", CStr(Sql("SELECT Code FROM Member_License WHERE LicenseTitle='" & Tag & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub HomepageBoxListsTheMonthsMessages()
+        Sql("INSERT INTO Homepage_Message(MsgDiv, Code, SenderName, Title, Contents, RegDate) VALUES('받은쪽지', '2003', '이도윤', '" & Tag & "', '상담 요청', GETDATE())")
+        Dim frm As New frmHomepageManager
+        Run(frm, "frmHomepageManager_Load")
+        Dim lv As ListView = CType(Member(frm, "lvSubjectCounsel"), ListView)
+        Assert.Contains(lv.Items.Cast(Of ListViewItem), Function(i) i.SubItems(4).Text = Tag AndAlso i.SubItems(2).Text = "이도윤")
+    End Sub
+End Class
