@@ -389,7 +389,9 @@ Partial Module COMMONFUNCTION
                 If _attach.Length > 0 Then
                     mail.Attachments.Add(New MailAttachment(_attach, MailEncoding.Base64))
                 End If
-                .Body = _body
+                ' Mono sends the body as 8-bit text without wrapping it, and SMTP servers refuse lines over
+                ' 1000 characters: the HTML is broken between tags.
+                .Body = _body.Replace("><", ">" & vbCrLf & "<")
             End With
 
             SmtpMail.Send(mail)
