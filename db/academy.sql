@@ -958,8 +958,15 @@ CREATE OR REPLACE VIEW VW_GET_INCOME AS
   SELECT P.No, P.Code, IFNULL(M.Name, ''), IF(P.Payment < 0, '지출', '수입'), P.PriceTitle, IFNULL(P.Subject, ''),
     GREATEST(P.Payment, 0), GREATEST(-P.Payment, 0), IFNULL(P.PayDiv, '현금 결제'), IFNULL(P.PayCard, ''),
     IFNULL((SELECT C.CardRate FROM CreditCard C WHERE C.CardName = P.PayCard LIMIT 1), 0),
-    IFNULL(P.Promotion, ''), P.PayDate, 'P', P.IsCashReceipt, P.CashReceiptNum
+    IFNULL(P.Promotion, ''), P.PayDate, 'P', IF(P.IsCashReceipt = 1, 1, 0), P.CashReceiptNum
   FROM Member_Payment P LEFT JOIN Member M ON M.Code = P.Code//
+-- The default account titles the close-out totals by (수입: 수강료, 교재비, 교구비, 원서비; 지출: 운영, 세금, 급여, 식비, 환불).
+INSERT INTO Income_AccountDiv(IncomeTF, AccountText, DefaultTF, OrderNumber)
+  SELECT t.IncomeTF, t.AccountText, 1, t.OrderNumber FROM (
+    SELECT 1 AS IncomeTF, '수강료' AS AccountText, 1 AS OrderNumber UNION ALL SELECT 1, '교재비', 2 UNION ALL SELECT 1, '교구비', 3
+    UNION ALL SELECT 1, '원서비', 4 UNION ALL SELECT 1, '기타', 5 UNION ALL SELECT 0, '운영', 1 UNION ALL SELECT 0, '세금', 2
+    UNION ALL SELECT 0, '급여', 3 UNION ALL SELECT 0, '식비', 4 UNION ALL SELECT 0, '환불', 5 UNION ALL SELECT 0, '기타', 6) t
+  WHERE NOT EXISTS (SELECT 1 FROM Income_AccountDiv a WHERE a.IncomeTF = t.IncomeTF AND a.AccountText = t.AccountText)//
 CREATE OR REPLACE VIEW VW_CASH_TAX AS SELECT idx AS Idx, IFNULL(DACOM_ERR_CODE, '') AS DACOM_ERR_CODE FROM Member_CashTax//
 -- Per class on one day: students, students who joined that day, students who arrived.
 CREATE OR REPLACE PROCEDURE SP_GET_STA_TOTAL(p_SDate DATETIME)
