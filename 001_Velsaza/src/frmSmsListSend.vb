@@ -85,21 +85,27 @@ Public Class frmSmsListSend
         End If
         If MsgBox(lvMember.CheckedItems.Count & "명에게 문자를 보내시겠습니까?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
 
+        Cursor = Cursors.WaitCursor
+        Dim sent As Integer = SendToChecked()
+        Cursor = Cursors.Default
+        COMMONFUNCTION.ShowMsg(sent & "건의 문자가 전송 되었습니다.", 2)
+    End Sub
+
+    ''' <summary>Queues the text for every checked student; returns how many messages were queued.</summary>
+    Friend Function SendToChecked() As Integer
         Dim reserve As Date = IIf(chkReserve.Checked, dtpReserve.Value, Now)
         Dim sent As Integer = 0
-        Cursor = Cursors.WaitCursor
         For Each item As ListViewItem In lvMember.CheckedItems
             Dim msg As String = txtMessage.Text.Replace("[학생]", item.SubItems(1).Text)
             sent += SMSSEND.SendSmsForMember(item.SubItems(4).Text, item.SubItems(3).Text, cboReceiver.SelectedIndex, _
                                              txtCallback.Text.Trim, msg, "단체발송", item.Text, reserve)
         Next
-        Cursor = Cursors.Default
         If sent > 0 Then
             COMMONFUNCTION.fnAddWorking("문자 단체 발송(" & sent & "건)")
             COMMONFUNCTION.GenerateSMS(sent)
         End If
-        COMMONFUNCTION.ShowMsg(sent & "건의 문자가 전송 되었습니다.", 2)
-    End Sub
+        Return sent
+    End Function
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()

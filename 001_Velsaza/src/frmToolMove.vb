@@ -49,6 +49,18 @@ Public Class frmToolMove
             Exit Sub
         End If
         If MsgBox(Me.Text & "을(를) 실행하시겠습니까?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
+        Dim n As Integer = Apply()
+        If n < 0 Then
+            MsgBox("변경하지 못했습니다.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        COMMONFUNCTION.fnAddWorking(Me.Text & "(" & cboFrom.Text & IIf(cboTo.Visible, "->" & cboTo.Text, "") & ", " & n & "건)")
+        MsgBox(n & "건이 변경되었습니다.", MsgBoxStyle.Information)
+        Me.DialogResult = DialogResult.OK
+    End Sub
+
+    ''' <summary>Makes the change; returns the rows changed, or -1 when it failed.</summary>
+    Friend Function Apply() As Integer
         Dim n As Integer = 0
         Select Case MoveDiv
             Case MoveKind.SubjectMove
@@ -63,12 +75,6 @@ Public Class frmToolMove
                 n = fnMemberTable("SELECT Code FROM Member_Subject WHERE Subject=@From AND Status='정상'", "@From", cboFrom.Text).Rows.Count
                 If Not FNUpdaetMemberTimetable(cboFrom.Text, "") Then n = -1
         End Select
-        If n < 0 Then
-            MsgBox("변경하지 못했습니다.", MsgBoxStyle.Exclamation)
-            Exit Sub
-        End If
-        COMMONFUNCTION.fnAddWorking(Me.Text & "(" & cboFrom.Text & IIf(cboTo.Visible, "->" & cboTo.Text, "") & ", " & n & "건)")
-        MsgBox(n & "건이 변경되었습니다.", MsgBoxStyle.Information)
-        Me.DialogResult = DialogResult.OK
-    End Sub
+        Return n
+    End Function
 End Class

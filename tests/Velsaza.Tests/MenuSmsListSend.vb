@@ -1,0 +1,27 @@
+Imports Velsaza
+
+' Messages > SMS 단체 전송: the checked students' parents get the text, queued in Emma.
+<Collection("Menu")>
+Public Class MenuSmsListSend
+    Implements IDisposable
+
+    Public Sub New()
+        Login() : CleanUp() : AddStudent()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CleanUp()
+    End Sub
+
+    <Fact>
+    Public Sub CheckedStudentsParentGetsTheText()
+        Dim frm As New frmSmsListSend
+        Run(frm, "frmSmsListSend_Load")
+        Dim lv As ListView = Ctl(Of ListView)(frm, "lvMember")
+        lv.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = CStr(Code)).Checked = True
+        Ctl(Of TextBox)(frm, "txtMessage").Text = "[학생] " & Tag
+        Assert.Equal(1, CInt(Run(frm, "SendToChecked")))
+        Assert.Equal("010-7171-0002", CStr(Sql("SELECT tran_phone FROM Emma..em_tran WHERE tran_etc4='" & Code & "' AND tran_etc3='단체발송'")))
+        Assert.Equal(Tag & " " & Tag, CStr(Sql("SELECT tran_msg FROM Emma..em_tran WHERE tran_etc4='" & Code & "'")))
+    End Sub
+End Class

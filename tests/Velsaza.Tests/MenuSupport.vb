@@ -1,0 +1,53 @@
+Imports System.Data.SqlClient
+Imports System.Reflection
+Imports Velsaza
+
+' Shared by the Menu*.vb tests (the main menu's screens for messages, accounting, attendance, statistics
+' and tools): the demo academy's administrator logged in, SQL against DemoAcademy, and reflection into the
+' forms' handlers and controls as the program reaches them. Rows the tests add carry the name/text "Menu.Tests";
+' the tests share the collection "Menu", so they run one at a time.
+Friend Module MenuSupport
+    Friend ReadOnly App As [Assembly] = GetType(frmMainMDI).Assembly
+    Friend Const Tag As String = "Menu.Tests"
+    Friend Const Code As Integer = 99071
+
+    Friend Sub Login()
+        For Each v As String() In {New String() {"VARS", "ACADEMY_CODE", "DemoAcademy"}, New String() {"DBCONN", "dbconnName", "DemoAcademy"},
+                                   New String() {"VARS", "LOGIN_USER_ID", "demoadmin"}, New String() {"VARS", "LOGIN_USER_NAME", "데모 원장"}}
+            App.GetType("Velsaza." & v(0)).GetField(v(1), BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, v(2))
+        Next
+        App.GetType("Velsaza.VARS").GetField("IS_GUEST_USER", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, False)
+    End Sub
+
+    Friend Function Sql(ByVal text As String) As Object
+        Dim cs As String = CStr(App.GetType("Velsaza.DBCONN").GetMethod("ConnectionString", Type.EmptyTypes).Invoke(Nothing, Nothing))
+        Using cn As New SqlConnection(cs)
+            cn.Open()
+            Return New SqlCommand(text, cn).ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>A handler (sender, e) or a parameterless method of a form.</summary>
+    Friend Function Run(ByVal target As Object, ByVal name As String) As Object
+        Dim m As MethodInfo = target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        Return m.Invoke(target, If(m.GetParameters().Length = 0, Nothing, New Object() {Nothing, EventArgs.Empty}))
+    End Function
+
+    Friend Function Ctl(Of T)(ByVal target As Object, ByVal name As String) As T
+        Return CType(target.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(target), T)
+    End Function
+
+    ''' <summary>A test student (Code 99071) with the given columns, e.g. "SchoolName='...'".</summary>
+    Friend Sub AddStudent(ByVal ParamArray cols() As String)
+        Sql("INSERT INTO Member(Code, Name, Status, Mobile1, Mobile2, RegDate) VALUES(" & Code & ", '" & Tag & "', '정상', '010-7171-0001', '010-7171-0002', GETDATE())")
+        For Each c As String In cols
+            Sql("UPDATE Member SET " & c & " WHERE Code=" & Code)
+        Next
+    End Sub
+
+    Friend Sub CleanUp()
+        Sql("DELETE FROM Member WHERE Code=" & Code & "; DELETE FROM Emma..em_tran WHERE tran_etc4='" & Code & "' OR tran_msg LIKE '%" & Tag & "%'; " &
+            "DELETE FROM SmsDeny WHERE Memo='" & Tag & "'; DELETE FROM Income WHERE memo='" & Tag & "'; DELETE FROM Phonebook WHERE p_Office='" & Tag & "'; " &
+            "DELETE FROM Attend WHERE Code='" & Code & "'; DELETE FROM Member_Mail WHERE m_Title='" & Tag & "'; DELETE FROM Permission WHERE p_name='" & Tag & "'")
+    End Sub
+End Module
