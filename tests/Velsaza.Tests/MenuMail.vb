@@ -3,7 +3,6 @@ Imports System.Reflection
 Imports Velsaza
 
 ' Messages > 이메일 발송 현황: a student's mail reaches the SMTP server (the sink in MAIL_DIR) and is recorded.
-<Collection("Menu")>
 Public Class MenuMail
     Implements IDisposable
 

@@ -1,7 +1,6 @@
 Imports Velsaza
 
 ' Statistics > 그래프: opening the chart records this month's figures (MonthlyData) it draws from.
-<Collection("Menu")>
 Public Class MenuMonthlyChart
     Implements IDisposable
 

@@ -1,7 +1,6 @@
 Imports Velsaza
 
 ' Tools > 권한 설정: a permission group's saved flags are what the login reads.
-<Collection("Menu")>
 Public Class MenuPermission
     Implements IDisposable
 

@@ -1,7 +1,6 @@
 Imports Velsaza
 
 ' Messages > 주소록: an entry added through frmPhoneBookAdd is listed and found by its number.
-<Collection("Menu")>
 Public Class MenuPhoneBook
     Implements IDisposable
 

@@ -1,7 +1,6 @@
 Imports Velsaza
 
 ' Messages > SMS 수신 거부 현황: a number put on the deny list gets no more texts.
-<Collection("Menu")>
 Public Class MenuSmsDeny
     Implements IDisposable
 

@@ -1,7 +1,6 @@
 Imports Velsaza
 
 ' Messages > SMS 단체 전송: the checked students' parents get the text, queued in Emma.
-<Collection("Menu")>
 Public Class MenuSmsListSend
     Implements IDisposable
 

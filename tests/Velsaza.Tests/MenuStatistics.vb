@@ -1,7 +1,6 @@
 Imports Velsaza
 
 ' Statistics > 학교별 등록 현황: a student registered in the period counts under its school and grade.
-<Collection("Menu")>
 Public Class MenuStatistics
     Implements IDisposable
 

@@ -1,7 +1,6 @@
 Imports Velsaza
 
 ' Accounting > 일일 마감: an income entered through the close-out shows in its list and totals.
-<Collection("Menu")>
 Public Class MenuTodayTotal
     Implements IDisposable
 

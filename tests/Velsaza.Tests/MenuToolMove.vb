@@ -1,7 +1,6 @@
 Imports Velsaza
 
 ' Tools > 학년 일괄 이동: students of one grade move to the next.
-<Collection("Menu")>
 Public Class MenuToolMove
     Implements IDisposable
 
