@@ -97,7 +97,7 @@ Partial Public Class frmAcaConfiguration
 
     Private Sub UpdateCreditGrid()
         Dim total As Integer = 0
-        FillList(lvCard, "SP_GET_CREDIT_LIST", True, _
+        FillList(lvCard, "SELECT CardName, CardRate, UseCount, Idx FROM CreditCard ORDER BY OrderNumber, Idx ", False, _
             Sub(r)
                 AddRow(lvCard, r("Idx"), r("CardName"), r("CardRate") & "%", r("UseCount"), "", r("Idx"))
                 total += CInt(r("UseCount"))
@@ -221,6 +221,7 @@ Partial Public Class frmAcaConfiguration
     End Function
     Private Function NewCardEditor() As frmConfigItemAdd
         Dim frm As New frmConfigItemAdd("신용카드", "CreditCard", "Idx", "CardName;카드명;T;1", "CardRate;수수료(%);N;0")
+        frm.OrderColumn = "OrderNumber"
         Return frm
     End Function
 

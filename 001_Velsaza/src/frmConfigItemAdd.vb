@@ -20,7 +20,7 @@ Public Class frmConfigItemAdd
     Protected Fields As New List(Of String())
     Protected Boxes As New List(Of Control)
     ''' <summary>Column filled with MAX(column)+1 on insert (list order), or empty.</summary>
-    Protected OrderColumn As String = ""
+    Public OrderColumn As String = ""
 
     Friend WithEvents btnOK As Button
     Friend WithEvents btnCancel As Button
