@@ -550,6 +550,7 @@ Public Class frmAttendCheck2
         Dim sameDivToday As Integer = 0
         Dim startTime As Object = Nothing
         Dim endTime As Object = Nothing
+        Dim birthday As Boolean = False
 
         Dim cn As New SqlConnection(DBCONN.ConnectionString)
         Dim cmd As SqlCommand = cn.CreateCommand
@@ -558,15 +559,16 @@ Public Class frmAttendCheck2
             cmd.Parameters.Add("@Code", SqlDbType.VarChar).Value = code
             cmd.Parameters.Add("@Today", SqlDbType.DateTime).Value = dayStart
             If kind = CHECK_USER Then
-                cmd.CommandText = "SELECT Name, '' AS Level, '' AS Status FROM Users WHERE Id=@Code "
+                cmd.CommandText = "SELECT Name, '' AS Level, '' AS Status, Birth, Lunar FROM Users WHERE Id=@Code "
             Else
-                cmd.CommandText = "SELECT Name, ISNULL(Level, '') AS Level, ISNULL(Status, '') AS Status FROM Member WHERE Code=@Code "
+                cmd.CommandText = "SELECT Name, ISNULL(Level, '') AS Level, ISNULL(Status, '') AS Status, Birth, Lunar FROM Member WHERE Code=@Code "
             End If
             Dim rd As SqlDataReader = cmd.ExecuteReader
             If rd.Read Then
                 info.Name = rd("Name").ToString
                 info.Level = rd("Level").ToString
                 info.Uncollect = rd("Status").ToString = "미납"
+                birthday = IsBirthday(rd("Birth"), Not IsDBNull(rd("Lunar")) AndAlso CBool(rd("Lunar")), dayStart)
             End If
             rd.Close()
 
@@ -674,6 +676,7 @@ Public Class frmAttendCheck2
             Case "지각" : info.Message = DelayText
             Case Else : info.Message = HomeText
         End Select
+        If birthday AndAlso info.AttendDiv = 0 Then info.Message = BirthText
         If kind = CHECK_MEMBER Then
             info.Point = AddAttendPoint(info, how, startTime IsNot Nothing)
         End If
@@ -693,6 +696,13 @@ Public Class frmAttendCheck2
         ShowStatus(info.Name & " : " & info.Result & " (" & info.AttendTime.ToString("HH:mm") & ")")
         ShowAttendResult(info)
         Return info
+    End Function
+
+    ''' <summary>The birth month and day fall on the day (on its lunar date for a lunar birthday).</summary>
+    Public Shared Function IsBirthday(ByVal birth As Object, ByVal lunar As Boolean, ByVal day As Date) As Boolean
+        If birth Is Nothing OrElse IsDBNull(birth) Then Return False
+        If lunar Then day = CDate(sol2lun(day.Year, day.Month, day.Day))
+        Return CDate(birth).Month = day.Month AndAlso CDate(birth).Day = day.Day
     End Function
 
     Private Function SendAttendSms(ByVal info As AttendInfo) As Boolean

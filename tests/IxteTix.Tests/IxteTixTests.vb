@@ -43,7 +43,8 @@ Public Class IxteTixTests
         For Each setting As String() In {New String() {"SkinsTitleColor", "black"}, New String() {"SkinsNameColor", "black"},
                                           New String() {"SkinsTitleFont", "돋움"}, New String() {"SkinsNameFont", "돋움"},
                                           New String() {"SkinsName", "스마트출결 기본스킨"}, New String() {"SkinsFile", "esk_default.jpg"},
-                                          New String() {"AttendText", "안녕!"}, New String() {"HomeText", "안녕히!"}}
+                                          New String() {"AttendText", "안녕!"}, New String() {"HomeText", "안녕히!"},
+                                          New String() {"DelayText", "지각!"}, New String() {"BirthText", "생일!"}}
             Field("VARS", setting(0)).SetValue(Nothing, setting(1))
         Next
         ' What the login reads: the CID manager on this machine.
