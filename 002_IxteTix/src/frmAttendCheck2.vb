@@ -602,17 +602,20 @@ Public Class frmAttendCheck2
             Return info
         End Try
 
-        ' 강의실 표시: the classes the student attends (nothing shown when they cannot be read).
-        If kind = CHECK_MEMBER AndAlso IS_VIEW_CLASS Then
+        ' 강의실 표시 and 수강료 납부일: the classes the student attends and whether a fee falls due today
+        ' (neither is shown when they cannot be read).
+        Dim payday As Boolean = False
+        If kind = CHECK_MEMBER Then
             Try
-                cmd.CommandText = "SELECT Subject FROM Member_Subject WHERE Code=@Code AND Status='정상' "
+                cmd.CommandText = "SELECT Subject, PayDate FROM Member_Subject WHERE Code=@Code AND Status='정상' "
                 Dim rd As SqlDataReader = cmd.ExecuteReader
                 Dim subjects As New List(Of String)
                 While rd.Read
-                    subjects.Add(rd(0).ToString)
+                    subjects.Add(rd("Subject").ToString)
+                    If Not IsDBNull(rd("PayDate")) AndAlso CDate(rd("PayDate")).Date = dayStart.Date Then payday = True
                 End While
                 rd.Close()
-                info.ClassText = String.Join(", ", subjects.ToArray)
+                If IS_VIEW_CLASS Then info.ClassText = String.Join(", ", subjects.ToArray)
             Catch ex As Exception
             End Try
         End If
@@ -676,6 +679,7 @@ Public Class frmAttendCheck2
             Case "지각" : info.Message = DelayText
             Case Else : info.Message = HomeText
         End Select
+        If payday AndAlso info.AttendDiv = 0 Then info.Message = PayText
         If birthday AndAlso info.AttendDiv = 0 Then info.Message = BirthText
         If kind = CHECK_MEMBER Then
             info.Point = AddAttendPoint(info, how, startTime IsNot Nothing)
