@@ -666,6 +666,17 @@ Public Class frmAttendCheck2
             cmd.Parameters.Add("@AttendDiv", SqlDbType.Int).Value = info.AttendDiv
             cmd.Parameters.Add("@AttendResult", SqlDbType.VarChar).Value = info.Result
             cmd.ExecuteNonQuery()
+
+            ' 횟수 차감: the day's first arrival takes one session off each pay-per-session class, on a
+            ' class day, or on any day with IS_ATTEND_WEEK_CHECK.
+            If kind = CHECK_MEMBER AndAlso info.AttendDiv = 0 AndAlso sameDivToday = 0 AndAlso (startTime IsNot Nothing OrElse IS_ATTEND_WEEK_CHECK) Then
+                Try
+                    cmd.CommandText = "UPDATE Member_Subject SET PriceNum=PriceNum-1 WHERE Code=@Code AND Status='정상' AND PriceDiv=1 AND PriceNum>0 "
+                    cmd.ExecuteNonQuery()
+                Catch ex As Exception
+                    ErrorReports(Me.Name & ":CheckPerson:PriceNum(" & code & ")", ex.Message, ex.StackTrace)
+                End Try
+            End If
         Catch ex As Exception
             ErrorReports(Me.Name & ":CheckPerson:Insert(" & code & ")", ex.Message, ex.StackTrace)
             info.Kind = CHECK_ERROR
