@@ -404,6 +404,14 @@ BEGIN
 END//
 
 -- ==== students, payments (v-member) ====
+-- Student numbers are text: GenerateMemberCode pads them to five digits ("00042") and every screen and
+-- table (Member_Subject, Member_Payment...) carries and compares them as text.
+ALTER TABLE Member MODIFY Code VARCHAR(20) NOT NULL//
+-- Test scores: GenerateMemberCode also takes the highest code used here.
+CREATE TABLE IF NOT EXISTS Member_Test_Score (
+  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, TestIdx INT NOT NULL DEFAULT 0,
+  Score DECIMAL(10,2) NOT NULL DEFAULT 0, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
 -- Columns the student and payment screens read and write on the core tables.
 ALTER TABLE Member ADD COLUMN IF NOT EXISTS BirthYear INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS BirthDay VARCHAR(10) NULL,
   ADD COLUMN IF NOT EXISTS Graduate VARCHAR(20) NULL, ADD COLUMN IF NOT EXISTS Uncollect INT NOT NULL DEFAULT 0,
