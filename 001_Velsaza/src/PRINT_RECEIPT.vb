@@ -10,7 +10,6 @@ Imports NControlLibrary
 ' SP_GET_MEMBER_BOOK_LEND)와 설정(Velsaza..SP_GET_PRINT_RECEIPT)을 쓴다.
 ' *******************************************************************************************************
 Module PRINT_RECEIPT
-    Dim thisExe As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly()
 
     Private PrintOrNotLogo As Boolean = True
     Private PrintOrNotDojang As Boolean = True
@@ -112,20 +111,17 @@ Module PRINT_RECEIPT
             pd.DefaultPageSettings.Margins.Top = VARS.PRINT_HORIZON_TOP
             pd.DefaultPageSettings.Margins.Left = VARS.PRINT_HORIZON_LEFT
 
-            Dim PrintForm As New PrintPreviewDialog()
-            PrintForm.Document = pd
-            PrintForm.Icon = New System.Drawing.Icon(thisExe.GetManifestResourceStream("Velsaza.icon1.ico"))
-            PrintForm.WindowState = FormWindowState.Maximized
-            If PrintForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                pd.Print()
-            End If
+            ' 영수증은 미리보기 없이 기본 프린터로 바로 인쇄한다.
+            pd.Print()
         Catch ex As System.Exception
             ErrorReports("PrintDocumentReceipt - 3", ex.Message, ex.StackTrace)
         End Try
     End Sub
 
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs)
-        ev.Graphics.PageUnit = GraphicsUnit.Millimeter
+        ' 좌표는 mm로 적고 그릴 때 포인트(1/72인치)로 바꾼다: Mono의 인쇄 그래픽은 글자 위치를 PageUnit과
+        ' 상관없이 포인트로 놓으므로 선도 포인트로 그린다.
+        ev.Graphics.PageUnit = GraphicsUnit.Point
         Dim rectFromTop As Single = 10
         If VARS.PRINT_RECEIPT_DIV1 Then
             DrawReceipt(ev.Graphics, 10, rectFromTop, "(학생보관용)")
@@ -135,6 +131,28 @@ Module PRINT_RECEIPT
             DrawReceipt(ev.Graphics, 10, rectFromTop, "(학원보관용)")
         End If
         ev.HasMorePages = False
+    End Sub
+
+    Private Const MM As Single = 72.0F / 25.4F
+
+    Private Sub Box(ByVal g As Graphics, ByVal p As Pen, ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal h As Single)
+        g.DrawRectangle(p, x * MM, y * MM, w * MM, h * MM)
+    End Sub
+
+    Private Sub Fill(ByVal g As Graphics, ByVal b As Brush, ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal h As Single)
+        g.FillRectangle(b, x * MM, y * MM, w * MM, h * MM)
+    End Sub
+
+    Private Sub Ln(ByVal g As Graphics, ByVal p As Pen, ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single)
+        g.DrawLine(p, x1 * MM, y1 * MM, x2 * MM, y2 * MM)
+    End Sub
+
+    Private Sub Txt(ByVal g As Graphics, ByVal s As String, ByVal f As Font, ByVal b As Brush, ByVal x As Single, ByVal y As Single, ByVal fmt As StringFormat)
+        g.DrawString(s, f, b, x * MM, y * MM, fmt)
+    End Sub
+
+    Private Sub Img(ByVal g As Graphics, ByVal img As Image, ByVal x As Single, ByVal y As Single, ByVal w As Single, ByVal h As Single)
+        g.DrawImage(img, x * MM, y * MM, w * MM, h * MM)
     End Sub
 
     Private Sub DrawReceipt(ByVal g As Graphics, ByVal x As Single, ByVal y As Single, ByVal strCopy As String)
@@ -150,64 +168,64 @@ Module PRINT_RECEIPT
         Dim nRows As Integer = Math.Min(ReceiptItems.Count, 8)
         Dim h As Single = 52 + (nRows + 1) * rowH + 26
 
-        g.DrawRectangle(VARS.PEN_TABLE_OUTLINE, x, y, w, h)
-        g.DrawString(ReceiptTitle, VARS.PRINT_TITLE_FONT, Brushes.Black, x + w / 2, y + 9, cFormat)
-        g.DrawString(strCopy, VARS.PRINT_FOOTER_FONT, Brushes.Black, x + w / 2, y + 16, cFormat)
+        Box(g, VARS.PEN_TABLE_OUTLINE, x, y, w, h)
+        Txt(g, ReceiptTitle, VARS.PRINT_TITLE_FONT, Brushes.Black, x + w / 2, y + 9, cFormat)
+        Txt(g, strCopy, VARS.PRINT_FOOTER_FONT, Brushes.Black, x + w / 2, y + 16, cFormat)
 
         ' 수강생 정보
-        g.FillRectangle(VARS.BRUSH_TABLE_TITLE, x, y + 22, 30, 16)
-        g.FillRectangle(VARS.BRUSH_TABLE_TITLE, x + 95, y + 22, 30, 16)
-        g.DrawLine(VARS.PEN_TABLE_INLINE, x, y + 22, x + w, y + 22)
-        g.DrawLine(VARS.PEN_TABLE_INLINE, x, y + 30, x + w, y + 30)
-        g.DrawLine(VARS.PEN_TABLE_INLINE, x, y + 38, x + w, y + 38)
-        g.DrawLine(VARS.PEN_TABLE_INLINE, x + 30, y + 22, x + 30, y + 38)
-        g.DrawLine(VARS.PEN_TABLE_INLINE, x + 95, y + 22, x + 95, y + 38)
-        g.DrawLine(VARS.PEN_TABLE_INLINE, x + 125, y + 22, x + 125, y + 38)
-        g.DrawString("등록번호", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 15, y + 26, cFormat)
-        g.DrawString("성명", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 110, y + 26, cFormat)
-        g.DrawString("생년월일", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 15, y + 34, cFormat)
-        g.DrawString("납부일자", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 110, y + 34, cFormat)
-        g.DrawString(ReceiptCode, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 62.5F, y + 26, cFormat)
-        g.DrawString(ReceiptName, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 157.5F, y + 26, cFormat)
-        g.DrawString(ReceiptBirth, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 62.5F, y + 34, cFormat)
-        g.DrawString(ReceiptDate.ToString("yyyy\/MM\/dd"), VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 157.5F, y + 34, cFormat)
+        Fill(g, VARS.BRUSH_TABLE_TITLE, x, y + 22, 30, 16)
+        Fill(g, VARS.BRUSH_TABLE_TITLE, x + 95, y + 22, 30, 16)
+        Ln(g, VARS.PEN_TABLE_INLINE, x, y + 22, x + w, y + 22)
+        Ln(g, VARS.PEN_TABLE_INLINE, x, y + 30, x + w, y + 30)
+        Ln(g, VARS.PEN_TABLE_INLINE, x, y + 38, x + w, y + 38)
+        Ln(g, VARS.PEN_TABLE_INLINE, x + 30, y + 22, x + 30, y + 38)
+        Ln(g, VARS.PEN_TABLE_INLINE, x + 95, y + 22, x + 95, y + 38)
+        Ln(g, VARS.PEN_TABLE_INLINE, x + 125, y + 22, x + 125, y + 38)
+        Txt(g, "등록번호", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 15, y + 26, cFormat)
+        Txt(g, "성명", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 110, y + 26, cFormat)
+        Txt(g, "생년월일", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 15, y + 34, cFormat)
+        Txt(g, "납부일자", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 110, y + 34, cFormat)
+        Txt(g, ReceiptCode, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 62.5F, y + 26, cFormat)
+        Txt(g, ReceiptName, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 157.5F, y + 26, cFormat)
+        Txt(g, ReceiptBirth, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 62.5F, y + 34, cFormat)
+        Txt(g, ReceiptDate.ToString("yyyy\/MM\/dd"), VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 157.5F, y + 34, cFormat)
 
         ' 항목
         Dim top As Single = y + 44
-        g.FillRectangle(VARS.BRUSH_TABLE_TITLE, x, top, w, rowH)
-        g.DrawString("구분", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 15, top + rowH / 2, cFormat)
-        g.DrawString("내용", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 95, top + rowH / 2, cFormat)
-        g.DrawString("금액", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 170, top + rowH / 2, cFormat)
+        Fill(g, VARS.BRUSH_TABLE_TITLE, x, top, w, rowH)
+        Txt(g, "구분", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 15, top + rowH / 2, cFormat)
+        Txt(g, "내용", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 95, top + rowH / 2, cFormat)
+        Txt(g, "금액", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 170, top + rowH / 2, cFormat)
         Dim total As Long = 0
         For i As Integer = 0 To ReceiptItems.Count - 1
             Dim itm() As String = ReceiptItems(i)
             total += CLng(Val(itm(2)))
             If i >= nRows Then Continue For
             Dim ry As Single = top + rowH * (i + 1)
-            g.DrawLine(VARS.PEN_TABLE_INLINE, x, ry, x + w, ry)
-            g.DrawString(itm(0), VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 15, ry + rowH / 2, cFormat)
-            g.DrawString(itm(1), VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 32, ry + rowH / 2, lFormat)
-            g.DrawString(NPASS.FormatComma(itm(2)) & "원", VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + w - 3, ry + rowH / 2, rFormat)
+            Ln(g, VARS.PEN_TABLE_INLINE, x, ry, x + w, ry)
+            Txt(g, itm(0), VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 15, ry + rowH / 2, cFormat)
+            Txt(g, itm(1), VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 32, ry + rowH / 2, lFormat)
+            Txt(g, NPASS.FormatComma(itm(2)) & "원", VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + w - 3, ry + rowH / 2, rFormat)
         Next
         Dim ty As Single = top + rowH * (nRows + 1)
-        g.DrawLine(VARS.PEN_TABLE_INLINE, x, ty, x + w, ty)
-        g.DrawLine(VARS.PEN_TABLE_INLINE, x + 30, top, x + 30, ty + rowH)
-        g.DrawLine(VARS.PEN_TABLE_INLINE, x + 150, top, x + 150, ty + rowH)
-        g.DrawString("합계", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 15, ty + rowH / 2, cFormat)
-        g.DrawString(NPASS.FormatComma(total) & "원", VARS.PRINT_TABLE_TITLE_FONT, Brushes.Black, x + w - 3, ty + rowH / 2, rFormat)
-        g.DrawLine(VARS.PEN_TABLE_INLINE, x, ty + rowH, x + w, ty + rowH)
+        Ln(g, VARS.PEN_TABLE_INLINE, x, ty, x + w, ty)
+        Ln(g, VARS.PEN_TABLE_INLINE, x + 30, top, x + 30, ty + rowH)
+        Ln(g, VARS.PEN_TABLE_INLINE, x + 150, top, x + 150, ty + rowH)
+        Txt(g, "합계", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, x + 15, ty + rowH / 2, cFormat)
+        Txt(g, NPASS.FormatComma(total) & "원", VARS.PRINT_TABLE_TITLE_FONT, Brushes.Black, x + w - 3, ty + rowH / 2, rFormat)
+        Ln(g, VARS.PEN_TABLE_INLINE, x, ty + rowH, x + w, ty + rowH)
 
         ' 학원
         Dim fy As Single = ty + rowH + 2
         If PrintOrNotLogo And VARS.PRINT_RECEIPT_LOGO_IMAGE IsNot Nothing Then
-            g.DrawImage(VARS.PRINT_RECEIPT_LOGO_IMAGE, x + 3, fy, 14, 14)
+            Img(g, VARS.PRINT_RECEIPT_LOGO_IMAGE, x + 3, fy, 14, 14)
         End If
         If PrintOrNotDojang And VARS.PRINT_RECEIPT_DOJANG_IMAGE IsNot Nothing Then
-            g.DrawImage(VARS.PRINT_RECEIPT_DOJANG_IMAGE, x + w - 20, fy, 14, 14)
+            Img(g, VARS.PRINT_RECEIPT_DOJANG_IMAGE, x + w - 20, fy, 14, 14)
         End If
-        g.DrawString("위 금액을 정히 영수합니다.", VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + w / 2, fy + 3, cFormat)
-        g.DrawString(VARS.ACADEMY_NAME, VARS.PRINT_TITLE_FONT, Brushes.Black, x + w / 2, fy + 11, cFormat)
-        g.DrawString(VARS.PRINT_RECEIPT_MENT, VARS.PRINT_FOOTER_FONT, Brushes.Black, x + w / 2, fy + 19, cFormat)
+        Txt(g, "위 금액을 정히 영수합니다.", VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + w / 2, fy + 3, cFormat)
+        Txt(g, VARS.ACADEMY_NAME, VARS.PRINT_TITLE_FONT, Brushes.Black, x + w / 2, fy + 11, cFormat)
+        Txt(g, VARS.PRINT_RECEIPT_MENT, VARS.PRINT_FOOTER_FONT, Brushes.Black, x + w / 2, fy + 19, cFormat)
     End Sub
 
 End Module
