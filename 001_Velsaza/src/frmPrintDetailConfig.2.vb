@@ -78,6 +78,7 @@ Partial Public Class frmPrintDetailConfig
         chkComPrintDate.Checked = PRINT_OR_NOT_DATE
         chkComAcaName.Checked = PRINT_OR_NOT_ACANAME
         rdoLangKorean.Checked = (PRINT_LANG = "Kor") : rdoLangEnglish.Checked = Not rdoLangKorean.Checked
+        cboTheme.SelectedIndex = 0
     End Sub
 
     Private Sub btnDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDefault.Click
