@@ -116,8 +116,13 @@ Public Class LibraryJobs
             Dim uc As New ucUpdateList With {.fnSetProgramName = "UPD" & Tag}
             host.Controls.Add(uc)
             host.Show()
-            Assert.Equal("fixed", Find(Of ListView)(uc, "lvUpdateList").Items(0).SubItems(3).Text)
+            Dim lv As ListView = Find(Of ListView)(uc, "lvUpdateList")
+            Assert.Equal("fixed", lv.Items(0).SubItems(3).Text)
             Assert.True(uc.fnGetNewUpdateTF)
+            Dim detail As New ucUpdateInfoDetail
+            host.Controls.Add(detail)
+            detail.fnSetIdx = CInt(lv.Items(0).Tag)
+            Assert.Equal("text", Find(Of TextBox)(detail, "txtJobContents").Text)
         End Using
     End Sub
 
@@ -223,6 +228,34 @@ Public Class LibraryJobs
             frm.GetType().GetMethod("btnViewDoad_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
         End Using
         Assert.Contains("DaumMap.asp?ViewDiv=R&Address=서울 동작구 사당동1번지", InternetExplorer.Application.LastAddress)
+    End Sub
+
+    <Fact>
+    Public Sub MessageWindowHidesAfterItsAutoClose()
+        DF.fnShowMsg("저장되었습니다 " & Tag, 1)
+        Assert.True(DF.MessageBox.Visible)
+        Assert.Equal("저장되었습니다 " & Tag, DF.MessageBox.txtMessage.Text)
+        Dim limit As Date = Now.AddSeconds(4)
+        While DF.MessageBox.Visible AndAlso Now < limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.False(DF.MessageBox.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub MoneyBoxFormatsTheAmount()
+        Using host As New Form
+            Dim box As New NControlLibrary.NControlMoneyBox
+            host.Controls.Add(box)
+            host.Show()
+            box.MoneyValue = 1234567
+            Dim txt As TextBox = Find(Of TextBox)(box, "txtMoney")
+            Assert.Equal("1,234,567", txt.Text)
+            txt.Text = "2500000"
+            Assert.Equal("2,500,000", txt.Text)
+            Assert.Equal(2500000, box.MoneyValue)
+        End Using
     End Sub
 
     <Fact>
