@@ -43,7 +43,8 @@ Public Class IxteTixTests
         For Each setting As String() In {New String() {"SkinsTitleColor", "black"}, New String() {"SkinsNameColor", "black"},
                                           New String() {"SkinsTitleFont", "돋움"}, New String() {"SkinsNameFont", "돋움"},
                                           New String() {"SkinsName", "스마트출결 기본스킨"}, New String() {"SkinsFile", "esk_default.jpg"},
-                                          New String() {"AttendText", "안녕!"}, New String() {"HomeText", "안녕히!"}}
+                                          New String() {"AttendText", "안녕!"}, New String() {"HomeText", "안녕히!"},
+                                          New String() {"DelayText", "지각!"}, New String() {"BirthText", "생일!"}}
             Field("VARS", setting(0)).SetValue(Nothing, setting(1))
         Next
         ' What the login reads: the CID manager on this machine.
@@ -129,16 +130,65 @@ Public Class IxteTixTests
     Public Sub ConfigLoadsTheSettingsAndSavesThem()
         Field("VARS", "KeyType").SetValue(Nothing, 2S)
         Field("VARS", "HomeTime").SetValue(Nothing, 60S)
+        ' Saving writes the kiosk's settings: they are put back afterwards.
+        Dim rk As Microsoft.Win32.RegistryKey = CType(Field("DBCONN", "rk").GetValue(Nothing), Microsoft.Win32.RegistryKey)
+        Dim saved As New Dictionary(Of String, Object)
+        For Each name As String In rk.GetValueNames()
+            saved(name) = rk.GetValue(name)
+        Next
         Dim config As New frmConfig
-        config.Show()
-        Dim keyType As ComboBox = CType(config.Controls.Find("cboKeyType", True)(0), ComboBox)
-        Assert.Equal(2, keyType.SelectedIndex)
-        Assert.Equal(3, CType(config.Controls.Find("cboHomeTime", True)(0), ComboBox).SelectedIndex)
-        keyType.SelectedIndex = 4
-        CType(config.Controls.Find("btnOK", True)(0), Button).PerformClick()
-        Assert.Equal(4S, Field("VARS", "KeyType").GetValue(Nothing))
-        Assert.Equal("4", CType(Field("DBCONN", "rk").GetValue(Nothing), Microsoft.Win32.RegistryKey).GetValue("KeyType").ToString)
-        config.Close()
+        Try
+            config.Show()
+            Dim keyType As ComboBox = CType(config.Controls.Find("cboKeyType", True)(0), ComboBox)
+            Assert.Equal(2, keyType.SelectedIndex)
+            Assert.Equal(3, CType(config.Controls.Find("cboHomeTime", True)(0), ComboBox).SelectedIndex)
+            keyType.SelectedIndex = 4
+            config.Controls.Find("txtPointAttend", True)(0).Text = "3"
+            CType(config.Controls.Find("btnOK", True)(0), Button).PerformClick()
+            Assert.Equal(4S, Field("VARS", "KeyType").GetValue(Nothing))
+            Assert.Equal("4", rk.GetValue("KeyType").ToString)
+            Assert.Equal(3, CInt(Sql("SELECT PointAttend FROM Velsaza..Academy_PayInfo WHERE AdminCode='DemoAcademy'")))
+        Finally
+            Sql("UPDATE Velsaza..Academy_PayInfo SET PointAttend=0 WHERE AdminCode='DemoAcademy'")
+            config.Close()
+            For Each name As String In rk.GetValueNames()
+                If Not saved.ContainsKey(name) Then rk.DeleteValue(name)
+            Next
+            For Each pair As KeyValuePair(Of String, Object) In saved
+                rk.SetValue(pair.Key, pair.Value)
+            Next
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LoginRefusesASuspendedAcademy()
+        ' The academy's billing status as this test's own call sets it: F (suspended) is refused.
+        Sql("UPDATE Velsaza..Academy SET Status='F' WHERE AdminCode='DemoAcademy'")
+        Dim login As New frmLogin
+        Dim messages As New List(Of String)
+        ' The login's message box is answered as a user would: its text is kept and it is closed.
+        Dim answer As New Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                        If f.GetType().Name = "MessageBoxForm" Then
+                                            messages.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & f.Text)
+                                            f.Close()
+                                        End If
+                                    Next
+                                End Sub
+        Try
+            login.Show()
+            CType(login.Controls.Find("txtUserID", True)(0), TextBox).Text = "demoadmin"
+            CType(login.Controls.Find("txtUserPwd", True)(0), TextBox).Text = "demo1234"
+            answer.Start()
+            Run(login, "Login")
+            Assert.NotEqual(DialogResult.OK, login.DialogResult)
+            Assert.Equal(1, messages.Count)
+        Finally
+            answer.Stop()
+            login.Close()
+            Sql("UPDATE Velsaza..Academy SET Status='B' WHERE AdminCode='DemoAcademy'")
+        End Try
     End Sub
 
     <Fact>
