@@ -404,6 +404,14 @@ BEGIN
 END//
 
 -- ==== students, payments (v-member) ====
+-- Student numbers are text: GenerateMemberCode pads them to five digits ("00042") and every screen and
+-- table (Member_Subject, Member_Payment...) carries and compares them as text.
+ALTER TABLE Member MODIFY Code VARCHAR(20) NOT NULL//
+-- Test scores: GenerateMemberCode also takes the highest code used here.
+CREATE TABLE IF NOT EXISTS Member_Test_Score (
+  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, TestIdx INT NOT NULL DEFAULT 0,
+  Score DECIMAL(10,2) NOT NULL DEFAULT 0, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
 -- Columns the student and payment screens read and write on the core tables.
 ALTER TABLE Member ADD COLUMN IF NOT EXISTS BirthYear INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS BirthDay VARCHAR(10) NULL,
   ADD COLUMN IF NOT EXISTS Graduate VARCHAR(20) NULL, ADD COLUMN IF NOT EXISTS Uncollect INT NOT NULL DEFAULT 0,
@@ -786,11 +794,13 @@ CREATE TABLE IF NOT EXISTS Subject_Timetable (
   d_teacher VARCHAR(50) NOT NULL DEFAULT '', d_timetable INT NOT NULL DEFAULT 0, d_color VARCHAR(30) NOT NULL DEFAULT 'White',
   d_weekday VARCHAR(10) NOT NULL DEFAULT ''
 )//
-CREATE TABLE IF NOT EXISTS CreditCard (
-  Idx INT AUTO_INCREMENT PRIMARY KEY,
-  CardName VARCHAR(50) NOT NULL, CardRate FLOAT NOT NULL DEFAULT 0, UseCount INT NOT NULL DEFAULT 0,
-  OrderNumber INT NOT NULL DEFAULT 0
-)//
+-- Tables another section may have made first: the columns the settings screens use.
+ALTER TABLE Level ADD COLUMN IF NOT EXISTS LevelDetail VARCHAR(200) NOT NULL DEFAULT ''//
+ALTER TABLE Subject_Timetable MODIFY d_color VARCHAR(30) NOT NULL DEFAULT 'White'//
+CREATE TABLE IF NOT EXISTS CreditCard (CardName VARCHAR(50) PRIMARY KEY, CardRate DECIMAL(5,2) NOT NULL DEFAULT 0)//
+ALTER TABLE CreditCard ADD COLUMN IF NOT EXISTS Idx INT NOT NULL AUTO_INCREMENT UNIQUE, ADD COLUMN IF NOT EXISTS UseCount INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS OrderNumber INT NOT NULL DEFAULT 0//
+UPDATE CreditCard SET OrderNumber = Idx WHERE OrderNumber = 0//
 CREATE TABLE IF NOT EXISTS Income_AccountDiv (
   Idx INT AUTO_INCREMENT PRIMARY KEY,
   IncomeTF BIT NOT NULL DEFAULT 1, AccountText VARCHAR(100) NOT NULL, DefaultTF BIT NOT NULL DEFAULT 0,
@@ -827,16 +837,9 @@ CREATE TABLE IF NOT EXISTS Users_Career (
   c_sdate DATETIME, c_edate DATETIME, c_class VARCHAR(50) NOT NULL DEFAULT '', c_business VARCHAR(50) NOT NULL DEFAULT '',
   c_salay VARCHAR(50) NOT NULL DEFAULT '', l_level VARCHAR(50) NOT NULL DEFAULT '', l_regdate DATETIME, l_publish VARCHAR(100) NOT NULL DEFAULT ''
 )//
-CREATE TABLE IF NOT EXISTS Users_Photo (
-  id VARCHAR(50) NOT NULL PRIMARY KEY, Photo LONGBLOB
-)//
 CREATE TABLE IF NOT EXISTS SupLesson (
   no INT AUTO_INCREMENT PRIMARY KEY,
   supdiv VARCHAR(10), subject VARCHAR(100), teacher VARCHAR(50), supdate DATETIME
-)//
-CREATE TABLE IF NOT EXISTS Member_Counsel (
-  no INT AUTO_INCREMENT PRIMARY KEY,
-  code INT, c_teacher VARCHAR(50), regdate DATETIME DEFAULT CURRENT_TIMESTAMP
 )//
 CREATE TABLE IF NOT EXISTS MonthlyData (
   s_year INT NOT NULL, s_month INT NOT NULL,
@@ -848,14 +851,6 @@ CREATE TABLE IF NOT EXISTS MonthlyData (
 CREATE PROCEDURE IF NOT EXISTS SP_GET_CLASS_LIST()
 BEGIN
   SELECT Class, ClassDetail, no FROM Class ORDER BY Class;
-END//
-CREATE PROCEDURE IF NOT EXISTS SP_GET_LEVEL_LIST()
-BEGIN
-  SELECT levelname, levelorder, no FROM Level ORDER BY levelorder;
-END//
-CREATE PROCEDURE IF NOT EXISTS SP_GET_CREDIT_LIST()
-BEGIN
-  SELECT CardName, CardRate, UseCount, Idx FROM CreditCard ORDER BY OrderNumber, Idx;
 END//
 -- @Idx > 0: that entry; else the entries of @IncomeTF (1 income, 0 expense), or all when it is -1/NULL.
 CREATE PROCEDURE IF NOT EXISTS SP_GET_Imcome_AccountDiv(p_Idx INT, p_IncomeTF INT)
