@@ -310,7 +310,7 @@ Public Class NControlCalendar
 
                 i += 1
                 daynum += 1
-                If daynum > dayF Then
+                If i > dayF Then
                     Exit For
                 End If
             Next

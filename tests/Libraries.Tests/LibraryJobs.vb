@@ -134,15 +134,16 @@ Public Class LibraryJobs
             AddHandler cal.CarCellClick, Sub() clicked = True
             host.Controls.Add(cal)
             host.Show()
-            cal.fnSetDate = New Date(2024, 9, 1)
+            ' September 2023 starts on a Friday; 추석 fell on the 28th to the 30th.
+            cal.fnSetDate = New Date(2023, 9, 1)
             Dim cell As ucCalendarCell = Nothing
             For Each c As ucCalendarCell In Find(Of Panel)(cal, "pnlCalendarContents").Controls.OfType(Of ucCalendarCell)()
-                If c.fnGetDay = 17 Then cell = c
+                If c.fnGetDay = 29 Then cell = c
             Next
             Assert.Equal("추석", Find(Of Label)(cell, "lblHoliday").Text)
             cell.GetType().GetMethod("lblHoliday_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cell, {Nothing, EventArgs.Empty})
             Assert.True(clicked)
-            Assert.Equal(New Date(2024, 9, 17), cal.fnSetDate)
+            Assert.Equal(New Date(2023, 9, 29), cal.fnSetDate)
         End Using
     End Sub
 
