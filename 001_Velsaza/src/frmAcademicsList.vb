@@ -85,7 +85,7 @@ Public Class frmAcademicsList
         lvList.Items.Clear()
         lvList.Columns.Clear()
         For i As Integer = 1 To ListTable.Columns.Count - 1
-            lvList.Columns.Add(ListTable.Columns(i).ColumnName, 90)
+            lvList.Columns.Add(IIf(ListTable.Columns(i).ColumnName = "Code", "학생번호", ListTable.Columns(i).ColumnName), 90)
         Next
         For Each r As DataRow In ListTable.Rows
             Dim item As New ListViewItem(CellText(r(1)))
