@@ -1004,4 +1004,12 @@ BEGIN
   END IF;
 END//
 
+-- The subjects of an exam kind (score wizard step 2, frmScoreWizardSelectExample): how many are set, then each in order.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_EXAMSUBJECT(p_ExampleDiv VARCHAR(100))
+BEGIN
+  SELECT (IFNULL(subject1, '') <> '')+(IFNULL(subject2, '') <> '')+(IFNULL(subject3, '') <> '')+(IFNULL(subject4, '') <> '')+(IFNULL(subject5, '') <> '')+(IFNULL(subject6, '') <> '')+(IFNULL(subject7, '') <> '')+(IFNULL(subject8, '') <> '')+(IFNULL(subject9, '') <> '')+(IFNULL(subject10, '') <> '') AS SubjectCount,
+         subject1 AS Subject1, subject2 AS Subject2, subject3 AS Subject3, subject4 AS Subject4, subject5 AS Subject5, subject6 AS Subject6, subject7 AS Subject7, subject8 AS Subject8, subject9 AS Subject9, subject10 AS Subject10, ClassDiv, ClassNum
+    FROM Example WHERE ExampleName = p_ExampleDiv;
+END//
+
 DELIMITER ;

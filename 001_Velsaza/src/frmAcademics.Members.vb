@@ -36,7 +36,8 @@ Public Class frmTimetableList
         MyBase.New()
         Setup("요일별 시간표", "SELECT no, d_weekday AS 요일, d_timetable AS 교시, subject AS 과목, d_subjectdetail AS 내용, d_class AS 강의실, " & _
               "d_teacher AS 선생님 FROM Subject_Timetable WHERE subject LIKE @Keyword OR d_teacher LIKE @Keyword OR d_weekday LIKE @Keyword " & _
-              "ORDER BY d_weekday, d_timetable, subject", False, True, "")
+              "ORDER BY CASE d_weekday WHEN '일요일' THEN 0 WHEN '월요일' THEN 1 WHEN '화요일' THEN 2 WHEN '수요일' THEN 3 WHEN '목요일' THEN 4 " & _
+              "WHEN '금요일' THEN 5 ELSE 6 END, d_timetable, subject", False, True, "")
         btnModify.ButtonText = "시간표"
         pnlToolbar.Controls.Remove(btnAdd)
     End Sub

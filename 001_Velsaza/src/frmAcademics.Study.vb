@@ -68,7 +68,7 @@ Public Class frmSubjectPlanManager
 
     Private Function SavePlan(ByVal idx As Integer) As Boolean
         Dim frm As New frmSubjectPlanAdd
-        frm.idx = idx
+        frm.idx = idx : frm.txtSubject.Text = cboSubject.Text
         If frm.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Return False
         Dim pa() As Object = {"@idx", idx, "@p_subject", cboSubject.Text, "@p_term", frm.txtTerm.Text, "@p_termdiv", frm.cboTermDiv.Text, _
                               "@p_title", frm.txtTitle.Text, "@p_detail", frm.txtDetail.Text, "@p_book", frm.cboBook.Text, _
