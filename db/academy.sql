@@ -404,6 +404,14 @@ BEGIN
 END//
 
 -- ==== students, payments (v-member) ====
+-- Student numbers are text: GenerateMemberCode pads them to five digits ("00042") and every screen and
+-- table (Member_Subject, Member_Payment...) carries and compares them as text.
+ALTER TABLE Member MODIFY Code VARCHAR(20) NOT NULL//
+-- Test scores: GenerateMemberCode also takes the highest code used here.
+CREATE TABLE IF NOT EXISTS Member_Test_Score (
+  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, TestIdx INT NOT NULL DEFAULT 0,
+  Score DECIMAL(10,2) NOT NULL DEFAULT 0, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
 -- Columns the student and payment screens read and write on the core tables.
 ALTER TABLE Member ADD COLUMN IF NOT EXISTS BirthYear INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS BirthDay VARCHAR(10) NULL,
   ADD COLUMN IF NOT EXISTS Graduate VARCHAR(20) NULL, ADD COLUMN IF NOT EXISTS Uncollect INT NOT NULL DEFAULT 0,
@@ -786,11 +794,13 @@ CREATE TABLE IF NOT EXISTS Subject_Timetable (
   d_teacher VARCHAR(50) NOT NULL DEFAULT '', d_timetable INT NOT NULL DEFAULT 0, d_color VARCHAR(30) NOT NULL DEFAULT 'White',
   d_weekday VARCHAR(10) NOT NULL DEFAULT ''
 )//
-CREATE TABLE IF NOT EXISTS CreditCard (
-  Idx INT AUTO_INCREMENT PRIMARY KEY,
-  CardName VARCHAR(50) NOT NULL, CardRate FLOAT NOT NULL DEFAULT 0, UseCount INT NOT NULL DEFAULT 0,
-  OrderNumber INT NOT NULL DEFAULT 0
-)//
+-- Tables another section may have made first: the columns the settings screens use.
+ALTER TABLE Level ADD COLUMN IF NOT EXISTS LevelDetail VARCHAR(200) NOT NULL DEFAULT ''//
+ALTER TABLE Subject_Timetable MODIFY d_color VARCHAR(30) NOT NULL DEFAULT 'White'//
+CREATE TABLE IF NOT EXISTS CreditCard (CardName VARCHAR(50) PRIMARY KEY, CardRate DECIMAL(5,2) NOT NULL DEFAULT 0)//
+ALTER TABLE CreditCard ADD COLUMN IF NOT EXISTS Idx INT NOT NULL AUTO_INCREMENT UNIQUE, ADD COLUMN IF NOT EXISTS UseCount INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS OrderNumber INT NOT NULL DEFAULT 0//
+UPDATE CreditCard SET OrderNumber = Idx WHERE OrderNumber = 0//
 CREATE TABLE IF NOT EXISTS Income_AccountDiv (
   Idx INT AUTO_INCREMENT PRIMARY KEY,
   IncomeTF BIT NOT NULL DEFAULT 1, AccountText VARCHAR(100) NOT NULL, DefaultTF BIT NOT NULL DEFAULT 0,
@@ -827,16 +837,9 @@ CREATE TABLE IF NOT EXISTS Users_Career (
   c_sdate DATETIME, c_edate DATETIME, c_class VARCHAR(50) NOT NULL DEFAULT '', c_business VARCHAR(50) NOT NULL DEFAULT '',
   c_salay VARCHAR(50) NOT NULL DEFAULT '', l_level VARCHAR(50) NOT NULL DEFAULT '', l_regdate DATETIME, l_publish VARCHAR(100) NOT NULL DEFAULT ''
 )//
-CREATE TABLE IF NOT EXISTS Users_Photo (
-  id VARCHAR(50) NOT NULL PRIMARY KEY, Photo LONGBLOB
-)//
 CREATE TABLE IF NOT EXISTS SupLesson (
   no INT AUTO_INCREMENT PRIMARY KEY,
   supdiv VARCHAR(10), subject VARCHAR(100), teacher VARCHAR(50), supdate DATETIME
-)//
-CREATE TABLE IF NOT EXISTS Member_Counsel (
-  no INT AUTO_INCREMENT PRIMARY KEY,
-  code INT, c_teacher VARCHAR(50), regdate DATETIME DEFAULT CURRENT_TIMESTAMP
 )//
 CREATE TABLE IF NOT EXISTS MonthlyData (
   s_year INT NOT NULL, s_month INT NOT NULL,
@@ -848,14 +851,6 @@ CREATE TABLE IF NOT EXISTS MonthlyData (
 CREATE PROCEDURE IF NOT EXISTS SP_GET_CLASS_LIST()
 BEGIN
   SELECT Class, ClassDetail, no FROM Class ORDER BY Class;
-END//
-CREATE PROCEDURE IF NOT EXISTS SP_GET_LEVEL_LIST()
-BEGIN
-  SELECT levelname, levelorder, no FROM Level ORDER BY levelorder;
-END//
-CREATE PROCEDURE IF NOT EXISTS SP_GET_CREDIT_LIST()
-BEGIN
-  SELECT CardName, CardRate, UseCount, Idx FROM CreditCard ORDER BY OrderNumber, Idx;
 END//
 -- @Idx > 0: that entry; else the entries of @IncomeTF (1 income, 0 expense), or all when it is -1/NULL.
 CREATE PROCEDURE IF NOT EXISTS SP_GET_Imcome_AccountDiv(p_Idx INT, p_IncomeTF INT)
@@ -899,6 +894,78 @@ CREATE TABLE IF NOT EXISTS Users_BizLog (
   bizdate DATETIME NULL, bizcontents TEXT NULL, bizplan TEXT NULL, bizrecogn VARCHAR(20) NULL,
   bizrecognid VARCHAR(50) NULL, bizfeedback TEXT NULL, BizFeedDate DATETIME NULL
 )//
+-- Mails sent to students (COMMONFUNCTION.SendMail records each through SP_SET_MAIL; the mail list shows the latest).
+CREATE TABLE IF NOT EXISTS Member_Mail (
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NULL, Email VARCHAR(100) NULL, m_Title VARCHAR(200) NULL,
+  m_Attach VARCHAR(255) NULL, m_Main TEXT NULL, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
+CREATE PROCEDURE IF NOT EXISTS SP_SET_MAIL(p_Code VARCHAR(20), p_Email VARCHAR(100), p_m_Title VARCHAR(200), p_m_Attach VARCHAR(255), p_m_Main TEXT)
+BEGIN
+  INSERT INTO Member_Mail(Code, Email, m_Title, m_Attach, m_Main) VALUES(p_Code, p_Email, p_m_Title, p_m_Attach, p_m_Main);
+END//
+-- Numbers that refused the academy's texts (frmSmsDeny); SMSSEND sends nothing to them.
+CREATE TABLE IF NOT EXISTS SmsDeny (
+  no INT AUTO_INCREMENT PRIMARY KEY, Phone VARCHAR(20) NOT NULL, Memo VARCHAR(200) NULL, RegDate DATETIME NULL, KEY IX_SmsDeny_Phone (Phone)
+)//
+-- What each permission group may do (frmPermission; the main window reads them at login into VARS.PERMIT_*).
+ALTER TABLE Permission ADD COLUMN IF NOT EXISTS p_level INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS p_sms BIT NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS p_email BIT NOT NULL DEFAULT 1, ADD COLUMN IF NOT EXISTS p_excel BIT NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS p_print BIT NOT NULL DEFAULT 1, ADD COLUMN IF NOT EXISTS p_attend BIT NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS p_membermemo BIT NOT NULL DEFAULT 1, ADD COLUMN IF NOT EXISTS p_subjectmodify BIT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS p_memberpay BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS p_payment BIT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS p_paymodify BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS p_overmember BIT NOT NULL DEFAULT 0//
+-- Monthly figures behind frmMStaMember's charts; SP_SET_MONTHLYDATA records a month from the students, Academy_Static
+-- (daily SMS, payment in thousands, points) and the payments; the chart screen records the current month when it opens.
+ALTER TABLE MonthlyData ADD COLUMN IF NOT EXISTS s_elementary INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS s_middle INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS s_high INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS s_univ INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS s_etc INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS s_0th INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS s_10th INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS s_20th INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS s_30th INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS s_40th INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS s_50higher INT NOT NULL DEFAULT 0//
+CREATE OR REPLACE PROCEDURE SP_SET_MONTHLYDATA(p_Year INT, p_Month INT)
+BEGIN
+  DECLARE d1 DATETIME DEFAULT STR_TO_DATE(CONCAT(p_Year, '-', p_Month, '-01'), '%Y-%m-%d');
+  DECLARE d2 DATETIME DEFAULT DATE_ADD(d1, INTERVAL 1 MONTH);
+  REPLACE INTO MonthlyData(s_year, s_month, s_newmem, s_endmem, s_allmem, s_man, s_woman, s_elementary, s_middle, s_high, s_univ, s_etc,
+    s_0th, s_10th, s_20th, s_30th, s_40th, s_50higher, a_point, a_sms, a_payment)
+  SELECT p_Year, p_Month,
+    (SELECT COUNT(*) FROM Member WHERE RegDate >= d1 AND RegDate < d2),
+    (SELECT COUNT(*) FROM Member WHERE EndDate >= d1 AND EndDate < d2),
+    COUNT(*), IFNULL(SUM(Sex = '남자'), 0), IFNULL(SUM(Sex = '여자'), 0),
+    IFNULL(SUM(SchoolGrade LIKE '초%'), 0), IFNULL(SUM(SchoolGrade LIKE '중%'), 0), IFNULL(SUM(SchoolGrade LIKE '고%'), 0),
+    IFNULL(SUM(SchoolGrade LIKE '대%'), 0),
+    IFNULL(SUM(IFNULL(SchoolGrade, '') NOT LIKE '초%' AND IFNULL(SchoolGrade, '') NOT LIKE '중%' AND IFNULL(SchoolGrade, '') NOT LIKE '고%' AND IFNULL(SchoolGrade, '') NOT LIKE '대%'), 0),
+    IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 < 10), 0), IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 BETWEEN 10 AND 19), 0),
+    IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 BETWEEN 20 AND 29), 0), IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 BETWEEN 30 AND 39), 0),
+    IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 BETWEEN 40 AND 49), 0), IFNULL(SUM(Birth IS NULL OR YEAR(d1) - YEAR(Birth) + 1 >= 50), 0),
+    (SELECT IFNULL(SUM(PointCount), 0) FROM Academy_Static WHERE StaticDate >= d1 AND StaticDate < d2),
+    (SELECT IFNULL(SUM(SmsCount), 0) FROM Academy_Static WHERE StaticDate >= d1 AND StaticDate < d2),
+    (SELECT IFNULL(SUM(Payment), 0) DIV 1000 FROM Member_Payment WHERE PayDate >= d1 AND PayDate < d2)
+  FROM Member WHERE Status IN ('정상', '미납', '연기');
+END//
+-- The close-out's ledger (frmTodayTotal): the Income rows (IDiv I) and the students' payments (IDiv P; refunds as expense).
+CREATE OR REPLACE VIEW VW_GET_INCOME AS
+  SELECT I.No, '' AS Code, '' AS Name, I.Incomediv AS IncomeDiv, IFNULL(I.Incometitle, '') AS IncomeTitle, IFNULL(I.memo, '') AS IncomeDetail,
+    I.Incomeprice AS IncomePrice, I.expenseprice AS ExpensePrice, '현금 결제' AS PayDiv, '' AS CardName, 0 AS CardRate,
+    IFNULL(I.memo, '') AS Memo, I.regdate AS RegDate, 'I' AS IDiv, 0 AS CashReceiptTF, 0 AS CashTaxIdx
+  FROM Income I
+  UNION ALL
+  SELECT P.No, P.Code, IFNULL(M.Name, ''), IF(P.Payment < 0, '지출', '수입'), P.PriceTitle, IFNULL(P.Subject, ''),
+    GREATEST(P.Payment, 0), GREATEST(-P.Payment, 0), IFNULL(P.PayDiv, '현금 결제'), IFNULL(P.PayCard, ''),
+    IFNULL((SELECT C.CardRate FROM CreditCard C WHERE C.CardName = P.PayCard LIMIT 1), 0),
+    IFNULL(P.Promotion, ''), P.PayDate, 'P', P.IsCashReceipt, P.CashReceiptNum
+  FROM Member_Payment P LEFT JOIN Member M ON M.Code = P.Code//
+CREATE OR REPLACE VIEW VW_CASH_TAX AS SELECT idx AS Idx, IFNULL(DACOM_ERR_CODE, '') AS DACOM_ERR_CODE FROM Member_CashTax//
+-- Per class on one day: students, students who joined that day, students who arrived.
+CREATE OR REPLACE PROCEDURE SP_GET_STA_TOTAL(p_SDate DATETIME)
+BEGIN
+  SELECT S.Subject,
+    (SELECT COUNT(*) FROM Member_Subject MS WHERE MS.Subject = S.Subject AND MS.Status IN ('정상', '연기')) AS MemberCount,
+    (SELECT COUNT(*) FROM Member_Subject MS WHERE MS.Subject = S.Subject AND DATE(MS.RegDate) = DATE(p_SDate)) AS NewCount,
+    (SELECT COUNT(DISTINCT A.Code) FROM Attend A JOIN Member_Subject MS ON MS.Code = A.Code
+      WHERE MS.Subject = S.Subject AND MS.Status IN ('정상', '연기') AND A.AttendDiv = 0 AND DATE(A.Attend) = DATE(p_SDate)) AS AttendCount
+  FROM Subject S ORDER BY S.Subject;
+END//
 -- ==== academy work, student lists, study: menus of issues 9 and 10 (v-menu-b) ====
 -- Advertising records (frmAdverAdd).
 CREATE TABLE IF NOT EXISTS AcaAdver (
