@@ -404,6 +404,11 @@ BEGIN
 END//
 
 -- ==== students, payments (v-member) ====
+-- Automatic SMS templates of the payment and course screens (IsUse 0: on).
+INSERT IGNORE INTO SMS (SmsDiv, IsUse, SendTime, SendReceive, SendText, Sender) VALUES
+  ('수납', 0, 0, 0, '[학생] 학생의 [과목] [금액]원이 납부되었습니다.', ''),
+  ('수강종료', 0, 0, 0, '[학생] 학생의 [과목] 수강이 종료되었습니다.', ''),
+  ('에듀포인트 적립', 0, 0, 0, '[학생] 학생에게 [포인트]점이 적립되었습니다.', '')//
 -- Student numbers are text: GenerateMemberCode pads them to five digits ("00042") and every screen and
 -- table (Member_Subject, Member_Payment...) carries and compares them as text.
 ALTER TABLE Member MODIFY Code VARCHAR(20) NOT NULL//
