@@ -121,7 +121,7 @@ Module MEMBERSTATUS
 
     ' *******************************************************************************************************
     ' Procedure : UpdateMemberStatus()
-    ' Purpose   : 진행 중인 수강 과목이 있는 '미등록' 수강생은 '정상', 없는 '정상' 수강생은 '미등록'
+    ' Purpose   : 진행 중인 수강 과목이 있는 '미등록' 수강생은 '정상', 과목이 모두 끝난 '정상' 수강생은 '미등록'
     ' *******************************************************************************************************
     Public Sub UpdateMemberStatus()
         Dim connDB As New SqlConnection(DBCONN.ConnectionString)
@@ -131,7 +131,9 @@ Module MEMBERSTATUS
             comDB.CommandText = "UPDATE Member SET Status='정상' WHERE Status='미등록' " & _
                                 "AND Code IN (SELECT Code FROM Member_Subject WHERE Status='정상')"
             comDB.ExecuteNonQuery()
+            ' 수강 과목이 있었는데 모두 끝난 수강생만 '미등록'으로 돌린다.
             comDB.CommandText = "UPDATE Member SET Status='미등록' WHERE Status='정상' " & _
+                                "AND Code IN (SELECT Code FROM Member_Subject) " & _
                                 "AND Code NOT IN (SELECT Code FROM Member_Subject WHERE Status='정상')"
             comDB.ExecuteNonQuery()
         Catch ex As Exception

@@ -58,7 +58,7 @@ Partial Public Class frmMemberInfo
         txtNickname.Text = r("NickName").ToString
         txtLevel.Text = r("Level").ToString
         txtStudentDiv.Text = r("Student").ToString
-        Dim grade As Integer = Val(r("SchoolGrade") & "")
+        Dim grade As Integer = IIf(r("SchoolGrade").ToString.Length = 0, -1, Val(r("SchoolGrade") & ""))
         txtSchool.Text = (r("SchoolName").ToString & IIf(grade >= 0, " " & (grade + 1) & "학년", "")).Trim
         txtGraduate.Text = r("Graduate").ToString
         txtJobDiv.Text = r("Job").ToString
