@@ -708,7 +708,7 @@ BEGIN
   LEFT JOIN Member_Subject S ON S.Code = M.Code
   LEFT JOIN Member_EtcInfo E ON E.Code = M.Code
   WHERE (p_Status = '' OR M.Status = p_Status OR (p_Status = '미납' AND S.Uncollect > 0 AND S.Status = '정상'))
-    AND (p_s_Group = '' OR p_s_Group LIKE '전체%' OR S.s_group = p_s_Group)
+    AND (p_s_Group = '' OR p_s_Group LIKE '전체%' OR p_s_Group = '수강그룹선택' OR S.s_group = p_s_Group)
     AND (p_subject = '' OR p_subject LIKE '전체%' OR S.Subject = p_subject)
     AND (p_teacher = '' OR S.Teacher = p_teacher) AND (p_class = '' OR S.Class = p_class)
     AND (p_level = '' OR M.Level = p_level) AND (p_student = '' OR M.Student = p_student)
