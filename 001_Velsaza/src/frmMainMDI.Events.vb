@@ -69,6 +69,7 @@ Partial Public Class frmMainMDI
             If IS_CID > 0 AndAlso SERVER_SOCKET_OPEN Then TimerCID.Enabled = True
 
             RefreshInfoWin()
+            ShowUnreadNotes()
             fnAddWorking("프로그램 시작")
         Catch ex As Exception
             ErrorReports(Me.Text & ":Load", ex.Message, ex.StackTrace)
@@ -93,7 +94,7 @@ Partial Public Class frmMainMDI
         End Try
     End Sub
 
-    ''' <summary>The user's permissions: the academy's administrator may do everything; staff get their Permission row.</summary>
+    ''' <summary>The user's permissions and subject scope (IS_ADMIN_USER, PERMIT_*, VAR_IS_ALLSUBJECT).</summary>
     Private Sub LoadUserPermission()
         Dim conn As New SqlConnection(DBCONN.ConnectionString)
         Dim cmd As SqlCommand = conn.CreateCommand
@@ -106,29 +107,25 @@ Partial Public Class frmMainMDI
             IS_GUEST_USER = (ACADEMY_CODE = "VelsazaGuest")
             IS_ADMIN_USER = (LOGIN_USER_ID = ADMIN_ID)
 
-            If IS_ADMIN_USER Or IS_GUEST_USER Then
-                PERMIT_LEVEL = 2 : VAR_IS_ALLSUBJECT = True
-                PERMIT_SMS = True : PERMIT_EMAIL = True : PERMIT_EXCEL = True : PERMIT_PRINT = True
-                PERMIT_ATTEND = True : PERMIT_MEMBERMEMO = True : PERMIT_SUBJECTMODIFY = True : PERMIT_MEMBERPAY = True
-                PERMIT_PAYMENT = True : PERMIT_PAYMODIFY = True : PERMIT_OVERMEMBER = True
-                Exit Sub
+            ' The Permission table names the permission groups only, so every group may use the screens;
+            ' the academy's administrator and the '관리자' group get the top level.
+            Dim level As Integer = 2
+            VAR_IS_ALLSUBJECT = True
+            If Not (IS_ADMIN_USER Or IS_GUEST_USER) Then
+                cmd.CommandText = "SELECT ISNULL(permission, '') permission, AllSubjectTF FROM Users WHERE id=@id"
+                cmd.Parameters.Clear()
+                cmd.Parameters.Add("@id", SqlDbType.VarChar).Value = LOGIN_USER_ID
+                Using dr As SqlDataReader = cmd.ExecuteReader
+                    If dr.Read Then
+                        level = IIf(dr("permission").ToString = "관리자", 2, 1)
+                        VAR_IS_ALLSUBJECT = CBool(IIf(IsDBNull(dr("AllSubjectTF")), False, dr("AllSubjectTF")))
+                    End If
+                End Using
             End If
-
-            cmd.CommandText = "SELECT B.*, A.AllSubjectTF FROM Users A JOIN Permission B ON A.permission=B.p_name WHERE A.id=@id"
-            cmd.Parameters.Clear()
-            cmd.Parameters.Add("@id", SqlDbType.VarChar).Value = LOGIN_USER_ID
-            Using dr As SqlDataReader = cmd.ExecuteReader
-                If dr.Read Then
-                    PERMIT_LEVEL = CInt(dr("p_level"))
-                    PERMIT_SMS = CBool(dr("p_sms")) : PERMIT_EMAIL = CBool(dr("p_email"))
-                    PERMIT_EXCEL = CBool(dr("p_excel")) : PERMIT_PRINT = CBool(dr("p_print"))
-                    PERMIT_ATTEND = CBool(dr("p_attend")) : PERMIT_MEMBERMEMO = CBool(dr("p_membermemo"))
-                    PERMIT_SUBJECTMODIFY = CBool(dr("p_subjectmodify")) : PERMIT_MEMBERPAY = CBool(dr("p_memberpay"))
-                    PERMIT_PAYMENT = CBool(dr("p_payment")) : PERMIT_PAYMODIFY = CBool(dr("p_paymodify"))
-                    PERMIT_OVERMEMBER = CBool(dr("p_overmember"))
-                    VAR_IS_ALLSUBJECT = CBool(IIf(IsDBNull(dr("AllSubjectTF")), False, dr("AllSubjectTF")))
-                End If
-            End Using
+            PERMIT_LEVEL = level
+            PERMIT_SMS = True : PERMIT_EMAIL = True : PERMIT_EXCEL = True : PERMIT_PRINT = True
+            PERMIT_ATTEND = True : PERMIT_MEMBERMEMO = True : PERMIT_SUBJECTMODIFY = True : PERMIT_MEMBERPAY = True
+            PERMIT_PAYMENT = True : PERMIT_PAYMODIFY = True : PERMIT_OVERMEMBER = True
         Catch ex As Exception
             ErrorReports(Me.Text & ":LoadUserPermission", ex.Message, ex.StackTrace)
         Finally
@@ -485,6 +482,32 @@ Partial Public Class frmMainMDI
 
         iconRefresh.Enabled = True
         iconRefresh.Cursor = Cursors.Default : InfoWindow.Cursor = Cursors.Default
+    End Sub
+
+    ''' <summary>Opens the notes (Board_Message) this user has not read yet, newest first.</summary>
+    Private Sub ShowUnreadNotes()
+        Dim conn As New SqlConnection(DBCONN.ConnectionString)
+        Dim cmd As SqlCommand = conn.CreateCommand
+        Dim notes As New List(Of Integer)
+        Try
+            conn.Open()
+            cmd.CommandText = "SELECT TOP 5 no FROM Board_Message WHERE to_id=@id AND b_read=0 AND to_del=0 ORDER BY no DESC"
+            cmd.Parameters.Add("@id", SqlDbType.VarChar).Value = LOGIN_USER_ID
+            Using dr As SqlDataReader = cmd.ExecuteReader
+                While dr.Read
+                    notes.Add(CInt(dr("no")))
+                End While
+            End Using
+        Catch ex As Exception
+            ErrorReports(Me.Text & ":ShowUnreadNotes", ex.Message, ex.StackTrace)
+        Finally
+            conn.Close()
+        End Try
+        For Each no As Integer In notes
+            Dim frm As New frmReadMessage
+            frm.idx = no
+            frm.Show(Me)
+        Next
     End Sub
 
     ''' <summary>Marks the schedule icon when the schedule holds entries for today (IsScheduleNew).</summary>
