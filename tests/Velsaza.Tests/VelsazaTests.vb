@@ -3,6 +3,9 @@ Imports System.IO
 Imports System.Reflection
 Imports Velsaza
 
+' The program's state (VARS, DBCONN) and WinForms are shared: the test classes run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Velsaza's own jobs through its own code, against the demo academy (DemoAcademy) that scripts/services.sh
 ' loads and serves through the SQL Server stand-in, with the FTP server it starts. Velsaza's modules are
 ' Friend: they are reached by reflection, as the program's forms reach them. Each test removes what it adds.
@@ -32,6 +35,10 @@ Public Class VelsazaTests
         Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(target)
     End Function
 
+    Private Shared Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+
     Private Shared Sub SetField(ByVal target As Object, ByVal name As String, ByVal value As Object)
         target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(target, value)
     End Sub
@@ -55,7 +62,8 @@ Public Class VelsazaTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Sql("DELETE FROM Emma..em_tran WHERE tran_etc4='" & Tag & "'; DELETE FROM Board_Message WHERE b_message='" & Tag & "'; " &
-            "DELETE FROM Aca_Board_Article WHERE ArticleTitle='" & Tag & "'; DELETE FROM Phonebook_List WHERE p_title='" & Tag & "'")
+            "DELETE FROM Aca_Board_Article WHERE ArticleTitle='" & Tag & "'; DELETE FROM Phonebook_List WHERE p_title='" & Tag & "'; " &
+            "DELETE FROM Book_Group WHERE BookGroup='" & Tag & "'")
     End Sub
 
     <Fact>
@@ -130,6 +138,16 @@ Public Class VelsazaTests
         Run(frm, "btnCall_Click")
         Assert.Equal("01077770002", dialer.LastNumber)
         Assert.Equal("010-7777-0002", CStr(Sql("SELECT p_phone FROM Phonebook_List WHERE p_title='" & Tag & "' AND p_div='S'")))
+    End Sub
+
+    <Fact>
+    Public Sub BookGroupIsAddedAndRemoved()
+        Dim reg As New frmBookManagerGroupReg(0)
+        CType(Member(reg, "txtName"), TextBox).Text = Tag
+        Assert.True(CBool(CallPrivate(reg, "lfnSave")))
+        Dim idx As Integer = CInt(Sql("SELECT BookGroupIdx FROM Book_Group WHERE BookGroup='" & Tag & "'"))
+        Assert.True(CBool(CallPrivate(New frmBookManagerGroup, "lfnDeleteBookGroup", idx)))
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Book_Group WHERE BookGroup='" & Tag & "'")))
     End Sub
 
 End Class
