@@ -550,6 +550,7 @@ Public Class frmAttendCheck2
         Dim sameDivToday As Integer = 0
         Dim startTime As Object = Nothing
         Dim endTime As Object = Nothing
+        Dim birthday As Boolean = False
 
         Dim cn As New SqlConnection(DBCONN.ConnectionString)
         Dim cmd As SqlCommand = cn.CreateCommand
@@ -558,15 +559,16 @@ Public Class frmAttendCheck2
             cmd.Parameters.Add("@Code", SqlDbType.VarChar).Value = code
             cmd.Parameters.Add("@Today", SqlDbType.DateTime).Value = dayStart
             If kind = CHECK_USER Then
-                cmd.CommandText = "SELECT Name, '' AS Level, '' AS Status FROM Users WHERE Id=@Code "
+                cmd.CommandText = "SELECT Name, '' AS Level, '' AS Status, Birth, Lunar FROM Users WHERE Id=@Code "
             Else
-                cmd.CommandText = "SELECT Name, ISNULL(Level, '') AS Level, ISNULL(Status, '') AS Status FROM Member WHERE Code=@Code "
+                cmd.CommandText = "SELECT Name, ISNULL(Level, '') AS Level, ISNULL(Status, '') AS Status, Birth, Lunar FROM Member WHERE Code=@Code "
             End If
             Dim rd As SqlDataReader = cmd.ExecuteReader
             If rd.Read Then
                 info.Name = rd("Name").ToString
                 info.Level = rd("Level").ToString
                 info.Uncollect = rd("Status").ToString = "미납"
+                birthday = IsBirthday(rd("Birth"), Not IsDBNull(rd("Lunar")) AndAlso CBool(rd("Lunar")), dayStart)
             End If
             rd.Close()
 
@@ -600,17 +602,20 @@ Public Class frmAttendCheck2
             Return info
         End Try
 
-        ' 강의실 표시: the classes the student attends (nothing shown when they cannot be read).
-        If kind = CHECK_MEMBER AndAlso IS_VIEW_CLASS Then
+        ' 강의실 표시 and 수강료 납부일: the classes the student attends and whether a fee falls due today
+        ' (neither is shown when they cannot be read).
+        Dim payday As Boolean = False
+        If kind = CHECK_MEMBER Then
             Try
-                cmd.CommandText = "SELECT Subject FROM Member_Subject WHERE Code=@Code AND Status='정상' "
+                cmd.CommandText = "SELECT Subject, PayDate FROM Member_Subject WHERE Code=@Code AND Status='정상' "
                 Dim rd As SqlDataReader = cmd.ExecuteReader
                 Dim subjects As New List(Of String)
                 While rd.Read
-                    subjects.Add(rd(0).ToString)
+                    subjects.Add(rd("Subject").ToString)
+                    If Not IsDBNull(rd("PayDate")) AndAlso CDate(rd("PayDate")).Date = dayStart.Date Then payday = True
                 End While
                 rd.Close()
-                info.ClassText = String.Join(", ", subjects.ToArray)
+                If IS_VIEW_CLASS Then info.ClassText = String.Join(", ", subjects.ToArray)
             Catch ex As Exception
             End Try
         End If
@@ -661,6 +666,17 @@ Public Class frmAttendCheck2
             cmd.Parameters.Add("@AttendDiv", SqlDbType.Int).Value = info.AttendDiv
             cmd.Parameters.Add("@AttendResult", SqlDbType.VarChar).Value = info.Result
             cmd.ExecuteNonQuery()
+
+            ' 횟수 차감: the day's first arrival takes one session off each pay-per-session class, on a
+            ' class day, or on any day with IS_ATTEND_WEEK_CHECK.
+            If kind = CHECK_MEMBER AndAlso info.AttendDiv = 0 AndAlso sameDivToday = 0 AndAlso (startTime IsNot Nothing OrElse IS_ATTEND_WEEK_CHECK) Then
+                Try
+                    cmd.CommandText = "UPDATE Member_Subject SET PriceNum=PriceNum-1 WHERE Code=@Code AND Status='정상' AND PriceDiv=1 AND PriceNum>0 "
+                    cmd.ExecuteNonQuery()
+                Catch ex As Exception
+                    ErrorReports(Me.Name & ":CheckPerson:PriceNum(" & code & ")", ex.Message, ex.StackTrace)
+                End Try
+            End If
         Catch ex As Exception
             ErrorReports(Me.Name & ":CheckPerson:Insert(" & code & ")", ex.Message, ex.StackTrace)
             info.Kind = CHECK_ERROR
@@ -674,6 +690,8 @@ Public Class frmAttendCheck2
             Case "지각" : info.Message = DelayText
             Case Else : info.Message = HomeText
         End Select
+        If payday AndAlso info.AttendDiv = 0 Then info.Message = PayText
+        If birthday AndAlso info.AttendDiv = 0 Then info.Message = BirthText
         If kind = CHECK_MEMBER Then
             info.Point = AddAttendPoint(info, how, startTime IsNot Nothing)
         End If
@@ -693,6 +711,13 @@ Public Class frmAttendCheck2
         ShowStatus(info.Name & " : " & info.Result & " (" & info.AttendTime.ToString("HH:mm") & ")")
         ShowAttendResult(info)
         Return info
+    End Function
+
+    ''' <summary>The birth month and day fall on the day (on its lunar date for a lunar birthday).</summary>
+    Public Shared Function IsBirthday(ByVal birth As Object, ByVal lunar As Boolean, ByVal day As Date) As Boolean
+        If birth Is Nothing OrElse IsDBNull(birth) Then Return False
+        If lunar Then day = CDate(sol2lun(day.Year, day.Month, day.Day))
+        Return CDate(birth).Month = day.Month AndAlso CDate(birth).Day = day.Day
     End Function
 
     Private Function SendAttendSms(ByVal info As AttendInfo) As Boolean
