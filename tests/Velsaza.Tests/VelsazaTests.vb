@@ -3,9 +3,6 @@ Imports System.IO
 Imports System.Reflection
 Imports Velsaza
 
-' The program's state (VARS, DBCONN) and WinForms are shared: the test classes run one after another.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ' Velsaza's own jobs through its own code, against the demo academy (DemoAcademy) that scripts/services.sh
 ' loads and serves through the SQL Server stand-in, with the FTP server it starts. Velsaza's modules are
 ' Friend: they are reached by reflection, as the program's forms reach them. Each test removes what it adds.
