@@ -68,7 +68,7 @@ Partial Public Class frmMemberInfo2
     End Function
 
     Private Const BaseSelect As String = "SELECT M.Code, M.Name, S.Subject, S.Class, S.Teacher, S.Price, S.PayDate, S.RegDate, S.Uncollect, S.PriceNum, " & _
-                                         "M.Mobile1, M.Mobile2, M.Email, M.BirthDay, M.EndDate, M.EndMemo "
+                                         "M.Mobile1, M.Mobile2, M.Email, M.BirthDay, M.EndDate, M.EndReason, M.EndMemo "
 
     Private Sub UpdateMemberListAll()
         If Not FormLoadComplete Then Exit Sub
@@ -80,7 +80,7 @@ Partial Public Class frmMemberInfo2
             ' 납입 예정: 오늘부터 cboOptionDay일 안에 납부일이 오는(지난 것 포함) 과목
             Dim days As Integer = Math.Max(cboOptionDay.SelectedIndex, 0) + 1
             FillList(lvMember1, BaseSelect & strFrom & "WHERE S.Status='정상' AND S.PayDate <= @Limit " & _
-                     IIf(chkResetPreDate.Checked, "", "AND S.PayDate >= @Today ") & FilterSQL() & "ORDER BY S.PayDate, M.Name", _
+                     CStr(IIf(chkResetPreDate.Checked, "", "AND S.PayDate >= @Today ")) & FilterSQL() & "ORDER BY S.PayDate, M.Name", _
                      Concat(common, New String() {"PayDate"}, tail, New String() {"Uncollect", "PriceNum"}), Params("@Limit", Now.Date.AddDays(days), "@Today", Now.Date))
             ' 청구서
             FillList(lvMember8, "SELECT M.Code, M.Name, '' AS Subject, '' AS Class, '' AS Teacher, B.BillPrice, B.BillDate, M.Mobile1, M.Mobile2, M.Email, B.RegDate " & _
@@ -92,8 +92,8 @@ Partial Public Class frmMemberInfo2
                      Concat(common, New String() {"RegDate"}, tail), Params("@Year", dtpNewDate.Value.Year, "@Month", dtpNewDate.Value.Month))
             ' 월별 퇴원
             FillList(lvMemberEndList, BaseSelect & strFrom & "WHERE M.Status='퇴교' AND YEAR(M.EndDate)=@Year AND MONTH(M.EndDate)=@Month " & _
-                     IIf(cboEndReason.SelectedIndex > 0, "AND M.EndMemo LIKE @Reason ", "") & FilterSQL() & "ORDER BY M.EndDate", _
-                     Concat(common, New String() {"RegDate", "EndMemo", "EndDate"}, tail), Params("@Year", dtpEndMember.Value.Year, "@Month", dtpEndMember.Value.Month, "@Reason", cboEndReason.Text & "%"))
+                     CStr(IIf(cboEndReason.SelectedIndex > 0, "AND M.EndReason = @Reason ", "")) & FilterSQL() & "ORDER BY M.EndDate", _
+                     Concat(common, New String() {"RegDate", "EndReason", "EndDate"}, tail), Params("@Year", dtpEndMember.Value.Year, "@Month", dtpEndMember.Value.Month, "@Reason", cboEndReason.Text))
             ' 월별 생일 (BirthDay 'MM/dd')
             FillList(lvMember4, BaseSelect & strFrom & "WHERE S.Status='정상' AND M.BirthDay LIKE @Month " & FilterSQL() & "ORDER BY M.BirthDay", _
                      Concat(common, New String() {"BirthDay"}, tail), Params("@Month", (cboBirthDate.SelectedIndex + 1).ToString("00") & "/%"))
