@@ -88,7 +88,8 @@ bash "$ROOT/scripts/setreg.sh" UPDATE_XML "http://127.0.0.1:$UPDATE_PORT/UpdateL
 
 # ---- FTP server ----
 # Debian's pyftpdlib (stubs/FtpServer/ftp_server.py, any login) serves $FTP_DIR on 127.0.0.1:$FTP_PORT for the board's
-# attachments and the photo uploads; the registry value FTP_SERVER points the programs' FtpConnection at it.
+# attachments and the photo uploads; the registry value FTP_SERVER points the programs' FtpConnection at it, and
+# FTP_PASSWORD gives the event photo upload its login password (the one in the code stays encrypted).
 FTP_PORT=${FTP_PORT:-2121}
 FTP_DIR=${FTP_DIR:-$RUNDIR/ftp}
 mkdir -p "$FTP_DIR"
@@ -97,6 +98,7 @@ if ! (exec 3<>"/dev/tcp/127.0.0.1/$FTP_PORT") 2>/dev/null; then
   for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$FTP_PORT") 2>/dev/null && break; sleep 0.1; done
 fi
 bash "$ROOT/scripts/setreg.sh" FTP_SERVER "127.0.0.1:$FTP_PORT"
+bash "$ROOT/scripts/setreg.sh" FTP_PASSWORD stand-in
 
 # ---- mail (SMTP) ----
 # Debian's aiosmtpd keeps every message it receives in the maildir $MAIL_DIR (new/); the registry values

@@ -109,7 +109,7 @@ Public Class frmAcaEventPhotoAdd
             Try
                 ftp.Hostname = strFtpHostName
                 ftp.Username = strFtpUserID
-                ftp.Password = NControlLibrary.NPASS.ReturnDecrypt(strFtpUserPWD, strFtpUserPWD2)
+                ftp.Password = If(DBCONN.rk.GetValue("FTP_PASSWORD", Nothing), NControlLibrary.NPASS.ReturnDecrypt(strFtpUserPWD, strFtpUserPWD2))
                 ftp.Port = strFtpPort
                 ftp.WorkDir = "/www/Detail/Upload/EventImage"
                 ftp.Passive = True
