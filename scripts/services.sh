@@ -116,6 +116,14 @@ bash "$ROOT/scripts/setreg.sh" SMTP_PASSWORD stand-in
 bash "$ROOT/scripts/setreg.sh" DB_USER sa
 bash "$ROOT/scripts/setreg.sh" DB_PASSWORD stand-in
 export MAIL_DIR
+# The notice lists ValreTra's DF_NOTICE reads: python3's http.server over stubs/NoticeServer, named by NOTICE_SERVER.
+NOTICE_PORT=${NOTICE_PORT:-8741}
+if ! (exec 3<>"/dev/tcp/127.0.0.1/$NOTICE_PORT") 2>/dev/null; then
+  setsid /usr/bin/python3 -m http.server "$NOTICE_PORT" --bind 127.0.0.1 --directory "$ROOT/stubs/NoticeServer" \
+    >"$RUNDIR/notice-server.log" 2>&1 </dev/null &
+  for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$NOTICE_PORT") 2>/dev/null && break; sleep 0.1; done
+fi
+bash "$ROOT/scripts/setreg.sh" NOTICE_SERVER "http://127.0.0.1:$NOTICE_PORT"
 
 # ---- printer (CUPS PDF) ----
 # CUPS with printer-driver-cups-pdf: the default printer "PDF" writes every print job as a PDF file into $PDF_DIR

@@ -399,6 +399,10 @@ Public NotInheritable Class DF_NOTICE
     ''' parsed. Errors go to the caller.
     ''' </summary>
     Private Shared Sub fnReadXmlSafe(ByVal dsTarget As DataSet, ByVal strUrl As String)
+        ' The registry value NOTICE_SERVER (HKLM\SOFTWARE\cytalia\에듀그램) takes the place of the server part
+        ' of every address read here.
+        Dim objServer As Object = Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램", "NOTICE_SERVER", Nothing)
+        If objServer IsNot Nothing Then strUrl = CStr(objServer).TrimEnd("/"c) & New Uri(strUrl).PathAndQuery
         Dim xmlSettings As New XmlReaderSettings()
         xmlSettings.DtdProcessing = DtdProcessing.Prohibit
         ' Using closes the reader and its stream even when ReadXml throws.

@@ -82,6 +82,15 @@ Public Class LibraryJobs
     End Sub
 
     <Fact>
+    Public Sub CommonNoticeFromTheNoticeServerIsShownOncePerDay()
+        Dim read As Func(Of frmNoticeView, String) = Function(f) Find(Of Label)(f, "txtNoticeTitle").Text
+        Dim flag As String = Nothing
+        Assert.Equal("서비스 점검 안내", WhileShown(Sub() flag = DF_NOTICE.fnNewNoticeCheck_XML("LIBTEST", ""), read))
+        Assert.StartsWith(Now.ToString("yyyyMMdd") & "|1^", flag)
+        Assert.Null(WhileShown(Sub() DF_NOTICE.fnNewNoticeCheck_XML("LIBTEST", flag), read))
+    End Sub
+
+    <Fact>
     Public Sub PollCheckFindsTheOpenPoll()
         Dim idx As Integer = CInt(Sql("PJ_TalnemexServerDB", "INSERT INTO Poll (TargetProgram, PollTitle, QuestionCount, StartDate, EndDate, PollContents, PollProduct) " & _
             "VALUES ('LIBPOLL" & Tag & "', 'poll', 1, NOW() - INTERVAL 1 DAY, NOW() + INTERVAL 1 DAY, 'c', ''); SELECT LAST_INSERT_ID()"))
