@@ -404,6 +404,11 @@ BEGIN
 END//
 
 -- ==== students, payments (v-member) ====
+-- Automatic SMS templates of the payment and course screens (IsUse 0: on).
+INSERT IGNORE INTO SMS (SmsDiv, IsUse, SendTime, SendReceive, SendText, Sender) VALUES
+  ('수납', 0, 0, 0, '[학생] 학생의 [과목] [금액]원이 납부되었습니다.', ''),
+  ('수강종료', 0, 0, 0, '[학생] 학생의 [과목] 수강이 종료되었습니다.', ''),
+  ('에듀포인트 적립', 0, 0, 0, '[학생] 학생에게 [포인트]점이 적립되었습니다.', '')//
 -- Student numbers are text: GenerateMemberCode pads them to five digits ("00042") and every screen and
 -- table (Member_Subject, Member_Payment...) carries and compares them as text.
 ALTER TABLE Member MODIFY Code VARCHAR(20) NOT NULL//
@@ -703,7 +708,7 @@ BEGIN
   LEFT JOIN Member_Subject S ON S.Code = M.Code
   LEFT JOIN Member_EtcInfo E ON E.Code = M.Code
   WHERE (p_Status = '' OR M.Status = p_Status OR (p_Status = '미납' AND S.Uncollect > 0 AND S.Status = '정상'))
-    AND (p_s_Group = '' OR p_s_Group LIKE '전체%' OR S.s_group = p_s_Group)
+    AND (p_s_Group = '' OR p_s_Group LIKE '전체%' OR p_s_Group = '수강그룹선택' OR S.s_group = p_s_Group)
     AND (p_subject = '' OR p_subject LIKE '전체%' OR S.Subject = p_subject)
     AND (p_teacher = '' OR S.Teacher = p_teacher) AND (p_class = '' OR S.Class = p_class)
     AND (p_level = '' OR M.Level = p_level) AND (p_student = '' OR M.Student = p_student)
@@ -1069,6 +1074,14 @@ BEGIN
            RegDate = p_RegDate, TestDate = p_TestDate, AnnDate = p_AnnDate, PubDate = p_PubDate, Memo = p_Memo,
            BonusPointLicense = p_BonusPointLicense, BonusEveryPayment = p_BonusEveryPayment WHERE no = p_Idx;
   END IF;
+END//
+
+-- The subjects of an exam kind (score wizard step 2, frmScoreWizardSelectExample): how many are set, then each in order.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_EXAMSUBJECT(p_ExampleDiv VARCHAR(100))
+BEGIN
+  SELECT (IFNULL(subject1, '') <> '')+(IFNULL(subject2, '') <> '')+(IFNULL(subject3, '') <> '')+(IFNULL(subject4, '') <> '')+(IFNULL(subject5, '') <> '')+(IFNULL(subject6, '') <> '')+(IFNULL(subject7, '') <> '')+(IFNULL(subject8, '') <> '')+(IFNULL(subject9, '') <> '')+(IFNULL(subject10, '') <> '') AS SubjectCount,
+         subject1 AS Subject1, subject2 AS Subject2, subject3 AS Subject3, subject4 AS Subject4, subject5 AS Subject5, subject6 AS Subject6, subject7 AS Subject7, subject8 AS Subject8, subject9 AS Subject9, subject10 AS Subject10, ClassDiv, ClassNum
+    FROM Example WHERE ExampleName = p_ExampleDiv;
 END//
 
 DELIMITER ;
