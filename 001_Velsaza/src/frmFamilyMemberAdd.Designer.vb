@@ -154,63 +154,63 @@ Partial Class frmFamilyMemberAdd
         '
         'txtMobile2
         '
-        Me.txtMobile2.Location = New System.Drawing.Point(12, 186)
+        Me.txtMobile2.Location = New System.Drawing.Point(190, 157)
         Me.txtMobile2.Name = "txtMobile2"
         Me.txtMobile2.Size = New System.Drawing.Size(70, 21)
         Me.txtMobile2.TabIndex = 12
         '
         'txtMobile3
         '
-        Me.txtMobile3.Location = New System.Drawing.Point(12, 215)
+        Me.txtMobile3.Location = New System.Drawing.Point(268, 157)
         Me.txtMobile3.Name = "txtMobile3"
         Me.txtMobile3.Size = New System.Drawing.Size(70, 21)
         Me.txtMobile3.TabIndex = 13
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(12, 247)
+        Me.Label7.Location = New System.Drawing.Point(12, 189)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(96, 16)
         Me.Label7.Text = "직업"
         '
         'txtJob
         '
-        Me.txtJob.Location = New System.Drawing.Point(112, 244)
+        Me.txtJob.Location = New System.Drawing.Point(112, 186)
         Me.txtJob.Name = "txtJob"
         Me.txtJob.Size = New System.Drawing.Size(284, 21)
         Me.txtJob.TabIndex = 15
         '
         'Label8
         '
-        Me.Label8.Location = New System.Drawing.Point(12, 276)
+        Me.Label8.Location = New System.Drawing.Point(12, 218)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(96, 16)
         Me.Label8.Text = "이메일"
         '
         'txtEmail
         '
-        Me.txtEmail.Location = New System.Drawing.Point(112, 273)
+        Me.txtEmail.Location = New System.Drawing.Point(112, 215)
         Me.txtEmail.Name = "txtEmail"
         Me.txtEmail.Size = New System.Drawing.Size(284, 21)
         Me.txtEmail.TabIndex = 17
         '
         'Label9
         '
-        Me.Label9.Location = New System.Drawing.Point(12, 305)
+        Me.Label9.Location = New System.Drawing.Point(12, 247)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(96, 16)
         Me.Label9.Text = "메모"
         '
         'txtMemo
         '
-        Me.txtMemo.Location = New System.Drawing.Point(112, 302)
+        Me.txtMemo.Location = New System.Drawing.Point(112, 244)
         Me.txtMemo.Name = "txtMemo"
         Me.txtMemo.Size = New System.Drawing.Size(284, 21)
         Me.txtMemo.TabIndex = 19
         '
         'btnOK
         '
-        Me.btnOK.Location = New System.Drawing.Point(232, 337)
+        Me.btnOK.Location = New System.Drawing.Point(232, 279)
         Me.btnOK.Name = "btnOK"
         Me.btnOK.Size = New System.Drawing.Size(80, 26)
         Me.btnOK.TabIndex = 20
@@ -218,7 +218,7 @@ Partial Class frmFamilyMemberAdd
         '
         'btnCancel
         '
-        Me.btnCancel.Location = New System.Drawing.Point(316, 337)
+        Me.btnCancel.Location = New System.Drawing.Point(316, 279)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(80, 26)
         Me.btnCancel.TabIndex = 21
@@ -228,7 +228,7 @@ Partial Class frmFamilyMemberAdd
         'frmFamilyMemberAdd
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(6, 14)
-        Me.ClientSize = New System.Drawing.Size(420, 375)
+        Me.ClientSize = New System.Drawing.Size(420, 317)
         Me.AcceptButton = Me.btnOK
         Me.CancelButton = Me.btnCancel
         Me.Controls.Add(Me.Label1)
