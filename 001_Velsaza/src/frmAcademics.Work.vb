@@ -134,7 +134,7 @@ Public Class frmAcaEventManager
 End Class
 
 ''' <summary>
-''' 온라인 연동 관리: 온라인(홈스쿨) 아이디가 있는 수강생과 학부모 연락처. 수정은 아이디/비밀번호를 바꾸고,
+''' 온라인 연동 관리: 온라인(홈스쿨) 아이디가 있는 수강생과 학부모 연락처. 연동은 고른 학생에게 아이디/비밀번호를 주고, 수정은 그것을 바꾸며,
 ''' 삭제는 연동을 끊는다(아이디를 지운다).
 ''' </summary>
 Public Class frmHomeschoolManager
@@ -145,9 +145,15 @@ Public Class frmHomeschoolManager
         Setup("온라인 연동 관리", "SELECT No, Code, Name AS 학생명, WebID AS 아이디, Status AS 상태, SchoolName AS 학교, Mobile1 AS 학생휴대폰, " & _
               "Mobile2 AS 부모님휴대폰 FROM Member WHERE ISNULL(WebID, '')<>'' AND (Name LIKE @Keyword OR WebID LIKE @Keyword) ORDER BY Name", _
               False, True, "UPDATE Member SET WebID=NULL, WebPwd=NULL WHERE No=@Idx")
-        btnDelete.ButtonText = "연동해제"
-        pnlToolbar.Controls.Remove(btnAdd)
+        btnAdd.ButtonText = "연동" : btnDelete.ButtonText = "연동해제"
     End Sub
+
+    ''' <summary>Links a student: gives the chosen student an id and password.</summary>
+    Protected Overrides Function AddRow() As Boolean
+        Dim code As String = PickMember()
+        If code.Length = 0 Then Return False
+        Return EditWith(frmMemberIDManager.NewIDEditor(), CInt(fnMemberTable("SELECT No FROM Member WHERE Code=@Code", "@Code", code).Rows(0)(0)))
+    End Function
 
     Protected Overrides Function ModifyRow(ByVal r As DataRow) As Boolean
         Return EditWith(frmMemberIDManager.NewIDEditor(), CInt(r("No")))
