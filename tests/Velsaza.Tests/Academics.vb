@@ -49,7 +49,8 @@ Public Class AcademicsTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Sql("DELETE FROM Schedule WHERE sch_title='" & Tag & "'; DELETE FROM Member_Counsel WHERE c_counsel='" & Tag & "'; " &
             "DELETE FROM Member_Example WHERE ExampleName='" & Tag & "'; DELETE FROM Homepage_Message WHERE Title='" & Tag & "'; " &
-            "DELETE FROM Users_BizLog WHERE bizcontents='" & Tag & "'; DELETE FROM Member_License WHERE LicenseTitle='" & Tag & "'")
+            "DELETE FROM Users_BizLog WHERE bizcontents='" & Tag & "'; DELETE FROM Member_License WHERE LicenseTitle='" & Tag & "'; " &
+            "DELETE FROM Member_Schedule WHERE ScheduleContents LIKE '" & Tag & "%'; UPDATE Member SET WebID=NULL WHERE WebID='" & Tag & "'")
     End Sub
 
     <Fact>
@@ -112,5 +113,28 @@ Public Class AcademicsTests
         Run(frm, "frmHomepageManager_Load")
         Dim lv As ListView = CType(Member(frm, "lvSubjectCounsel"), ListView)
         Assert.Contains(lv.Items.Cast(Of ListViewItem), Function(i) i.SubItems(4).Text = Tag AndAlso i.SubItems(2).Text = "이도윤")
+    End Sub
+    <Fact>
+    Public Sub StudentDiaryKeepsOneEntryPerDayInTheWeeklyList()
+        For Each text As String In New String() {Tag & " 1", Tag & " 2"}
+            Dim frm As New frmMemberScheduleAdd
+            frm.MemberCode = "2002" : frm.ScheduleDate = Today
+            Run(frm, "frmMemberScheduleAdd_Load")
+            CType(Member(frm, "txtScheduleContents"), TextBox).Text = text
+            Run(frm, "btnOK_Click")
+        Next
+        Dim mine = Rows(New frmMemberWeeklySchedule).Cast(Of DataRow).Where(Function(x) x("일정").ToString.StartsWith(Tag)).ToList
+        Assert.Equal(1, mine.Count)
+        Assert.Equal(Tag & " 2", mine(0)("일정").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub LinkedStudentShowsInTheOnlineListUntilUnlinked()
+        Sql("UPDATE Member SET WebID='" & Tag & "' WHERE Code=2003")
+        Dim frm As New frmHomeschoolManager
+        Dim r As DataRow = Rows(frm).Cast(Of DataRow).Single(Function(x) x("아이디").ToString = Tag)
+        Assert.Equal("이도윤", r("학생명").ToString)
+        frm.GetType().BaseType.GetMethod("DeleteRow", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {r})
+        Assert.DoesNotContain(Rows(frm).Cast(Of DataRow), Function(x) x("학생명").ToString = "이도윤")
     End Sub
 End Class
