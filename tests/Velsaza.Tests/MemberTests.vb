@@ -12,7 +12,7 @@ Public Class MemberTests
     Implements IDisposable
 
     Private Shared ReadOnly App As [Assembly] = GetType(frmMainMDI).Assembly
-    Private Const Code As String = "T9001"
+    Private Const Code As String = "99001"
 
     Private Shared Function Invoke(ByVal moduleName As String, ByVal name As String, ByVal ParamArray args() As Object) As Object
         Return App.GetType("Velsaza." & moduleName).GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static) _
