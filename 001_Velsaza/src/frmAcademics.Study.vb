@@ -317,7 +317,7 @@ Public Class frmBookBuyManager
     End Sub
 
     Private Function NewEditor() As frmConfigItemAdd
-        Return New frmConfigItemAdd("교재", "Book", "no", "b_title;교재명;T;1", "b_price;가격;N;1", "b_stock;재고;N;0", "b_isuse;사용;B;0")
+        Return New frmBookEditor
     End Function
 
     Protected Overrides Function AddRow() As Boolean
@@ -369,4 +369,17 @@ Public Class frmPrizeManager
     Protected Overrides Function ModifyRow(ByVal r As DataRow) As Boolean
         Return EditWith(NewEditor(""), CInt(r("no")))
     End Function
+End Class
+
+''' <summary>A book of the stock list (Book); a new book starts in use, as the sale and lesson-plan dialogs list only those.</summary>
+Public Class frmBookEditor
+    Inherits frmConfigItemAdd
+
+    Public Sub New()
+        MyBase.New("교재", "Book", "no", "b_title;교재명;T;1", "b_price;가격;N;1", "b_stock;재고;N;0", "b_isuse;사용;B;0")
+    End Sub
+
+    Private Sub frmBookEditor_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        If Idx = 0 Then CType(Box("b_isuse"), CheckBox).Checked = True
+    End Sub
 End Class
