@@ -199,14 +199,15 @@ END//
 
 
 -- ==== main window, board, FTP, phone (v-main) ====
--- COMMONFUNCTION's subject and teacher lists: all subjects (administrator) or the user's permitted ones, with their group.
+-- COMMONFUNCTION's subject and teacher lists: all subjects (administrator) or the user's permitted ones, with their group
+-- (and class, teacher and fee for ucSubjectTop's tree).
 CREATE PROCEDURE IF NOT EXISTS SP_GET_SUBJECT_LIST_A()
 BEGIN
-  SELECT Subject, IFNULL(s_group, '') g_Name FROM Subject ORDER BY Subject;
+  SELECT Subject, IFNULL(s_group, '') g_Name, IFNULL(Class, '') Class, IFNULL(Teacher, '') Teacher, Price FROM Subject ORDER BY Subject;
 END//
 CREATE PROCEDURE IF NOT EXISTS SP_GET_SUBJECT_LIST_B(p_UserID VARCHAR(50))
 BEGIN
-  SELECT S.Subject, IFNULL(S.s_group, '') g_Name FROM Subject S
+  SELECT S.Subject, IFNULL(S.s_group, '') g_Name, IFNULL(S.Class, '') Class, IFNULL(S.Teacher, '') Teacher, S.Price FROM Subject S
   WHERE EXISTS (SELECT 1 FROM Users U WHERE U.id = p_UserID AND U.AllSubjectTF = 1)
      OR EXISTS (SELECT 1 FROM Users_SubjectPermission P WHERE P.UserID = p_UserID AND P.SubjectPermissionCode = S.No)
   ORDER BY S.Subject;
