@@ -9,7 +9,7 @@ source scripts/services.sh
 export MONO_IOMAP=all
 log=$(mktemp)
 set +e
-xvfb-run -a dotnet test Academy.sln --no-build -nologo 2>&1 | tee "$log"
+xvfb-run -a dotnet test Academy.sln --no-build -nologo --blame-hang-timeout 5min 2>&1 | tee "$log"
 rc=${PIPESTATUS[0]}
 set -e
 # One plain closing line for all test assemblies.
