@@ -199,14 +199,15 @@ END//
 
 
 -- ==== main window, board, FTP, phone (v-main) ====
--- COMMONFUNCTION's subject and teacher lists: all subjects (administrator) or the user's permitted ones, with their group.
+-- COMMONFUNCTION's subject and teacher lists: all subjects (administrator) or the user's permitted ones, with their group
+-- (and class, teacher and fee for ucSubjectTop's tree).
 CREATE PROCEDURE IF NOT EXISTS SP_GET_SUBJECT_LIST_A()
 BEGIN
-  SELECT Subject, IFNULL(s_group, '') g_Name FROM Subject ORDER BY Subject;
+  SELECT Subject, IFNULL(s_group, '') g_Name, IFNULL(Class, '') Class, IFNULL(Teacher, '') Teacher, Price FROM Subject ORDER BY Subject;
 END//
 CREATE PROCEDURE IF NOT EXISTS SP_GET_SUBJECT_LIST_B(p_UserID VARCHAR(50))
 BEGIN
-  SELECT S.Subject, IFNULL(S.s_group, '') g_Name FROM Subject S
+  SELECT S.Subject, IFNULL(S.s_group, '') g_Name, IFNULL(S.Class, '') Class, IFNULL(S.Teacher, '') Teacher, S.Price FROM Subject S
   WHERE EXISTS (SELECT 1 FROM Users U WHERE U.id = p_UserID AND U.AllSubjectTF = 1)
      OR EXISTS (SELECT 1 FROM Users_SubjectPermission P WHERE P.UserID = p_UserID AND P.SubjectPermissionCode = S.No)
   ORDER BY S.Subject;
@@ -404,6 +405,18 @@ BEGIN
 END//
 
 -- ==== students, payments (v-member) ====
+-- Automatic SMS templates of the payment and course screens (IsUse 0: on).
+INSERT IGNORE INTO SMS (SmsDiv, IsUse, SendTime, SendReceive, SendText, Sender) VALUES
+  ('수납', 0, 0, 0, '[학생] 학생의 [과목] [금액]원이 납부되었습니다.', ''),
+  ('수강종료', 0, 0, 0, '[학생] 학생의 [과목] 수강이 종료되었습니다.', ''),
+  ('에듀포인트 적립', 0, 0, 0, '[학생] 학생에게 [포인트]점이 적립되었습니다.', '')//
+-- Student numbers (Code) are numbers in every table here, as in Member: the program pads new ones to five
+-- digits ("02004") while lists show them unpadded, and a number column matches both.
+-- Test scores: GenerateMemberCode also takes the highest code used here.
+CREATE TABLE IF NOT EXISTS Member_Test_Score (
+  No INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, TestIdx INT NOT NULL DEFAULT 0,
+  Score DECIMAL(10,2) NOT NULL DEFAULT 0, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
+)//
 -- Columns the student and payment screens read and write on the core tables.
 ALTER TABLE Member ADD COLUMN IF NOT EXISTS BirthYear INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS BirthDay VARCHAR(10) NULL,
   ADD COLUMN IF NOT EXISTS Graduate VARCHAR(20) NULL, ADD COLUMN IF NOT EXISTS Uncollect INT NOT NULL DEFAULT 0,
@@ -414,7 +427,7 @@ ALTER TABLE Subject ADD COLUMN IF NOT EXISTS PriceNum INT NOT NULL DEFAULT 0, AD
 -- A student's courses: PayDate is the next due date; PriceDiv 1 = paid per session (PriceNum sessions left).
 CREATE TABLE IF NOT EXISTS Member_Subject (
   No INT AUTO_INCREMENT PRIMARY KEY,
-  Code VARCHAR(20) NOT NULL, Status VARCHAR(20) NOT NULL DEFAULT '정상',
+  Code INT NOT NULL, Status VARCHAR(20) NOT NULL DEFAULT '정상',
   Subject VARCHAR(100) NOT NULL, SubjectIdx INT NOT NULL DEFAULT 0,
   Price INT NOT NULL DEFAULT 0, PriceNum INT NOT NULL DEFAULT 0, PriceDiv BIT NOT NULL DEFAULT 0,
   Teacher VARCHAR(50) NULL, Class VARCHAR(50) NULL, Uncollect INT NOT NULL DEFAULT 0,
@@ -427,11 +440,11 @@ ALTER TABLE Member_Subject ADD COLUMN IF NOT EXISTS SubjectIdx INT NOT NULL DEFA
   ADD COLUMN IF NOT EXISTS EndMemo VARCHAR(200) NULL, ADD COLUMN IF NOT EXISTS s_group VARCHAR(50) NULL,
   ADD COLUMN IF NOT EXISTS IsAutoPay BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS SubjectMemo VARCHAR(200) NULL,
   ADD COLUMN IF NOT EXISTS SubjectAddInfo VARCHAR(200) NULL//
-CREATE TABLE IF NOT EXISTS Member_EtcInfo (Code VARCHAR(20) PRIMARY KEY, Etc1 VARCHAR(200), Etc2 VARCHAR(200), Etc3 VARCHAR(200))//
+CREATE TABLE IF NOT EXISTS Member_EtcInfo (Code INT PRIMARY KEY, Etc1 VARCHAR(200), Etc2 VARCHAR(200), Etc3 VARCHAR(200))//
 -- Payments (tuition, 미납금, 교구비, 원서비, 기타; 환불 rows carry a negative Payment).
 CREATE TABLE IF NOT EXISTS Member_Payment (
   No INT AUTO_INCREMENT PRIMARY KEY,
-  Code VARCHAR(20) NOT NULL, Jumin VARCHAR(20) NULL, PriceTitle VARCHAR(50) NOT NULL, Subject VARCHAR(100) NULL,
+  Code INT NOT NULL, Jumin VARCHAR(20) NULL, PriceTitle VARCHAR(50) NOT NULL, Subject VARCHAR(100) NULL,
   RefundSubject VARCHAR(100) NULL, RefundIdx INT NOT NULL DEFAULT 0,
   PayDiv VARCHAR(20) NULL, PayCard VARCHAR(50) NULL, Payment INT NOT NULL DEFAULT 0,
   PayYear INT NOT NULL DEFAULT 0, PayMonth INT NOT NULL DEFAULT 0, PayDate DATETIME NOT NULL,
@@ -443,7 +456,7 @@ CREATE TABLE IF NOT EXISTS Member_Payment (
 -- Books sold or lent to a student (LendDiv 판매/대여; Status becomes 반납/반품).
 CREATE TABLE IF NOT EXISTS Member_BookLending (
   Idx INT AUTO_INCREMENT PRIMARY KEY,
-  Code VARCHAR(20) NOT NULL, BookTitle VARCHAR(100) NOT NULL, LendDiv VARCHAR(20) NULL, Status VARCHAR(20) NULL,
+  Code INT NOT NULL, BookTitle VARCHAR(100) NOT NULL, LendDiv VARCHAR(20) NULL, Status VARCHAR(20) NULL,
   BookPrice INT NOT NULL DEFAULT 0, PayStatus VARCHAR(20) NULL, PayDiv VARCHAR(20) NULL, PayCard VARCHAR(50) NULL,
   PayDate DATETIME NULL, Memo VARCHAR(200) NULL, CmsIdx INT NOT NULL DEFAULT 0,
   IsCashReceipt BIT NOT NULL DEFAULT 0, CashReceiptNum INT NOT NULL DEFAULT 0,
@@ -461,49 +474,49 @@ CREATE TABLE IF NOT EXISTS Income (
 )//
 -- Cash receipts asked for at payment (CASHTAX.PublishCashTax); DACOM_ERR_CODE is the tax office's answer.
 CREATE TABLE IF NOT EXISTS Member_CashTax (
-  idx INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, IDENTITY_CHECK VARCHAR(30) NULL, Price INT NOT NULL DEFAULT 0,
+  idx INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, IDENTITY_CHECK VARCHAR(30) NULL, Price INT NOT NULL DEFAULT 0,
   AccountDate VARCHAR(20) NULL, AccountTime VARCHAR(20) NULL, ItemName VARCHAR(100) NULL, Memo VARCHAR(200) NULL,
   IsSms BIT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP, DACOM_ERR_CODE VARCHAR(10) NULL
 )//
-CREATE TABLE IF NOT EXISTS Member_Photo (Code VARCHAR(20) NOT NULL, Photo LONGBLOB NULL, RegDate DATETIME NULL, KEY IX_Member_Photo (Code))//
+CREATE TABLE IF NOT EXISTS Member_Photo (Code INT NOT NULL, Photo LONGBLOB NULL, RegDate DATETIME NULL, KEY IX_Member_Photo (Code))//
 CREATE TABLE IF NOT EXISTS Users_Photo (id VARCHAR(50) NOT NULL, Photo LONGBLOB NULL, RegDate DATETIME NULL, KEY IX_Users_Photo (id))//
 CREATE TABLE IF NOT EXISTS Member_Counsel (
-  no INT AUTO_INCREMENT PRIMARY KEY, code VARCHAR(20) NOT NULL, c_div VARCHAR(50) NULL, c_how VARCHAR(50) NULL,
+  no INT AUTO_INCREMENT PRIMARY KEY, code INT NOT NULL, c_div VARCHAR(50) NULL, c_how VARCHAR(50) NULL,
   c_counsel TEXT NULL, c_result TEXT NULL, c_teacher VARCHAR(50) NULL, c_isview BIT NOT NULL DEFAULT 1,
   c_important INT NOT NULL DEFAULT 0, regdate DATETIME NULL, ViewMode CHAR(1) NULL, UserId VARCHAR(50) NULL
 )//
 CREATE TABLE IF NOT EXISTS Member_Family (
-  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, f_name VARCHAR(50) NULL, f_jumin VARCHAR(20) NULL,
+  no INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, f_name VARCHAR(50) NULL, f_jumin VARCHAR(20) NULL,
   f_realation VARCHAR(20) NULL, f_birthday VARCHAR(20) NULL, f_lunar VARCHAR(10) NULL, f_sex VARCHAR(10) NULL,
   f_mobile VARCHAR(20) NULL, f_jobdiv VARCHAR(50) NULL, f_job VARCHAR(50) NULL, f_grade VARCHAR(20) NULL,
   f_email VARCHAR(100) NULL, f_memo VARCHAR(200) NULL
 )//
 CREATE TABLE IF NOT EXISTS Member_License (
-  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, Name VARCHAR(50) NULL, Jumin VARCHAR(20) NULL,
+  no INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, Name VARCHAR(50) NULL, Jumin VARCHAR(20) NULL,
   LicenseDiv VARCHAR(50) NULL, LicenseTitle VARCHAR(100) NULL, LicenseLevel VARCHAR(50) NULL, LicenseNum VARCHAR(50) NULL,
   LicensePlace VARCHAR(100) NULL, PubDecide VARCHAR(20) NULL, RegDate DATETIME NULL, TestDate DATETIME NULL,
   AnnDate DATETIME NULL, PubDate DATETIME NULL, Memo VARCHAR(500) NULL, BonusPointLicense INT NOT NULL DEFAULT 0,
   BonusEveryPayment BIT NOT NULL DEFAULT 0
 )//
 CREATE TABLE IF NOT EXISTS Member_Car (
-  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, CarDiv VARCHAR(20) NULL, CarName VARCHAR(50) NULL,
+  no INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, CarDiv VARCHAR(20) NULL, CarName VARCHAR(50) NULL,
   CarTime VARCHAR(10) NULL, CarPlace VARCHAR(100) NULL, CarWeekday VARCHAR(50) NULL, Memo VARCHAR(200) NULL
 )//
 -- Leave (연기) and extension (연장): ExpireTerm days pushed onto the due dates.
 CREATE TABLE IF NOT EXISTS Member_Expire (
-  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, ExpireDiv VARCHAR(20) NULL, RegDate DATETIME NULL,
+  No INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, ExpireDiv VARCHAR(20) NULL, RegDate DATETIME NULL,
   Subject VARCHAR(100) NULL, Reason VARCHAR(200) NULL, StartDate DATETIME NULL, EndDate DATETIME NULL,
   ExpireTerm INT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL
 )//
 -- School (ExampleDiv 0) and academy (1) test scores.
 CREATE TABLE IF NOT EXISTS Member_Example (
-  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, ExampleDiv INT NOT NULL DEFAULT 0,
+  no INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, ExampleDiv INT NOT NULL DEFAULT 0,
   ExampleSchool VARCHAR(50) NULL, ExampleName VARCHAR(100) NULL, ExampleDate DATETIME NULL,
   TotalScore DECIMAL(10,2) NOT NULL DEFAULT 0, AvgScore DECIMAL(10,2) NOT NULL DEFAULT 0, Grade VARCHAR(20) NULL,
   Ranking INT NOT NULL DEFAULT 0, TotalMember INT NOT NULL DEFAULT 0
 )//
 CREATE TABLE IF NOT EXISTS Member_Bill (
-  Idx INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, BillDate DATETIME NULL, BillPrice INT NOT NULL DEFAULT 0,
+  Idx INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, BillDate DATETIME NULL, BillPrice INT NOT NULL DEFAULT 0,
   IsPrint BIT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL, RegDate DATETIME NULL
 )//
 CREATE TABLE IF NOT EXISTS Member_BillDetail (
@@ -512,7 +525,7 @@ CREATE TABLE IF NOT EXISTS Member_BillDetail (
   StartDate DATETIME NULL, EndDate DATETIME NULL, EtcMemo VARCHAR(200) NULL
 )//
 CREATE TABLE IF NOT EXISTS Member_UncollectMemo (
-  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, Memo VARCHAR(500) NULL, UserID VARCHAR(50) NULL, RegDate DATETIME NULL
+  No INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, Memo VARCHAR(500) NULL, UserID VARCHAR(50) NULL, RegDate DATETIME NULL
 )//
 CREATE TABLE IF NOT EXISTS Subject_Plan (
   no INT AUTO_INCREMENT PRIMARY KEY, p_subject VARCHAR(100) NULL, p_term VARCHAR(20) NULL, p_termdiv VARCHAR(20) NULL,
@@ -695,7 +708,7 @@ BEGIN
   LEFT JOIN Member_Subject S ON S.Code = M.Code
   LEFT JOIN Member_EtcInfo E ON E.Code = M.Code
   WHERE (p_Status = '' OR M.Status = p_Status OR (p_Status = '미납' AND S.Uncollect > 0 AND S.Status = '정상'))
-    AND (p_s_Group = '' OR p_s_Group LIKE '전체%' OR S.s_group = p_s_Group)
+    AND (p_s_Group = '' OR p_s_Group LIKE '전체%' OR p_s_Group = '수강그룹선택' OR S.s_group = p_s_Group)
     AND (p_subject = '' OR p_subject LIKE '전체%' OR S.Subject = p_subject)
     AND (p_teacher = '' OR S.Teacher = p_teacher) AND (p_class = '' OR S.Class = p_class)
     AND (p_level = '' OR M.Level = p_level) AND (p_student = '' OR M.Student = p_student)
@@ -786,11 +799,13 @@ CREATE TABLE IF NOT EXISTS Subject_Timetable (
   d_teacher VARCHAR(50) NOT NULL DEFAULT '', d_timetable INT NOT NULL DEFAULT 0, d_color VARCHAR(30) NOT NULL DEFAULT 'White',
   d_weekday VARCHAR(10) NOT NULL DEFAULT ''
 )//
-CREATE TABLE IF NOT EXISTS CreditCard (
-  Idx INT AUTO_INCREMENT PRIMARY KEY,
-  CardName VARCHAR(50) NOT NULL, CardRate FLOAT NOT NULL DEFAULT 0, UseCount INT NOT NULL DEFAULT 0,
-  OrderNumber INT NOT NULL DEFAULT 0
-)//
+-- Tables another section may have made first: the columns the settings screens use.
+ALTER TABLE Level ADD COLUMN IF NOT EXISTS LevelDetail VARCHAR(200) NOT NULL DEFAULT ''//
+ALTER TABLE Subject_Timetable MODIFY d_color VARCHAR(30) NOT NULL DEFAULT 'White'//
+CREATE TABLE IF NOT EXISTS CreditCard (CardName VARCHAR(50) PRIMARY KEY, CardRate DECIMAL(5,2) NOT NULL DEFAULT 0)//
+ALTER TABLE CreditCard ADD COLUMN IF NOT EXISTS Idx INT NOT NULL AUTO_INCREMENT UNIQUE, ADD COLUMN IF NOT EXISTS UseCount INT NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS OrderNumber INT NOT NULL DEFAULT 0//
+UPDATE CreditCard SET OrderNumber = Idx WHERE OrderNumber = 0//
 CREATE TABLE IF NOT EXISTS Income_AccountDiv (
   Idx INT AUTO_INCREMENT PRIMARY KEY,
   IncomeTF BIT NOT NULL DEFAULT 1, AccountText VARCHAR(100) NOT NULL, DefaultTF BIT NOT NULL DEFAULT 0,
@@ -827,16 +842,9 @@ CREATE TABLE IF NOT EXISTS Users_Career (
   c_sdate DATETIME, c_edate DATETIME, c_class VARCHAR(50) NOT NULL DEFAULT '', c_business VARCHAR(50) NOT NULL DEFAULT '',
   c_salay VARCHAR(50) NOT NULL DEFAULT '', l_level VARCHAR(50) NOT NULL DEFAULT '', l_regdate DATETIME, l_publish VARCHAR(100) NOT NULL DEFAULT ''
 )//
-CREATE TABLE IF NOT EXISTS Users_Photo (
-  id VARCHAR(50) NOT NULL PRIMARY KEY, Photo LONGBLOB
-)//
 CREATE TABLE IF NOT EXISTS SupLesson (
   no INT AUTO_INCREMENT PRIMARY KEY,
   supdiv VARCHAR(10), subject VARCHAR(100), teacher VARCHAR(50), supdate DATETIME
-)//
-CREATE TABLE IF NOT EXISTS Member_Counsel (
-  no INT AUTO_INCREMENT PRIMARY KEY,
-  code INT, c_teacher VARCHAR(50), regdate DATETIME DEFAULT CURRENT_TIMESTAMP
 )//
 CREATE TABLE IF NOT EXISTS MonthlyData (
   s_year INT NOT NULL, s_month INT NOT NULL,
@@ -848,14 +856,6 @@ CREATE TABLE IF NOT EXISTS MonthlyData (
 CREATE PROCEDURE IF NOT EXISTS SP_GET_CLASS_LIST()
 BEGIN
   SELECT Class, ClassDetail, no FROM Class ORDER BY Class;
-END//
-CREATE PROCEDURE IF NOT EXISTS SP_GET_LEVEL_LIST()
-BEGIN
-  SELECT levelname, levelorder, no FROM Level ORDER BY levelorder;
-END//
-CREATE PROCEDURE IF NOT EXISTS SP_GET_CREDIT_LIST()
-BEGIN
-  SELECT CardName, CardRate, UseCount, Idx FROM CreditCard ORDER BY OrderNumber, Idx;
 END//
 -- @Idx > 0: that entry; else the entries of @IncomeTF (1 income, 0 expense), or all when it is -1/NULL.
 CREATE PROCEDURE IF NOT EXISTS SP_GET_Imcome_AccountDiv(p_Idx INT, p_IncomeTF INT)
@@ -1081,6 +1081,14 @@ BEGIN
            RegDate = p_RegDate, TestDate = p_TestDate, AnnDate = p_AnnDate, PubDate = p_PubDate, Memo = p_Memo,
            BonusPointLicense = p_BonusPointLicense, BonusEveryPayment = p_BonusEveryPayment WHERE no = p_Idx;
   END IF;
+END//
+
+-- The subjects of an exam kind (score wizard step 2, frmScoreWizardSelectExample): how many are set, then each in order.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_EXAMSUBJECT(p_ExampleDiv VARCHAR(100))
+BEGIN
+  SELECT (IFNULL(subject1, '') <> '')+(IFNULL(subject2, '') <> '')+(IFNULL(subject3, '') <> '')+(IFNULL(subject4, '') <> '')+(IFNULL(subject5, '') <> '')+(IFNULL(subject6, '') <> '')+(IFNULL(subject7, '') <> '')+(IFNULL(subject8, '') <> '')+(IFNULL(subject9, '') <> '')+(IFNULL(subject10, '') <> '') AS SubjectCount,
+         subject1 AS Subject1, subject2 AS Subject2, subject3 AS Subject3, subject4 AS Subject4, subject5 AS Subject5, subject6 AS Subject6, subject7 AS Subject7, subject8 AS Subject8, subject9 AS Subject9, subject10 AS Subject10, ClassDiv, ClassNum
+    FROM Example WHERE ExampleName = p_ExampleDiv;
 END//
 
 DELIMITER ;

@@ -68,7 +68,7 @@ Public Class frmSubjectPlanManager
 
     Private Function SavePlan(ByVal idx As Integer) As Boolean
         Dim frm As New frmSubjectPlanAdd
-        frm.idx = idx
+        frm.idx = idx : frm.txtSubject.Text = cboSubject.Text
         If frm.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Return False
         Dim pa() As Object = {"@idx", idx, "@p_subject", cboSubject.Text, "@p_term", frm.txtTerm.Text, "@p_termdiv", frm.cboTermDiv.Text, _
                               "@p_title", frm.txtTitle.Text, "@p_detail", frm.txtDetail.Text, "@p_book", frm.cboBook.Text, _
@@ -317,7 +317,7 @@ Public Class frmBookBuyManager
     End Sub
 
     Private Function NewEditor() As frmConfigItemAdd
-        Return New frmConfigItemAdd("교재", "Book", "no", "b_title;교재명;T;1", "b_price;가격;N;1", "b_stock;재고;N;0", "b_isuse;사용;B;0")
+        Return New frmBookEditor
     End Function
 
     Protected Overrides Function AddRow() As Boolean
@@ -369,4 +369,17 @@ Public Class frmPrizeManager
     Protected Overrides Function ModifyRow(ByVal r As DataRow) As Boolean
         Return EditWith(NewEditor(""), CInt(r("no")))
     End Function
+End Class
+
+''' <summary>A book of the stock list (Book); a new book starts in use, as the sale and lesson-plan dialogs list only those.</summary>
+Public Class frmBookEditor
+    Inherits frmConfigItemAdd
+
+    Public Sub New()
+        MyBase.New("교재", "Book", "no", "b_title;교재명;T;1", "b_price;가격;N;1", "b_stock;재고;N;0", "b_isuse;사용;B;0")
+    End Sub
+
+    Private Sub frmBookEditor_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        If Idx = 0 Then CType(Box("b_isuse"), CheckBox).Checked = True
+    End Sub
 End Class

@@ -82,6 +82,15 @@ Public Class LibraryJobs
     End Sub
 
     <Fact>
+    Public Sub CommonNoticeFromTheNoticeServerIsShownOncePerDay()
+        Dim read As Func(Of frmNoticeView, String) = Function(f) Find(Of Label)(f, "txtNoticeTitle").Text
+        Dim flag As String = Nothing
+        Assert.Equal("서비스 점검 안내", WhileShown(Sub() flag = DF_NOTICE.fnNewNoticeCheck_XML("LIBTEST", ""), read))
+        Assert.StartsWith(Now.ToString("yyyyMMdd") & "|1^", flag)
+        Assert.Null(WhileShown(Sub() DF_NOTICE.fnNewNoticeCheck_XML("LIBTEST", flag), read))
+    End Sub
+
+    <Fact>
     Public Sub PollCheckFindsTheOpenPoll()
         Dim idx As Integer = CInt(Sql("PJ_TalnemexServerDB", "INSERT INTO Poll (TargetProgram, PollTitle, QuestionCount, StartDate, EndDate, PollContents, PollProduct) " & _
             "VALUES ('LIBPOLL" & Tag & "', 'poll', 1, NOW() - INTERVAL 1 DAY, NOW() + INTERVAL 1 DAY, 'c', ''); SELECT LAST_INSERT_ID()"))
@@ -116,8 +125,13 @@ Public Class LibraryJobs
             Dim uc As New ucUpdateList With {.fnSetProgramName = "UPD" & Tag}
             host.Controls.Add(uc)
             host.Show()
-            Assert.Equal("fixed", Find(Of ListView)(uc, "lvUpdateList").Items(0).SubItems(3).Text)
+            Dim lv As ListView = Find(Of ListView)(uc, "lvUpdateList")
+            Assert.Equal("fixed", lv.Items(0).SubItems(3).Text)
             Assert.True(uc.fnGetNewUpdateTF)
+            Dim detail As New ucUpdateInfoDetail
+            host.Controls.Add(detail)
+            detail.fnSetIdx = CInt(lv.Items(0).Tag)
+            Assert.Equal("text", Find(Of TextBox)(detail, "txtJobContents").Text)
         End Using
     End Sub
 
@@ -129,15 +143,16 @@ Public Class LibraryJobs
             AddHandler cal.CarCellClick, Sub() clicked = True
             host.Controls.Add(cal)
             host.Show()
-            cal.fnSetDate = New Date(2024, 9, 1)
+            ' September 2023 starts on a Friday; 추석 fell on the 28th to the 30th.
+            cal.fnSetDate = New Date(2023, 9, 1)
             Dim cell As ucCalendarCell = Nothing
             For Each c As ucCalendarCell In Find(Of Panel)(cal, "pnlCalendarContents").Controls.OfType(Of ucCalendarCell)()
-                If c.fnGetDay = 17 Then cell = c
+                If c.fnGetDay = 29 Then cell = c
             Next
             Assert.Equal("추석", Find(Of Label)(cell, "lblHoliday").Text)
             cell.GetType().GetMethod("lblHoliday_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cell, {Nothing, EventArgs.Empty})
             Assert.True(clicked)
-            Assert.Equal(New Date(2024, 9, 17), cal.fnSetDate)
+            Assert.Equal(New Date(2023, 9, 29), cal.fnSetDate)
         End Using
     End Sub
 
@@ -223,6 +238,34 @@ Public Class LibraryJobs
             frm.GetType().GetMethod("btnViewDoad_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
         End Using
         Assert.Contains("DaumMap.asp?ViewDiv=R&Address=서울 동작구 사당동1번지", InternetExplorer.Application.LastAddress)
+    End Sub
+
+    <Fact>
+    Public Sub MessageWindowHidesAfterItsAutoClose()
+        DF.fnShowMsg("저장되었습니다 " & Tag, 1)
+        Assert.True(DF.MessageBox.Visible)
+        Assert.Equal("저장되었습니다 " & Tag, DF.MessageBox.txtMessage.Text)
+        Dim limit As Date = Now.AddSeconds(4)
+        While DF.MessageBox.Visible AndAlso Now < limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.False(DF.MessageBox.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub MoneyBoxFormatsTheAmount()
+        Using host As New Form
+            Dim box As New NControlLibrary.NControlMoneyBox
+            host.Controls.Add(box)
+            host.Show()
+            box.MoneyValue = 1234567
+            Dim txt As TextBox = Find(Of TextBox)(box, "txtMoney")
+            Assert.Equal("1,234,567", txt.Text)
+            txt.Text = "2500000"
+            Assert.Equal("2,500,000", txt.Text)
+            Assert.Equal(2500000, box.MoneyValue)
+        End Using
     End Sub
 
     <Fact>
