@@ -2,9 +2,6 @@ Imports System.Data.SqlClient
 Imports System.Reflection
 Imports Velsaza
 
-' The program keeps its login in shared fields (VARS), which every test class sets: the classes run one after another.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ' Shared by the Menu*.vb tests (the main menu's screens for messages, accounting, attendance, statistics
 ' and tools): the demo academy's administrator logged in, SQL against DemoAcademy, and reflection into the
 ' forms' handlers and controls as the program reaches them. Rows the tests add carry the name/text "Menu.Tests".
