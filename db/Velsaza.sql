@@ -286,5 +286,20 @@ BEGIN
 END//
 
 -- ==== main menu screens: SMS, mail, phone book, accounting, attendance, statistics, tools, help (v-menu-a) ====
+-- Banks for CMS auto-debit (CMSFUNCTION.UpdateBankList).
+CREATE TABLE IF NOT EXISTS TB_Cms_BankCode (
+  BankCode VARCHAR(10) NOT NULL PRIMARY KEY, BankName VARCHAR(50) NOT NULL, AccountLength VARCHAR(10) NOT NULL DEFAULT ''
+)//
+INSERT IGNORE INTO TB_Cms_BankCode VALUES('004', '국민은행', '14'), ('011', '농협', '13'), ('020', '우리은행', '13'),
+  ('081', '하나은행', '14'), ('088', '신한은행', '12')//
+-- The debit date CMSFUNCTION.fnCreateJobDate snaps to: the first weekday on or after the wanted date.
+CREATE OR REPLACE PROCEDURE SP_SELECT_CmsJobDate_Member(p_WantDate DATETIME)
+BEGIN
+  SELECT DATE_ADD(DATE(p_WantDate), INTERVAL CASE DAYOFWEEK(p_WantDate) WHEN 7 THEN 2 WHEN 1 THEN 1 ELSE 0 END DAY);
+END//
+CREATE OR REPLACE PROCEDURE SP_SELECT_CmsJobDate_Payment(p_WantDate DATETIME)
+BEGIN
+  SELECT DATE_ADD(DATE(p_WantDate), INTERVAL CASE DAYOFWEEK(p_WantDate) WHEN 7 THEN 2 WHEN 1 THEN 1 ELSE 0 END DAY);
+END//
 
 DELIMITER ;

@@ -978,6 +978,31 @@ BEGIN
       WHERE MS.Subject = S.Subject AND MS.Status IN ('정상', '연기') AND A.AttendDiv = 0 AND DATE(A.Attend) = DATE(p_SDate)) AS AttendCount
   FROM Subject S ORDER BY S.Subject;
 END//
+-- CMS auto-debit (CMSFUNCTION, frmCmsManager, frmCmsRequestList, frmPayment): each student's account (StatusCode
+-- D000 when in use) and the debit requests (StatusCode 0000 until the bank answers).
+CREATE TABLE IF NOT EXISTS Member_CMS_Info (
+  Code VARCHAR(20) NOT NULL PRIMARY KEY, BankCode VARCHAR(10) NULL, AccountNum VARCHAR(30) NULL, AccountOwner VARCHAR(50) NULL,
+  StatusCode VARCHAR(10) NULL, CmsUncollect INT NOT NULL DEFAULT 0, RegDate DATETIME NULL
+)//
+CREATE TABLE IF NOT EXISTS Member_CMS_Request (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, StatusCode VARCHAR(10) NULL, ReqPrice INT NOT NULL DEFAULT 0,
+  JobDate DATETIME NULL, JobCode CHAR(1) NULL, SerialNum INT NOT NULL DEFAULT 0, RealPrice INT NOT NULL DEFAULT 0,
+  TaxPrice INT NOT NULL DEFAULT 0, RealDate DATETIME NULL, RegDate DATETIME NULL, KEY IX_Member_CMS_Request_Code (Code)
+)//
+-- Withdraws a request not yet sent to the bank (1), or -104 for one already sent.
+CREATE OR REPLACE PROCEDURE SP_Delete_Member_Cms_Request(p_Idx INT, p_Code VARCHAR(20))
+BEGIN
+  DECLARE v_price INT DEFAULT NULL;
+  SELECT ReqPrice INTO v_price FROM Member_CMS_Request WHERE Idx = p_Idx AND Code = p_Code AND StatusCode = '0000';
+  IF v_price IS NULL THEN
+    SELECT -104;
+  ELSE
+    DELETE FROM Member_CMS_Request WHERE Idx = p_Idx;
+    UPDATE Member_CMS_Info SET CmsUncollect = GREATEST(CmsUncollect - v_price, 0) WHERE Code = p_Code;
+    SELECT 1;
+  END IF;
+END//
+
 -- ==== academy work, student lists, study: menus of issues 9 and 10 (v-menu-b) ====
 -- Advertising records (frmAdverAdd).
 CREATE TABLE IF NOT EXISTS AcaAdver (

@@ -341,3 +341,13 @@ Partial Public Class frmMainMDI
         OpenStaList(frmStaList.StaKind.AttendRule)
     End Sub
 End Class
+
+Partial Public Class frmMainMDI
+    Private Sub mnuCMSManager_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCMSManager.Click
+        AddUniqueForm(Me, New frmCmsManager)
+    End Sub
+
+    Private Sub mnuCMSRequestList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCMSRequestList.Click
+        AddUniqueForm(Me, New frmCmsRequestList)
+    End Sub
+End Class

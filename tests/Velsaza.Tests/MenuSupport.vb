@@ -47,6 +47,6 @@ Friend Module MenuSupport
     Friend Sub CleanUp()
         Sql("DELETE FROM Member WHERE Code=" & Code & "; DELETE FROM Emma..em_tran WHERE tran_etc4='" & Code & "' OR tran_msg LIKE '%" & Tag & "%'; " &
             "DELETE FROM SmsDeny WHERE Memo='" & Tag & "'; DELETE FROM Income WHERE memo='" & Tag & "'; DELETE FROM Phonebook WHERE p_Office='" & Tag & "'; " &
-            "DELETE FROM Attend WHERE Code='" & Code & "'; DELETE FROM Member_Mail WHERE m_Title='" & Tag & "'; DELETE FROM Permission WHERE p_name='" & Tag & "'")
+            "DELETE FROM Attend WHERE Code='" & Code & "'; DELETE FROM Member_CMS_Info WHERE Code='" & Code & "'; DELETE FROM Member_CMS_Request WHERE Code='" & Code & "'; DELETE FROM Member_Mail WHERE m_Title='" & Tag & "'; DELETE FROM Permission WHERE p_name='" & Tag & "'")
     End Sub
 End Module
