@@ -21,6 +21,7 @@ Module MAIN
 
         Dim fStarter As New frmVelsazaStarter
         fStarter.Show()
+        Application.DoEvents()
         fStarter.Cursor = Cursors.WaitCursor
 
         Dim UpdateCheckTF As Boolean = True
