@@ -276,7 +276,9 @@ Module MAIN
             If fLogin.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 
                 Dim fMain As New frmMainMDI()
-                fMain.ShowDialog()
+                ' Run, not ShowDialog: under Mono the windows a modal main window opens without ShowDialog
+                ' (notes, call pop-ups) take no clicks.
+                Application.Run(fMain)
                 isLogout = fMain.IsLogout
 
 
