@@ -1,7 +1,8 @@
 ' Stand-in for the caller-ID box's dialer ActiveX (AxMULTICIDLib.AxMulticid).
 ' There is no dialer device here: GetDialerType reports one dialer on line 0, phoneCall records the
 ' dialled number (LastNumber, Dialled) and answers 2, the "ringing" result the callers wait for.
-' DialReady (the handset being lifted on the real box) is never raised: no handset here.
+' DialReady (the handset being lifted on the real box) is raised once, 3 seconds after the window
+' holding the dialer is shown: the user has that long to pick the number, as before lifting a handset.
 Namespace AxMULTICIDLib
     Public Class AxMulticid
         Inherits Control
@@ -21,6 +22,19 @@ Namespace AxMULTICIDLib
                 Return Dialled(Dialled.Count - 1)
             End Get
         End Property
+
+        Private WithEvents Handset As New Timer With {.Interval = 3000, .Enabled = True}
+
+        Private Sub Handset_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Handset.Tick
+            If FindForm() Is Nothing OrElse Not FindForm().Visible Then Exit Sub
+            Handset.Stop()
+            RaiseEvent DialReady(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then Handset.Dispose()
+            MyBase.Dispose(disposing)
+        End Sub
 
         Public Function GetDialerType(ByVal BlockNum As Short) As Short
             If BlockNum = 0 Then Return 1
