@@ -20,23 +20,25 @@ Public Class frmPrintForm
     Private Sub pd_PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs) Handles pd.PrintPage
         dtSubject = fnMemberTable("SELECT Subject FROM Member_Subject WHERE Code=@Code AND Status='정상'", "@Code", MemberCode)
         Dim g As Graphics = ev.Graphics
-        g.PageUnit = GraphicsUnit.Millimeter
-        Dim x As Single = 15, y As Single = 15
-        g.DrawRectangle(VARS.PEN_TABLE_OUTLINE, x, y, 86, 54)
-        g.DrawString(VARS.ACADEMY_NAME & " 수강증", VARS.PRINT_TABLE_TITLE_FONT, Brushes.Black, x + 3, y + 3)
+        ' 좌표는 mm, 그리기는 포인트(Mono의 인쇄 그래픽은 글자를 PageUnit과 상관없이 포인트로 놓는다).
+        g.PageUnit = GraphicsUnit.Point
+        Const K As Single = 72.0F / 25.4F
+        Dim x As Single = 15 * K, y As Single = 15 * K
+        g.DrawRectangle(VARS.PEN_TABLE_OUTLINE, x, y, 86 * K, 54 * K)
+        g.DrawString(VARS.ACADEMY_NAME & " 수강증", VARS.PRINT_TABLE_TITLE_FONT, Brushes.Black, x + 3 * K, y + 3 * K)
         If chkPhoto.Checked Then
             Dim img As Image = MEMBERSTATUS.ReturnMemberPhoto(MemberCode)
-            g.DrawRectangle(VARS.PEN_TABLE_INLINE, x + 3, y + 12, 24, 30)
-            If img IsNot Nothing Then g.DrawImage(img, x + 3, y + 12, 24, 30)
+            g.DrawRectangle(VARS.PEN_TABLE_INLINE, x + 3 * K, y + 12 * K, 24 * K, 30 * K)
+            If img IsNot Nothing Then g.DrawImage(img, x + 3 * K, y + 12 * K, 24 * K, 30 * K)
         End If
-        g.DrawString("학생번호: " & txtCode.Text, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 30, y + 14)
-        g.DrawString("학 생 명: " & txtName.Text, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 30, y + 20)
+        g.DrawString("학생번호: " & txtCode.Text, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 30 * K, y + 14 * K)
+        g.DrawString("학 생 명: " & txtName.Text, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, x + 30 * K, y + 20 * K)
         If chkSubject.Checked Then
             Dim subjects As New List(Of String)
             For Each r As DataRow In dtSubject.Rows : subjects.Add(r("Subject").ToString) : Next
-            g.DrawString("수강과목: " & String.Join(", ", subjects.ToArray), VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, New RectangleF(x + 30, y + 26, 54, 16))
+            g.DrawString("수강과목: " & String.Join(", ", subjects.ToArray), VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, New RectangleF(x + 30 * K, y + 26 * K, 54 * K, 16 * K))
         End If
-        g.DrawString(Now.ToShortDateString, VARS.PRINT_FOOTER_FONT, Brushes.Black, x + 30, y + 46)
+        g.DrawString(Now.ToShortDateString, VARS.PRINT_FOOTER_FONT, Brushes.Black, x + 30 * K, y + 46 * K)
         ev.HasMorePages = False
     End Sub
 
