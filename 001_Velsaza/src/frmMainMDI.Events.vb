@@ -460,7 +460,7 @@ Partial Public Class frmMainMDI
 
             lvNotice.BeginUpdate()
             lvNotice.Items.Clear()
-            cmd.CommandText = "SELECT no, bizcontents FROM Users_BizLog WHERE bizid=@id AND ISNULL(bizrecogn, 0)=0 ORDER BY no DESC"
+            cmd.CommandText = "SELECT no, bizcontents FROM Users_BizLog WHERE bizid=@id AND ISNULL(bizrecogn, '미수신')='미수신' ORDER BY no DESC"
             Using dr As SqlDataReader = cmd.ExecuteReader
                 While dr.Read
                     With lvNotice.Items.Add(dr("bizcontents").ToString, 0)
