@@ -199,14 +199,15 @@ END//
 
 
 -- ==== main window, board, FTP, phone (v-main) ====
--- COMMONFUNCTION's subject and teacher lists: all subjects (administrator) or the user's permitted ones, with their group.
+-- COMMONFUNCTION's subject and teacher lists: all subjects (administrator) or the user's permitted ones, with their group
+-- (and class, teacher and fee for ucSubjectTop's tree).
 CREATE PROCEDURE IF NOT EXISTS SP_GET_SUBJECT_LIST_A()
 BEGIN
-  SELECT Subject, IFNULL(s_group, '') g_Name FROM Subject ORDER BY Subject;
+  SELECT Subject, IFNULL(s_group, '') g_Name, IFNULL(Class, '') Class, IFNULL(Teacher, '') Teacher, Price FROM Subject ORDER BY Subject;
 END//
 CREATE PROCEDURE IF NOT EXISTS SP_GET_SUBJECT_LIST_B(p_UserID VARCHAR(50))
 BEGIN
-  SELECT S.Subject, IFNULL(S.s_group, '') g_Name FROM Subject S
+  SELECT S.Subject, IFNULL(S.s_group, '') g_Name, IFNULL(S.Class, '') Class, IFNULL(S.Teacher, '') Teacher, S.Price FROM Subject S
   WHERE EXISTS (SELECT 1 FROM Users U WHERE U.id = p_UserID AND U.AllSubjectTF = 1)
      OR EXISTS (SELECT 1 FROM Users_SubjectPermission P WHERE P.UserID = p_UserID AND P.SubjectPermissionCode = S.No)
   ORDER BY S.Subject;
@@ -409,12 +410,11 @@ INSERT IGNORE INTO SMS (SmsDiv, IsUse, SendTime, SendReceive, SendText, Sender) 
   ('수납', 0, 0, 0, '[학생] 학생의 [과목] [금액]원이 납부되었습니다.', ''),
   ('수강종료', 0, 0, 0, '[학생] 학생의 [과목] 수강이 종료되었습니다.', ''),
   ('에듀포인트 적립', 0, 0, 0, '[학생] 학생에게 [포인트]점이 적립되었습니다.', '')//
--- Student numbers are text: GenerateMemberCode pads them to five digits ("00042") and every screen and
--- table (Member_Subject, Member_Payment...) carries and compares them as text.
-ALTER TABLE Member MODIFY Code VARCHAR(20) NOT NULL//
+-- Student numbers (Code) are numbers in every table here, as in Member: the program pads new ones to five
+-- digits ("02004") while lists show them unpadded, and a number column matches both.
 -- Test scores: GenerateMemberCode also takes the highest code used here.
 CREATE TABLE IF NOT EXISTS Member_Test_Score (
-  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, TestIdx INT NOT NULL DEFAULT 0,
+  No INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, TestIdx INT NOT NULL DEFAULT 0,
   Score DECIMAL(10,2) NOT NULL DEFAULT 0, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
 )//
 -- Columns the student and payment screens read and write on the core tables.
@@ -427,7 +427,7 @@ ALTER TABLE Subject ADD COLUMN IF NOT EXISTS PriceNum INT NOT NULL DEFAULT 0, AD
 -- A student's courses: PayDate is the next due date; PriceDiv 1 = paid per session (PriceNum sessions left).
 CREATE TABLE IF NOT EXISTS Member_Subject (
   No INT AUTO_INCREMENT PRIMARY KEY,
-  Code VARCHAR(20) NOT NULL, Status VARCHAR(20) NOT NULL DEFAULT '정상',
+  Code INT NOT NULL, Status VARCHAR(20) NOT NULL DEFAULT '정상',
   Subject VARCHAR(100) NOT NULL, SubjectIdx INT NOT NULL DEFAULT 0,
   Price INT NOT NULL DEFAULT 0, PriceNum INT NOT NULL DEFAULT 0, PriceDiv BIT NOT NULL DEFAULT 0,
   Teacher VARCHAR(50) NULL, Class VARCHAR(50) NULL, Uncollect INT NOT NULL DEFAULT 0,
@@ -440,11 +440,11 @@ ALTER TABLE Member_Subject ADD COLUMN IF NOT EXISTS SubjectIdx INT NOT NULL DEFA
   ADD COLUMN IF NOT EXISTS EndMemo VARCHAR(200) NULL, ADD COLUMN IF NOT EXISTS s_group VARCHAR(50) NULL,
   ADD COLUMN IF NOT EXISTS IsAutoPay BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS SubjectMemo VARCHAR(200) NULL,
   ADD COLUMN IF NOT EXISTS SubjectAddInfo VARCHAR(200) NULL//
-CREATE TABLE IF NOT EXISTS Member_EtcInfo (Code VARCHAR(20) PRIMARY KEY, Etc1 VARCHAR(200), Etc2 VARCHAR(200), Etc3 VARCHAR(200))//
+CREATE TABLE IF NOT EXISTS Member_EtcInfo (Code INT PRIMARY KEY, Etc1 VARCHAR(200), Etc2 VARCHAR(200), Etc3 VARCHAR(200))//
 -- Payments (tuition, 미납금, 교구비, 원서비, 기타; 환불 rows carry a negative Payment).
 CREATE TABLE IF NOT EXISTS Member_Payment (
   No INT AUTO_INCREMENT PRIMARY KEY,
-  Code VARCHAR(20) NOT NULL, Jumin VARCHAR(20) NULL, PriceTitle VARCHAR(50) NOT NULL, Subject VARCHAR(100) NULL,
+  Code INT NOT NULL, Jumin VARCHAR(20) NULL, PriceTitle VARCHAR(50) NOT NULL, Subject VARCHAR(100) NULL,
   RefundSubject VARCHAR(100) NULL, RefundIdx INT NOT NULL DEFAULT 0,
   PayDiv VARCHAR(20) NULL, PayCard VARCHAR(50) NULL, Payment INT NOT NULL DEFAULT 0,
   PayYear INT NOT NULL DEFAULT 0, PayMonth INT NOT NULL DEFAULT 0, PayDate DATETIME NOT NULL,
@@ -456,7 +456,7 @@ CREATE TABLE IF NOT EXISTS Member_Payment (
 -- Books sold or lent to a student (LendDiv 판매/대여; Status becomes 반납/반품).
 CREATE TABLE IF NOT EXISTS Member_BookLending (
   Idx INT AUTO_INCREMENT PRIMARY KEY,
-  Code VARCHAR(20) NOT NULL, BookTitle VARCHAR(100) NOT NULL, LendDiv VARCHAR(20) NULL, Status VARCHAR(20) NULL,
+  Code INT NOT NULL, BookTitle VARCHAR(100) NOT NULL, LendDiv VARCHAR(20) NULL, Status VARCHAR(20) NULL,
   BookPrice INT NOT NULL DEFAULT 0, PayStatus VARCHAR(20) NULL, PayDiv VARCHAR(20) NULL, PayCard VARCHAR(50) NULL,
   PayDate DATETIME NULL, Memo VARCHAR(200) NULL, CmsIdx INT NOT NULL DEFAULT 0,
   IsCashReceipt BIT NOT NULL DEFAULT 0, CashReceiptNum INT NOT NULL DEFAULT 0,
@@ -474,49 +474,49 @@ CREATE TABLE IF NOT EXISTS Income (
 )//
 -- Cash receipts asked for at payment (CASHTAX.PublishCashTax); DACOM_ERR_CODE is the tax office's answer.
 CREATE TABLE IF NOT EXISTS Member_CashTax (
-  idx INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, IDENTITY_CHECK VARCHAR(30) NULL, Price INT NOT NULL DEFAULT 0,
+  idx INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, IDENTITY_CHECK VARCHAR(30) NULL, Price INT NOT NULL DEFAULT 0,
   AccountDate VARCHAR(20) NULL, AccountTime VARCHAR(20) NULL, ItemName VARCHAR(100) NULL, Memo VARCHAR(200) NULL,
   IsSms BIT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP, DACOM_ERR_CODE VARCHAR(10) NULL
 )//
-CREATE TABLE IF NOT EXISTS Member_Photo (Code VARCHAR(20) NOT NULL, Photo LONGBLOB NULL, RegDate DATETIME NULL, KEY IX_Member_Photo (Code))//
+CREATE TABLE IF NOT EXISTS Member_Photo (Code INT NOT NULL, Photo LONGBLOB NULL, RegDate DATETIME NULL, KEY IX_Member_Photo (Code))//
 CREATE TABLE IF NOT EXISTS Users_Photo (id VARCHAR(50) NOT NULL, Photo LONGBLOB NULL, RegDate DATETIME NULL, KEY IX_Users_Photo (id))//
 CREATE TABLE IF NOT EXISTS Member_Counsel (
-  no INT AUTO_INCREMENT PRIMARY KEY, code VARCHAR(20) NOT NULL, c_div VARCHAR(50) NULL, c_how VARCHAR(50) NULL,
+  no INT AUTO_INCREMENT PRIMARY KEY, code INT NOT NULL, c_div VARCHAR(50) NULL, c_how VARCHAR(50) NULL,
   c_counsel TEXT NULL, c_result TEXT NULL, c_teacher VARCHAR(50) NULL, c_isview BIT NOT NULL DEFAULT 1,
   c_important INT NOT NULL DEFAULT 0, regdate DATETIME NULL, ViewMode CHAR(1) NULL, UserId VARCHAR(50) NULL
 )//
 CREATE TABLE IF NOT EXISTS Member_Family (
-  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, f_name VARCHAR(50) NULL, f_jumin VARCHAR(20) NULL,
+  no INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, f_name VARCHAR(50) NULL, f_jumin VARCHAR(20) NULL,
   f_realation VARCHAR(20) NULL, f_birthday VARCHAR(20) NULL, f_lunar VARCHAR(10) NULL, f_sex VARCHAR(10) NULL,
   f_mobile VARCHAR(20) NULL, f_jobdiv VARCHAR(50) NULL, f_job VARCHAR(50) NULL, f_grade VARCHAR(20) NULL,
   f_email VARCHAR(100) NULL, f_memo VARCHAR(200) NULL
 )//
 CREATE TABLE IF NOT EXISTS Member_License (
-  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, Name VARCHAR(50) NULL, Jumin VARCHAR(20) NULL,
+  no INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, Name VARCHAR(50) NULL, Jumin VARCHAR(20) NULL,
   LicenseDiv VARCHAR(50) NULL, LicenseTitle VARCHAR(100) NULL, LicenseLevel VARCHAR(50) NULL, LicenseNum VARCHAR(50) NULL,
   LicensePlace VARCHAR(100) NULL, PubDecide VARCHAR(20) NULL, RegDate DATETIME NULL, TestDate DATETIME NULL,
   AnnDate DATETIME NULL, PubDate DATETIME NULL, Memo VARCHAR(500) NULL, BonusPointLicense INT NOT NULL DEFAULT 0,
   BonusEveryPayment BIT NOT NULL DEFAULT 0
 )//
 CREATE TABLE IF NOT EXISTS Member_Car (
-  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, CarDiv VARCHAR(20) NULL, CarName VARCHAR(50) NULL,
+  no INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, CarDiv VARCHAR(20) NULL, CarName VARCHAR(50) NULL,
   CarTime VARCHAR(10) NULL, CarPlace VARCHAR(100) NULL, CarWeekday VARCHAR(50) NULL, Memo VARCHAR(200) NULL
 )//
 -- Leave (연기) and extension (연장): ExpireTerm days pushed onto the due dates.
 CREATE TABLE IF NOT EXISTS Member_Expire (
-  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, ExpireDiv VARCHAR(20) NULL, RegDate DATETIME NULL,
+  No INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, ExpireDiv VARCHAR(20) NULL, RegDate DATETIME NULL,
   Subject VARCHAR(100) NULL, Reason VARCHAR(200) NULL, StartDate DATETIME NULL, EndDate DATETIME NULL,
   ExpireTerm INT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL
 )//
 -- School (ExampleDiv 0) and academy (1) test scores.
 CREATE TABLE IF NOT EXISTS Member_Example (
-  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, ExampleDiv INT NOT NULL DEFAULT 0,
+  no INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, ExampleDiv INT NOT NULL DEFAULT 0,
   ExampleSchool VARCHAR(50) NULL, ExampleName VARCHAR(100) NULL, ExampleDate DATETIME NULL,
   TotalScore DECIMAL(10,2) NOT NULL DEFAULT 0, AvgScore DECIMAL(10,2) NOT NULL DEFAULT 0, Grade VARCHAR(20) NULL,
   Ranking INT NOT NULL DEFAULT 0, TotalMember INT NOT NULL DEFAULT 0
 )//
 CREATE TABLE IF NOT EXISTS Member_Bill (
-  Idx INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, BillDate DATETIME NULL, BillPrice INT NOT NULL DEFAULT 0,
+  Idx INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, BillDate DATETIME NULL, BillPrice INT NOT NULL DEFAULT 0,
   IsPrint BIT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL, RegDate DATETIME NULL
 )//
 CREATE TABLE IF NOT EXISTS Member_BillDetail (
@@ -525,7 +525,7 @@ CREATE TABLE IF NOT EXISTS Member_BillDetail (
   StartDate DATETIME NULL, EndDate DATETIME NULL, EtcMemo VARCHAR(200) NULL
 )//
 CREATE TABLE IF NOT EXISTS Member_UncollectMemo (
-  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, Memo VARCHAR(500) NULL, UserID VARCHAR(50) NULL, RegDate DATETIME NULL
+  No INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, Memo VARCHAR(500) NULL, UserID VARCHAR(50) NULL, RegDate DATETIME NULL
 )//
 CREATE TABLE IF NOT EXISTS Subject_Plan (
   no INT AUTO_INCREMENT PRIMARY KEY, p_subject VARCHAR(100) NULL, p_term VARCHAR(20) NULL, p_termdiv VARCHAR(20) NULL,
@@ -958,8 +958,15 @@ CREATE OR REPLACE VIEW VW_GET_INCOME AS
   SELECT P.No, P.Code, IFNULL(M.Name, ''), IF(P.Payment < 0, '지출', '수입'), P.PriceTitle, IFNULL(P.Subject, ''),
     GREATEST(P.Payment, 0), GREATEST(-P.Payment, 0), IFNULL(P.PayDiv, '현금 결제'), IFNULL(P.PayCard, ''),
     IFNULL((SELECT C.CardRate FROM CreditCard C WHERE C.CardName = P.PayCard LIMIT 1), 0),
-    IFNULL(P.Promotion, ''), P.PayDate, 'P', P.IsCashReceipt, P.CashReceiptNum
+    IFNULL(P.Promotion, ''), P.PayDate, 'P', IF(P.IsCashReceipt = 1, 1, 0), P.CashReceiptNum
   FROM Member_Payment P LEFT JOIN Member M ON M.Code = P.Code//
+-- The default account titles the close-out totals by (수입: 수강료, 교재비, 교구비, 원서비; 지출: 운영, 세금, 급여, 식비, 환불).
+INSERT INTO Income_AccountDiv(IncomeTF, AccountText, DefaultTF, OrderNumber)
+  SELECT t.IncomeTF, t.AccountText, 1, t.OrderNumber FROM (
+    SELECT 1 AS IncomeTF, '수강료' AS AccountText, 1 AS OrderNumber UNION ALL SELECT 1, '교재비', 2 UNION ALL SELECT 1, '교구비', 3
+    UNION ALL SELECT 1, '원서비', 4 UNION ALL SELECT 1, '기타', 5 UNION ALL SELECT 0, '운영', 1 UNION ALL SELECT 0, '세금', 2
+    UNION ALL SELECT 0, '급여', 3 UNION ALL SELECT 0, '식비', 4 UNION ALL SELECT 0, '환불', 5 UNION ALL SELECT 0, '기타', 6) t
+  WHERE NOT EXISTS (SELECT 1 FROM Income_AccountDiv a WHERE a.IncomeTF = t.IncomeTF AND a.AccountText = t.AccountText)//
 CREATE OR REPLACE VIEW VW_CASH_TAX AS SELECT idx AS Idx, IFNULL(DACOM_ERR_CODE, '') AS DACOM_ERR_CODE FROM Member_CashTax//
 -- Per class on one day: students, students who joined that day, students who arrived.
 CREATE OR REPLACE PROCEDURE SP_GET_STA_TOTAL(p_SDate DATETIME)
