@@ -405,6 +405,14 @@ BEGIN
 END//
 
 -- ==== students, payments (v-member) ====
+-- Manual arrival/leave/absence of one student (frmMemberAttendCheck, ATTENDCHECK): a row per result given.
+CREATE PROCEDURE IF NOT EXISTS SP_SET_MEMBER_ATTEND2_2(IN p_Code VARCHAR(20), IN p_Today DATETIME, IN p_Absence DATETIME, IN p_Attend DATETIME,
+  IN p_Home DATETIME, IN p_AbsenceResult VARCHAR(100), IN p_AttendResult VARCHAR(20), IN p_HomeResult VARCHAR(20))
+BEGIN
+  IF p_AbsenceResult IS NOT NULL THEN INSERT INTO Attend (Code, Attend, AttendDiv, AttendResult) VALUES (p_Code, p_Absence, 0, p_AbsenceResult); END IF;
+  IF p_AttendResult IS NOT NULL THEN INSERT INTO Attend (Code, Attend, AttendDiv, AttendResult) VALUES (p_Code, p_Attend, 0, p_AttendResult); END IF;
+  IF p_HomeResult IS NOT NULL THEN INSERT INTO Attend (Code, Attend, AttendDiv, AttendResult) VALUES (p_Code, p_Home, 1, p_HomeResult); END IF;
+END//
 -- Automatic SMS templates of the payment and course screens (IsUse 0: on).
 INSERT IGNORE INTO SMS (SmsDiv, IsUse, SendTime, SendReceive, SendText, Sender) VALUES
   ('수납', 0, 0, 0, '[학생] 학생의 [과목] [금액]원이 납부되었습니다.', ''),

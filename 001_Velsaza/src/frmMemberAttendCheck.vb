@@ -115,10 +115,10 @@ Public Class frmMemberAttendCheck
             If chkSchoolBusNotify.Checked AndAlso SMSSEND.AutoSendSms_Bus(MemberCode) Then GenerateSMS(1)
         Else
             If chkAttend.Checked And chkSmsAttend.Checked And chkSmsAttend.Enabled Then
-                If IIf(cboAttendResult.Text = "출석", SMSSEND.AutoSendSms_Attend(MemberCode, dtpAttend.Value), SMSSEND.AutoSendSms_Delay(MemberCode, dtpAttend.Value)) Then GenerateSMS(1)
+                If If(cboAttendResult.Text = "출석", SMSSEND.AutoSendSms_Attend(MemberCode, dtpAttend.Value), SMSSEND.AutoSendSms_Delay(MemberCode, dtpAttend.Value)) Then GenerateSMS(1)
             End If
             If chkHome.Checked And chkSmsHome.Checked And chkSmsHome.Enabled Then
-                If IIf(cboHomeResult.Text = "귀가", SMSSEND.AutoSendSms_Home(MemberCode, dtpHome.Value), SMSSEND.AutoSendSms_Early(MemberCode, dtpHome.Value)) Then GenerateSMS(1)
+                If If(cboHomeResult.Text = "귀가", SMSSEND.AutoSendSms_Home(MemberCode, dtpHome.Value), SMSSEND.AutoSendSms_Early(MemberCode, dtpHome.Value)) Then GenerateSMS(1)
             End If
         End If
         Return True
