@@ -21,7 +21,7 @@ Public Class frmLicenseManager
                 .SubItems.Add((r("LicenseTitle").ToString & " " & r("LicenseLevel").ToString).Trim)
                 .SubItems.Add(r("PubDecide").ToString)
                 For Each c As String In New String() {"RegDate", "TestDate", "AnnDate"}
-                    .SubItems.Add(IIf(IsDate(r(c)), CDate(r(c)).ToShortDateString, ""))
+                    .SubItems.Add(If(IsDate(r(c)), CDate(r(c)).ToShortDateString, ""))
                 Next
             End With
         Next

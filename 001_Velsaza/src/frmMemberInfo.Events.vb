@@ -108,7 +108,7 @@ Partial Public Class frmMemberInfo
 
     Private Sub lvBook_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvBook.SelectedIndexChanged
         ' 반납은 대여 중인 교재만, 반품은 판매한 교재만
-        Dim strStatus As String = IIf(lvBook.SelectedItems.Count > 0, lvBook.SelectedItems(0).SubItems(1).Text, "")
+        Dim strStatus As String = If(lvBook.SelectedItems.Count > 0, lvBook.SelectedItems(0).SubItems(1).Text, "")
         btnBookReturn.Enabled = (strStatus = "대여")
         btnBookSendBack.Enabled = (strStatus = "판매")
     End Sub

@@ -52,7 +52,7 @@ Partial Public Class frmOverMember
                 With lvSMS.Items.Add(IIf(r("tran_rslt").ToString = "0", "성공", "실패"), IIf(r("tran_rslt").ToString = "0", 0, 1))
                     .SubItems.Add(r("tran_etc2").ToString)
                     .SubItems.Add(r("tran_msg").ToString)
-                    .SubItems.Add(IIf(IsDate(r("tran_date")), CDate(r("tran_date")).ToString("yyyy-MM-dd HH:mm"), ""))
+                    .SubItems.Add(If(IsDate(r("tran_date")), CDate(r("tran_date")).ToString("yyyy-MM-dd HH:mm"), ""))
                 End With
             Next
         End If
@@ -70,8 +70,8 @@ Partial Public Class frmOverMember
                 .SubItems.Add(NPASS.FormatComma(r("BookPrice")))
                 .SubItems.Add(r("PayStatus").ToString)
                 .SubItems.Add(r("PayDiv").ToString)
-                .SubItems.Add(IIf(IsDate(r("RegDate")), CDate(r("RegDate")).ToShortDateString, ""))
-                .SubItems.Add(IIf(IsDate(r("PayDate")) And r("PayStatus").ToString = "완납", CDate(r("PayDate")).ToShortDateString, ""))
+                .SubItems.Add(If(IsDate(r("RegDate")), CDate(r("RegDate")).ToShortDateString, ""))
+                .SubItems.Add(If(IsDate(r("PayDate")) And r("PayStatus").ToString = "완납", CDate(r("PayDate")).ToShortDateString, ""))
                 .SubItems.Add(r("Idx").ToString)
             End With
         Next
@@ -307,7 +307,7 @@ Partial Public Class frmOverMember
     End Sub
 
     Private Sub lvBook_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvBook.SelectedIndexChanged
-        Dim strStatus As String = IIf(lvBook.SelectedItems.Count > 0, lvBook.SelectedItems(0).SubItems(1).Text, "")
+        Dim strStatus As String = If(lvBook.SelectedItems.Count > 0, lvBook.SelectedItems(0).SubItems(1).Text, "")
         btnBookReturn.Enabled = (strStatus = "대여")
         btnBookSendBack.Enabled = (strStatus = "판매")
     End Sub
