@@ -283,13 +283,13 @@ Public Class clsListViewPrint
                 '출력한 페이지가 없을경우 제목출력
                 '제목 출력 - 위치 CENTER
                 If currNo = 0 And PageLine = 0 Then
-                    ev.Graphics.DrawString(strTitle, VARS.PRINT_TITLE_FONT, Brushes.Black, XYPOS_CENTER, XYPOS_Y - 10.0, strCenter)
+                    fnDrawString(ev.Graphics, strTitle, VARS.PRINT_TITLE_FONT, Brushes.Black, XYPOS_CENTER, XYPOS_Y - 10.0, strCenter)
 
                     '년월 출력 - 위치 LEFT
-                    ev.Graphics.DrawString(strTargetDate, fnt_Header, Brushes.Black, XYPOS_X, XYPOS_Y - 5.0, strNear)
+                    fnDrawString(ev.Graphics, strTargetDate, fnt_Header, Brushes.Black, XYPOS_X, XYPOS_Y - 5.0, strNear)
 
                     '기타 텍스트 출력 - 위치 RIGHT
-                    ev.Graphics.DrawString(strHeaderText, fnt_Header, Brushes.Black, XYPOS_X + sngWidth, XYPOS_Y - 5.0, strFar)
+                    fnDrawString(ev.Graphics, strHeaderText, fnt_Header, Brushes.Black, XYPOS_X + sngWidth, XYPOS_Y - 5.0, strFar)
 
                 End If
 
@@ -312,7 +312,7 @@ Public Class clsListViewPrint
                             sngOffsetY = 0
                             ' The divider after the heading sits at the column's right edge, which
                             ' is its centre plus half its width. It runs the full table height.
-                            ev.Graphics.DrawString(lvList.Columns(cnt).Text, _
+                            fnDrawString(ev.Graphics, lvList.Columns(cnt).Text, _
                                                    fnt_Header, Brushes.Black, _
                                                    XYPOS_X + sngOffsetX, _
                                                    XYPOS_Y + sngOffsetY + (sngItemHeight + 1.0) / 2, _
@@ -343,15 +343,15 @@ Public Class clsListViewPrint
                     ev.Graphics.DrawRectangle(pen_Header, XYPOS_X, XYPOS_Y, sngWidth, sngHeight)
 
                     '출력 장수 - 위치 CENTER, +2 일때 출력, offset(+) ++++++
-                    ev.Graphics.DrawString(pageCount & " / " & allCount, VARS.PRINT_FOOTER_FONT, Brushes.Black, _
+                    fnDrawString(ev.Graphics, pageCount & " / " & allCount, VARS.PRINT_FOOTER_FONT, Brushes.Black, _
                                             XYPOS_CENTER, XYPOS_Y + sngHeight + 2, strCenter)
 
                     'BOTTON 텍스트 출력 - 위치 RIGHT
                     If VARS.PRINT_OR_NOT_ACANAME Then
-                        ev.Graphics.DrawString(VARS.ACADEMY_NAME & " " & VARS.ACADEMY_TEL, VARS.PRINT_FOOTER_FONT, Brushes.Black, XYPOS_X + sngWidth, XYPOS_Y + sngHeight + 2, strFar)
+                        fnDrawString(ev.Graphics, VARS.ACADEMY_NAME & " " & VARS.ACADEMY_TEL, VARS.PRINT_FOOTER_FONT, Brushes.Black, XYPOS_X + sngWidth, XYPOS_Y + sngHeight + 2, strFar)
                     End If
                     'print date - 위치 LEFT
-                    ev.Graphics.DrawString("출력일자 : " & strPrintDate, VARS.PRINT_FOOTER_FONT, Brushes.Black, XYPOS_X, XYPOS_Y + sngHeight + 2, strNear)
+                    fnDrawString(ev.Graphics, "출력일자 : " & strPrintDate, VARS.PRINT_FOOTER_FONT, Brushes.Black, XYPOS_X, XYPOS_Y + sngHeight + 2, strNear)
                 End If
 
                 '리스트 출력
@@ -374,7 +374,7 @@ Public Class clsListViewPrint
                     If sngColumnWidth > 0 Then
                         ' (PageLine + 1) skips the heading row. Adding (sngItemHeight + 1) / 2
                         ' centres the text the same way as the headings.
-                        ev.Graphics.DrawString(strText, fnt_Contents, Brushes.Black, XYPOS_X + sngOffsetX, _
+                        fnDrawString(ev.Graphics, strText, fnt_Contents, Brushes.Black, XYPOS_X + sngOffsetX, _
                         XYPOS_Y + ((PageLine + 1) * sngItemHeight) + ((sngItemHeight + 1.0) / 2), strCenter)
                     End If
 

@@ -275,9 +275,9 @@ Public Class DF_LIST_PRINT
 
                 '첫 라인에 출력물 
                 If currNo = 0 And PageLine = 0 Then
-                    ev.Graphics.DrawString(strTitle, fnt_Title, Brushes.Black, XYPOS_CENTER, XYPOS_Y - 8, strCenter) '제목
-                    ev.Graphics.DrawString(strTargetDate, fnt_Header, Brushes.Black, XYPOS_X + sngWidth, XYPOS_Y - 3, strFar) '작성 일
-                    ev.Graphics.DrawString(strHearder, fnt_Header, Brushes.Black, XYPOS_X, XYPOS_Y - 3, strNear) '머리말
+                    fnDrawString(ev.Graphics, strTitle, fnt_Title, Brushes.Black, XYPOS_CENTER, XYPOS_Y - 8, strCenter) '제목
+                    fnDrawString(ev.Graphics, strTargetDate, fnt_Header, Brushes.Black, XYPOS_X + sngWidth, XYPOS_Y - 3, strFar) '작성 일
+                    fnDrawString(ev.Graphics, strHearder, fnt_Header, Brushes.Black, XYPOS_X, XYPOS_Y - 3, strNear) '머리말
 
                     If blnAgreeTableTF = True Then
                         '결재표 출력
@@ -347,17 +347,17 @@ Public Class DF_LIST_PRINT
                         End If
                         '출력 글자 사이즈
                         If InStr(strText, vbCrLf) > 0 Then
-                            ev.Graphics.DrawString(strText, New System.Drawing.Font("돋움체", 8, FontStyle.Regular, GraphicsUnit.Point), BrushF1, tmpRectf, strFormatAgin)
+                            fnDrawString(ev.Graphics, strText, New System.Drawing.Font("돋움체", 8, FontStyle.Regular, GraphicsUnit.Point), BrushF1, tmpRectf, strFormatAgin)
                         Else
                             ' Font size follows the ANSI byte count: a width above 1.7 mm per byte
                             ' gets 8 pt, above 1.2 gets 7 pt, else 6 pt. A 3-byte text in a 5 mm
                             ' cell gets 7 pt, since 5 is below 5.1 but above 3.6.
                             If sngItemWidth > Encoding.Default.GetByteCount(strText) * 1.7 Then
-                                ev.Graphics.DrawString(strText, New System.Drawing.Font("돋움체", 8, FontStyle.Regular, GraphicsUnit.Point), BrushF1, tmpRectf, strFormatAgin)
+                                fnDrawString(ev.Graphics, strText, New System.Drawing.Font("돋움체", 8, FontStyle.Regular, GraphicsUnit.Point), BrushF1, tmpRectf, strFormatAgin)
                             ElseIf sngItemWidth > Encoding.Default.GetByteCount(strText) * 1.2 Then
-                                ev.Graphics.DrawString(strText, New System.Drawing.Font("돋움체", 7, FontStyle.Regular, GraphicsUnit.Point), BrushF1, tmpRectf, strFormatAgin)
+                                fnDrawString(ev.Graphics, strText, New System.Drawing.Font("돋움체", 7, FontStyle.Regular, GraphicsUnit.Point), BrushF1, tmpRectf, strFormatAgin)
                             Else
-                                ev.Graphics.DrawString(strText, New System.Drawing.Font("돋움체", 6, FontStyle.Regular, GraphicsUnit.Point), BrushF1, tmpRectf, strFormatAgin)
+                                fnDrawString(ev.Graphics, strText, New System.Drawing.Font("돋움체", 6, FontStyle.Regular, GraphicsUnit.Point), BrushF1, tmpRectf, strFormatAgin)
                             End If
                         End If
 
@@ -388,10 +388,10 @@ Public Class DF_LIST_PRINT
                             ' Header labels drop 2 pt when the cell is no wider than 2 mm per
                             ' byte.
                             If sngItemWidth > Encoding.Default.GetByteCount(lvList.Columns(index).Text) * 2 Then
-                                ev.Graphics.DrawString(lvList.Columns(index).Text, fnt_Header, Brushes.Black, tmpRectf, strCenter) '리스트 아이탬 
+                                fnDrawString(ev.Graphics, lvList.Columns(index).Text, fnt_Header, Brushes.Black, tmpRectf, strCenter) '리스트 아이탬 
 
                             Else
-                                ev.Graphics.DrawString(lvList.Columns(index).Text, New Font(fnt_Header.FontFamily, fnt_Header.Size - 2, fnt_Header.Style), Brushes.Black, tmpRectf, strCenter) '리스트 아이탬 
+                                fnDrawString(ev.Graphics, lvList.Columns(index).Text, New Font(fnt_Header.FontFamily, fnt_Header.Size - 2, fnt_Header.Style), Brushes.Black, tmpRectf, strCenter) '리스트 아이탬 
                             End If
 
                             ' Each column's left edge is ruled across the whole frame height.
@@ -417,9 +417,9 @@ Public Class DF_LIST_PRINT
 
                     ev.Graphics.DrawRectangle(pen_Header, XYPOS_X, XYPOS_Y, sngWidth, sngHeight) '사각박스
 
-                    ev.Graphics.DrawString(pageCount & " / " & allCount, fnt_Contents, Brushes.Black, XYPOS_CENTER, XYPOS_Y + sngHeight + 3, strCenter) '페이지
-                    ev.Graphics.DrawString(strTail, fnt_Contents, Brushes.Black, XYPOS_X + sngWidth, XYPOS_Y + sngHeight + 3, strFar) '꼬릿말
-                    ev.Graphics.DrawString(strPrintDate, fnt_Contents, Brushes.Black, XYPOS_X, XYPOS_Y + sngHeight + 3, strNear) '출력일
+                    fnDrawString(ev.Graphics, pageCount & " / " & allCount, fnt_Contents, Brushes.Black, XYPOS_CENTER, XYPOS_Y + sngHeight + 3, strCenter) '페이지
+                    fnDrawString(ev.Graphics, strTail, fnt_Contents, Brushes.Black, XYPOS_X + sngWidth, XYPOS_Y + sngHeight + 3, strFar) '꼬릿말
+                    fnDrawString(ev.Graphics, strPrintDate, fnt_Contents, Brushes.Black, XYPOS_X, XYPOS_Y + sngHeight + 3, strNear) '출력일
 
                 End If
 

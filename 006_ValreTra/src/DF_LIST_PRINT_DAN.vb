@@ -228,9 +228,9 @@ Public Class DF_LIST_PRINT_DAN
                 ' 첫단
                 If currNo = 0 And Me.intPageLineIndex = 0 And Me.intDanIndex = 0 Then  ''첫페이지
                     ' Title, target date and header appear on the first page only.
-                    ev.Graphics.DrawString(strTitle, fnt_Title, Brushes.Black, XYPOS_CENTER, XYPOS_Y - 8, strCenter)
-                    ev.Graphics.DrawString(strTargetDate, fnt_Header, Brushes.Black, XYPOS_X + sngWidth, XYPOS_Y - 3, strFar)
-                    ev.Graphics.DrawString(strHearder, fnt_Header, Brushes.Black, XYPOS_X, XYPOS_Y - 3, strNear)
+                    fnDrawString(ev.Graphics, strTitle, fnt_Title, Brushes.Black, XYPOS_CENTER, XYPOS_Y - 8, strCenter)
+                    fnDrawString(ev.Graphics, strTargetDate, fnt_Header, Brushes.Black, XYPOS_X + sngWidth, XYPOS_Y - 3, strFar)
+                    fnDrawString(ev.Graphics, strHearder, fnt_Header, Brushes.Black, XYPOS_X, XYPOS_Y - 3, strNear)
                 End If
 
                 ' The loop moves XYPOS_X right by one block each time, so it is put back at the
@@ -245,9 +245,9 @@ Public Class DF_LIST_PRINT_DAN
                     End If
                     ItemWidth = 0
                     XPOS = 0
-                    ev.Graphics.DrawString(Me.pageCount & " / " & Me.allCount, fnt_Contents, Brushes.Black, XYPOS_CENTER, XYPOS_Y + sngHeight + 3, strCenter)
-                    ev.Graphics.DrawString(strTail, fnt_Contents, Brushes.Black, XYPOS_X + sngWidth, XYPOS_Y + sngHeight + 3, strFar)
-                    ev.Graphics.DrawString(strPrintDate, fnt_Contents, Brushes.Black, XYPOS_X, XYPOS_Y + sngHeight + 3, strNear)
+                    fnDrawString(ev.Graphics, Me.pageCount & " / " & Me.allCount, fnt_Contents, Brushes.Black, XYPOS_CENTER, XYPOS_Y + sngHeight + 3, strCenter)
+                    fnDrawString(ev.Graphics, strTail, fnt_Contents, Brushes.Black, XYPOS_X + sngWidth, XYPOS_Y + sngHeight + 3, strFar)
+                    fnDrawString(ev.Graphics, strPrintDate, fnt_Contents, Brushes.Black, XYPOS_X, XYPOS_Y + sngHeight + 3, strNear)
                 End If
 
                 '첫행이(페이지 첫행)
@@ -269,9 +269,9 @@ Public Class DF_LIST_PRINT_DAN
                                 '여기서 폰트 크기 비교후 폰트크기 조절한다.
                                 '주의 한글은 한문자에 변환하면 2byte를 차지한다
                                 If ItemWidth > (System.Text.Encoding.Default.GetByteCount(lvList.Columns(i).Text) * 2) Then
-                                    ev.Graphics.DrawString(strText, fnt_Header, Brushes.Black, rectangleTxt, strCenter)
+                                    fnDrawString(ev.Graphics, strText, fnt_Header, Brushes.Black, rectangleTxt, strCenter)
                                 Else
-                                    ev.Graphics.DrawString(strText, fnFontSize(fnt_Header, -2), Brushes.Black, rectangleTxt, strCenter)
+                                    fnDrawString(ev.Graphics, strText, fnFontSize(fnt_Header, -2), Brushes.Black, rectangleTxt, strCenter)
                                 End If
                                 ev.Graphics.DrawLine(pen_Line, XYPOS_X + XPOS, XYPOS_Y, XYPOS_X + XPOS, XYPOS_Y + Me.sngHeight)
                                 XPOS += ItemWidth
@@ -318,12 +318,12 @@ Public Class DF_LIST_PRINT_DAN
                         ' There are three size tiers. Example for 5-byte text: width 12 mm gives
                         ' normal size, 8 mm gives 1 point smaller, 7 mm gives 2 points smaller.
                         If ItemWidth > (System.Text.Encoding.Default.GetByteCount(strText) * 2) Then
-                            ev.Graphics.DrawString(strText, fnFontSize(fnt_Contents, 0), lvtextbrsh, rectangleTxt, strFormatAgin)
+                            fnDrawString(ev.Graphics, strText, fnFontSize(fnt_Contents, 0), lvtextbrsh, rectangleTxt, strFormatAgin)
                         Else
                             If ItemWidth > (System.Text.Encoding.Default.GetByteCount(strText) * 1.5) Then
-                                ev.Graphics.DrawString(strText, fnFontSize(fnt_Contents, -1), lvtextbrsh, rectangleTxt, strFormatAgin)
+                                fnDrawString(ev.Graphics, strText, fnFontSize(fnt_Contents, -1), lvtextbrsh, rectangleTxt, strFormatAgin)
                             Else
-                                ev.Graphics.DrawString(strText, fnFontSize(fnt_Contents, -2), lvtextbrsh, rectangleTxt, strFormatAgin)
+                                fnDrawString(ev.Graphics, strText, fnFontSize(fnt_Contents, -2), lvtextbrsh, rectangleTxt, strFormatAgin)
                             End If
                         End If
 

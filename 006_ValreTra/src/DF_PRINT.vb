@@ -214,11 +214,11 @@ Public Class DF_PRINT
                     ' and a row of at least 5 mm, and 7 pt needs more than 4.8 mm; otherwise 6 pt
                     ' is used. sngFontSizePlus is added to each size.
                     If sngColumnWidth > (System.Text.Encoding.Default.GetByteCount(strColumnName) * 1.7) And sngRowHigh >= 5 Then
-                        ev.Graphics.DrawString(strColumnName, New System.Drawing.Font("굴림", 8 + sngFontSizePlus, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, rctCell, strCenter)
+                        fnDrawString(ev.Graphics, strColumnName, New System.Drawing.Font("굴림", 8 + sngFontSizePlus, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, rctCell, strCenter)
                     ElseIf sngColumnWidth > (System.Text.Encoding.Default.GetByteCount(strColumnName) * 1.2) Then
-                        ev.Graphics.DrawString(strColumnName, New System.Drawing.Font("굴림", 7 + sngFontSizePlus, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, rctCell, strCenter)
+                        fnDrawString(ev.Graphics, strColumnName, New System.Drawing.Font("굴림", 7 + sngFontSizePlus, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, rctCell, strCenter)
                     Else
-                        ev.Graphics.DrawString(strColumnName, New System.Drawing.Font("굴림", 6 + sngFontSizePlus, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, rctCell, strCenter)
+                        fnDrawString(ev.Graphics, strColumnName, New System.Drawing.Font("굴림", 6 + sngFontSizePlus, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, rctCell, strCenter)
                     End If
                     ' The separator at the right edge of each column runs the full table height.
                     ' The last one lies on the outer border.
@@ -285,11 +285,11 @@ Public Class DF_PRINT
                         If sngColumnWidth > (System.Text.Encoding.Default.GetByteCount(strFormat) * 1.7) And sngRowHigh >= 5 Then
                             ' Body text uses 8, 6 or 5 pt by the same byte-count rule as the
                             ' header.
-                            ev.Graphics.DrawString(strFormat, New System.Drawing.Font("돋움체", 8 + sngFontSizePlus, FontStyle.Regular, GraphicsUnit.Point), brush, rctCell, format)
+                            fnDrawString(ev.Graphics, strFormat, New System.Drawing.Font("돋움체", 8 + sngFontSizePlus, FontStyle.Regular, GraphicsUnit.Point), brush, rctCell, format)
                         ElseIf sngColumnWidth > (System.Text.Encoding.Default.GetByteCount(strFormat) * 1.2) Then
-                            ev.Graphics.DrawString(strFormat, New System.Drawing.Font("돋움체", 6 + sngFontSizePlus, FontStyle.Regular, GraphicsUnit.Point), brush, rctCell, format)
+                            fnDrawString(ev.Graphics, strFormat, New System.Drawing.Font("돋움체", 6 + sngFontSizePlus, FontStyle.Regular, GraphicsUnit.Point), brush, rctCell, format)
                         Else
-                            ev.Graphics.DrawString(strFormat, New System.Drawing.Font("돋움체", 5 + sngFontSizePlus, FontStyle.Regular, GraphicsUnit.Point), brush, rctCell, format)
+                            fnDrawString(ev.Graphics, strFormat, New System.Drawing.Font("돋움체", 5 + sngFontSizePlus, FontStyle.Regular, GraphicsUnit.Point), brush, rctCell, format)
                         End If
                         sngCellX = sngCellX + sngColumnWidth
                     End If
@@ -366,7 +366,7 @@ Public Class DF_PRINT
                     strTmp.Alignment = StringAlignment.Far
             End Select
 
-            ev.Graphics.DrawString(strText, fntPrint, clTextColor, sngPoxX, sngPoxY, strTmp)
+            fnDrawString(ev.Graphics, strText, fntPrint, clTextColor, sngPoxX, sngPoxY, strTmp)
         Catch ex As Exception
             Call DF.fnErrorReportNcontrol("sbPrintString", ex)
         End Try
@@ -445,7 +445,7 @@ Public Class DF_PRINT
             ev.Graphics.DrawRectangle(pen_Line, sngPoxX, sngPoxY - 0.2F, sngWidth, sngHeight + 0.1F)
             ' Rectangle takes integers, so the text area is rounded to whole millimetres while the
             ' border above uses the exact values.
-            ev.Graphics.DrawString(strText, fntPrint, clTextColor, New Rectangle(sngPoxX, sngPoxY, sngWidth, sngHeight), strTmp)
+            fnDrawString(ev.Graphics, strText, fntPrint, clTextColor, New Rectangle(sngPoxX, sngPoxY, sngWidth, sngHeight), strTmp)
         Catch ex As Exception
             Call DF.fnErrorReportNcontrol("sbPrintString", ex)
         End Try
@@ -476,7 +476,7 @@ Public Class DF_PRINT
                 ' Bar height is (level - 1) × 6 mm above the baseline, so level 4 gives 18 mm and
                 ' level 1 gives no bar. Bars are 3 mm wide and 15 mm apart.
                 ev.Graphics.DrawImage(GraphImage(intCount), intStartX + 15 + intGapX * intCount, intLineY - (intInputNum * intGapY), 3, intInputNum * intGapY)
-                ev.Graphics.DrawString(strInputName, fnt_Contents, Brushes.Black, intStartX + 15 + intGapX * intCount + 1, intLineY + 5, strCenter)
+                fnDrawString(ev.Graphics, strInputName, fnt_Contents, Brushes.Black, intStartX + 15 + intGapX * intCount + 1, intLineY + 5, strCenter)
             Next
         Catch ex As Exception
             Call DF.fnErrorReportNcontrol("sbPrintLevelGraph", ex)
@@ -508,13 +508,13 @@ Public Class DF_PRINT
                 ' the ends of the line.
                 ev.Graphics.DrawLine(pen_Dot, sngStartX, sngStartY, sngStartX, sngStartY + ((sngLong / 2) - 6))
                 ev.Graphics.DrawLine(pen_Dot, sngStartX, sngStartY + ((sngLong / 2) + 6), sngStartX, sngStartY + sngLong)
-                ev.Graphics.DrawString("절취선", fnt_Contents, Brushes.Black, New Rectangle(CType(sngStartX - 2, Single), CType(sngStartY + ((sngLong / 2) - 6), Single), 4, 12), strCenter)
+                fnDrawString(ev.Graphics, "절취선", fnt_Contents, Brushes.Black, New Rectangle(CType(sngStartX - 2, Single), CType(sngStartY + ((sngLong / 2) - 6), Single), 4, 12), strCenter)
             Else
                 ev.Graphics.DrawLine(pen_Dot, sngStartX, sngStartY, sngStartX + ((sngLong / 2) - 6), sngStartY)
                 ev.Graphics.DrawLine(pen_Dot, sngStartX + ((sngLong / 2) + 6), sngStartY, sngStartX + sngLong, sngStartY)
                 ' No StringFormat is given here, so the label starts at the top left of its 12 by
                 ' 4 mm box, unlike the centred vertical label.
-                ev.Graphics.DrawString("절취선", fnt_Contents, Brushes.Black, New Rectangle(CType(sngStartX + ((sngLong / 2) - 6), Single), sngStartY - 1.5, 12, 4))
+                fnDrawString(ev.Graphics, "절취선", fnt_Contents, Brushes.Black, New Rectangle(CType(sngStartX + ((sngLong / 2) - 6), Single), sngStartY - 1.5, 12, 4))
             End If
 
         Catch ex As Exception
@@ -554,7 +554,7 @@ Public Class DF_PRINT
                     rctHead = New RectangleF(sngStartX - ((intColCount - intHeaderCount) * sngWidth), _
                                              sngStartY, _
                                              sngWidth, 6)
-                    .DrawString(columnHeader, New Font("돋움체", 8, FontStyle.Regular, GraphicsUnit.Point), Brushes.Black, rctHead, strCenter)
+                    fnDrawString(ev.Graphics, columnHeader, New Font("돋움체", 8, FontStyle.Regular, GraphicsUnit.Point), Brushes.Black, rctHead, strCenter)
 
                     .DrawRectangle(New Pen(Color.Black, 0.1), rctHead.X, rctHead.Y, rctHead.Width, rctHead.Height)
                     ' Each header has a 6 mm title cell and a 15 mm high signing box directly
@@ -601,3 +601,64 @@ Public Class DF_PRINT
 
 
 End Class
+
+''' <summary>
+''' The print classes draw their text through fnDrawString, in the page unit they set (millimetres).
+''' Mono's libgdiplus lays text out at the raw page coordinates as if they were device units while it
+''' clips to the converted rectangle, so with a millimetre page unit text in a rectangle vanishes and
+''' text at a point lands near the corner (mono/libgdiplus#554). On Mono the text is drawn here in
+''' device units instead: points on the print surface (whose visible bounds read empty), pixels on a
+''' preview bitmap. Elsewhere this is Graphics.DrawString.
+''' </summary>
+Public Module DF_PRINT_TEXT
+    Private ReadOnly isMono As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+
+    Public Sub fnDrawString(ByVal g As Graphics, ByVal s As String, ByVal font As Font, ByVal brush As Brush, ByVal x As Single, ByVal y As Single)
+        fnDrawString(g, s, font, brush, New RectangleF(x, y, 0, 0), Nothing)
+    End Sub
+
+    Public Sub fnDrawString(ByVal g As Graphics, ByVal s As String, ByVal font As Font, ByVal brush As Brush, ByVal x As Single, ByVal y As Single, ByVal format As StringFormat)
+        fnDrawString(g, s, font, brush, New RectangleF(x, y, 0, 0), format)
+    End Sub
+
+    Public Sub fnDrawString(ByVal g As Graphics, ByVal s As String, ByVal font As Font, ByVal brush As Brush, ByVal rect As RectangleF)
+        fnDrawString(g, s, font, brush, rect, Nothing)
+    End Sub
+
+    Public Sub fnDrawString(ByVal g As Graphics, ByVal s As String, ByVal font As Font, ByVal brush As Brush, ByVal rect As RectangleF, ByVal format As StringFormat)
+        Dim perInch As Single = 0
+        Select Case g.PageUnit
+            Case GraphicsUnit.Millimeter : perInch = 25.4F
+            Case GraphicsUnit.Point : perInch = 72
+            Case GraphicsUnit.Inch : perInch = 1
+            Case GraphicsUnit.Document : perInch = 300
+        End Select
+        If format Is Nothing Then format = New StringFormat
+        If Not isMono OrElse perInch = 0 Then
+            DrawText(g, s, font, brush, rect, format)
+            Return
+        End If
+        Dim unit As GraphicsUnit = g.PageUnit
+        Dim pageScale As Single = g.PageScale
+        Dim k As Single
+        If g.VisibleClipBounds.IsEmpty Then
+            g.PageUnit = GraphicsUnit.Point
+            k = 72 / perInch * pageScale
+        Else
+            g.PageUnit = GraphicsUnit.Pixel
+            k = g.DpiX / perInch * pageScale
+        End If
+        g.PageScale = 1
+        DrawText(g, s, font, brush, New RectangleF(rect.X * k, rect.Y * k, rect.Width * k, rect.Height * k), format)
+        g.PageUnit = unit
+        g.PageScale = pageScale
+    End Sub
+
+    Private Sub DrawText(ByVal g As Graphics, ByVal s As String, ByVal font As Font, ByVal brush As Brush, ByVal rect As RectangleF, ByVal format As StringFormat)
+        If rect.Width = 0 AndAlso rect.Height = 0 Then
+            g.DrawString(s, font, brush, rect.X, rect.Y, format)
+        Else
+            g.DrawString(s, font, brush, rect, format)
+        End If
+    End Sub
+End Module

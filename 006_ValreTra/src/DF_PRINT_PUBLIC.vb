@@ -85,12 +85,12 @@ Public Class DF_PRINT_PUBLIC
                     ' double. For example, a 4-byte title gets 8pt when the box is wider than 6.8,
                     ' 7pt when it is wider than 4.8, and 6pt otherwise.
                     If sngBoxWidth > Text.Encoding.Default.GetByteCount(rowStr) * 1.7 And sngRowHigh >= 5 Then
-                        ev.Graphics.DrawString(rowStr, New Font("굴림", 8 + sngFontSizePlus, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, rectBox, strFormat(1))
+                        fnDrawString(ev.Graphics, rowStr, New Font("굴림", 8 + sngFontSizePlus, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, rectBox, strFormat(1))
                     Else
                         If sngBoxWidth > (Text.Encoding.Default.GetByteCount(rowStr) * 1.2) Then
-                            ev.Graphics.DrawString(rowStr, New Font("굴림", 7 + sngFontSizePlus, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, rectBox, strFormat(1))
+                            fnDrawString(ev.Graphics, rowStr, New Font("굴림", 7 + sngFontSizePlus, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, rectBox, strFormat(1))
                         Else
-                            ev.Graphics.DrawString(rowStr, New Font("굴림", 6 + sngFontSizePlus, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, rectBox, strFormat(1))
+                            fnDrawString(ev.Graphics, rowStr, New Font("굴림", 6 + sngFontSizePlus, FontStyle.Bold, GraphicsUnit.Point), Brushes.Black, rectBox, strFormat(1))
                         End If
                     End If
 
@@ -156,14 +156,14 @@ Public Class DF_PRINT_PUBLIC
                         ' Body cells use the same width test as the header, but step down to 6pt
                         ' and 5pt instead of 7pt and 6pt.
                         If sngBoxWidth > Text.Encoding.Default.GetByteCount(rowStr) * 1.7 And sngRowHigh >= 5 Then
-                            ev.Graphics.DrawString(rowStr, New Font("돋움체", 8 + sngFontSizePlus, FontStyle.Regular, GraphicsUnit.Point), brushActive, rectBox, strFormat(3))
+                            fnDrawString(ev.Graphics, rowStr, New Font("돋움체", 8 + sngFontSizePlus, FontStyle.Regular, GraphicsUnit.Point), brushActive, rectBox, strFormat(3))
                         Else
                             If sngBoxWidth > Text.Encoding.Default.GetByteCount(rowStr) * 1.2 Then
-                                ev.Graphics.DrawString(rowStr, New Font("돋움체", 6 + sngFontSizePlus, FontStyle.Regular, GraphicsUnit.Point), brushActive, rectBox, strFormat(3))
+                                fnDrawString(ev.Graphics, rowStr, New Font("돋움체", 6 + sngFontSizePlus, FontStyle.Regular, GraphicsUnit.Point), brushActive, rectBox, strFormat(3))
 
 
                             Else
-                                ev.Graphics.DrawString(rowStr, New Font("돋움체", 5 + sngFontSizePlus, FontStyle.Regular, GraphicsUnit.Point), brushActive, rectBox, strFormat(3))
+                                fnDrawString(ev.Graphics, rowStr, New Font("돋움체", 5 + sngFontSizePlus, FontStyle.Regular, GraphicsUnit.Point), brushActive, rectBox, strFormat(3))
 
                             End If
                         End If
@@ -191,7 +191,7 @@ Public Class DF_PRINT_PUBLIC
             ev.Graphics.DrawRectangle(penLine, sngPoxX, CSng(sngPoxY - 0.2), sngWidth, CSng(sngHeight + 0.1))
             ' The text box is rounded to whole units by CInt, which rounds halves to even, e.g.
             ' 10.5 gives 10 and 11.5 gives 12.
-            ev.Graphics.DrawString(strText, fntText, clTextColor, New Rectangle(CInt(sngPoxX), CInt(sngPoxY), CInt(sngWidth), CInt(sngHeight)), align)
+            fnDrawString(ev.Graphics, strText, fntText, clTextColor, New Rectangle(CInt(sngPoxX), CInt(sngPoxY), CInt(sngWidth), CInt(sngHeight)), align)
         Catch ex As Exception
             Call DF.fnErrorReportNcontrol("fnPrintStringWithOutLine", ex)
         End Try
@@ -241,7 +241,7 @@ Public Class DF_PRINT_PUBLIC
                 intTemp = CInt(CDbl(dtTable.Rows(i + 1).Item(1).ToString) - 1)
                 ' Bars are 3 wide and placed every 15 units, starting 15 units in from the left.
                 ev.Graphics.DrawImage(img(i), intStartX + 15 + (sngBarWidth * i), sngBasicPoxY - (intTemp * sngPerHigh), 3, intTemp * sngPerHigh)
-                ev.Graphics.DrawString(strTemp, fntText, Brushes.Black, intStartX + 15 + (sngBarWidth * i) + 1, sngBasicPoxY + 5, strformat)
+                fnDrawString(ev.Graphics, strTemp, fntText, Brushes.Black, intStartX + 15 + (sngBarWidth * i) + 1, sngBasicPoxY + 5, strformat)
             Next
 
         Catch ex As Exception
@@ -273,14 +273,14 @@ Public Class DF_PRINT_PUBLIC
                 ' 세로로 자를 때
                 ev.Graphics.DrawLine(penLine, sngStartX, sngStartY, sngStartX, sngStartY + (sngLong / 2 - 6))
                 ev.Graphics.DrawLine(penLine, sngStartX, sngStartY + (sngLong / 2 + 6), sngStartX, sngStartY + sngLong)
-                ev.Graphics.DrawString("절취선", fntText, Brushes.Black, New Rectangle(sngStartX - 2, sngStartY + (sngLong / 2 - 6), 4, 12), strformat)
+                fnDrawString(ev.Graphics, "절취선", fntText, Brushes.Black, New Rectangle(sngStartX - 2, sngStartY + (sngLong / 2 - 6), 4, 12), strformat)
             Else
                 ' 가로로 자를 때
                 ev.Graphics.DrawLine(penLine, sngStartX, sngStartY, sngStartX + (sngLong / 2 - 6), sngStartY)
                 ev.Graphics.DrawLine(penLine, sngStartX + (sngLong / 2 + 6), sngStartY, sngStartX + sngLong, sngStartY)
                 ' This label is drawn without the centring format, so it starts at the left of its
                 ' box.
-                ev.Graphics.DrawString("절취선", fntText, Brushes.Black, New Rectangle(sngStartX + (sngLong / 2 - 6), sngStartY - 1.5, 12, 4))
+                fnDrawString(ev.Graphics, "절취선", fntText, Brushes.Black, New Rectangle(sngStartX + (sngLong / 2 - 6), sngStartY - 1.5, 12, 4))
             End If
 
         Catch ex As Exception

@@ -578,135 +578,135 @@ Public Class DF_PRINT_TAXPAPER
             ' 헤더부분
             '==========================================================
             ' formN 10-(3)
-            ev.Graphics.DrawString("[별지 제11호 서식]", fnt_Contents, myColor, sngLeft, sngTop - 4.5 + 2.5, strNear)
+            fnDrawString(ev.Graphics, "[별지 제11호 서식]", fnt_Contents, myColor, sngLeft, sngTop - 4.5 + 2.5, strNear)
 
             If isTaxPaper Then
-                ev.Graphics.DrawString("세금계산서", fnt_Title, myColor, sngLeft + 35, sngTop + 4.5 + 0.5, strCenter)
+                fnDrawString(ev.Graphics, "세금계산서", fnt_Title, myColor, sngLeft + 35, sngTop + 4.5 + 0.5, strCenter)
             Else
-                ev.Graphics.DrawString("계  산  서", fnt_Title, myColor, sngLeft + 35, sngTop + 4.5 + 0.5, strCenter)
+                fnDrawString(ev.Graphics, "계  산  서", fnt_Title, myColor, sngLeft + 35, sngTop + 4.5 + 0.5, strCenter)
             End If
-            ev.Graphics.DrawString("(    )", fnt_Title, myColor, sngLeft + 80, sngTop + 4.5 + 0.5, strCenter)
+            fnDrawString(ev.Graphics, "(    )", fnt_Title, myColor, sngLeft + 80, sngTop + 4.5 + 0.5, strCenter)
 
             ' 현을 합쳐서 출력
-            ev.Graphics.DrawString(IIf(isTop, "공급받는자", "공 급 자"), fnt_Contents, myColor, sngLeft + 80, sngTop + 2.5, strCenter)
+            fnDrawString(ev.Graphics, IIf(isTop, "공급받는자", "공 급 자"), fnt_Contents, myColor, sngLeft + 80, sngTop + 2.5, strCenter)
             ' With the line above, the top copy is marked for the buyer's keeping and the
             ' bottom for the supplier's.
-            ev.Graphics.DrawString("보 관 용", fnt_Contents, myColor, sngLeft + 80, sngTop + 4 + 2.5, strCenter)
+            fnDrawString(ev.Graphics, "보 관 용", fnt_Contents, myColor, sngLeft + 80, sngTop + 4 + 2.5, strCenter)
 
             ' Left Side
-            ev.Graphics.DrawString("책번호", fnt_Contents, myColor, sngLeft + 103, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("일련번호", fnt_Contents, myColor, sngLeft + 103, sngTop + 4.5 + 2.25, strCenter)
-            ev.Graphics.DrawString("권", fnt_Contents, myColor, sngLeft + 123, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("호", fnt_Contents, myColor, sngLeft + 150, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("공", fnt_Contents, myColor, sngLeft + 2.25, sngTop + 17, strCenter)
-            ev.Graphics.DrawString("급", fnt_Contents, myColor, sngLeft + 2.25, sngTop + 17 + 8, strCenter)
-            ev.Graphics.DrawString("자", fnt_Contents, myColor, sngLeft + 2.25, sngTop + 17 + 8 + 8, strCenter)
+            fnDrawString(ev.Graphics, "책번호", fnt_Contents, myColor, sngLeft + 103, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "일련번호", fnt_Contents, myColor, sngLeft + 103, sngTop + 4.5 + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "권", fnt_Contents, myColor, sngLeft + 123, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "호", fnt_Contents, myColor, sngLeft + 150, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "공", fnt_Contents, myColor, sngLeft + 2.25, sngTop + 17, strCenter)
+            fnDrawString(ev.Graphics, "급", fnt_Contents, myColor, sngLeft + 2.25, sngTop + 17 + 8, strCenter)
+            fnDrawString(ev.Graphics, "자", fnt_Contents, myColor, sngLeft + 2.25, sngTop + 17 + 8 + 8, strCenter)
 
             ' Right Side
-            ev.Graphics.DrawString("공", fnt_Contents, myColor, sngLeft + 80.5 - 2.25, sngTop + 17, strCenter)
-            ev.Graphics.DrawString("급", fnt_Contents, myColor, sngLeft + 80.5 - 2.25, sngTop + 17 + 4, strCenter)
-            ev.Graphics.DrawString("받", fnt_Contents, myColor, sngLeft + 80.5 - 2.25, sngTop + 17 + 4 + 4, strCenter)
-            ev.Graphics.DrawString("는", fnt_Contents, myColor, sngLeft + 80.5 - 2.25, sngTop + 17 + 4 + 4 + 4, strCenter)
-            ev.Graphics.DrawString("자", fnt_Contents, myColor, sngLeft + 80.5 - 2.25, sngTop + 17 + 4 + 4 + 4 + 4, strCenter)
+            fnDrawString(ev.Graphics, "공", fnt_Contents, myColor, sngLeft + 80.5 - 2.25, sngTop + 17, strCenter)
+            fnDrawString(ev.Graphics, "급", fnt_Contents, myColor, sngLeft + 80.5 - 2.25, sngTop + 17 + 4, strCenter)
+            fnDrawString(ev.Graphics, "받", fnt_Contents, myColor, sngLeft + 80.5 - 2.25, sngTop + 17 + 4 + 4, strCenter)
+            fnDrawString(ev.Graphics, "는", fnt_Contents, myColor, sngLeft + 80.5 - 2.25, sngTop + 17 + 4 + 4 + 4, strCenter)
+            fnDrawString(ev.Graphics, "자", fnt_Contents, myColor, sngLeft + 80.5 - 2.25, sngTop + 17 + 4 + 4 + 4 + 4, strCenter)
 
 
             ' 1줄
-            ev.Graphics.DrawString("등록번호", fnt_Contents, myColor, sngLeft + 4.5 + 6, sngTop + 9 + 4, strCenter)
-            ev.Graphics.DrawString("등록번호", fnt_Contents, myColor, sngLeft + 81 + 6, sngTop + 9 + 4, strCenter)
+            fnDrawString(ev.Graphics, "등록번호", fnt_Contents, myColor, sngLeft + 4.5 + 6, sngTop + 9 + 4, strCenter)
+            fnDrawString(ev.Graphics, "등록번호", fnt_Contents, myColor, sngLeft + 81 + 6, sngTop + 9 + 4, strCenter)
 
             ' 2줄
-            ev.Graphics.DrawString("상  호", fnt_Contents, myColor, sngLeft + 4.5 + 6, sngTop + 17 + 2, strCenter)
-            ev.Graphics.DrawString("상  호", fnt_Contents, myColor, sngLeft + 81 + 6, sngTop + 17 + 2, strCenter)
+            fnDrawString(ev.Graphics, "상  호", fnt_Contents, myColor, sngLeft + 4.5 + 6, sngTop + 17 + 2, strCenter)
+            fnDrawString(ev.Graphics, "상  호", fnt_Contents, myColor, sngLeft + 81 + 6, sngTop + 17 + 2, strCenter)
             ' 왼쪽
-            ev.Graphics.DrawString("성", fnt_Contents, myColor, sngLeft + 49 + 2.25, sngTop + 17 + 2, strCenter)
+            fnDrawString(ev.Graphics, "성", fnt_Contents, myColor, sngLeft + 49 + 2.25, sngTop + 17 + 2, strCenter)
             ' 오른쪽
-            ev.Graphics.DrawString("성", fnt_Contents, myColor, sngLeft + 125 + 2.25, sngTop + 17 + 2, strCenter)
+            fnDrawString(ev.Graphics, "성", fnt_Contents, myColor, sngLeft + 125 + 2.25, sngTop + 17 + 2, strCenter)
 
             ' 3줄
-            ev.Graphics.DrawString("(법인명)", fnt_Contents, myColor, sngLeft + 4.5 + 6, sngTop + 17 + 6, strCenter)
-            ev.Graphics.DrawString("(법인명)", fnt_Contents, myColor, sngLeft + 81 + 6, sngTop + 17 + 6, strCenter)
+            fnDrawString(ev.Graphics, "(법인명)", fnt_Contents, myColor, sngLeft + 4.5 + 6, sngTop + 17 + 6, strCenter)
+            fnDrawString(ev.Graphics, "(법인명)", fnt_Contents, myColor, sngLeft + 81 + 6, sngTop + 17 + 6, strCenter)
             ' 왼쪽
-            ev.Graphics.DrawString("명", fnt_Contents, myColor, sngLeft + 49 + 2.25, sngTop + 17 + 6, strCenter)
+            fnDrawString(ev.Graphics, "명", fnt_Contents, myColor, sngLeft + 49 + 2.25, sngTop + 17 + 6, strCenter)
             ' 오른쪽
-            ev.Graphics.DrawString("명", fnt_Contents, myColor, sngLeft + 125 + 2.25, sngTop + 17 + 6, strCenter)
+            fnDrawString(ev.Graphics, "명", fnt_Contents, myColor, sngLeft + 125 + 2.25, sngTop + 17 + 6, strCenter)
 
             ' 4줄
-            ev.Graphics.DrawString("사업장", fnt_Contents, myColor, sngLeft + 4.5 + 6, sngTop + 25 + 2, strCenter)
-            ev.Graphics.DrawString("사업장", fnt_Contents, myColor, sngLeft + 81 + 6, sngTop + 25 + 2, strCenter)
+            fnDrawString(ev.Graphics, "사업장", fnt_Contents, myColor, sngLeft + 4.5 + 6, sngTop + 25 + 2, strCenter)
+            fnDrawString(ev.Graphics, "사업장", fnt_Contents, myColor, sngLeft + 81 + 6, sngTop + 25 + 2, strCenter)
             ' 왼쪽
-            ev.Graphics.DrawString("주 소", fnt_Contents, myColor, sngLeft + 4.5 + 6, sngTop + 25 + 6, strCenter)
+            fnDrawString(ev.Graphics, "주 소", fnt_Contents, myColor, sngLeft + 4.5 + 6, sngTop + 25 + 6, strCenter)
             ' 오른쪽
-            ev.Graphics.DrawString("주 소", fnt_Contents, myColor, sngLeft + 81 + 6, sngTop + 25 + 6, strCenter)
+            fnDrawString(ev.Graphics, "주 소", fnt_Contents, myColor, sngLeft + 81 + 6, sngTop + 25 + 6, strCenter)
 
             ' 5줄
-            ev.Graphics.DrawString("업 태", fnt_Contents, myColor, sngLeft + 4.5 + 6, sngTop + 33 + 4, strCenter)
-            ev.Graphics.DrawString("업 태", fnt_Contents, myColor, sngLeft + 81 + 6, sngTop + 33 + 4, strCenter)
+            fnDrawString(ev.Graphics, "업 태", fnt_Contents, myColor, sngLeft + 4.5 + 6, sngTop + 33 + 4, strCenter)
+            fnDrawString(ev.Graphics, "업 태", fnt_Contents, myColor, sngLeft + 81 + 6, sngTop + 33 + 4, strCenter)
             ' 왼쪽
-            ev.Graphics.DrawString("종", fnt_Contents, myColor, sngLeft + 41 + 2.25, sngTop + 33 + 2, strCenter)
+            fnDrawString(ev.Graphics, "종", fnt_Contents, myColor, sngLeft + 41 + 2.25, sngTop + 33 + 2, strCenter)
             ' 오른쪽
-            ev.Graphics.DrawString("종", fnt_Contents, myColor, sngLeft + 116 + 2.25, sngTop + 33 + 2, strCenter)
+            fnDrawString(ev.Graphics, "종", fnt_Contents, myColor, sngLeft + 116 + 2.25, sngTop + 33 + 2, strCenter)
             ' 6줄
             ' 왼쪽
-            ev.Graphics.DrawString("목", fnt_Contents, myColor, sngLeft + 41 + 2.25, sngTop + 33 + 6, strCenter)
+            fnDrawString(ev.Graphics, "목", fnt_Contents, myColor, sngLeft + 41 + 2.25, sngTop + 33 + 6, strCenter)
             ' 오른쪽
-            ev.Graphics.DrawString("목", fnt_Contents, myColor, sngLeft + 116 + 2.25, sngTop + 33 + 6, strCenter)
+            fnDrawString(ev.Graphics, "목", fnt_Contents, myColor, sngLeft + 116 + 2.25, sngTop + 33 + 6, strCenter)
 
 
             ' 2줄설정
             sngTop = sngStartY + 9 + 8 + 8 + 8 + 8
 
             ' 1줄 첫번째
-            ev.Graphics.DrawString("작  성", fnt_Contents, myColor, sngLeft + 10, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "작  성", fnt_Contents, myColor, sngLeft + 10, sngTop + 2.25, strCenter)
             ' 1줄 두번째
-            ev.Graphics.DrawString("공   급   가   액", fnt_Contents, myColor, sngLeft + 20 + 13 * 2 + 0.5, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "공   급   가   액", fnt_Contents, myColor, sngLeft + 20 + 13 * 2 + 0.5, sngTop + 2.25, strCenter)
 
             If isTaxPaper = True Then
                 ' 1줄 세번째
-                ev.Graphics.DrawString("세       액", fnt_Contents, myColor, sngLeft + 75 + 10 * 2 + 0.75, sngTop + 2.25, strCenter)
+                fnDrawString(ev.Graphics, "세       액", fnt_Contents, myColor, sngLeft + 75 + 10 * 2 + 0.75, sngTop + 2.25, strCenter)
                 ' 1줄 네번째
-                ev.Graphics.DrawString("비       고", fnt_Contents, myColor, sngLeft + 116.5 + 8 * 2 + 1.25, sngTop + 2.25, strCenter)
+                fnDrawString(ev.Graphics, "비       고", fnt_Contents, myColor, sngLeft + 116.5 + 8 * 2 + 1.25, sngTop + 2.25, strCenter)
             Else
                 ' 1줄 네번째
-                ev.Graphics.DrawString("비       고", fnt_Contents, myColor, sngLeft + 90 + 10 * 2 + 0.75, sngTop + 2.25, strNear)
+                fnDrawString(ev.Graphics, "비       고", fnt_Contents, myColor, sngLeft + 90 + 10 * 2 + 0.75, sngTop + 2.25, strNear)
             End If
 
             ' A 4.5 mm step to the digit-label row.
             sngTop += 9 / 2
 
             ' 2줄설정
-            ev.Graphics.DrawString("년 월 일", fnt_Contents, myColor, sngLeft + 10, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "년 월 일", fnt_Contents, myColor, sngLeft + 10, sngTop + 2.25, strCenter)
 
-            ev.Graphics.DrawString("공란", fnt_Contents, myColor, sngLeft + 20 + 2.75, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "공란", fnt_Contents, myColor, sngLeft + 20 + 2.75, sngTop + 2.25, strCenter)
 
             ' Label centres sit mid-cell at 25.5 + k × 4.318 + 2.159, so the first 백 is at
             ' 27.66 mm. They must keep the same spacing as the dividers in sbPrintTable.
-            ev.Graphics.DrawString("백", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 0) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("십", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 1) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("억", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 2) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("천", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 3) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("백", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 4) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("십", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 5) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("만", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 6) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("천", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 7) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("백", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 8) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("십", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 9) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
-            ev.Graphics.DrawString("일", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 10) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "백", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 0) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "십", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 1) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "억", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 2) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "천", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 3) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "백", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 4) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "십", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 5) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "만", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 6) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "천", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 7) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "백", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 8) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "십", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 9) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
+            fnDrawString(ev.Graphics, "일", fnt_Contents, myColor, sngLeft + 51 / 2 + (47.5 / 11 * 10) + 47.5 / 11 / 2, sngTop + 2.25, strCenter)
 
             ' 일반/세금 계산서에 따른 분리 출력
             If isTaxPaper = True Then
                 ' 세금 계산서
-                ev.Graphics.DrawString("십", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 0 + 4.15 / 2, sngTop + 2.25, strCenter)
+                fnDrawString(ev.Graphics, "십", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 0 + 4.15 / 2, sngTop + 2.25, strCenter)
                 ' Tax digit labels centre at 75 + k × 4.15 + 2.075, ten cells matching the tax
                 ' dividers.
-                ev.Graphics.DrawString("억", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 1 + 4.15 / 2, sngTop + 2.25, strCenter)
-                ev.Graphics.DrawString("천", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 2 + 4.15 / 2, sngTop + 2.25, strCenter)
-                ev.Graphics.DrawString("백", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 3 + 4.15 / 2, sngTop + 2.25, strCenter)
-                ev.Graphics.DrawString("십", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 4 + 4.15 / 2, sngTop + 2.25, strCenter)
-                ev.Graphics.DrawString("만", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 5 + 4.15 / 2, sngTop + 2.25, strCenter)
-                ev.Graphics.DrawString("천", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 6 + 4.15 / 2, sngTop + 2.25, strCenter)
-                ev.Graphics.DrawString("백", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 7 + 4.15 / 2, sngTop + 2.25, strCenter)
-                ev.Graphics.DrawString("십", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 8 + 4.15 / 2, sngTop + 2.25, strCenter)
-                ev.Graphics.DrawString("일", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 9 + 4.15 / 2, sngTop + 2.25, strCenter)
+                fnDrawString(ev.Graphics, "억", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 1 + 4.15 / 2, sngTop + 2.25, strCenter)
+                fnDrawString(ev.Graphics, "천", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 2 + 4.15 / 2, sngTop + 2.25, strCenter)
+                fnDrawString(ev.Graphics, "백", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 3 + 4.15 / 2, sngTop + 2.25, strCenter)
+                fnDrawString(ev.Graphics, "십", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 4 + 4.15 / 2, sngTop + 2.25, strCenter)
+                fnDrawString(ev.Graphics, "만", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 5 + 4.15 / 2, sngTop + 2.25, strCenter)
+                fnDrawString(ev.Graphics, "천", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 6 + 4.15 / 2, sngTop + 2.25, strCenter)
+                fnDrawString(ev.Graphics, "백", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 7 + 4.15 / 2, sngTop + 2.25, strCenter)
+                fnDrawString(ev.Graphics, "십", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 8 + 4.15 / 2, sngTop + 2.25, strCenter)
+                fnDrawString(ev.Graphics, "일", fnt_Contents, myColor, sngLeft + 75 + 4.15 * 9 + 4.15 / 2, sngTop + 2.25, strCenter)
             End If
 
             ' 3줄 설정
@@ -715,29 +715,29 @@ Public Class DF_PRINT_TAXPAPER
 
             ' Item headings sit about mid-row in the 6 mm heading row that starts 57 mm below
             ' the table top.
-            ev.Graphics.DrawString("월 일", fnt_Contents, myColor, sngLeft + 3 + 2.25, sngTop + 3, strCenter)
+            fnDrawString(ev.Graphics, "월 일", fnt_Contents, myColor, sngLeft + 3 + 2.25, sngTop + 3, strCenter)
 
             ' 1줄 첫번째
-            ev.Graphics.DrawString("품      목", fnt_Contents, myColor, sngLeft + 10.5 + 36.5 / 2, sngTop + 3, strCenter)
+            fnDrawString(ev.Graphics, "품      목", fnt_Contents, myColor, sngLeft + 10.5 + 36.5 / 2, sngTop + 3, strCenter)
             ' 1줄 두번째
-            ev.Graphics.DrawString("규 격", fnt_Contents, myColor, sngLeft + 47 + 21 / 4, sngTop + 3, strCenter)
+            fnDrawString(ev.Graphics, "규 격", fnt_Contents, myColor, sngLeft + 47 + 21 / 4, sngTop + 3, strCenter)
             ' 1줄 세번째
-            ev.Graphics.DrawString("수  량", fnt_Contents, myColor, sngLeft + 57.5 + 17 / 2, sngTop + 3, strCenter)
+            fnDrawString(ev.Graphics, "수  량", fnt_Contents, myColor, sngLeft + 57.5 + 17 / 2, sngTop + 3, strCenter)
             ' 1줄 네번째
-            ev.Graphics.DrawString("단  가", fnt_Contents, myColor, sngLeft + 74.5 + 8, sngTop + 3, strCenter)
+            fnDrawString(ev.Graphics, "단  가", fnt_Contents, myColor, sngLeft + 74.5 + 8, sngTop + 3, strCenter)
             ' 1줄 다섯번째
-            ev.Graphics.DrawString("공급가액", fnt_Contents, myColor, sngLeft + 90.5 + 28 / 2, sngTop + 3, strCenter)
+            fnDrawString(ev.Graphics, "공급가액", fnt_Contents, myColor, sngLeft + 90.5 + 28 / 2, sngTop + 3, strCenter)
 
 
             If isTaxPaper = True Then
                 ' 1줄 여섯번째
-                ev.Graphics.DrawString("세  액", fnt_Contents, myColor, sngLeft + 118.5 + 21.5 / 2, sngTop + 3, strCenter)
+                fnDrawString(ev.Graphics, "세  액", fnt_Contents, myColor, sngLeft + 118.5 + 21.5 / 2, sngTop + 3, strCenter)
                 ' 1줄 일곱번째
-                ev.Graphics.DrawString("비 고", fnt_Contents, myColor, sngLeft + 140 + 12.5 / 2, sngTop + 3, strCenter)
+                fnDrawString(ev.Graphics, "비 고", fnt_Contents, myColor, sngLeft + 140 + 12.5 / 2, sngTop + 3, strCenter)
             Else
                 ' 일반계산서일 경우 세액이 없으므로 1줄 여섯번째로 비고칸을 사용하게 된다.  ' 2010-11-03
                 ' 1줄 여섯번째
-                ev.Graphics.DrawString("비    고", fnt_Contents, myColor, sngLeft + 118.5 + 21.5 / 2, sngTop + 3, strNear)
+                fnDrawString(ev.Graphics, "비    고", fnt_Contents, myColor, sngLeft + 118.5 + 21.5 / 2, sngTop + 3, strNear)
             End If
 
 
@@ -751,17 +751,17 @@ Public Class DF_PRINT_TAXPAPER
             ' 9. 합계금액
             '===========================================================================
             ' 1줄 첫번째
-            ev.Graphics.DrawString("합계금액", fnt_Contents, myColor, sngLeft + 0 + 23.7 / 2, sngTop + 2, strCenter)
+            fnDrawString(ev.Graphics, "합계금액", fnt_Contents, myColor, sngLeft + 0 + 23.7 / 2, sngTop + 2, strCenter)
             ' 1줄 두번째
-            ev.Graphics.DrawString("현    금", fnt_Contents, myColor, sngLeft + 23.7 + 23.7 / 2, sngTop + 2, strCenter)
+            fnDrawString(ev.Graphics, "현    금", fnt_Contents, myColor, sngLeft + 23.7 + 23.7 / 2, sngTop + 2, strCenter)
             ' 1줄 세번째
-            ev.Graphics.DrawString("수    표", fnt_Contents, myColor, sngLeft + 47.4 + 23.7 / 2, sngTop + 2, strCenter)
+            fnDrawString(ev.Graphics, "수    표", fnt_Contents, myColor, sngLeft + 47.4 + 23.7 / 2, sngTop + 2, strCenter)
             ' 1줄 네번째
-            ev.Graphics.DrawString("어    음", fnt_Contents, myColor, sngLeft + 71.1 + 23.7 / 2, sngTop + 2, strCenter)
+            fnDrawString(ev.Graphics, "어    음", fnt_Contents, myColor, sngLeft + 71.1 + 23.7 / 2, sngTop + 2, strCenter)
             ' 1줄 다섯번째
-            ev.Graphics.DrawString("외상미수금", fnt_Contents, myColor, sngLeft + 94.8 + 23.7 / 2, sngTop + 2, strCenter)
+            fnDrawString(ev.Graphics, "외상미수금", fnt_Contents, myColor, sngLeft + 94.8 + 23.7 / 2, sngTop + 2, strCenter)
             ' 1줄 여섯번째
-            ev.Graphics.DrawString("이 금액을     함", fnt_Contents, myColor, sngLeft + 118.5 + 34 / 2, sngTop + 4, strCenter)
+            fnDrawString(ev.Graphics, "이 금액을     함", fnt_Contents, myColor, sngLeft + 118.5 + 34 / 2, sngTop + 4, strCenter)
 
         Catch ex As Exception
             fnErrorReportNcontrol("clsAddTaxPaperPrint::sbPrintTable", ex)
@@ -803,10 +803,10 @@ Public Class DF_PRINT_TAXPAPER
             ' RectangleF is made. This box spans 130 to 140 mm, just left of the 권 label at
             ' 143 mm.
             Dim rf As RectangleF = CType(rec, RectangleF)
-            ev.Graphics.DrawString(stContents.BookNumberGun, fnt_Contents, Brushes.Black, rf, strFar)
+            fnDrawString(ev.Graphics, stContents.BookNumberGun, fnt_Contents, Brushes.Black, rf, strFar)
             rec = New Rectangle(sngLeft + 110 + 18 - 0.5, sngTop + 0.6, 18, 4)
             rf = CType(rec, RectangleF)
-            ev.Graphics.DrawString(stContents.BookNumberHo, fnt_Contents, Brushes.Black, rf, strFar)
+            fnDrawString(ev.Graphics, stContents.BookNumberHo, fnt_Contents, Brushes.Black, rf, strFar)
             '20101012
             fnPrintTextPerGap(ev, stContents.BookNumberSerial, sngLeft + 110 - 0.5, sngTop + 5, 43, 4.5)
 
@@ -815,64 +815,64 @@ Public Class DF_PRINT_TAXPAPER
             ' 왼쪽
             rec = New Rectangle(sngLeft + 4.5 + (1 + 11), sngTop + 9, 30 * 2, LEN_ItemHigh)
             rf = CType(rec, RectangleF)
-            ev.Graphics.DrawString(stContents.LeftCompanyNumber, fnt_Contents, Brushes.Black, rf, strCenter)
+            fnDrawString(ev.Graphics, stContents.LeftCompanyNumber, fnt_Contents, Brushes.Black, rf, strCenter)
             ' 오른족
             rf.X += 80 - 4
             ' The offset of 80 - 4 = 76 mm matches the distance between the left and right
             ' field dividers at 16.5 and 92.5.
-            ev.Graphics.DrawString(stContents.RightCompanyNumber, fnt_Contents, Brushes.Black, rf, strCenter)
+            fnDrawString(ev.Graphics, stContents.RightCompanyNumber, fnt_Contents, Brushes.Black, rf, strCenter)
 
             ' 2줄 첫번째
             '===========================================================================
             rec = New Rectangle(sngLeft + 4.5 + (1 + 11), sngTop + 9 + (LEN_ItemHigh * 1), 30 + 3, LEN_ItemHigh)
             rf = CType(rec, RectangleF)
-            ev.Graphics.DrawString(stContents.LeftCompanyName, fnt_Contents, Brushes.Black, rf, strCenter)
+            fnDrawString(ev.Graphics, stContents.LeftCompanyName, fnt_Contents, Brushes.Black, rf, strCenter)
             ' 오른족
             rf.X += 80 - 4
-            ev.Graphics.DrawString(stContents.RightCompanyName, fnt_Contents, Brushes.Black, rf, strCenter)
+            fnDrawString(ev.Graphics, stContents.RightCompanyName, fnt_Contents, Brushes.Black, rf, strCenter)
 
             ' 2줄 두번째
             '===========================================================================
             rec = New Rectangle(sngLeft + 49.5 + 3, sngTop + 9 + (LEN_ItemHigh * 1), 25, LEN_ItemHigh)
             rf = CType(rec, RectangleF)
-            ev.Graphics.DrawString(stContents.LeftCompanyNameOwner, fnt_Contents, Brushes.Black, rf, strNear)
+            fnDrawString(ev.Graphics, stContents.LeftCompanyNameOwner, fnt_Contents, Brushes.Black, rf, strNear)
             ' 오른족
             rf.X += 80 - 4
-            ev.Graphics.DrawString(stContents.RightCompanyNameOwner, fnt_Contents, Brushes.Black, rf, strNear)
+            fnDrawString(ev.Graphics, stContents.RightCompanyNameOwner, fnt_Contents, Brushes.Black, rf, strNear)
 
             ' 3줄 첫번째 (사업장)
             '===========================================================================
             rec = New Rectangle(sngLeft + 4.5 + (1 + 11), sngTop + 9 + (LEN_ItemHigh * 2), 30 * 2, LEN_ItemHigh)
             rf = CType(rec, RectangleF)
-            ev.Graphics.DrawString(stContents.LeftCompanyAddress, fnt_Contents, Brushes.Black, rf, strNear)
+            fnDrawString(ev.Graphics, stContents.LeftCompanyAddress, fnt_Contents, Brushes.Black, rf, strNear)
             ' 오른족
             rf.X += 80 - 4
-            ev.Graphics.DrawString(stContents.RightCompanyAddress, fnt_Contents, Brushes.Black, rf, strNear)
+            fnDrawString(ev.Graphics, stContents.RightCompanyAddress, fnt_Contents, Brushes.Black, rf, strNear)
 
             ' 4줄 첫번째(업태)
             '===========================================================================
             rec = New Rectangle(sngLeft + 4.5 + (1 + 11), sngTop + 9 + (LEN_ItemHigh * 3), 25, LEN_ItemHigh)
             rf = CType(rec, RectangleF)
-            ev.Graphics.DrawString(stContents.LeftCompanyService, fnt_Contents, Brushes.Black, rf, strCenter)
+            fnDrawString(ev.Graphics, stContents.LeftCompanyService, fnt_Contents, Brushes.Black, rf, strCenter)
             ' 오른족
             rf.X += 80 - 4
-            ev.Graphics.DrawString(stContents.RightCompanyService, fnt_Contents, Brushes.Black, rf, strCenter)
+            fnDrawString(ev.Graphics, stContents.RightCompanyService, fnt_Contents, Brushes.Black, rf, strCenter)
 
             ' 4줄 두번째(종목)
             '===========================================================================
             rec = New Rectangle(sngLeft + 41.5 + 3, sngTop + 9 + (LEN_ItemHigh * 3), 30, LEN_ItemHigh)
             rf = CType(rec, RectangleF)
-            ev.Graphics.DrawString(stContents.LeftCompanyServiceItem, fnt_Contents, Brushes.Black, rf, strCenter)
+            fnDrawString(ev.Graphics, stContents.LeftCompanyServiceItem, fnt_Contents, Brushes.Black, rf, strCenter)
             ' 오른족
             rf.X += 80 - 4
-            ev.Graphics.DrawString(stContents.RightCompanyServiceItem, fnt_Contents, Brushes.Black, rf, strCenter)
+            fnDrawString(ev.Graphics, stContents.RightCompanyServiceItem, fnt_Contents, Brushes.Black, rf, strCenter)
 
             ' 5줄설정
             '===========================================================================
             ' 1줄 첫번째 (년 월 일)
             rec = New Rectangle(sngLeft + 0, sngTop + 9 + (5 * LEN_ItemHigh) + 0.5, 20, LEN_ItemHigh - 1)
             rf = CType(rec, RectangleF)
-            ev.Graphics.DrawString(stContents.PubDate, fnt_Contents, Brushes.Black, rf, strCenter)
+            fnDrawString(ev.Graphics, stContents.PubDate, fnt_Contents, Brushes.Black, rf, strCenter)
             ' 1줄 두번째 (세부항목)
 
             fnPrintTextPerGap(ev, stContents.TotalPrice, sngLeft + 20 + 5.5 - 0.2, sngTop + 9 + (5 * LEN_ItemHigh) + 0.5, 47.5, 7)
@@ -897,7 +897,7 @@ Public Class DF_PRINT_TAXPAPER
                     rec = New Rectangle(sngLeft + 80, sngTop + 9 + (5 * LEN_ItemHigh) - 4, 70, LEN_ItemHigh + 5)
                     rf = CType(rec, RectangleF)
                 End If
-                ev.Graphics.DrawString(stContents.Bigo, fnt_Contents, Brushes.Black, rf, strNear)
+                fnDrawString(ev.Graphics, stContents.Bigo, fnt_Contents, Brushes.Black, rf, strNear)
             End If
 
 
@@ -922,34 +922,34 @@ Public Class DF_PRINT_TAXPAPER
                 ' 월 일
                 rf.X = sngLeft
                 rf.Width = 10
-                ev.Graphics.DrawString(strItem.Split("|")(0), fnt_Contents, Brushes.Black, rf, strCenter)
+                fnDrawString(ev.Graphics, strItem.Split("|")(0), fnt_Contents, Brushes.Black, rf, strCenter)
                 ' 품목
                 rf.X = rf.X + 10.5
                 rf.Width = 36.5 - 0.5
-                ev.Graphics.DrawString(strItem.Split("|")(1), fnt_Contents, Brushes.Black, rf, strNear)
+                fnDrawString(ev.Graphics, strItem.Split("|")(1), fnt_Contents, Brushes.Black, rf, strNear)
                 ' 규격
                 rf.X = rf.X + 36.5
                 rf.Width = 10
-                ev.Graphics.DrawString(strItem.Split("|")(2), fnt_Contents, Brushes.Black, rf, strCenter)
+                fnDrawString(ev.Graphics, strItem.Split("|")(2), fnt_Contents, Brushes.Black, rf, strCenter)
                 ' 수량
                 rf.X = rf.X + 11.5 - 1
                 rf.Width = 16.5
-                ev.Graphics.DrawString(strItem.Split("|")(3), fnt_Contents, Brushes.Black, rf, strFar)
+                fnDrawString(ev.Graphics, strItem.Split("|")(3), fnt_Contents, Brushes.Black, rf, strFar)
                 ' 단가
                 rf.X = rf.X + 17
                 rf.Width = 15.5
-                ev.Graphics.DrawString(strItem.Split("|")(4), fnt_Contents, Brushes.Black, rf, strFar)
+                fnDrawString(ev.Graphics, strItem.Split("|")(4), fnt_Contents, Brushes.Black, rf, strFar)
                 ' 공급가액
                 rf.X = rf.X + 16
                 rf.Width = 27.5
-                ev.Graphics.DrawString(strItem.Split("|")(5), fnt_Contents, Brushes.Black, rf, strFar)
+                fnDrawString(ev.Graphics, strItem.Split("|")(5), fnt_Contents, Brushes.Black, rf, strFar)
 
                 rf.X = rf.X + 28
                 rf.Width = 21
 
                 If isTaxPaper = True Then
                     ' 세액
-                    ev.Graphics.DrawString(strItem.Split("|")(6), fnt_Contents, Brushes.Black, rf, strFar)
+                    fnDrawString(ev.Graphics, strItem.Split("|")(6), fnt_Contents, Brushes.Black, rf, strFar)
                 End If
 
 
@@ -963,13 +963,13 @@ Public Class DF_PRINT_TAXPAPER
             ' row (112 to 119.5). The 24 mm box matches the 23.7 mm 합계금액 cell.
             rec = New Rectangle(sngLeft + 0, sngTop + 0, 24, 4)
             rf = CType(rec, RectangleF)
-            ev.Graphics.DrawString(fnFormatComma(stContents.TotalTotal), fnt_Contents, Brushes.Black, rf, strFar)
+            fnDrawString(ev.Graphics, fnFormatComma(stContents.TotalTotal), fnt_Contents, Brushes.Black, rf, strFar)
 
             ' Starts 124 mm across, inside the 34 mm area right of the payment cells, so PayTF
             ' lands in the gap of "이 금액을     함".
             rec = New Rectangle(sngLeft + 31 * 4, sngTop - 3, 5 * 4, 6)
             rf = CType(rec, RectangleF)
-            ev.Graphics.DrawString(stContents.PayTF, fnt_Contents, Brushes.Black, rf, strFar)
+            fnDrawString(ev.Graphics, stContents.PayTF, fnt_Contents, Brushes.Black, rf, strFar)
 
         Catch ex As Exception
             fnErrorReportNcontrol("clsAddTaxPaperPrint::sbPrintTable", ex)
@@ -1004,7 +1004,7 @@ Public Class DF_PRINT_TAXPAPER
             Dim I As Integer
 
             For I = 0 To strText.Length - 1
-                ev.Graphics.DrawString(strText(I).ToString(), fnt_Contents, Brushes.Black, rf, strCenter)
+                fnDrawString(ev.Graphics, strText(I).ToString(), fnt_Contents, Brushes.Black, rf, strCenter)
                 rf.X = rf.X + sngWidth / strText.Length
             Next
         Catch ex As Exception
