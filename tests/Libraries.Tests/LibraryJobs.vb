@@ -173,20 +173,29 @@ Public Class LibraryJobs
 
     <Fact>
     Public Sub ListIsPrintedOnTheDefaultPrinter()
-        ' The default printer is CUPS-PDF, writing into PDF_DIR (scripts/services.sh).
+        ' The default printer is CUPS-PDF, writing into PDF_DIR (scripts/services.sh); the new PDF's
+        ' text (pdftotext) holds the row.
         Dim folder As String = Environment.GetEnvironmentVariable("PDF_DIR")
-        Dim before As Integer = IO.Directory.GetFiles(folder).Length
+        Dim before As String() = IO.Directory.GetFiles(folder)
         Using lv As New ListView With {.View = View.Details}
             lv.Columns.Add("이름", 100)
             lv.Items.Add("홍길동")
             Dim prn As New DF_LIST_PRINT("수강생 목록", "2024-09", "2024-09-17", False, "", lv, 30)
             prn.sbPriceDocumnetDirect()
         End Using
+        Dim text As String = ""
         For i As Integer = 1 To 50
-            If IO.Directory.GetFiles(folder).Length > before Then Exit For
+            For Each pdf As String In IO.Directory.GetFiles(folder)
+                If Array.IndexOf(before, pdf) >= 0 Then Continue For
+                Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = System.Text.Encoding.UTF8})
+                text &= p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
+            Next
+            If text.Contains("홍길동") Then Exit For
+            text = ""
             Threading.Thread.Sleep(200)
         Next
-        Assert.True(IO.Directory.GetFiles(folder).Length > before)
+        Assert.Contains("홍길동", text)
     End Sub
 
     <Fact>
