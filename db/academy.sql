@@ -199,14 +199,15 @@ END//
 
 
 -- ==== main window, board, FTP, phone (v-main) ====
--- COMMONFUNCTION's subject and teacher lists: all subjects (administrator) or the user's permitted ones, with their group.
+-- COMMONFUNCTION's subject and teacher lists: all subjects (administrator) or the user's permitted ones, with their group
+-- (and class, teacher and fee for ucSubjectTop's tree).
 CREATE PROCEDURE IF NOT EXISTS SP_GET_SUBJECT_LIST_A()
 BEGIN
-  SELECT Subject, IFNULL(s_group, '') g_Name FROM Subject ORDER BY Subject;
+  SELECT Subject, IFNULL(s_group, '') g_Name, IFNULL(Class, '') Class, IFNULL(Teacher, '') Teacher, Price FROM Subject ORDER BY Subject;
 END//
 CREATE PROCEDURE IF NOT EXISTS SP_GET_SUBJECT_LIST_B(p_UserID VARCHAR(50))
 BEGIN
-  SELECT S.Subject, IFNULL(S.s_group, '') g_Name FROM Subject S
+  SELECT S.Subject, IFNULL(S.s_group, '') g_Name, IFNULL(S.Class, '') Class, IFNULL(S.Teacher, '') Teacher, S.Price FROM Subject S
   WHERE EXISTS (SELECT 1 FROM Users U WHERE U.id = p_UserID AND U.AllSubjectTF = 1)
      OR EXISTS (SELECT 1 FROM Users_SubjectPermission P WHERE P.UserID = p_UserID AND P.SubjectPermissionCode = S.No)
   ORDER BY S.Subject;
@@ -957,8 +958,15 @@ CREATE OR REPLACE VIEW VW_GET_INCOME AS
   SELECT P.No, P.Code, IFNULL(M.Name, ''), IF(P.Payment < 0, '지출', '수입'), P.PriceTitle, IFNULL(P.Subject, ''),
     GREATEST(P.Payment, 0), GREATEST(-P.Payment, 0), IFNULL(P.PayDiv, '현금 결제'), IFNULL(P.PayCard, ''),
     IFNULL((SELECT C.CardRate FROM CreditCard C WHERE C.CardName = P.PayCard LIMIT 1), 0),
-    IFNULL(P.Promotion, ''), P.PayDate, 'P', P.IsCashReceipt, P.CashReceiptNum
+    IFNULL(P.Promotion, ''), P.PayDate, 'P', IF(P.IsCashReceipt = 1, 1, 0), P.CashReceiptNum
   FROM Member_Payment P LEFT JOIN Member M ON M.Code = P.Code//
+-- The default account titles the close-out totals by (수입: 수강료, 교재비, 교구비, 원서비; 지출: 운영, 세금, 급여, 식비, 환불).
+INSERT INTO Income_AccountDiv(IncomeTF, AccountText, DefaultTF, OrderNumber)
+  SELECT t.IncomeTF, t.AccountText, 1, t.OrderNumber FROM (
+    SELECT 1 AS IncomeTF, '수강료' AS AccountText, 1 AS OrderNumber UNION ALL SELECT 1, '교재비', 2 UNION ALL SELECT 1, '교구비', 3
+    UNION ALL SELECT 1, '원서비', 4 UNION ALL SELECT 1, '기타', 5 UNION ALL SELECT 0, '운영', 1 UNION ALL SELECT 0, '세금', 2
+    UNION ALL SELECT 0, '급여', 3 UNION ALL SELECT 0, '식비', 4 UNION ALL SELECT 0, '환불', 5 UNION ALL SELECT 0, '기타', 6) t
+  WHERE NOT EXISTS (SELECT 1 FROM Income_AccountDiv a WHERE a.IncomeTF = t.IncomeTF AND a.AccountText = t.AccountText)//
 CREATE OR REPLACE VIEW VW_CASH_TAX AS SELECT idx AS Idx, IFNULL(DACOM_ERR_CODE, '') AS DACOM_ERR_CODE FROM Member_CashTax//
 -- Per class on one day: students, students who joined that day, students who arrived.
 CREATE OR REPLACE PROCEDURE SP_GET_STA_TOTAL(p_SDate DATETIME)
