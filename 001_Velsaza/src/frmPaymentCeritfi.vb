@@ -427,118 +427,118 @@ Public Class frmPaymentCeritfi
         ev.Graphics.DrawLine(penThin, 128, 123, 128, 179) '라인
 
         ' 큰 문구
-        ev.Graphics.DrawString("학원교육비(수강료)납입증명서", fontSubject, Brushes.Black, Xmargin, 30, DrawFormat)
+        fnDrawString(ev.Graphics, "학원교육비(수강료)납입증명서", fontSubject, Brushes.Black, Xmargin, 30, DrawFormat)
 
         ' 대 주제
-        ev.Graphics.DrawString("1. 신청인", fontHead, Brushes.Black, 22, 45, DrawFormatLeft)
-        ev.Graphics.DrawString("2. 수강학원", fontHead, Brushes.Black, 22, 86, DrawFormatLeft)
-        ev.Graphics.DrawString("3. 수강료 납입금액", fontHead, Brushes.Black, 22, 116, DrawFormatLeft)
+        fnDrawString(ev.Graphics, "1. 신청인", fontHead, Brushes.Black, 22, 45, DrawFormatLeft)
+        fnDrawString(ev.Graphics, "2. 수강학원", fontHead, Brushes.Black, 22, 86, DrawFormatLeft)
+        fnDrawString(ev.Graphics, "3. 수강료 납입금액", fontHead, Brushes.Black, 22, 116, DrawFormatLeft)
 
         ' 주제
-        ev.Graphics.DrawString("① 성  명", font, Brushes.Black, 31, 54, DrawFormat)
-        ev.Graphics.DrawString("② 주민등록번호(납세번호)", font, Brushes.Black, 106, 54, DrawFormat)
-        ev.Graphics.DrawString("③ 주  소", font, Brushes.Black, 31, 61, DrawFormat)
-        ev.Graphics.DrawString("대    상", font, Brushes.Black, 31, 70, DrawFormat)
-        ev.Graphics.DrawString("학 원 생", font, Brushes.Black, 31, 76, DrawFormat)
-        ev.Graphics.DrawString("④ 성  명", font, Brushes.Black, 52, 68, DrawFormat)
-        ev.Graphics.DrawString("⑤ 주민등록번호", font, Brushes.Black, 117, 68, DrawFormat)
-        ev.Graphics.DrawString("⑥ 주  소", font, Brushes.Black, 52, 76, DrawFormat)
-        ev.Graphics.DrawString("⑦ 소득자와의", font, Brushes.Black, 145, 74, DrawFormat)
-        ev.Graphics.DrawString("   관      계", font, Brushes.Black, 145, 79, DrawFormat)
+        fnDrawString(ev.Graphics, "① 성  명", font, Brushes.Black, 31, 54, DrawFormat)
+        fnDrawString(ev.Graphics, "② 주민등록번호(납세번호)", font, Brushes.Black, 106, 54, DrawFormat)
+        fnDrawString(ev.Graphics, "③ 주  소", font, Brushes.Black, 31, 61, DrawFormat)
+        fnDrawString(ev.Graphics, "대    상", font, Brushes.Black, 31, 70, DrawFormat)
+        fnDrawString(ev.Graphics, "학 원 생", font, Brushes.Black, 31, 76, DrawFormat)
+        fnDrawString(ev.Graphics, "④ 성  명", font, Brushes.Black, 52, 68, DrawFormat)
+        fnDrawString(ev.Graphics, "⑤ 주민등록번호", font, Brushes.Black, 117, 68, DrawFormat)
+        fnDrawString(ev.Graphics, "⑥ 주  소", font, Brushes.Black, 52, 76, DrawFormat)
+        fnDrawString(ev.Graphics, "⑦ 소득자와의", font, Brushes.Black, 145, 74, DrawFormat)
+        fnDrawString(ev.Graphics, "   관      계", font, Brushes.Black, 145, 79, DrawFormat)
 
-        ev.Graphics.DrawString("⑧ 학원명", font, Brushes.Black, 31, 94, DrawFormat)
-        ev.Graphics.DrawString("⑨ 사업자등록번호", font, Brushes.Black, 113, 94, DrawFormat)
-        ev.Graphics.DrawString("⑩ 소재지", font, Brushes.Black, 31, 101, DrawFormat)
-        ev.Graphics.DrawString("⑪ 전화번호", font, Brushes.Black, 120, 101, DrawFormat)
-        ev.Graphics.DrawString("⑫ 1일 수업시간", font, Brushes.Black, 36, 108, DrawFormat)
-        ev.Graphics.DrawString("⑬ 1주간 수업일수", font, Brushes.Black, 113, 108, DrawFormat)
+        fnDrawString(ev.Graphics, "⑧ 학원명", font, Brushes.Black, 31, 94, DrawFormat)
+        fnDrawString(ev.Graphics, "⑨ 사업자등록번호", font, Brushes.Black, 113, 94, DrawFormat)
+        fnDrawString(ev.Graphics, "⑩ 소재지", font, Brushes.Black, 31, 101, DrawFormat)
+        fnDrawString(ev.Graphics, "⑪ 전화번호", font, Brushes.Black, 120, 101, DrawFormat)
+        fnDrawString(ev.Graphics, "⑫ 1일 수업시간", font, Brushes.Black, 36, 108, DrawFormat)
+        fnDrawString(ev.Graphics, "⑬ 1주간 수업일수", font, Brushes.Black, 113, 108, DrawFormat)
 
-        ev.Graphics.DrawString("⑭ 월별", font, Brushes.Black, 31, 125, DrawFormat)
-        ev.Graphics.DrawString("⑮ 납 입 금 액", font, Brushes.Black, 74, 125, DrawFormat)
-        ev.Graphics.DrawString("⑭ 월별", font, Brushes.Black, 117, 125, DrawFormat)
-        ev.Graphics.DrawString("⑮ 납 입 금 액", font, Brushes.Black, 160, 125, DrawFormat)
+        fnDrawString(ev.Graphics, "⑭ 월별", font, Brushes.Black, 31, 125, DrawFormat)
+        fnDrawString(ev.Graphics, "⑮ 납 입 금 액", font, Brushes.Black, 74, 125, DrawFormat)
+        fnDrawString(ev.Graphics, "⑭ 월별", font, Brushes.Black, 117, 125, DrawFormat)
+        fnDrawString(ev.Graphics, "⑮ 납 입 금 액", font, Brushes.Black, 160, 125, DrawFormat)
 
-        ev.Graphics.DrawString("1월", font, Brushes.Black, 31, 132, DrawFormat)
-        ev.Graphics.DrawString("7월", font, Brushes.Black, 117, 132, DrawFormat)
-        ev.Graphics.DrawString("2월", font, Brushes.Black, 31, 139, DrawFormat)
-        ev.Graphics.DrawString("8월", font, Brushes.Black, 117, 139, DrawFormat)
-        ev.Graphics.DrawString("3월", font, Brushes.Black, 31, 146, DrawFormat)
-        ev.Graphics.DrawString("9월", font, Brushes.Black, 117, 146, DrawFormat)
-        ev.Graphics.DrawString("4월", font, Brushes.Black, 31, 153, DrawFormat)
-        ev.Graphics.DrawString("10월", font, Brushes.Black, 117, 153, DrawFormat)
-        ev.Graphics.DrawString("5월", font, Brushes.Black, 31, 160, DrawFormat)
-        ev.Graphics.DrawString("11월", font, Brushes.Black, 117, 160, DrawFormat)
-        ev.Graphics.DrawString("6월", font, Brushes.Black, 31, 167, DrawFormat)
-        ev.Graphics.DrawString("12월", font, Brushes.Black, 117, 167, DrawFormat)
+        fnDrawString(ev.Graphics, "1월", font, Brushes.Black, 31, 132, DrawFormat)
+        fnDrawString(ev.Graphics, "7월", font, Brushes.Black, 117, 132, DrawFormat)
+        fnDrawString(ev.Graphics, "2월", font, Brushes.Black, 31, 139, DrawFormat)
+        fnDrawString(ev.Graphics, "8월", font, Brushes.Black, 117, 139, DrawFormat)
+        fnDrawString(ev.Graphics, "3월", font, Brushes.Black, 31, 146, DrawFormat)
+        fnDrawString(ev.Graphics, "9월", font, Brushes.Black, 117, 146, DrawFormat)
+        fnDrawString(ev.Graphics, "4월", font, Brushes.Black, 31, 153, DrawFormat)
+        fnDrawString(ev.Graphics, "10월", font, Brushes.Black, 117, 153, DrawFormat)
+        fnDrawString(ev.Graphics, "5월", font, Brushes.Black, 31, 160, DrawFormat)
+        fnDrawString(ev.Graphics, "11월", font, Brushes.Black, 117, 160, DrawFormat)
+        fnDrawString(ev.Graphics, "6월", font, Brushes.Black, 31, 167, DrawFormat)
+        fnDrawString(ev.Graphics, "12월", font, Brushes.Black, 117, 167, DrawFormat)
 
-        ev.Graphics.DrawString("연간합계액", font, Brushes.Black, 31, 174, DrawFormat)
-        ev.Graphics.DrawString("용    도", font, Brushes.Black, 117, 174, DrawFormat)
+        fnDrawString(ev.Graphics, "연간합계액", font, Brushes.Black, 31, 174, DrawFormat)
+        fnDrawString(ev.Graphics, "용    도", font, Brushes.Black, 117, 174, DrawFormat)
 
-        ev.Graphics.DrawString("  소득세법 제52조 및 소득세법시행령 제113조제1항의 규정에 의하여 교육비공제를 받고자", font, Brushes.Black, 23, 183, DrawFormatLeft)
-        ev.Graphics.DrawString("하니 위와 같이 학원교육비(수강료)를 납입하였음을 증명하여 주시기 바랍니다.", font, Brushes.Black, 23, 190, DrawFormatLeft)
+        fnDrawString(ev.Graphics, "  소득세법 제52조 및 소득세법시행령 제113조제1항의 규정에 의하여 교육비공제를 받고자", font, Brushes.Black, 23, 183, DrawFormatLeft)
+        fnDrawString(ev.Graphics, "하니 위와 같이 학원교육비(수강료)를 납입하였음을 증명하여 주시기 바랍니다.", font, Brushes.Black, 23, 190, DrawFormatLeft)
         ' Both date lines use today's date, not the year chosen in dtpYear.
-        ev.Graphics.DrawString(Today.Year & " 년     " & Today.Month & " 월     " & Today.Day & " 일", font, Brushes.Black, 110, 198, DrawFormatLeft)
-        ev.Graphics.DrawString("신청인       " & txtPayName.Text & "          (서명 또는 인)", font, Brushes.Black, 80, 206, DrawFormatLeft)
+        fnDrawString(ev.Graphics, Today.Year & " 년     " & Today.Month & " 월     " & Today.Day & " 일", font, Brushes.Black, 110, 198, DrawFormatLeft)
+        fnDrawString(ev.Graphics, "신청인       " & txtPayName.Text & "          (서명 또는 인)", font, Brushes.Black, 80, 206, DrawFormatLeft)
 
-        ev.Graphics.DrawString("  위와 같이 학원교육비(수강료)를 납입하였음을 확인합니다.", font, Brushes.Black, 23, 218, DrawFormatLeft)
-        ev.Graphics.DrawString(Today.Year & " 년     " & Today.Month & " 월     " & Today.Day & " 일", font, Brushes.Black, 110, 225, DrawFormatLeft)
+        fnDrawString(ev.Graphics, "  위와 같이 학원교육비(수강료)를 납입하였음을 확인합니다.", font, Brushes.Black, 23, 218, DrawFormatLeft)
+        fnDrawString(ev.Graphics, Today.Year & " 년     " & Today.Month & " 월     " & Today.Day & " 일", font, Brushes.Black, 110, 225, DrawFormatLeft)
 
-        ev.Graphics.DrawString("소득세법 제52조에 의한 특별공제를 받을 수 있는 학원의 수강료는 초등학교 취학 전 아동이", font, Brushes.Black, 23, 243, DrawFormatLeft)
-        ev.Graphics.DrawString("학원의설립ㆍ운영및과외교습에관한법률에 의한 학원에서 1일 3시간 이상, 1주 5일 이상 교육", font, Brushes.Black, 23, 250, DrawFormatLeft)
-        ev.Graphics.DrawString("을 실시하는 교육과정의 교습을 받고 지출한 수강료만 해당됩니다.", font, Brushes.Black, 23, 257, DrawFormatLeft)
+        fnDrawString(ev.Graphics, "소득세법 제52조에 의한 특별공제를 받을 수 있는 학원의 수강료는 초등학교 취학 전 아동이", font, Brushes.Black, 23, 243, DrawFormatLeft)
+        fnDrawString(ev.Graphics, "학원의설립ㆍ운영및과외교습에관한법률에 의한 학원에서 1일 3시간 이상, 1주 5일 이상 교육", font, Brushes.Black, 23, 250, DrawFormatLeft)
+        fnDrawString(ev.Graphics, "을 실시하는 교육과정의 교습을 받고 지출한 수강료만 해당됩니다.", font, Brushes.Black, 23, 257, DrawFormatLeft)
 
-        ev.Graphics.DrawString(txtPayName.Text, font, Brushes.Black, 43, 54, DrawFormatLeft)
-        ev.Graphics.DrawString(txtPayJumin.Text, font, Brushes.Black, 161, 54, DrawFormat)
+        fnDrawString(ev.Graphics, txtPayName.Text, font, Brushes.Black, 43, 54, DrawFormatLeft)
+        fnDrawString(ev.Graphics, txtPayJumin.Text, font, Brushes.Black, 161, 54, DrawFormat)
         ' The applicant row prints txtAddress1 and txtAddress2 joined with no separator.
         ' UpdateMemberInfo fills both boxes from the student's Member row.
-        ev.Graphics.DrawString(txtAddress1.Text & txtAddress2.Text, font, Brushes.Black, 43, 61, DrawFormatLeft)
+        fnDrawString(ev.Graphics, txtAddress1.Text & txtAddress2.Text, font, Brushes.Black, 43, 61, DrawFormatLeft)
 
-        ev.Graphics.DrawString(txtName.Text, font, Brushes.Black, 64, 68, DrawFormatLeft)
-        ev.Graphics.DrawString(txtJumin.Text, font, Brushes.Black, 161, 68, DrawFormat)
-        ev.Graphics.DrawString(txtAddress1.Text, font, Brushes.Black, 64, 74, DrawFormatLeft)
-        ev.Graphics.DrawString(txtAddress2.Text, font, Brushes.Black, 64, 78, DrawFormatLeft)
+        fnDrawString(ev.Graphics, txtName.Text, font, Brushes.Black, 64, 68, DrawFormatLeft)
+        fnDrawString(ev.Graphics, txtJumin.Text, font, Brushes.Black, 161, 68, DrawFormat)
+        fnDrawString(ev.Graphics, txtAddress1.Text, font, Brushes.Black, 64, 74, DrawFormatLeft)
+        fnDrawString(ev.Graphics, txtAddress2.Text, font, Brushes.Black, 64, 78, DrawFormatLeft)
 
-        ev.Graphics.DrawString(txtRealation.Text, font, Brushes.Black, 174, 76, DrawFormat)
+        fnDrawString(ev.Graphics, txtRealation.Text, font, Brushes.Black, 174, 76, DrawFormat)
 
         ' The academy name comes from VARS.ACADEMY_NAME, while the CompanyName loaded at start-up
         ' goes into txtPdName and is printed at the 학원장 line.
-        ev.Graphics.DrawString(VARS.ACADEMY_NAME, font, Brushes.Black, 44, 94, DrawFormatLeft)
+        fnDrawString(ev.Graphics, VARS.ACADEMY_NAME, font, Brushes.Black, 44, 94, DrawFormatLeft)
 
-        ev.Graphics.DrawString(strAcademyNymber, font, Brushes.Black, 160, 94, DrawFormat)
+        fnDrawString(ev.Graphics, strAcademyNymber, font, Brushes.Black, 160, 94, DrawFormat)
         ' Longer addresses get smaller type to stay inside the cell. Under 15 characters uses 10
         ' pt, under 25 uses 8 pt, and anything longer is 7 pt wrapped in a 60 by 5 mm box, where
         ' lines past the box are clipped.
         If strAcademyAddress.Length < 15 Then
-            ev.Graphics.DrawString(strAcademyAddress, font, Brushes.Black, 44, 101, DrawFormatLeft)
+            fnDrawString(ev.Graphics, strAcademyAddress, font, Brushes.Black, 44, 101, DrawFormatLeft)
         ElseIf strAcademyAddress.Length < 25 Then
-            ev.Graphics.DrawString(strAcademyAddress, fontSmall, Brushes.Black, 44, 101, DrawFormatLeft)
+            fnDrawString(ev.Graphics, strAcademyAddress, fontSmall, Brushes.Black, 44, 101, DrawFormatLeft)
         Else
             Dim rectArea As New RectangleF(44, 100, 60, 5)
             Dim TmpFontSmall As Font = New Font("바탕체", 7, FontStyle.Regular, GraphicsUnit.Point)
-            ev.Graphics.DrawString(strAcademyAddress, TmpFontSmall, Brushes.Black, rectArea, DrawFormatLeft)
+            fnDrawString(ev.Graphics, strAcademyAddress, TmpFontSmall, Brushes.Black, rectArea, DrawFormatLeft)
         End If
-        ev.Graphics.DrawString(strAcademyTel, font, Brushes.Black, 135, 101, DrawFormatLeft)
-        ev.Graphics.DrawString(txtHourPerDay.Text & "시간", font, Brushes.Black, 73, 108, DrawFormat)
-        ev.Graphics.DrawString(txtDayPerWeek.Text & "일", font, Brushes.Black, 160, 108, DrawFormat)
+        fnDrawString(ev.Graphics, strAcademyTel, font, Brushes.Black, 135, 101, DrawFormatLeft)
+        fnDrawString(ev.Graphics, txtHourPerDay.Text & "시간", font, Brushes.Black, 73, 108, DrawFormat)
+        fnDrawString(ev.Graphics, txtDayPerWeek.Text & "일", font, Brushes.Black, 160, 108, DrawFormat)
 
-        ev.Graphics.DrawString("학원장       " & txtPdName.Text & "          (서명 또는 인)", font, Brushes.Black, 80, 232, DrawFormatLeft)
+        fnDrawString(ev.Graphics, "학원장       " & txtPdName.Text & "          (서명 또는 인)", font, Brushes.Black, 80, 232, DrawFormatLeft)
 
         ' The amounts are right-aligned to x 84 and x 170, inside the two amount columns that
         ' start at 42 and 128.
-        ev.Graphics.DrawString(txtPay1.Text, font, Brushes.Black, 84, 132, DrawFormatRight)
-        ev.Graphics.DrawString(txtPay2.Text, font, Brushes.Black, 84, 139, DrawFormatRight)
-        ev.Graphics.DrawString(txtPay3.Text, font, Brushes.Black, 84, 146, DrawFormatRight)
-        ev.Graphics.DrawString(txtPay4.Text, font, Brushes.Black, 84, 153, DrawFormatRight)
-        ev.Graphics.DrawString(txtPay5.Text, font, Brushes.Black, 84, 160, DrawFormatRight)
-        ev.Graphics.DrawString(txtPay6.Text, font, Brushes.Black, 84, 167, DrawFormatRight)
-        ev.Graphics.DrawString(txtPay7.Text, font, Brushes.Black, 170, 132, DrawFormatRight)
-        ev.Graphics.DrawString(txtPay8.Text, font, Brushes.Black, 170, 139, DrawFormatRight)
-        ev.Graphics.DrawString(txtPay9.Text, font, Brushes.Black, 170, 146, DrawFormatRight)
-        ev.Graphics.DrawString(txtPay10.Text, font, Brushes.Black, 170, 153, DrawFormatRight)
-        ev.Graphics.DrawString(txtPay11.Text, font, Brushes.Black, 170, 160, DrawFormatRight)
-        ev.Graphics.DrawString(txtPay12.Text, font, Brushes.Black, 170, 167, DrawFormatRight)
-        ev.Graphics.DrawString(txtPayAll.Text, font, Brushes.Black, 84, 174, DrawFormatRight)
-        ev.Graphics.DrawString(txtPayWhy.Text, font, Brushes.Black, 160, 174, DrawFormat)
+        fnDrawString(ev.Graphics, txtPay1.Text, font, Brushes.Black, 84, 132, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPay2.Text, font, Brushes.Black, 84, 139, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPay3.Text, font, Brushes.Black, 84, 146, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPay4.Text, font, Brushes.Black, 84, 153, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPay5.Text, font, Brushes.Black, 84, 160, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPay6.Text, font, Brushes.Black, 84, 167, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPay7.Text, font, Brushes.Black, 170, 132, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPay8.Text, font, Brushes.Black, 170, 139, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPay9.Text, font, Brushes.Black, 170, 146, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPay10.Text, font, Brushes.Black, 170, 153, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPay11.Text, font, Brushes.Black, 170, 160, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPay12.Text, font, Brushes.Black, 170, 167, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPayAll.Text, font, Brushes.Black, 84, 174, DrawFormatRight)
+        fnDrawString(ev.Graphics, txtPayWhy.Text, font, Brushes.Black, 160, 174, DrawFormat)
 
         ' 종료
         ev.HasMorePages = False

@@ -484,10 +484,10 @@ Public Class frmTimetablePreview
             ev.Graphics.DrawImage(VARS.PRINT_LOGO_L, start_point - 60, 45, 120, 120)
         End If
 
-        ev.Graphics.DrawString("수 업 시 간 표", VARS.PRINT_TITLE_FONT, Brushes.Black, start_point, YMargin, sf)
+        fnDrawString(ev.Graphics, "수 업 시 간 표", VARS.PRINT_TITLE_FONT, Brushes.Black, start_point, YMargin, sf)
         ' YMargin is 30 from here, so the footer lines below sit at y = 190.
         YMargin += 10
-        ev.Graphics.DrawString(SubjectName, VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, start_point, YMargin, sf)
+        fnDrawString(ev.Graphics, SubjectName, VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, start_point, YMargin, sf)
 
         ' Column lines fall every 31 mm from x = 30. The rectangle below closes the grid at x =
         ' 280.
@@ -515,11 +515,11 @@ Public Class frmTimetablePreview
 
             Select Case i
                 Case 2
-                    ev.Graphics.DrawString(subtitle, VARS.PRINT_TABLE_TITLE_FONT, Brushes.Red, (i - 1) * startLineX + HORIZON_MARGIN + startLineX / 2, 45, sf)
+                    fnDrawString(ev.Graphics, subtitle, VARS.PRINT_TABLE_TITLE_FONT, Brushes.Red, (i - 1) * startLineX + HORIZON_MARGIN + startLineX / 2, 45, sf)
                 Case 8
-                    ev.Graphics.DrawString(subtitle, VARS.PRINT_TABLE_TITLE_FONT, Brushes.Blue, (i - 1) * startLineX + HORIZON_MARGIN + startLineX / 2, 45, sf)
+                    fnDrawString(ev.Graphics, subtitle, VARS.PRINT_TABLE_TITLE_FONT, Brushes.Blue, (i - 1) * startLineX + HORIZON_MARGIN + startLineX / 2, 45, sf)
                 Case Else
-                    ev.Graphics.DrawString(subtitle, VARS.PRINT_TABLE_TITLE_FONT, Brushes.Black, (i - 1) * startLineX + HORIZON_MARGIN + startLineX / 2, 45, sf)
+                    fnDrawString(ev.Graphics, subtitle, VARS.PRINT_TABLE_TITLE_FONT, Brushes.Black, (i - 1) * startLineX + HORIZON_MARGIN + startLineX / 2, 45, sf)
             End Select
 
         Next
@@ -530,7 +530,7 @@ Public Class frmTimetablePreview
             ' Labels the row only when that period exists. The number printed is the row position,
             ' not TimeOrder.
             If i > 1 And countTime > i - 2 Then
-                ev.Graphics.DrawString((i - 1) & "교시" + vbCrLf + _
+                fnDrawString(ev.Graphics, (i - 1) & "교시" + vbCrLf + _
                                        "(" + Format(DataTimeStart(i - 2), "HH:mm") + "~" + Format(DataTimeEnd(i - 2), "HH:mm") + ")", VARS.PRINT_TABLE_SUBTITLE_FONT, Brushes.Black, HORIZON_MARGIN + startLineX / 2, (i - 1) * startLineY + 40 + startLineY / 2, sf)
             End If
         Next
@@ -549,7 +549,7 @@ Public Class frmTimetablePreview
 
                     ' Text is centred in the cell: x = column * 31 + 30 + 15.5, y = row * 9 + 40 +
                     ' 4.5.
-                    ev.Graphics.DrawString(printvalue, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, (changeWeekDay - 1) * startLineX + HORIZON_MARGIN + startLineX / 2, (changeLine - 1) * startLineY + 40 + startLineY / 2, sf)
+                    fnDrawString(ev.Graphics, printvalue, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, (changeWeekDay - 1) * startLineX + HORIZON_MARGIN + startLineX / 2, (changeLine - 1) * startLineY + 40 + startLineY / 2, sf)
                 End If
 
                 i += 1
@@ -558,12 +558,12 @@ Public Class frmTimetablePreview
 
 
         If VARS.PRINT_OR_NOT_DATE = True Then
-            ev.Graphics.DrawString("출력일자 : " & Now.ToShortDateString, VARS.PRINT_FOOTER_FONT, Brushes.Black, HORIZON_MARGIN, YMargin + 160, sf2)
+            fnDrawString(ev.Graphics, "출력일자 : " & Now.ToShortDateString, VARS.PRINT_FOOTER_FONT, Brushes.Black, HORIZON_MARGIN, YMargin + 160, sf2)
         End If
 
         If VARS.PRINT_OR_NOT_ACANAME = True Then
             ' Right-aligned at x = 280, the grid's right edge.
-            ev.Graphics.DrawString(VARS.ACADEMY_NAME & " " & VARS.ACADEMY_TEL, VARS.PRINT_FOOTER_FONT, Brushes.Black, 280, YMargin + 160, sf1)
+            fnDrawString(ev.Graphics, VARS.ACADEMY_NAME & " " & VARS.ACADEMY_TEL, VARS.PRINT_FOOTER_FONT, Brushes.Black, 280, YMargin + 160, sf1)
         End If
 
         ev.HasMorePages = False
