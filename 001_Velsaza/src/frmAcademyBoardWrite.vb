@@ -120,11 +120,11 @@ Public Class frmAcademyBoardWrite
 
                 pgbUpLoad.Maximum = intFileSize
 
-                ' The backslash count is the index of the last path segment, e.g. "C:\docs\a.txt"
+                ' The separator count is the index of the last path segment, e.g. "C:\docs\a.txt"
                 ' has 2, so Split()(2) is "a.txt". Tag keeps the full path for the upload.
-                Dim intCount As Integer = opdAttach.FileName.Length - opdAttach.FileName.Replace("\", "").Length
+                Dim intCount As Integer = opdAttach.FileName.Length - opdAttach.FileName.Replace(IO.Path.DirectorySeparatorChar, "").Length
                 txtFileName.Tag = opdAttach.FileName
-                txtFileName.Text = opdAttach.FileName.Split("\"c)(intCount)
+                txtFileName.Text = opdAttach.FileName.Split(IO.Path.DirectorySeparatorChar)(intCount)
 
                 isFileUpdate = True
                 pgbUpLoad.Value = 0
