@@ -405,6 +405,8 @@ BEGIN
 END//
 
 -- ==== students, payments (v-member) ====
+-- The kiosk's weekly timetable keyed by number too: the register writes "02005", the kiosk asks for "2005".
+ALTER TABLE Member_TimeTable MODIFY Code INT NOT NULL//
 -- Manual arrival/leave/absence of one student (frmMemberAttendCheck, ATTENDCHECK): a row per result given.
 CREATE PROCEDURE IF NOT EXISTS SP_SET_MEMBER_ATTEND2_2(IN p_Code VARCHAR(20), IN p_Today DATETIME, IN p_Absence DATETIME, IN p_Attend DATETIME,
   IN p_Home DATETIME, IN p_AbsenceResult VARCHAR(100), IN p_AttendResult VARCHAR(20), IN p_HomeResult VARCHAR(20))

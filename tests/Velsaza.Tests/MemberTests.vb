@@ -35,7 +35,7 @@ Public Class MemberTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Sql("DELETE FROM Member WHERE Code='" & Code & "'; DELETE FROM Member_Subject WHERE Code='" & Code & "'; " &
             "DELETE FROM Member_Payment WHERE Code='" & Code & "'; DELETE FROM Member_BookLending WHERE Code='" & Code & "'; " &
-            "DELETE FROM Member_EtcInfo WHERE Code='" & Code & "'; DELETE FROM Income WHERE memo LIKE '%(" & Code & ")'")
+            "DELETE FROM Member_EtcInfo WHERE Code='" & Code & "'; DELETE FROM Attend WHERE Code='" & Code & "'; DELETE FROM Income WHERE memo LIKE '%(" & Code & ")'")
     End Sub
 
     Private Shared Sub AddStudent()
@@ -81,6 +81,17 @@ Public Class MemberTests
         Assert.True(CInt(idx) < 0)
         Assert.Equal("테스트교재", CStr(Sql("SELECT BookTitle FROM Member_BookLending WHERE Idx=" & -CInt(idx))))
         Assert.Equal(12000, CInt(Sql("SELECT Incomeprice FROM Income WHERE memo='테스트교재(" & Code & ")'")))
+    End Sub
+
+    <Fact>
+    Public Sub ManualAttendanceIsRecorded()
+        AddStudent()
+        Dim frm As New frmMemberAttendCheck
+        frm.MemberCode = Code
+        CType(frm.GetType().GetProperty("chkSmsAttend", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), CheckBox).Checked = False
+        frm.GetType().GetMethod("btnOK_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+        Assert.Equal(DialogResult.OK, frm.DialogResult)
+        Assert.Equal("출석", CStr(Sql("SELECT AttendResult FROM Attend WHERE Code='" & Code & "' AND AttendDiv=0")))
     End Sub
 
 End Class
