@@ -43,11 +43,15 @@ Partial Public Class frmAcaDMAdd
         End Try
     End Sub
 
+    ''' <summary>Millimetres in the printer's units (hundredths of an inch).</summary>
+    Private Shared Function U(ByVal mm As Single) As Single
+        Return mm / 25.4F * 100
+    End Function
+
     Private Sub PrintLabels(ByVal sender As Object, ByVal e As PrintPageEventArgs)
         Dim cols, rows As Integer
         Dim w, h As Single
         SheetLayout(cols, rows, w, h)
-        e.Graphics.PageUnit = GraphicsUnit.Millimeter
         Dim left As Single = (210 - cols * w) / 2
         Dim top As Single = (297 - rows * h) / 2
         Using fSmall As New Font("굴림", 9), fName As New Font("굴림", 11, FontStyle.Bold)
@@ -55,10 +59,10 @@ Partial Public Class frmAcaDMAdd
                 For c As Integer = 0 To cols - 1
                     Dim x As Single = left + c * w + 4
                     Dim y As Single = top + r * h + 3
-                    e.Graphics.DrawString(txtZip.Text, fSmall, Brushes.Black, x, y)
-                    e.Graphics.DrawString(txtAddress1.Text, fSmall, Brushes.Black, New RectangleF(x, y + 4.5F, w - 8, 9))
-                    e.Graphics.DrawString(txtAddress2.Text, fSmall, Brushes.Black, New RectangleF(x, y + h / 2 - 3, w - 8, 5))
-                    e.Graphics.DrawString(txtAcaName.Text, fName, Brushes.Black, x, y + h - 10)
+                    e.Graphics.DrawString(txtZip.Text, fSmall, Brushes.Black, U(x), U(y))
+                    e.Graphics.DrawString(txtAddress1.Text, fSmall, Brushes.Black, U(x), U(y + 5))
+                    e.Graphics.DrawString(txtAddress2.Text, fSmall, Brushes.Black, U(x), U(y + 9))
+                    e.Graphics.DrawString(txtAcaName.Text, fName, Brushes.Black, U(x), U(y + h - 10))
                 Next
             Next
         End Using
