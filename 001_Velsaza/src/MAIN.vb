@@ -239,6 +239,10 @@ Module MAIN
             PRINT_RECEIPT_DIV1 = rk.GetValue("PRINT_RECEIPT_DIV1 ", True)
             PRINT_RECEIPT_DIV2 = rk.GetValue("PRINT_RECEIPT_DIV2 ", True)
             PRINT_RECEIPT_DIV3 = rk.GetValue("PRINT_RECEIPT_DIV3 ", False)
+            frmAcaConfiguration.LoadOptions() : frmPrintDetailConfig.LoadOptions()
+            ' 지문 등록은 지문 인식기가 있을 때
+            Dim fingerScanners As New Suprema.UFScannerManager(Nothing)
+            FINGER_PRINT = fingerScanners.Init() = Suprema.UFS_STATUS.UFS_OK AndAlso fingerScanners.Scanners.Count > 0
 
             dbconnFingerDBServer = rkAM.GetValue("FingerDBPath", ".\data\FingerDB.mdb")
             If System.IO.File.Exists(dbconnFingerDBServer) = False Then

@@ -554,9 +554,9 @@ Partial Public Class frmAcaConfiguration
                 .Add("@PrintReceiptDiv", SqlDbType.Int).Value = Math.Max(cboPrintReceiptDiv.SelectedIndex, 0)
                 .Add("@ReceiptName", SqlDbType.Bit).Value = rdoReceiptName1.Checked
                 .Add("@TextMent", SqlDbType.VarChar).Value = txtPrintMent.Text
-                .Add("@EtcTitle1", SqlDbType.VarChar).Value = txtEtcTitle1.Text
-                .Add("@EtcTitle2", SqlDbType.VarChar).Value = txtEtcTitle2.Text
-                .Add("@EtcTitle3", SqlDbType.VarChar).Value = txtEtcTitle3.Text
+                .Add("@EtcTitle1", SqlDbType.VarChar).Value = IIf(chkEtc1.Checked, txtEtcTitle1.Text, "")
+                .Add("@EtcTitle2", SqlDbType.VarChar).Value = IIf(chkEtc2.Checked, txtEtcTitle2.Text, "")
+                .Add("@EtcTitle3", SqlDbType.VarChar).Value = IIf(chkEtc3.Checked, txtEtcTitle3.Text, "")
                 .Add("@OnlineCommTF", SqlDbType.Bit).Value = chkOnlineCommTF.Checked
                 .Add("@UseNoticeTF", SqlDbType.Bit).Value = chkUseNoticeTF.Checked
                 .Add("@UseEventTF", SqlDbType.Bit).Value = chkUseEventTF.Checked
@@ -571,6 +571,7 @@ Partial Public Class frmAcaConfiguration
             End With
             cmdSQL.ExecuteNonQuery()
             ACADEMY_NAME = txtacademy_name.Text
+            ETC_TITLE1 = IIf(chkEtc1.Checked, txtEtcTitle1.Text, "") : ETC_TITLE2 = IIf(chkEtc2.Checked, txtEtcTitle2.Text, "") : ETC_TITLE3 = IIf(chkEtc3.Checked, txtEtcTitle3.Text, "")
             ONLINE_COMM_TF = chkOnlineCommTF.Checked
         Finally
             cmdSQL.CommandType = CommandType.Text
@@ -619,12 +620,12 @@ Partial Public Class frmAcaConfiguration
         rk.SetValue("RegfnfnAddWorking", chkRegfnfnAddWorking.Checked)
         rk.SetValue("AutoMemberRemove", IIf(chkAutoMemberRemove.Checked, cboAutoMemberRemove.SelectedIndex + 1, 0))
 
-        ' Settings with no registry key of their own: this session's globals.
-        ETC_JUMIN_VIEW = chkIsJuminView.Checked
-        ETC_PAYMENT_MONTHDIV = IIf(rdoPaymentDiv1.Checked, 0, cboPaymentDay.SelectedIndex + 1)
-        CHECK_PWD_STATIC = chkCheckPwdStatic.Checked
-        CHECK_PWD_TOOL = chkCheckPwdTool.Checked
-        IS_SCORE = chkEPisScore.Checked
+        ' The other options: this session's globals, the registry keys and images LoadOptions reads at start.
+        ETC_JUMIN_VIEW = chkIsJuminView.Checked : rk.SetValue("JuminView", ETC_JUMIN_VIEW)
+        ETC_PAYMENT_MONTHDIV = IIf(rdoPaymentDiv1.Checked, 0, cboPaymentDay.SelectedIndex + 1) : rk.SetValue("PaymentMonthDiv", ETC_PAYMENT_MONTHDIV)
+        CHECK_PWD_STATIC = chkCheckPwdStatic.Checked : rk.SetValue("CheckPwdStatic", CHECK_PWD_STATIC)
+        CHECK_PWD_TOOL = chkCheckPwdTool.Checked : rk.SetValue("CheckPwdTool", CHECK_PWD_TOOL)
+        IS_SCORE = chkEPisScore.Checked : rk.SetValue("IsScore", IS_SCORE)
         IS_SCORE_100 = chkEpScore100.Checked : POINT_SCORE_100 = Val(txtEpScore100.Text)
         IS_SCORE_90 = chkEpScore90.Checked : POINT_SCORE_90 = Val(txtEpScore90.Text)
         IS_SCORE_80 = chkEpScore80.Checked : POINT_SCORE_80 = Val(txtEpScore80.Text)
@@ -635,10 +636,48 @@ Partial Public Class frmAcaConfiguration
         IS_PAY_TOOL = chkEpPayTool.Checked : POINT_PAY_TOOL = Val(txtEPPayTool.Text) : POINT_PAY_TOOL_CARD = Val(txtEPPayToolCard.Text) : PERCENT_PAY_TOOL = (cboEPPayTool.SelectedIndex = 1)
         IS_PAY_EXAM = chkEpPayExam.Checked : POINT_PAY_EXAM = Val(txtEPPayExam.Text) : POINT_PAY_EXAM_CARD = Val(txtEPPayExamCard.Text) : PERCENT_PAY_EXAM = (cboEPPayExam.SelectedIndex = 1)
         IS_PAY_ETC = chkEpPayEtc.Checked : POINT_PAY_ETC = Val(txtEPPayEtc.Text) : POINT_PAY_ETC_CARD = Val(txtEPPayEtcCard.Text) : PERCENT_PAY_ETC = (cboEPPayEtc.SelectedIndex = 1)
-        PRINT_LOGO_S = picLogoS.Image
-        PRINT_LOGO_L = picLogoL.Image
-        PRINT_RECEIPT_LOGO_IMAGE = picReceiptLogo.Image
-        PRINT_RECEIPT_DOJANG_IMAGE = picReceiptDojang.Image
+        rk.SetValue("EduPointScore", String.Join(",", New Object() {IS_SCORE_100, POINT_SCORE_100, IS_SCORE_90, POINT_SCORE_90, IS_SCORE_80, POINT_SCORE_80, IS_SCORE_70, POINT_SCORE_70, IS_SCORE_60, POINT_SCORE_60}))
+        rk.SetValue("EduPointPay", String.Join(",", New Object() {IS_PAY, POINT_PAY, POINT_PAY_CARD, PERCENT_PAY, IS_PAY_BOOK, POINT_PAY_BOOK, POINT_PAY_BOOK_CARD, PERCENT_PAY_BOOK, _
+            IS_PAY_TOOL, POINT_PAY_TOOL, POINT_PAY_TOOL_CARD, PERCENT_PAY_TOOL, IS_PAY_EXAM, POINT_PAY_EXAM, POINT_PAY_EXAM_CARD, PERCENT_PAY_EXAM, IS_PAY_ETC, POINT_PAY_ETC, POINT_PAY_ETC_CARD, PERCENT_PAY_ETC}))
+        PRINT_LOGO_S = picLogoS.Image : SaveImage(PRINT_LOGO_S, "LogoS.jpg")
+        PRINT_LOGO_L = picLogoL.Image : SaveImage(PRINT_LOGO_L, "LogoL.jpg")
+        PRINT_RECEIPT_LOGO_IMAGE = picReceiptLogo.Image : SaveImage(PRINT_RECEIPT_LOGO_IMAGE, "ReceiptLogo.jpg")
+        PRINT_RECEIPT_DOJANG_IMAGE = picReceiptDojang.Image : SaveImage(PRINT_RECEIPT_DOJANG_IMAGE, "ReceiptDojang.jpg")
+    End Sub
+
+    ''' <summary>An image of the settings, kept as data\name beside the program (none: the file goes).</summary>
+    Private Shared Sub SaveImage(ByVal img As Image, ByVal name As String)
+        Dim file As String = Application.StartupPath & "\data\" & name
+        IO.Directory.CreateDirectory(Application.StartupPath & "\data")
+        If img Is Nothing Then IO.File.Delete(file) Else Call New Bitmap(img).Save(file, Imaging.ImageFormat.Jpeg)
+    End Sub
+
+    ''' <summary>At start (MAIN): the options SaveOptions keeps in the registry, and the two logos, into VARS.
+    ''' The receipt logo and seal are read by the main window with the academy's receipt settings.</summary>
+    Public Shared Sub LoadOptions()
+        ETC_JUMIN_VIEW = CBool(rk.GetValue("JuminView", False))
+        ETC_PAYMENT_MONTHDIV = CShort(rk.GetValue("PaymentMonthDiv", 0))
+        CHECK_PWD_STATIC = CBool(rk.GetValue("CheckPwdStatic", False))
+        CHECK_PWD_TOOL = CBool(rk.GetValue("CheckPwdTool", False))
+        IS_SCORE = CBool(rk.GetValue("IsScore", False))
+        Dim v() As String = CStr(rk.GetValue("EduPointScore", "")).Split(","c)
+        If v.Length = 10 Then
+            IS_SCORE_100 = CBool(v(0)) : POINT_SCORE_100 = CInt(v(1)) : IS_SCORE_90 = CBool(v(2)) : POINT_SCORE_90 = CInt(v(3))
+            IS_SCORE_80 = CBool(v(4)) : POINT_SCORE_80 = CInt(v(5)) : IS_SCORE_70 = CBool(v(6)) : POINT_SCORE_70 = CInt(v(7))
+            IS_SCORE_60 = CBool(v(8)) : POINT_SCORE_60 = CInt(v(9))
+        End If
+        v = CStr(rk.GetValue("EduPointPay", "")).Split(","c)
+        If v.Length = 20 Then
+            IS_PAY = CBool(v(0)) : POINT_PAY = CShort(v(1)) : POINT_PAY_CARD = CShort(v(2)) : PERCENT_PAY = CBool(v(3))
+            IS_PAY_BOOK = CBool(v(4)) : POINT_PAY_BOOK = CShort(v(5)) : POINT_PAY_BOOK_CARD = CShort(v(6)) : PERCENT_PAY_BOOK = CBool(v(7))
+            IS_PAY_TOOL = CBool(v(8)) : POINT_PAY_TOOL = CShort(v(9)) : POINT_PAY_TOOL_CARD = CShort(v(10)) : PERCENT_PAY_TOOL = CBool(v(11))
+            IS_PAY_EXAM = CBool(v(12)) : POINT_PAY_EXAM = CShort(v(13)) : POINT_PAY_EXAM_CARD = CShort(v(14)) : PERCENT_PAY_EXAM = CBool(v(15))
+            IS_PAY_ETC = CBool(v(16)) : POINT_PAY_ETC = CShort(v(17)) : POINT_PAY_ETC_CARD = CShort(v(18)) : PERCENT_PAY_ETC = CBool(v(19))
+        End If
+        Dim logo As String = Application.StartupPath & "\data\LogoS.jpg"
+        If IO.File.Exists(logo) Then PRINT_LOGO_S = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(logo)))
+        logo = Application.StartupPath & "\data\LogoL.jpg"
+        If IO.File.Exists(logo) Then PRINT_LOGO_L = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(logo)))
     End Sub
 #End Region
 

@@ -133,18 +133,19 @@ Partial Public Class frmMainMDI
         End Try
     End Sub
 
-    ''' <summary>The academy's settings: telephone, homepage, receipt images and the SMS templates.</summary>
+    ''' <summary>The academy's settings: telephone, homepage, extra field titles, receipt images and the SMS templates.</summary>
     Private Sub LoadAcademyConfig()
         Dim conn As New SqlConnection(DBCONN.ConnectionString)
         Dim cmd As SqlCommand = conn.CreateCommand
         Try
             conn.Open()
-            cmd.CommandText = "SELECT A.tel, ISNULL(B.homepage, '') homepage FROM Velsaza..Academy A LEFT JOIN Velsaza..Admin B ON A.ID=B.id WHERE A.AdminCode=@AdminCode"
+            cmd.CommandText = "SELECT A.tel, A.EtcTitle1, A.EtcTitle2, A.EtcTitle3, ISNULL(B.homepage, '') homepage FROM Velsaza..Academy A LEFT JOIN Velsaza..Admin B ON A.ID=B.id WHERE A.AdminCode=@AdminCode"
             cmd.Parameters.Add("@AdminCode", SqlDbType.VarChar).Value = ACADEMY_CODE
             Using dr As SqlDataReader = cmd.ExecuteReader
                 If dr.Read Then
                     ACADEMY_TEL = dr("tel").ToString
                     ACADEMY_HOMEPAGE = dr("homepage").ToString
+                    ETC_TITLE1 = dr("EtcTitle1").ToString : ETC_TITLE2 = dr("EtcTitle2").ToString : ETC_TITLE3 = dr("EtcTitle3").ToString
                 End If
             End Using
 

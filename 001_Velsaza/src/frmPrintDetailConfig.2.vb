@@ -81,6 +81,27 @@ Partial Public Class frmPrintDetailConfig
         cboTheme.SelectedIndex = 0
     End Sub
 
+    ''' <summary>At start (MAIN): the fonts, colours and print items btnOK keeps in the registry, into VARS.</summary>
+    Public Shared Sub LoadOptions()
+        Dim f() As String = CStr(rk.GetValue("PRINT_FONTS", "")).Split("|"c)
+        If f.Length = 5 Then
+            Dim fonts(4) As Font
+            For i As Integer = 0 To 4
+                Dim v() As String = f(i).Split(","c)
+                fonts(i) = New Font(v(0), CSng(Val(v(1))), CType(CInt(v(2)), FontStyle))
+            Next
+            PRINT_TITLE_FONT = fonts(0) : PRINT_TABLE_TITLE_FONT = fonts(1) : PRINT_TABLE_SUBTITLE_FONT = fonts(2)
+            PRINT_TABLE_CONTENTS_FONT = fonts(3) : PRINT_FOOTER_FONT = fonts(4)
+        End If
+        Dim c() As String = CStr(rk.GetValue("PRINT_COLORS", "")).Split(","c)
+        If c.Length = 4 Then
+            BRUSH_TABLE_TITLE = New SolidBrush(Color.FromArgb(CInt(c(0)))) : BRUSH_TABLE_SUBTITLE = New SolidBrush(Color.FromArgb(CInt(c(1))))
+            PEN_TABLE_OUTLINE = New Pen(Color.FromArgb(CInt(c(2))), 0.4) : PEN_TABLE_INLINE = New Pen(Color.FromArgb(CInt(c(3))), 0.1)
+        End If
+        Dim p() As String = CStr(rk.GetValue("PRINT_ITEMS", "")).Split(","c)
+        If p.Length = 3 Then PRINT_OR_NOT_DATE = CBool(p(0)) : PRINT_OR_NOT_ACANAME = CBool(p(1)) : PRINT_LANG = p(2)
+    End Sub
+
     Private Sub btnDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDefault.Click
         IsFormLoad = False
         SetFont(cboPrintTitleFont, cboPrintTitleFontSize, chkPrintTitleBold, New Font("바탕체", 18))
@@ -114,6 +135,10 @@ Partial Public Class frmPrintDetailConfig
         PRINT_OR_NOT_DATE = chkComPrintDate.Checked
         PRINT_OR_NOT_ACANAME = chkComAcaName.Checked
         PRINT_LANG = IIf(rdoLangKorean.Checked, "Kor", "Eng")
+        rk.SetValue("PRINT_FONTS", String.Join("|", Array.ConvertAll(New Font() {PRINT_TITLE_FONT, PRINT_TABLE_TITLE_FONT, PRINT_TABLE_SUBTITLE_FONT, PRINT_TABLE_CONTENTS_FONT, PRINT_FOOTER_FONT}, _
+            Function(f) f.Name & "," & f.SizeInPoints & "," & CInt(f.Style))))
+        rk.SetValue("PRINT_COLORS", String.Join(",", New Object() {BRUSH_TABLE_TITLE.Color.ToArgb, BRUSH_TABLE_SUBTITLE.Color.ToArgb, PEN_TABLE_OUTLINE.Color.ToArgb, PEN_TABLE_INLINE.Color.ToArgb}))
+        rk.SetValue("PRINT_ITEMS", String.Join(",", New Object() {PRINT_OR_NOT_DATE, PRINT_OR_NOT_ACANAME, PRINT_LANG}))
         For Each c As Control In OptionControls()
             rk.SetValue("PRINT_OPT_" & c.Name, CType(c, Object).Checked)
         Next

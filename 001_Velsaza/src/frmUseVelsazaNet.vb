@@ -78,7 +78,7 @@ Public Class frmUseVelsazaNet
                 Try
                     ftp.Hostname = "www.velsaza.example"
                     ftp.Username = "uploaduser"
-                    ftp.Password = NControlLibrary.NPASS.ReturnDecrypt("ENCRYPTED_FTP_PASSWORD", "DECRYPT_KEY")
+                    ftp.Password = If(DBCONN.rk.GetValue("FTP_PASSWORD", Nothing), NControlLibrary.NPASS.ReturnDecrypt("ENCRYPTED_FTP_PASSWORD", "DECRYPT_KEY"))
                     ftp.Port = 5601
                     ftp.WorkDir = "/www/Detail/Upload/AcademyImage"
                     ftp.Passive = True
