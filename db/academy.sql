@@ -740,6 +740,12 @@ BEGIN
 END//
 
 -- ==== settings, staff (v-rest) ====
+-- A fingerprint registered in frmFingerReg (student M or staff U): saved again over the old one, or removed.
+CREATE PROCEDURE IF NOT EXISTS SP_Insert_FingerPrints(p_IdentityNO INT, p_MemberDiv CHAR(1), p_FingerImage1 VARBINARY(1024), p_FingerImage2 VARBINARY(1024))
+  REPLACE INTO FingerPrints (IdentityNO, MemberDiv, FingerImage1, FingerImage2, RegDate)
+  VALUES (p_IdentityNO, p_MemberDiv, p_FingerImage1, p_FingerImage2, NOW())//
+CREATE PROCEDURE IF NOT EXISTS SP_DELETE_FingerPrints(p_IdentityNO INT, p_MemberDiv CHAR(1))
+  DELETE FROM FingerPrints WHERE IdentityNO = p_IdentityNO AND MemberDiv = p_MemberDiv//
 -- Settings lists (frmAcaConfiguration and its dialogs), staff accounts (frmUserAdd2), statistics.
 CREATE TABLE IF NOT EXISTS Teacher (
   no INT AUTO_INCREMENT PRIMARY KEY,

@@ -645,10 +645,10 @@ Partial Public Class frmAcaConfiguration
         PRINT_RECEIPT_DOJANG_IMAGE = picReceiptDojang.Image : SaveImage(PRINT_RECEIPT_DOJANG_IMAGE, "ReceiptDojang.jpg")
     End Sub
 
-    ''' <summary>An image of the settings, kept as data\name beside the program (none: the file goes).</summary>
+    ''' <summary>An image of the settings, kept as data/name beside the program (none: the file goes).</summary>
     Private Shared Sub SaveImage(ByVal img As Image, ByVal name As String)
-        Dim file As String = Application.StartupPath & "\data\" & name
-        IO.Directory.CreateDirectory(Application.StartupPath & "\data")
+        Dim file As String = IO.Path.Combine(Application.StartupPath, "data", name)
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(file))
         If img Is Nothing Then IO.File.Delete(file) Else Call New Bitmap(img).Save(file, Imaging.ImageFormat.Jpeg)
     End Sub
 
@@ -674,9 +674,9 @@ Partial Public Class frmAcaConfiguration
             IS_PAY_EXAM = CBool(v(12)) : POINT_PAY_EXAM = CShort(v(13)) : POINT_PAY_EXAM_CARD = CShort(v(14)) : PERCENT_PAY_EXAM = CBool(v(15))
             IS_PAY_ETC = CBool(v(16)) : POINT_PAY_ETC = CShort(v(17)) : POINT_PAY_ETC_CARD = CShort(v(18)) : PERCENT_PAY_ETC = CBool(v(19))
         End If
-        Dim logo As String = Application.StartupPath & "\data\LogoS.jpg"
+        Dim logo As String = IO.Path.Combine(Application.StartupPath, "data", "LogoS.jpg")
         If IO.File.Exists(logo) Then PRINT_LOGO_S = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(logo)))
-        logo = Application.StartupPath & "\data\LogoL.jpg"
+        logo = IO.Path.Combine(Application.StartupPath, "data", "LogoL.jpg")
         If IO.File.Exists(logo) Then PRINT_LOGO_L = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(logo)))
     End Sub
 #End Region

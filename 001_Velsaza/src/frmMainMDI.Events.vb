@@ -217,8 +217,8 @@ Partial Public Class frmMainMDI
             cmd.CommandText = "Velsaza..SP_GET_PRINT_RECEIPT"
             Using dr As SqlDataReader = cmd.ExecuteReader
                 If dr.Read Then
-                    Dim logo As String = Application.StartupPath & "\data\ReceiptLogo.jpg"
-                    Dim dojang As String = Application.StartupPath & "\data\ReceiptDojang.jpg"
+                    Dim logo As String = IO.Path.Combine(Application.StartupPath, "data", "ReceiptLogo.jpg")
+                    Dim dojang As String = IO.Path.Combine(Application.StartupPath, "data", "ReceiptDojang.jpg")
                     If CBool(dr("PrintOrNotLogo")) AndAlso IO.File.Exists(logo) Then PRINT_RECEIPT_LOGO_IMAGE = Image.FromFile(logo)
                     If CBool(dr("PrintOrNotDojang")) AndAlso IO.File.Exists(dojang) Then PRINT_RECEIPT_DOJANG_IMAGE = Image.FromFile(dojang)
                 End If

@@ -155,7 +155,7 @@ Partial Public Class frmUserAdd2
                 .Add("@Realcard", SqlDbType.VarChar).Value = Realcard
                 .Add("@jumin", SqlDbType.VarChar).Value = txtJumin.Text
                 .Add("@sex", SqlDbType.VarChar).Value = cboSex.Text
-                .Add("@birth", SqlDbType.VarChar).Value = txtBirth.Text.Trim()
+                .Add("@birth", SqlDbType.VarChar).Value = IIf(txtBirth.Text.Trim().Length = 0, DBNull.Value, txtBirth.Text.Trim())
                 .Add("@lunar", SqlDbType.VarChar).Value = cboLunar.Text
                 .Add("@school", SqlDbType.VarChar).Value = txtSchool.Text
                 .Add("@major", SqlDbType.VarChar).Value = txtMajor.Text

@@ -203,7 +203,7 @@ Partial Public Class frmUserAdd2
                     End If
                     StepNum = 8
                     cboSex.Text = dr("sex")
-                    txtBirth.Text = dr("birth")
+                    txtBirth.Text = dr("birth").ToString
                     cboLunar.Text = dr("lunar")
                     StepNum = 9
                     txtSchool.Text = dr("school")
