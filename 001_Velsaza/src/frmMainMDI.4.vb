@@ -44,7 +44,7 @@ Partial Public Class frmMainMDI
 
         ' The connection is opened only in the member branch. It is closed in that branch's
         ' Finally.
-        Dim dbConn As New SqlConnection(DBCONN.ConnectionString) : Dim dbCmd As SqlCommand = dbConn.CreateCommand : Dim dbRd As SqlDataReader
+        Dim dbConn As New SqlConnection(Velsaza.DBCONN.ConnectionString) : Dim dbCmd As SqlCommand = dbConn.CreateCommand : Dim dbRd As SqlDataReader
 
         ' The list is rebuilt on every send and holds exactly the recipients of this run.
         lvFastSMS.Items.Clear()
