@@ -405,6 +405,16 @@ BEGIN
 END//
 
 -- ==== students, payments (v-member) ====
+-- The kiosk's weekly timetable keyed by number too: the register writes "02005", the kiosk asks for "2005".
+ALTER TABLE Member_TimeTable MODIFY Code INT NOT NULL//
+-- Manual arrival/leave/absence of one student (frmMemberAttendCheck, ATTENDCHECK): a row per result given.
+CREATE PROCEDURE IF NOT EXISTS SP_SET_MEMBER_ATTEND2_2(IN p_Code VARCHAR(20), IN p_Today DATETIME, IN p_Absence DATETIME, IN p_Attend DATETIME,
+  IN p_Home DATETIME, IN p_AbsenceResult VARCHAR(100), IN p_AttendResult VARCHAR(20), IN p_HomeResult VARCHAR(20))
+BEGIN
+  IF p_AbsenceResult IS NOT NULL THEN INSERT INTO Attend (Code, Attend, AttendDiv, AttendResult) VALUES (p_Code, p_Absence, 0, p_AbsenceResult); END IF;
+  IF p_AttendResult IS NOT NULL THEN INSERT INTO Attend (Code, Attend, AttendDiv, AttendResult) VALUES (p_Code, p_Attend, 0, p_AttendResult); END IF;
+  IF p_HomeResult IS NOT NULL THEN INSERT INTO Attend (Code, Attend, AttendDiv, AttendResult) VALUES (p_Code, p_Home, 1, p_HomeResult); END IF;
+END//
 -- Automatic SMS templates of the payment and course screens (IsUse 0: on).
 INSERT IGNORE INTO SMS (SmsDiv, IsUse, SendTime, SendReceive, SendText, Sender) VALUES
   ('수납', 0, 0, 0, '[학생] 학생의 [과목] [금액]원이 납부되었습니다.', ''),
@@ -984,6 +994,31 @@ BEGIN
       WHERE MS.Subject = S.Subject AND MS.Status IN ('정상', '연기') AND A.AttendDiv = 0 AND DATE(A.Attend) = DATE(p_SDate)) AS AttendCount
   FROM Subject S ORDER BY S.Subject;
 END//
+-- CMS auto-debit (CMSFUNCTION, frmCmsManager, frmCmsRequestList, frmPayment): each student's account (StatusCode
+-- D000 when in use) and the debit requests (StatusCode 0000 until the bank answers).
+CREATE TABLE IF NOT EXISTS Member_CMS_Info (
+  Code VARCHAR(20) NOT NULL PRIMARY KEY, BankCode VARCHAR(10) NULL, AccountNum VARCHAR(30) NULL, AccountOwner VARCHAR(50) NULL,
+  StatusCode VARCHAR(10) NULL, CmsUncollect INT NOT NULL DEFAULT 0, RegDate DATETIME NULL
+)//
+CREATE TABLE IF NOT EXISTS Member_CMS_Request (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, StatusCode VARCHAR(10) NULL, ReqPrice INT NOT NULL DEFAULT 0,
+  JobDate DATETIME NULL, JobCode CHAR(1) NULL, SerialNum INT NOT NULL DEFAULT 0, RealPrice INT NOT NULL DEFAULT 0,
+  TaxPrice INT NOT NULL DEFAULT 0, RealDate DATETIME NULL, RegDate DATETIME NULL, KEY IX_Member_CMS_Request_Code (Code)
+)//
+-- Withdraws a request not yet sent to the bank (1), or -104 for one already sent.
+CREATE OR REPLACE PROCEDURE SP_Delete_Member_Cms_Request(p_Idx INT, p_Code VARCHAR(20))
+BEGIN
+  DECLARE v_price INT DEFAULT NULL;
+  SELECT ReqPrice INTO v_price FROM Member_CMS_Request WHERE Idx = p_Idx AND Code = p_Code AND StatusCode = '0000';
+  IF v_price IS NULL THEN
+    SELECT -104;
+  ELSE
+    DELETE FROM Member_CMS_Request WHERE Idx = p_Idx;
+    UPDATE Member_CMS_Info SET CmsUncollect = GREATEST(CmsUncollect - v_price, 0) WHERE Code = p_Code;
+    SELECT 1;
+  END IF;
+END//
+
 -- ==== academy work, student lists, study: menus of issues 9 and 10 (v-menu-b) ====
 -- Advertising records (frmAdverAdd).
 CREATE TABLE IF NOT EXISTS AcaAdver (
