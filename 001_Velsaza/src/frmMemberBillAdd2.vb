@@ -69,8 +69,8 @@ Public Class frmMemberBillAdd2
                          "VALUES(@BillIdx, @OptionDiv, @OptionName, @Price, @PayYear, @PayMonth, @StartDate, @EndDate, @EtcMemo)", _
                          "@BillIdx", Idx, "@OptionDiv", itm.Text, "@OptionName", itm.SubItems(1).Text, "@Price", NPASS.FormatInteger(itm.SubItems(2).Text), _
                          "@PayYear", CInt(Val(itm.SubItems(3).Text)), "@PayMonth", CInt(Val(itm.SubItems(4).Text)), _
-                         "@StartDate", IIf(IsDate(itm.SubItems(5).Text), itm.SubItems(5).Text, DBNull.Value), _
-                         "@EndDate", IIf(IsDate(itm.SubItems(6).Text), itm.SubItems(6).Text, DBNull.Value), "@EtcMemo", CStr(itm.Tag))
+                         "@StartDate", If(IsDate(itm.SubItems(5).Text), CObj(CDate(itm.SubItems(5).Text)), DBNull.Value), _
+                         "@EndDate", If(IsDate(itm.SubItems(6).Text), CObj(CDate(itm.SubItems(6).Text)), DBNull.Value), "@EtcMemo", CStr(itm.Tag))
         Next
         fnAddWorking("청구서 작성(" & MemberCode & "/" & txtTotal.Text & "원)")
     End Sub
