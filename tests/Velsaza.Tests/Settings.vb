@@ -92,8 +92,14 @@ Public Class SettingsTests
         Dim rk As Microsoft.Win32.RegistryKey = CType(App.GetType("Velsaza.DBCONN").GetField("rk").GetValue(Nothing), Microsoft.Win32.RegistryKey)
         Dim old As Object = rk.GetValue("StartLast", True)
         CType(Member(frm, "chkStartLast"), CheckBox).Checked = Not CBool(old)
+        CType(Member(frm, "rdoPaymentDiv2"), RadioButton).Checked = True
+        CType(Member(frm, "cboPaymentDay"), ComboBox).SelectedIndex = 4
         Call_(frm, "SaveOptions")
         Assert.Equal(Not CBool(old), CBool(rk.GetValue("StartLast")))
-        rk.SetValue("StartLast", old)
+        ' The next start (MAIN) reads the payment-day rule back.
+        SetVar("ETC_PAYMENT_MONTHDIV", 0S)
+        frmAcaConfiguration.LoadOptions()
+        Assert.Equal(5S, CShort(App.GetType("Velsaza.VARS").GetField("ETC_PAYMENT_MONTHDIV").GetValue(Nothing)))
+        rk.SetValue("StartLast", old) : rk.SetValue("PaymentMonthDiv", 0)
     End Sub
 End Class
