@@ -66,6 +66,8 @@ if [ "$(cat "$RUNDIR/sqlserver.id" 2>/dev/null)" != "$_sqlid" ] || ! (exec 3<>"/
   fi
 fi
 bash "$ROOT/scripts/setreg.sh" DB_SERVER "127.0.0.1,$SQL_PORT"
+# Windows keeps the processor's name in HKLM\HARDWARE; Velsaza's login record (WritingSystemLog) reads it there.
+bash "$ROOT/scripts/setreg.sh" ProcessorNameString "$(sed -n 's/^model name\s*: //p' /proc/cpuinfo | head -1)" 'HARDWARE\DESCRIPTION\System\CentralProcessor\0'
 
 # ---- update server (AutoUpdater) ----
 # python3's http.server serves $UPDATE_DIR (a copy of stubs/UpdateServer/UpdateList.xml whose SetIp/SetPort name the
