@@ -70,7 +70,7 @@ Public Class frmHomepageManager
 
     Private Sub ucMessageWrite_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ucMessageWrite.Click
         Dim frm As New frmDuplicateName
-        Dim r As DataRow = IIf(lvSubjectCounsel.SelectedItems.Count > 0, lvSubjectCounsel.SelectedItems(0).Tag, Nothing)
+        Dim r As DataRow = If(lvSubjectCounsel.SelectedItems.Count > 0, lvSubjectCounsel.SelectedItems(0).Tag, Nothing)
         If r IsNot Nothing AndAlso r("Code").ToString.Length > 0 Then
             WriteRow("보낸쪽지", r("Code").ToString)
         ElseIf frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
@@ -116,7 +116,7 @@ Public Class frmHomepageManager
     ''' <summary>이전/다음: the message above or below the selected one.</summary>
     Private Sub ucPrev_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ucPrev.Click, ucNext.Click
         If lvSubjectCounsel.Items.Count = 0 Then Exit Sub
-        Dim i As Integer = IIf(lvSubjectCounsel.SelectedIndices.Count > 0, lvSubjectCounsel.SelectedIndices(0), -1)
+        Dim i As Integer = If(lvSubjectCounsel.SelectedIndices.Count > 0, lvSubjectCounsel.SelectedIndices(0), -1)
         i = Math.Max(0, Math.Min(lvSubjectCounsel.Items.Count - 1, i + IIf(sender Is ucNext, 1, -1)))
         lvSubjectCounsel.SelectedItems.Clear()
         lvSubjectCounsel.Items(i).Selected = True

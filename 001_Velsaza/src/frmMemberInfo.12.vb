@@ -86,7 +86,7 @@ Partial Public Class frmMemberInfo
     Public Function fnGetExecProcSelect(ByVal strProc As String, ByVal ParamArray pa As SqlParameter()) As DataTable '프로시져 실행
 
         Dim DataTable As New DataTable
-        Dim dbConn As New SqlConnection(DBCONN.ConnectionString())
+        Dim dbConn As New SqlConnection(Velsaza.DBCONN.ConnectionString())
         Try
 
             Dim adp As New SqlDataAdapter(strProc, dbConn)

@@ -198,17 +198,17 @@ Partial Public Class frmMemberInfo2
         Dim total As Single = 0
         For Each ch As ColumnHeader In lv.Columns : total += Math.Max(ch.Width, 0) : Next
         Dim scale As Single = (ev.PageBounds.Width * 25.4F / 100 - 20) / Math.Max(total, 1)
-        g.DrawString(Me.Text & " - " & tabMember.SelectedTab.Text, VARS.PRINT_TABLE_TITLE_FONT, Brushes.Black, x0, y)
+        fnDrawString(g, Me.Text & " - " & tabMember.SelectedTab.Text, VARS.PRINT_TABLE_TITLE_FONT, Brushes.Black, x0, y)
         y += 10
         Dim x As Single = x0
         For Each ch As ColumnHeader In lv.Columns
-            g.DrawString(ch.Text, VARS.PRINT_FOOTER_FONT, Brushes.Black, x, y) : x += ch.Width * scale
+            fnDrawString(g, ch.Text, VARS.PRINT_FOOTER_FONT, Brushes.Black, x, y) : x += ch.Width * scale
         Next
         y += lineH
         Do While row < lv.Items.Count AndAlso y < ev.PageBounds.Height * 25.4F / 100 - 15
             x = x0
             For i As Integer = 0 To lv.Columns.Count - 1
-                If i < lv.Items(row).SubItems.Count Then g.DrawString(lv.Items(row).SubItems(i).Text, VARS.PRINT_FOOTER_FONT, Brushes.Black, x, y)
+                If i < lv.Items(row).SubItems.Count Then fnDrawString(g, lv.Items(row).SubItems(i).Text, VARS.PRINT_FOOTER_FONT, Brushes.Black, x, y)
                 x += lv.Columns(i).Width * scale
             Next
             y += lineH : row += 1

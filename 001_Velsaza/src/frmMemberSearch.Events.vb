@@ -183,8 +183,8 @@ Partial Public Class frmMemberSearch
                                      For n As Integer = 0 To 23
                                          If idx >= items.Count Then Exit For
                                          Dim x As Single = 8 + (n Mod 3) * 66, y As Single = 10 + (n \ 3) * 34
-                                         ev.Graphics.DrawString(items(idx).SubItems(5).Text, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, New RectangleF(x, y, 62, 20))
-                                         ev.Graphics.DrawString(items(idx).SubItems(1).Text & " 학부모님 귀하", VARS.PRINT_TABLE_TITLE_FONT, Brushes.Black, x, y + 20)
+                                         fnDrawString(ev.Graphics, items(idx).SubItems(5).Text, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, New RectangleF(x, y, 62, 20))
+                                         fnDrawString(ev.Graphics, items(idx).SubItems(1).Text & " 학부모님 귀하", VARS.PRINT_TABLE_TITLE_FONT, Brushes.Black, x, y + 20)
                                          idx += 1
                                      Next
                                      ev.HasMorePages = idx < items.Count
