@@ -152,7 +152,25 @@ Module SMSSEND
     End Function
 
     Public Function AutoSendSms_Delay(ByVal _code As String, ByVal _time As Date) As Boolean
-        Return SendMemberTemplate(VARS.SMSINDEX_DELAY, "지각", _code, Now, "[시간]", _time.Hour & "시" & _time.Minute & "분")
+        ' [지각분]: minutes between today's class start (SP_GET_SMS_ATTEND, as the kiosk reads it) and the arrival.
+        Dim late As String = ""
+        Dim DB As New SqlConnection(DBCONN.ConnectionString)
+        Dim cmDB As New SqlCommand("SP_GET_SMS_ATTEND", DB)
+        cmDB.CommandType = CommandType.StoredProcedure
+        cmDB.Parameters.Add("@Code", SqlDbType.VarChar).Value = _code
+        Try
+            DB.Open()
+            Dim rdDB As SqlDataReader = cmDB.ExecuteReader
+            If rdDB.Read AndAlso Not IsDBNull(rdDB("StartTime")) Then
+                late = Math.Abs(DateDiff(DateInterval.Minute, CDate("2010-01-01 " & CDate(rdDB("StartTime")).ToString("HH:mm:ss")), CDate("2010-01-01 " & _time.ToString("HH:mm:ss")))) & "분"
+            End If
+            rdDB.Close()
+        Catch ex As Exception
+            Call COMMONFUNCTION.ErrorReports("SMSSEND::지각", ex.Message & "/" & _code, ex.StackTrace)
+        Finally
+            DB.Close()
+        End Try
+        Return SendMemberTemplate(VARS.SMSINDEX_DELAY, "지각", _code, Now, "[시간]", _time.Hour & "시" & _time.Minute & "분", "[지각분]", late)
     End Function
 
     Public Function AutoSendSms_Home(ByVal _code As String, ByVal _time As Date) As Boolean
