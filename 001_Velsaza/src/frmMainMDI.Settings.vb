@@ -33,7 +33,7 @@ Partial Class frmMainMDI
     End Sub
 
     Private Sub mnuMStaMember_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuMStaMember.Click
-        AddUniqueForm(Me, New frmMStaMember)
+        OpenMStaMember(0)
     End Sub
 
     Private Sub mnuStaAttendPay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuStaAttendPay.Click
