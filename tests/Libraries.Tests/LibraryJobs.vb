@@ -287,12 +287,23 @@ Public Class LibraryJobs
             chart.fnSetXAxisHeader = {"1월", "2월"}
             chart.fnSetXAxisValues = New Single(,) {{10}, {30}}
             chart.Draw()
+            ' The first series' bars are red; their heights, above the 50 px of headers and legend, follow the values.
             Dim bmp As Drawing.Bitmap = CType(pnl.BackgroundImage, Drawing.Bitmap)
-            Dim colours As New HashSet(Of Integer)
-            For x As Integer = 0 To bmp.Width - 1 Step 5
-                colours.Add(bmp.GetPixel(x, 200).ToArgb)
+            Dim heights As New List(Of Integer)
+            Dim inBar As Boolean = False
+            For x As Integer = 0 To bmp.Width - 1
+                Dim n As Integer = 0
+                For y As Integer = 0 To bmp.Height - 51
+                    Dim c As Drawing.Color = bmp.GetPixel(x, y)
+                    If c.R > 150 AndAlso c.G < 130 AndAlso c.B < 130 Then n += 1
+                Next
+                If n > 0 AndAlso Not inBar Then heights.Add(n)
+                If n > 0 Then heights(heights.Count - 1) = Math.Max(n, heights(heights.Count - 1))
+                inBar = n > 0
             Next
-            Assert.True(colours.Count > 2)
+            Assert.Equal(2, heights.Count)
+            Assert.True(heights(0) > 20)
+            Assert.InRange(heights(1), heights(0) * 3 - 3, heights(0) * 3 + 3)
         End Using
     End Sub
 End Class

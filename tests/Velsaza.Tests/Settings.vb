@@ -82,8 +82,15 @@ Public Class SettingsTests
 
         Assert.Equal("DemoAcademy", CStr(Sql("SELECT AdminCode FROM Velsaza..Users_Used WHERE UserID='" & Tag & "'")))
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Teacher WHERE name='" & Tag & "' AND IsLogin=1")))
-        ' The staff login's own check (frmLogin: SP_GET_USERLOGIN_B counts id + password).
-        Assert.Equal(1, CInt(Sql("EXEC SP_GET_USERLOGIN_B @UserID='" & Tag & "', @Pwd='pw12'")))
+        ' The login's staff check (frmLogin.LoginChecking) takes the new account, only with its
+        ' password, and gives its name.
+        Dim login As New frmLogin
+        CType(Member(login, "txtUserID"), TextBox).Text = Tag
+        CType(Member(login, "txtUserPwd"), TextBox).Text = "pw1"
+        Assert.False(CBool(Call_(login, "LoginChecking")))
+        CType(Member(login, "txtUserPwd"), TextBox).Text = "pw12"
+        Assert.True(CBool(Call_(login, "LoginChecking")))
+        Assert.Equal(Tag, CStr(App.GetType("Velsaza.VARS").GetField("LOGIN_USER_NAME").GetValue(Nothing)))
     End Sub
 
     <Fact>

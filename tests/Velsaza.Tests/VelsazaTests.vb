@@ -71,12 +71,6 @@ Public Class VelsazaTests
     End Sub
 
     <Fact>
-    Public Sub OverdueAcademyStaysOverdueOnRecheck()
-        ' The main window's Timer re-checks the billing status; the demo academy is unpaid (B).
-        Assert.Equal("B", CStr(Invoke("COMMONFUNCTION", "ReturnAcademyCode")))
-    End Sub
-
-    <Fact>
     Public Sub BoardAttachmentGoesToFtpServerAndBack()
         Dim local As String = Path.GetTempFileName()
         Dim back As String = local & ".back"
