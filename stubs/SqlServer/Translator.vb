@@ -458,7 +458,12 @@ Public Class Translator
                         i = d1 + 1
                         Continue While
                     End If
-                    sb.Append(tk.Text)
+                    ' A name or alias that MariaDB reserves and T-SQL does not (AS Div) is quoted.
+                    If MariaDbReserved.Contains(up) AndAlso Not (nx >= 0 AndAlso t(nx).Kind = TokKind.LParen) Then
+                        sb.Append("`").Append(tk.Text).Append("`")
+                    Else
+                        sb.Append(tk.Text)
+                    End If
                 Case Else
                     sb.Append(tk.Text)
             End Select
@@ -499,6 +504,14 @@ Public Class Translator
     Private Shared ReadOnly Funcs As New HashSet(Of String) From {
         "ISNULL", "GETDATE", "CONVERT", "CAST", "DATEADD", "DATEDIFF", "LEN", "CHARINDEX", "SCOPE_IDENTITY",
         "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER"}
+
+    ''' <summary>Words MariaDB reserves that T-SQL neither reserves nor uses as keywords: in T-SQL they are names.</summary>
+    Private Shared ReadOnly MariaDbReserved As New HashSet(Of String) From {
+        "ACCESSIBLE", "ANALYZE", "BOTH", "CHANGE", "CONDITION", "DATABASES", "DELAYED", "DESCRIBE", "DISTINCTROW", "DIV", "DUAL",
+        "EACH", "ELSEIF", "EXPLAIN", "FORCE", "GENERAL", "IGNORE", "INOUT", "ITERATE", "KEYS", "LEADING", "LEAVE",
+        "LIMIT", "LINES", "LOCK", "LONG", "LOOP", "MATCH", "MAXVALUE", "MOD", "OPTIMIZE", "OUT", "POSITION", "PURGE", "READS",
+        "REGEXP", "RELEASE", "RENAME", "REPEAT", "REQUIRE", "RLIKE", "SCHEMAS", "SEPARATOR", "SHOW", "SIGNAL", "SLOW", "SQL",
+        "SSL", "STARTING", "TERMINATED", "TRAILING", "UNDO", "UNLOCK", "USAGE", "WRITE", "XOR"}
 
     Private Shared ReadOnly StringFuncs As New HashSet(Of String) From {
         "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER"}
