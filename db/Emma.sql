@@ -52,6 +52,30 @@ END//
 -- ==== main window, board, FTP, phone (v-main) ====
 
 -- ==== students, payments (v-member) ====
+-- A student's messages of one month on the student screen (frmMemberInfo's SMS tab). The current gateway's log
+-- (msg_result_yyyymm) is the queue itself: em_tran rows of the academy (AdminCode) and student (TR_ETC4) in that month;
+-- TR_RSLTSTAT 100 sent, 0 waiting, 1 failed. TranResultTF keeps only messages with a result.
+CREATE PROCEDURE IF NOT EXISTS SP_SMS_LOG_SELECT_TEST(p_AdminCode VARCHAR(20), p_LogTable VARCHAR(50), p_MemberCode VARCHAR(100),
+  p_TranResultTF BIT)
+BEGIN
+  SELECT tran_pr AS TR_NUM, tran_date AS TR_SENDDATE, tran_phone AS TR_PHONE, tran_msg AS TR_MSG, IFNULL(tran_etc3, '') AS TR_ETC3,
+         CASE WHEN tran_rslt IS NULL THEN 0 WHEN tran_rslt = '0' THEN 100 ELSE 1 END AS TR_RSLTSTAT,
+         CASE WHEN tran_rslt IS NULL THEN '전송 대기' WHEN tran_rslt = '0' THEN '전송 성공' ELSE '전송 실패' END AS ResultMsg,
+         NULL AS MsgDelete
+    FROM em_tran
+   WHERE AdminCode = p_AdminCode AND tran_etc4 = p_MemberCode AND DATE_FORMAT(tran_date, '%Y%m') = RIGHT(p_LogTable, 6)
+     AND (IFNULL(p_TranResultTF, 0) = 0 OR tran_rslt IS NOT NULL)
+   ORDER BY tran_date DESC;
+END//
+-- The earlier gateway's log (SC_LOG_yyyymm, TR_RSLTSTAT 6 sent, TR_MSGTYPE D deleted): no message of this queue goes
+-- through it, so it lists none.
+CREATE PROCEDURE IF NOT EXISTS SP_EMMA_SC_LOG_SELECT(p_AdminCode VARCHAR(20), p_LogTable VARCHAR(50), p_MemberCode VARCHAR(100),
+  p_TranResultTF BIT)
+BEGIN
+  SELECT tran_pr AS TR_NUM, tran_date AS TR_SENDDATE, tran_phone AS TR_PHONE, tran_msg AS TR_MSG, IFNULL(tran_etc3, '') AS TR_ETC3,
+         6 AS TR_RSLTSTAT, '' AS TR_MSGTYPE
+    FROM em_tran WHERE 1 = 0;
+END//
 
 -- ==== settings, staff (v-rest) ====
 

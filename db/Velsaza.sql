@@ -219,6 +219,31 @@ BEGIN
    WHERE AdminCode = p_AdminCode;
   UPDATE Admin M JOIN Academy A ON M.id = A.ID SET M.name = p_Name WHERE A.AdminCode = p_AdminCode;
 END//
+-- The company details the payment certificate (frmPaymentCeritfi) prints: the academy's own, as the settings save them.
+CREATE OR REPLACE VIEW Academy_CompanyInfo AS
+  SELECT AdminCode, CompanyTitle, CompanyName, CompanyNum, CompanyCondition, CompanyItem, CompanyAddress FROM Academy//
+-- Tax invoices the vendor issues to an academy for its fees (frmTaxPubList; Status A approved, U not yet).
+CREATE TABLE IF NOT EXISTS Academy_TaxInfo (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, AdminCode VARCHAR(20) NOT NULL, Status CHAR(1) NOT NULL DEFAULT 'U',
+  TaxSerialNo INT NOT NULL DEFAULT 0, TaxDiv VARCHAR(20) NOT NULL DEFAULT '', CompanyNum VARCHAR(20) NOT NULL DEFAULT '',
+  PrivateNum VARCHAR(20) NOT NULL DEFAULT '', CompanyTitle VARCHAR(100) NOT NULL DEFAULT '', CompanyName VARCHAR(50) NOT NULL DEFAULT '',
+  CompanyAddress VARCHAR(200) NOT NULL DEFAULT '', CompanyCondition VARCHAR(100) NOT NULL DEFAULT '',
+  CompanyItem VARCHAR(100) NOT NULL DEFAULT '', BuildDate DATETIME NULL, ServiceItem VARCHAR(100) NOT NULL DEFAULT '',
+  ServicePrice INT NOT NULL DEFAULT 0, ServiceDate DATETIME NULL, TaxPrice INT NOT NULL DEFAULT 0,
+  RegDate DATETIME DEFAULT CURRENT_TIMESTAMP, CommitDate DATETIME NULL, KEY IX_Academy_TaxInfo (AdminCode)
+)//
+-- The access cards the vendor issued (card number and the number the reader sends); hidden ones are not handed out.
+CREATE TABLE IF NOT EXISTS Educard (
+  CardNum VARCHAR(50) NOT NULL PRIMARY KEY, RealNum VARCHAR(50) NOT NULL DEFAULT '', IsHidden BIT NOT NULL DEFAULT 0
+)//
+-- Public holidays (COMMONFUNCTION's holiday check; HolidayDate as yyyy-mm-dd).
+CREATE TABLE IF NOT EXISTS TB_Holiday (
+  HolidayDate VARCHAR(10) NOT NULL PRIMARY KEY, HolidayName VARCHAR(50) NOT NULL DEFAULT ''
+)//
+-- Coupons (frmCouponAuth): none is issued here.
+CREATE TABLE IF NOT EXISTS VelsazaCoupon (
+  c_number VARCHAR(50) NOT NULL PRIMARY KEY, c_pub BIT NOT NULL DEFAULT 0, c_use BIT NOT NULL DEFAULT 0
+)//
 -- Staff ids barred from logging in from outside the academy (frmUserAdd2).
 CREATE TABLE IF NOT EXISTS Users_OutLogin (
   AdminCode VARCHAR(20) NOT NULL, UserID VARCHAR(50) NOT NULL

@@ -3,10 +3,10 @@
 DELIMITER //
 
 -- ==== core tables: members, staff, subjects (sql) ====
--- Students. Code is the student number (COMMONFUNCTION.GenerateMemberCode: MAX(Code)+1).
+-- Students. Code is the student number (COMMONFUNCTION.GenerateMemberCode: MAX(Code)+1, padded to five digits).
 CREATE TABLE Member (
   No INT AUTO_INCREMENT PRIMARY KEY,
-  Code INT NOT NULL,
+  Code VARCHAR(20) NOT NULL,
   Name VARCHAR(50), Nickname VARCHAR(50), Level VARCHAR(50),
   Status VARCHAR(20) NOT NULL DEFAULT '정상',
   Sex VARCHAR(10), Birth DATETIME, Lunar BIT NOT NULL DEFAULT 0, Jumin VARCHAR(20),
@@ -405,8 +405,6 @@ BEGIN
 END//
 
 -- ==== students, payments (v-member) ====
--- The kiosk's weekly timetable keyed by number too: the register writes "02005", the kiosk asks for "2005".
-ALTER TABLE Member_TimeTable MODIFY Code INT NOT NULL//
 -- Manual arrival/leave/absence of one student (frmMemberAttendCheck, ATTENDCHECK): a row per result given.
 CREATE PROCEDURE IF NOT EXISTS SP_SET_MEMBER_ATTEND2_2(IN p_Code VARCHAR(20), IN p_Today DATETIME, IN p_Absence DATETIME, IN p_Attend DATETIME,
   IN p_Home DATETIME, IN p_AbsenceResult VARCHAR(100), IN p_AttendResult VARCHAR(20), IN p_HomeResult VARCHAR(20))
@@ -420,11 +418,10 @@ INSERT IGNORE INTO SMS (SmsDiv, IsUse, SendTime, SendReceive, SendText, Sender) 
   ('수납', 0, 0, 0, '[학생] 학생의 [과목] [금액]원이 납부되었습니다.', ''),
   ('수강종료', 0, 0, 0, '[학생] 학생의 [과목] 수강이 종료되었습니다.', ''),
   ('에듀포인트 적립', 0, 0, 0, '[학생] 학생에게 [포인트]점이 적립되었습니다.', '')//
--- Student numbers (Code) are numbers in every table here, as in Member: the program pads new ones to five
--- digits ("02004") while lists show them unpadded, and a number column matches both.
+-- Student numbers (Code) are text in every table, as the program writes and reads them: five digits ("02004").
 -- Test scores: GenerateMemberCode also takes the highest code used here.
 CREATE TABLE IF NOT EXISTS Member_Test_Score (
-  No INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, TestIdx INT NOT NULL DEFAULT 0,
+  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, TestIdx INT NOT NULL DEFAULT 0,
   Score DECIMAL(10,2) NOT NULL DEFAULT 0, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP
 )//
 -- Columns the student and payment screens read and write on the core tables.
@@ -432,12 +429,14 @@ ALTER TABLE Member ADD COLUMN IF NOT EXISTS BirthYear INT NOT NULL DEFAULT 0, AD
   ADD COLUMN IF NOT EXISTS Graduate VARCHAR(20) NULL, ADD COLUMN IF NOT EXISTS Uncollect INT NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS EndMemo VARCHAR(500) NULL, ADD COLUMN IF NOT EXISTS AttendMemo TEXT NULL,
   ADD COLUMN IF NOT EXISTS SmsDeny BIT NOT NULL DEFAULT 0//
+-- A note on one attendance row (the student screen's attendance list).
+ALTER TABLE Attend ADD COLUMN IF NOT EXISTS AttendMemo VARCHAR(200) NULL//
 ALTER TABLE Subject ADD COLUMN IF NOT EXISTS PriceNum INT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS IsAutoPay BIT NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS MaxMember INT NOT NULL DEFAULT 0//
 -- A student's courses: PayDate is the next due date; PriceDiv 1 = paid per session (PriceNum sessions left).
 CREATE TABLE IF NOT EXISTS Member_Subject (
   No INT AUTO_INCREMENT PRIMARY KEY,
-  Code INT NOT NULL, Status VARCHAR(20) NOT NULL DEFAULT '정상',
+  Code VARCHAR(20) NOT NULL, Status VARCHAR(20) NOT NULL DEFAULT '정상',
   Subject VARCHAR(100) NOT NULL, SubjectIdx INT NOT NULL DEFAULT 0,
   Price INT NOT NULL DEFAULT 0, PriceNum INT NOT NULL DEFAULT 0, PriceDiv BIT NOT NULL DEFAULT 0,
   Teacher VARCHAR(50) NULL, Class VARCHAR(50) NULL, Uncollect INT NOT NULL DEFAULT 0,
@@ -450,11 +449,67 @@ ALTER TABLE Member_Subject ADD COLUMN IF NOT EXISTS SubjectIdx INT NOT NULL DEFA
   ADD COLUMN IF NOT EXISTS EndMemo VARCHAR(200) NULL, ADD COLUMN IF NOT EXISTS s_group VARCHAR(50) NULL,
   ADD COLUMN IF NOT EXISTS IsAutoPay BIT NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS SubjectMemo VARCHAR(200) NULL,
   ADD COLUMN IF NOT EXISTS SubjectAddInfo VARCHAR(200) NULL//
-CREATE TABLE IF NOT EXISTS Member_EtcInfo (Code INT PRIMARY KEY, Etc1 VARCHAR(200), Etc2 VARCHAR(200), Etc3 VARCHAR(200))//
+-- The pay-date reminder of a course (IsAutoSms) and its day of the month at month end (PayDay 28-31, 0 none).
+ALTER TABLE Member_Subject ADD COLUMN IF NOT EXISTS IsAutoSms BIT NOT NULL DEFAULT 1, ADD COLUMN IF NOT EXISTS PayDay INT NOT NULL DEFAULT 0//
+-- One course of a student, to edit (frmMemberSubjectModify), and its save; EndCancel takes a ended course back.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_MEMBER_SUBJECT(p_Idx INT)
+BEGIN
+  SELECT Code, Subject, IFNULL(Teacher, '') AS Teacher, IFNULL(SubjectAddInfo, '') AS AddInfo, IFNULL(Class, '') AS Class,
+         IFNULL(PayDate, NOW()) AS PayDate, Price, PriceDiv, PriceNum, IsAutoSms, IFNULL(RegDate, NOW()) AS RegDate,
+         IFNULL(SubjectMemo, '') AS SubjectMemo, PayDay, Status
+    FROM Member_Subject WHERE No = p_Idx;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_SET_MEMBER_SUBJECT2(p_Idx INT, p_Subject VARCHAR(100), p_Price INT, p_PriceDiv BIT, p_PriceNum INT,
+  p_Teacher VARCHAR(50), p_Class VARCHAR(50), p_Addinfo VARCHAR(200), p_PayDate DATETIME, p_IsAutoSms BIT, p_RegDate DATETIME,
+  p_SubjectMemo VARCHAR(200), p_PayDay INT, p_EndCancel BIT)
+BEGIN
+  UPDATE Member_Subject SET Subject = p_Subject, Price = p_Price, PriceDiv = p_PriceDiv,
+         PriceNum = IF(p_PriceNum < 0, PriceNum, p_PriceNum), Teacher = p_Teacher, Class = p_Class, SubjectAddInfo = p_Addinfo,
+         PayDate = p_PayDate, IsAutoSms = p_IsAutoSms, RegDate = p_RegDate, SubjectMemo = p_SubjectMemo, PayDay = IFNULL(p_PayDay, 0)
+   WHERE No = p_Idx;
+  IF IFNULL(p_EndCancel, 0) = 1 THEN
+    UPDATE Member_Subject SET Status = '정상', EndDate = NULL WHERE No = p_Idx AND Status = '종료';
+  END IF;
+END//
+-- The extra-info values given so far to a course's students, for its combo box.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_Subject_Addinfo_ForCombo(p_Subject VARCHAR(100))
+BEGIN
+  SELECT DISTINCT SubjectAddInfo FROM Member_Subject WHERE Subject = p_Subject AND IFNULL(SubjectAddInfo, '') <> '' ORDER BY SubjectAddInfo;
+END//
+-- Students' access cards (frmMemberCardModify): 0 free, -1 not one of the issued cards (Velsaza.Educard) where only
+-- those are accepted, -2 already a student's card; SP_GET_USING_CARD names that student.
+CREATE PROCEDURE IF NOT EXISTS SP_GET_VALID_EDUCARD(p_CardNum VARCHAR(50))
+BEGIN
+  IF EXISTS (SELECT 1 FROM Member WHERE EduCard = p_CardNum) THEN
+    SELECT -2;
+  ELSEIF NOT EXISTS (SELECT 1 FROM Velsaza.Educard WHERE CardNum = p_CardNum AND IsHidden = 0) THEN
+    SELECT -1;
+  ELSE
+    SELECT 0;
+  END IF;
+END//
+CREATE PROCEDURE IF NOT EXISTS SP_GET_USING_CARD(p_CardNum VARCHAR(50))
+BEGIN
+  SELECT Name, Code FROM Member WHERE EduCard = p_CardNum;
+END//
+-- CMS debit requests paid for a book sale (frmPayment), and the supplementary lessons each student attends.
+CREATE TABLE IF NOT EXISTS Member_CMS_Payment (
+  Idx INT AUTO_INCREMENT PRIMARY KEY, RequestIdx INT NOT NULL, BookIdx INT NOT NULL DEFAULT 0, PayDiv CHAR(1) NOT NULL,
+  PayDate DATETIME NULL, Price INT NOT NULL DEFAULT 0
+)//
+CREATE TABLE IF NOT EXISTS Member_SupLesson (
+  No INT AUTO_INCREMENT PRIMARY KEY, SupIndex INT NOT NULL, Code VARCHAR(20) NOT NULL, SupAttend BIT NOT NULL DEFAULT 0,
+  LessonComment VARCHAR(500) NULL
+)//
+-- Students' study plans by course (a course's renaming carries them over).
+CREATE TABLE IF NOT EXISTS Member_Plan (
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, p_subject VARCHAR(100) NULL
+)//
+CREATE TABLE IF NOT EXISTS Member_EtcInfo (Code VARCHAR(20) PRIMARY KEY, Etc1 VARCHAR(200), Etc2 VARCHAR(200), Etc3 VARCHAR(200))//
 -- Payments (tuition, 미납금, 교구비, 원서비, 기타; 환불 rows carry a negative Payment).
 CREATE TABLE IF NOT EXISTS Member_Payment (
   No INT AUTO_INCREMENT PRIMARY KEY,
-  Code INT NOT NULL, Jumin VARCHAR(20) NULL, PriceTitle VARCHAR(50) NOT NULL, Subject VARCHAR(100) NULL,
+  Code VARCHAR(20) NOT NULL, Jumin VARCHAR(20) NULL, PriceTitle VARCHAR(50) NOT NULL, Subject VARCHAR(100) NULL,
   RefundSubject VARCHAR(100) NULL, RefundIdx INT NOT NULL DEFAULT 0,
   PayDiv VARCHAR(20) NULL, PayCard VARCHAR(50) NULL, Payment INT NOT NULL DEFAULT 0,
   PayYear INT NOT NULL DEFAULT 0, PayMonth INT NOT NULL DEFAULT 0, PayDate DATETIME NOT NULL,
@@ -466,7 +521,7 @@ CREATE TABLE IF NOT EXISTS Member_Payment (
 -- Books sold or lent to a student (LendDiv 판매/대여; Status becomes 반납/반품).
 CREATE TABLE IF NOT EXISTS Member_BookLending (
   Idx INT AUTO_INCREMENT PRIMARY KEY,
-  Code INT NOT NULL, BookTitle VARCHAR(100) NOT NULL, LendDiv VARCHAR(20) NULL, Status VARCHAR(20) NULL,
+  Code VARCHAR(20) NOT NULL, BookTitle VARCHAR(100) NOT NULL, LendDiv VARCHAR(20) NULL, Status VARCHAR(20) NULL,
   BookPrice INT NOT NULL DEFAULT 0, PayStatus VARCHAR(20) NULL, PayDiv VARCHAR(20) NULL, PayCard VARCHAR(50) NULL,
   PayDate DATETIME NULL, Memo VARCHAR(200) NULL, CmsIdx INT NOT NULL DEFAULT 0,
   IsCashReceipt BIT NOT NULL DEFAULT 0, CashReceiptNum INT NOT NULL DEFAULT 0,
@@ -484,49 +539,49 @@ CREATE TABLE IF NOT EXISTS Income (
 )//
 -- Cash receipts asked for at payment (CASHTAX.PublishCashTax); DACOM_ERR_CODE is the tax office's answer.
 CREATE TABLE IF NOT EXISTS Member_CashTax (
-  idx INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, IDENTITY_CHECK VARCHAR(30) NULL, Price INT NOT NULL DEFAULT 0,
+  idx INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, IDENTITY_CHECK VARCHAR(30) NULL, Price INT NOT NULL DEFAULT 0,
   AccountDate VARCHAR(20) NULL, AccountTime VARCHAR(20) NULL, ItemName VARCHAR(100) NULL, Memo VARCHAR(200) NULL,
   IsSms BIT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL, RegDate DATETIME DEFAULT CURRENT_TIMESTAMP, DACOM_ERR_CODE VARCHAR(10) NULL
 )//
-CREATE TABLE IF NOT EXISTS Member_Photo (Code INT NOT NULL, Photo LONGBLOB NULL, RegDate DATETIME NULL, KEY IX_Member_Photo (Code))//
+CREATE TABLE IF NOT EXISTS Member_Photo (Code VARCHAR(20) NOT NULL, Photo LONGBLOB NULL, RegDate DATETIME NULL, KEY IX_Member_Photo (Code))//
 CREATE TABLE IF NOT EXISTS Users_Photo (id VARCHAR(50) NOT NULL, Photo LONGBLOB NULL, RegDate DATETIME NULL, KEY IX_Users_Photo (id))//
 CREATE TABLE IF NOT EXISTS Member_Counsel (
-  no INT AUTO_INCREMENT PRIMARY KEY, code INT NOT NULL, c_div VARCHAR(50) NULL, c_how VARCHAR(50) NULL,
+  no INT AUTO_INCREMENT PRIMARY KEY, code VARCHAR(20) NOT NULL, c_div VARCHAR(50) NULL, c_how VARCHAR(50) NULL,
   c_counsel TEXT NULL, c_result TEXT NULL, c_teacher VARCHAR(50) NULL, c_isview BIT NOT NULL DEFAULT 1,
   c_important INT NOT NULL DEFAULT 0, regdate DATETIME NULL, ViewMode CHAR(1) NULL, UserId VARCHAR(50) NULL
 )//
 CREATE TABLE IF NOT EXISTS Member_Family (
-  no INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, f_name VARCHAR(50) NULL, f_jumin VARCHAR(20) NULL,
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, f_name VARCHAR(50) NULL, f_jumin VARCHAR(20) NULL,
   f_realation VARCHAR(20) NULL, f_birthday VARCHAR(20) NULL, f_lunar VARCHAR(10) NULL, f_sex VARCHAR(10) NULL,
   f_mobile VARCHAR(20) NULL, f_jobdiv VARCHAR(50) NULL, f_job VARCHAR(50) NULL, f_grade VARCHAR(20) NULL,
   f_email VARCHAR(100) NULL, f_memo VARCHAR(200) NULL
 )//
 CREATE TABLE IF NOT EXISTS Member_License (
-  no INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, Name VARCHAR(50) NULL, Jumin VARCHAR(20) NULL,
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, Name VARCHAR(50) NULL, Jumin VARCHAR(20) NULL,
   LicenseDiv VARCHAR(50) NULL, LicenseTitle VARCHAR(100) NULL, LicenseLevel VARCHAR(50) NULL, LicenseNum VARCHAR(50) NULL,
   LicensePlace VARCHAR(100) NULL, PubDecide VARCHAR(20) NULL, RegDate DATETIME NULL, TestDate DATETIME NULL,
   AnnDate DATETIME NULL, PubDate DATETIME NULL, Memo VARCHAR(500) NULL, BonusPointLicense INT NOT NULL DEFAULT 0,
   BonusEveryPayment BIT NOT NULL DEFAULT 0
 )//
 CREATE TABLE IF NOT EXISTS Member_Car (
-  no INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, CarDiv VARCHAR(20) NULL, CarName VARCHAR(50) NULL,
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, CarDiv VARCHAR(20) NULL, CarName VARCHAR(50) NULL,
   CarTime VARCHAR(10) NULL, CarPlace VARCHAR(100) NULL, CarWeekday VARCHAR(50) NULL, Memo VARCHAR(200) NULL
 )//
 -- Leave (연기) and extension (연장): ExpireTerm days pushed onto the due dates.
 CREATE TABLE IF NOT EXISTS Member_Expire (
-  No INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, ExpireDiv VARCHAR(20) NULL, RegDate DATETIME NULL,
+  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, ExpireDiv VARCHAR(20) NULL, RegDate DATETIME NULL,
   Subject VARCHAR(100) NULL, Reason VARCHAR(200) NULL, StartDate DATETIME NULL, EndDate DATETIME NULL,
   ExpireTerm INT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL
 )//
 -- School (ExampleDiv 0) and academy (1) test scores.
 CREATE TABLE IF NOT EXISTS Member_Example (
-  no INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, ExampleDiv INT NOT NULL DEFAULT 0,
+  no INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, ExampleDiv INT NOT NULL DEFAULT 0,
   ExampleSchool VARCHAR(50) NULL, ExampleName VARCHAR(100) NULL, ExampleDate DATETIME NULL,
   TotalScore DECIMAL(10,2) NOT NULL DEFAULT 0, AvgScore DECIMAL(10,2) NOT NULL DEFAULT 0, Grade VARCHAR(20) NULL,
   Ranking INT NOT NULL DEFAULT 0, TotalMember INT NOT NULL DEFAULT 0
 )//
 CREATE TABLE IF NOT EXISTS Member_Bill (
-  Idx INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, BillDate DATETIME NULL, BillPrice INT NOT NULL DEFAULT 0,
+  Idx INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, BillDate DATETIME NULL, BillPrice INT NOT NULL DEFAULT 0,
   IsPrint BIT NOT NULL DEFAULT 0, UserID VARCHAR(50) NULL, RegDate DATETIME NULL
 )//
 CREATE TABLE IF NOT EXISTS Member_BillDetail (
@@ -535,7 +590,7 @@ CREATE TABLE IF NOT EXISTS Member_BillDetail (
   StartDate DATETIME NULL, EndDate DATETIME NULL, EtcMemo VARCHAR(200) NULL
 )//
 CREATE TABLE IF NOT EXISTS Member_UncollectMemo (
-  No INT AUTO_INCREMENT PRIMARY KEY, Code INT NOT NULL, Memo VARCHAR(500) NULL, UserID VARCHAR(50) NULL, RegDate DATETIME NULL
+  No INT AUTO_INCREMENT PRIMARY KEY, Code VARCHAR(20) NOT NULL, Memo VARCHAR(500) NULL, UserID VARCHAR(50) NULL, RegDate DATETIME NULL
 )//
 CREATE TABLE IF NOT EXISTS Subject_Plan (
   no INT AUTO_INCREMENT PRIMARY KEY, p_subject VARCHAR(100) NULL, p_term VARCHAR(20) NULL, p_termdiv VARCHAR(20) NULL,
@@ -766,6 +821,15 @@ CREATE TABLE IF NOT EXISTS Class (
   no INT AUTO_INCREMENT PRIMARY KEY,
   Class VARCHAR(50) NOT NULL, ClassDetail VARCHAR(200) NOT NULL DEFAULT ''
 )//
+-- A teacher's hand-over (frmUserConfig2GiveTake): the timetables, courses and students' courses chosen pass to the new teacher.
+CREATE PROCEDURE IF NOT EXISTS SP_SET_USER_GiveAndTake(p_OldTeacher VARCHAR(50), p_NewTeacher VARCHAR(50), p_TimetableTF BIT,
+  p_SubjectTF BIT, p_MemberSubjectTF BIT)
+BEGIN
+  IF p_TimetableTF = 1 THEN UPDATE Subject_Timetable SET d_teacher = p_NewTeacher WHERE d_teacher = p_OldTeacher; END IF;
+  IF p_SubjectTF = 1 THEN UPDATE Subject SET Teacher = p_NewTeacher WHERE Teacher = p_OldTeacher; END IF;
+  IF p_MemberSubjectTF = 1 THEN UPDATE Member_Subject SET Teacher = p_NewTeacher WHERE Teacher = p_OldTeacher; END IF;
+  SELECT 1;
+END//
 CREATE TABLE IF NOT EXISTS Level (
   no INT AUTO_INCREMENT PRIMARY KEY,
   levelorder INT NOT NULL DEFAULT 0, levelname VARCHAR(50) NOT NULL,
@@ -842,7 +906,7 @@ CREATE TABLE IF NOT EXISTS Permission (
 )//
 INSERT IGNORE INTO Permission(p_name) VALUES('관리자'), ('선생님'), ('직원')//
 CREATE TABLE IF NOT EXISTS Users_SubjectPermission (
-  UserID VARCHAR(50) NOT NULL, SubjectPermissionCode INT NOT NULL
+  UserID VARCHAR(50) NOT NULL, SubjectPermissionCode VARCHAR(20) NOT NULL
 )//
 CREATE TABLE IF NOT EXISTS Users_Timetable (
   id VARCHAR(50) NOT NULL PRIMARY KEY,
@@ -953,9 +1017,9 @@ BEGIN
     (SELECT COUNT(*) FROM Member WHERE RegDate >= d1 AND RegDate < d2),
     (SELECT COUNT(*) FROM Member WHERE EndDate >= d1 AND EndDate < d2),
     COUNT(*), IFNULL(SUM(Sex = '남자'), 0), IFNULL(SUM(Sex = '여자'), 0),
-    IFNULL(SUM(SchoolGrade LIKE '초%'), 0), IFNULL(SUM(SchoolGrade LIKE '중%'), 0), IFNULL(SUM(SchoolGrade LIKE '고%'), 0),
-    IFNULL(SUM(SchoolGrade LIKE '대%'), 0),
-    IFNULL(SUM(IFNULL(SchoolGrade, '') NOT LIKE '초%' AND IFNULL(SchoolGrade, '') NOT LIKE '중%' AND IFNULL(SchoolGrade, '') NOT LIKE '고%' AND IFNULL(SchoolGrade, '') NOT LIKE '대%'), 0),
+    IFNULL(SUM(Student LIKE '초%'), 0), IFNULL(SUM(Student LIKE '중%'), 0), IFNULL(SUM(Student LIKE '고%'), 0),
+    IFNULL(SUM(Student LIKE '대%'), 0),
+    IFNULL(SUM(IFNULL(Student, '') NOT LIKE '초%' AND IFNULL(Student, '') NOT LIKE '중%' AND IFNULL(Student, '') NOT LIKE '고%' AND IFNULL(Student, '') NOT LIKE '대%'), 0),
     IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 < 10), 0), IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 BETWEEN 10 AND 19), 0),
     IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 BETWEEN 20 AND 29), 0), IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 BETWEEN 30 AND 39), 0),
     IFNULL(SUM(YEAR(d1) - YEAR(Birth) + 1 BETWEEN 40 AND 49), 0), IFNULL(SUM(Birth IS NULL OR YEAR(d1) - YEAR(Birth) + 1 >= 50), 0),

@@ -211,7 +211,8 @@ Partial Public Class frmMemberInfo
                 Next
             End If
 
-            dr.Close()
+            ' dr is opened only when the month's em_log table exists.
+            If dr IsNot Nothing Then dr.Close()
             ' Each row adds exactly one to success or failure, so their sum is the number of rows
             ' listed.
             StatusBarPanel2.Text = "전체전송 : " + NPASS.FormatComma(intCount_S + intCount_F) + "건"

@@ -78,7 +78,7 @@ Public Class AcademicsTests
     <Fact>
     Public Sub CounselWrittenInItsDialogShowsInTheCounselList()
         Dim frm As New frmCounselAdd
-        frm.MemberCode = "2001"
+        frm.MemberCode = "02001"
         Run(frm, "frmCounselAdd_Load")
         CType(Member(frm, "txtCounsel"), TextBox).Text = Tag
         Run(frm, "btnOK_Click")
@@ -88,8 +88,8 @@ Public Class AcademicsTests
 
     <Fact>
     Public Sub ScoreRankOrdersAnExamsStudents()
-        Sql("INSERT INTO Member_Example(Code, ExampleDiv, ExampleName, ExampleDate, TotalScore) VALUES('2001', 1, '" & Tag & "', GETDATE(), 70), " &
-            "('2002', 1, '" & Tag & "', GETDATE(), 95)")
+        Sql("INSERT INTO Member_Example(Code, ExampleDiv, ExampleName, ExampleDate, TotalScore) VALUES('02001', 1, '" & Tag & "', GETDATE(), 70), " &
+            "('02002', 1, '" & Tag & "', GETDATE(), 95)")
         Dim ranked = Rows(New frmScoreRank).Cast(Of DataRow).Where(Function(x) x("시험").ToString = Tag).ToList
         Assert.Equal("이서연", ranked(0)("학생명").ToString)
         Assert.Equal(1, CInt(ranked(0)("석차")))
@@ -99,16 +99,16 @@ Public Class AcademicsTests
     <Fact>
     Public Sub LicenseIsSavedAndReadBack()
         Dim frm As New frmLicense
-        frm.MemberCode = "2002"
+        frm.MemberCode = "02002"
         Run(frm, "frmLicense_Load")
         CType(Member(frm, "cboLicenseTitle"), ComboBox).Text = Tag
         Run(frm, "btnOK_Click")
-        Assert.Equal("2002", CStr(Sql("SELECT Code FROM Member_License WHERE LicenseTitle='" & Tag & "'")))
+        Assert.Equal("02002", CStr(Sql("SELECT Code FROM Member_License WHERE LicenseTitle='" & Tag & "'")))
     End Sub
 
     <Fact>
     Public Sub HomepageBoxListsTheMonthsMessages()
-        Sql("INSERT INTO Homepage_Message(MsgDiv, Code, SenderName, Title, Contents, RegDate) VALUES('받은쪽지', '2003', '이도윤', '" & Tag & "', '상담 요청', GETDATE())")
+        Sql("INSERT INTO Homepage_Message(MsgDiv, Code, SenderName, Title, Contents, RegDate) VALUES('받은쪽지', '02003', '이도윤', '" & Tag & "', '상담 요청', GETDATE())")
         Dim frm As New frmHomepageManager
         Run(frm, "frmHomepageManager_Load")
         Dim lv As ListView = CType(Member(frm, "lvSubjectCounsel"), ListView)
@@ -118,7 +118,7 @@ Public Class AcademicsTests
     Public Sub StudentDiaryKeepsOneEntryPerDayInTheWeeklyList()
         For Each text As String In New String() {Tag & " 1", Tag & " 2"}
             Dim frm As New frmMemberScheduleAdd
-            frm.MemberCode = "2002" : frm.ScheduleDate = Today
+            frm.MemberCode = "02002" : frm.ScheduleDate = Today
             Run(frm, "frmMemberScheduleAdd_Load")
             CType(Member(frm, "txtScheduleContents"), TextBox).Text = text
             Run(frm, "btnOK_Click")
