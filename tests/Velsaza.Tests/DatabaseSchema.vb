@@ -1,0 +1,97 @@
+Imports System.Reflection
+Imports Velsaza
+
+' What the screens read from db/ (issue 21): names the stand-in must quote, student codes as the program writes
+' them, and the tables, columns and procedures the screens name. Uses MenuSupport's test student (Code 99071).
+Public Class DatabaseSchema
+    Implements IDisposable
+
+    Public Sub New()
+        Login() : Dispose() : AddStudent()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CleanUp()
+        Sql("DELETE FROM Member_Subject WHERE Code='" & Code & "'; DELETE FROM Member WHERE Name='" & Tag & "2'; " &
+            "DELETE FROM Velsaza..Academy_TaxInfo WHERE ServiceItem='" & Tag & "'; " &
+            "UPDATE Velsaza..Academy SET CompanyName='', CompanyNum='', CompanyAddress='' WHERE AdminCode='DemoAcademy'")
+    End Sub
+
+    Private Shared Function Items(ByVal frm As Object, ByVal name As String) As List(Of ListViewItem)
+        Return Ctl(Of ListView)(frm, name).Items.Cast(Of ListViewItem).ToList
+    End Function
+
+    <Fact>
+    Public Sub PersonalAttendanceListsTheArrival()
+        ' The list's SQL names its column "Div", which MariaDB reserves.
+        Sql("INSERT INTO Attend(Code, Attend, AttendDiv, AttendResult) VALUES('" & Code & "', GETDATE(), 0, '출석')")
+        Dim frm As New frmStaList
+        frm.StaDiv = frmStaList.StaKind.AttendPersonal
+        Ctl(Of TextBox)(frm, "txtKeyword").Text = Tag
+        Run(frm, "frmStaList_Load")
+        Assert.Contains(Items(frm, "lvList"), Function(i) i.SubItems(2).Text = Tag AndAlso i.SubItems(3).Text = "등원")
+    End Sub
+
+    <Fact>
+    Public Sub NewStudentsCodeIsKeptAsWrittenAndTheArrivalShowsInTheMainWindow()
+        Dim invoke As Func(Of String, String, Object(), Object) =
+            Function(m, n, a) App.GetType("Velsaza." & m).GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static) _
+                .First(Function(x) x.Name = n AndAlso x.GetParameters().Length = a.Length).Invoke(Nothing, a)
+        Dim newCode As String = CStr(invoke("COMMONFUNCTION", "GenerateMemberCode", New Object() {}))
+        Assert.Equal(5, newCode.Length)
+        Assert.True(CBool(invoke("COMMONFUNCTION", "CallMemberRegisterData", New Object() {newCode, "정상", Tag & "2", "", "", "남자", 2012, "03/04", "양력",
+            "", "010-1111-2222", "010-3333-4444", "", "", "초등학생", "", 2, "", "", "", "", "", "", "", "", "", "", Now, "", "", "", False})))
+        Assert.Equal(newCode, CStr(Sql("SELECT Code FROM Member WHERE Name='" & Tag & "2'")))
+        Sql("DELETE FROM Member WHERE Name='" & Tag & "'; UPDATE Member SET Code='" & Code & "' WHERE Name='" & Tag & "2'; " &
+            "INSERT INTO Member_Subject(Code, Status, Subject) VALUES('" & Code & "', '정상', '" & Tag & "'); " &
+            "INSERT INTO Attend(Code, Attend, AttendDiv, AttendResult) VALUES('" & Code & "', GETDATE(), 0, '출석')")
+        App.GetType("Velsaza.VARS").GetField("VAR_IS_ALLSUBJECT").SetValue(Nothing, True)
+        Dim frm As New frmMainMDI
+        Run(frm, "RefreshInfoWinAttend")
+        Assert.Contains(Items(frm, "lvMember"), Function(i) i.Text = Tag & "2")
+    End Sub
+
+    <Fact>
+    Public Sub ChartCountsAStudentByItsSchoolLevel()
+        Sql("UPDATE Member SET Student='중학생', SchoolGrade='1' WHERE Code='" & Code & "'")
+        Run(New frmMStaMember, "frmMStaMember_Load")
+        Assert.True(CInt(Sql("SELECT s_middle FROM MonthlyData WHERE s_year=" & Today.Year & " AND s_month=" & Today.Month)) >= 1)
+    End Sub
+
+    <Fact>
+    Public Sub CardOfAnotherStudentIsRefused()
+        Sql("UPDATE Member SET EduCard='99071001' WHERE Code='" & Code & "'")
+        Dim isValid As MethodInfo = App.GetType("Velsaza.COMMONFUNCTION").GetMethod("IsValidCard", BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static)
+        Assert.Equal(-2, CInt(isValid.Invoke(Nothing, New Object() {"9907 1001"})))
+    End Sub
+
+    <Fact>
+    Public Sub StudentScreenListsTheStudentsMessagesAndAttendance()
+        Dim send As MethodInfo = App.GetType("Velsaza.SMSSEND").GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static) _
+            .First(Function(m) m.Name = "SendSms" AndAlso m.GetParameters().Length = 5)
+        Assert.True(CBool(send.Invoke(Nothing, New Object() {"010-7171-0002", "02-123-4567", Tag, "수동발신", CStr(Code)})))
+        Sql("INSERT INTO Attend(Code, Attend, AttendDiv, AttendResult) VALUES('" & Code & "', GETDATE(), 0, '지각')")
+        Dim frm As New frmMemberInfo
+        frm.MemberCode = CStr(Code)
+        Run(frm, "UpdateMemberDetail_SMS")
+        Assert.Contains(Items(frm, "lvSMS"), Function(i) i.SubItems(3).Text = Tag)
+        Assert.Equal("전체전송 : 1건", Ctl(Of StatusBarPanel)(frm, "StatusBarPanel2").Text)
+        Run(frm, "GeneCalendar") : Run(frm, "InitCalendar")
+        Assert.Contains(Items(frm, "lvAttend"), Function(i) i.SubItems(2).Text = "지각")
+    End Sub
+
+    <Fact>
+    Public Sub PaymentCertificateAndTaxListReadTheAcademysCompany()
+        Sql("UPDATE Member SET Jumin='' WHERE Code='" & Code & "'")
+        Sql("UPDATE Velsaza..Academy SET CompanyName='" & Tag & "', CompanyNum='123-45-67890', CompanyAddress='주소' WHERE AdminCode='DemoAcademy'; " &
+            "INSERT INTO Velsaza..Academy_TaxInfo(AdminCode, Status, TaxSerialNo, ServiceItem, ServicePrice, TaxPrice, ServiceDate, BuildDate, CommitDate) " &
+            "VALUES('DemoAcademy', 'A', 42, '" & Tag & "', 20000, 2000, GETDATE(), GETDATE(), GETDATE())")
+        Dim cert As New frmPaymentCeritfi
+        cert.MemberCode = CStr(Code)
+        Run(cert, "frmPaymentCeritfi_Load")
+        Assert.Equal(Tag, Ctl(Of TextBox)(cert, "txtPdName").Text)
+        Dim tax As New frmTaxPubList
+        Run(tax, "frmTaxPubList_Load")
+        Assert.Contains(Items(tax, "lvAcademy"), Function(i) i.Text = Today.Year & "-00042")
+    End Sub
+End Class
