@@ -241,7 +241,7 @@ Public Class frmStaList
         Select Case StaDiv
             Case StaKind.UserAttend
                 Dim frm As New frmUserAttendCheck
-                frm.UserId = IIf(lvList.SelectedItems.Count > 0, lvList.SelectedItems(0).SubItems(1).Text, VARS.LOGIN_USER_ID)
+                frm.UserId = If(lvList.SelectedItems.Count > 0, lvList.SelectedItems(0).SubItems(1).Text, VARS.LOGIN_USER_ID)
                 If frm.ShowDialog = DialogResult.OK Then GetList()
             Case StaKind.SmsRecharge
                 Dim frm As New frmSmsRecharge
