@@ -23,22 +23,33 @@ CREATE TABLE TB_Sms_SpamKeyword (
   Idx INT AUTO_INCREMENT PRIMARY KEY,
   SpamKeyword VARCHAR(100) NOT NULL
 )//
--- Velsaza and IxteTix (SMSSEND.SendSms): queues one message and counts it off the academy's remaining SMS.
+-- Velsaza and IxteTix (SMSSEND.SendSms): counts one message off the academy's remaining SMS and queues it; with
+-- none left it raises an error and queues nothing (the callers count the send as failed).
 CREATE PROCEDURE SP_SEND_SMS_FOR_VELSAZA2007(p_AdminCode VARCHAR(20), p_TR_PHONE VARCHAR(20), p_TR_CALLBACK VARCHAR(20),
   p_TR_MSG VARCHAR(4000), p_TR_SENDDATE DATETIME, p_TR_ETC1 VARCHAR(100), p_TR_ETC2 VARCHAR(100), p_TR_ETC3 VARCHAR(100),
   p_TR_ETC4 VARCHAR(100), p_TR_ETC5 VARCHAR(100), p_TR_ETC6 VARCHAR(100), p_MMS_TF BIT, p_FILE_PATH1 VARCHAR(255))
 BEGIN
+  UPDATE Velsaza.Academy SET SmsRemain = SmsRemain - 1 WHERE AdminCode = p_AdminCode AND SmsRemain >= 1;
+  IF ROW_COUNT() = 0 THEN
+    SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'SMS 잔여 건수가 없습니다.';
+  END IF;
   INSERT INTO em_tran(tran_phone, tran_callback, tran_date, tran_msg, tran_etc1, tran_etc2, tran_etc3, tran_etc4, tran_etc5,
     tran_etc6, tran_type, file_path1, AdminCode)
   VALUES(p_TR_PHONE, p_TR_CALLBACK, IFNULL(p_TR_SENDDATE, NOW()), p_TR_MSG, p_TR_ETC1, p_TR_ETC2, p_TR_ETC3, p_TR_ETC4,
     p_TR_ETC5, p_TR_ETC6, IF(IFNULL(p_MMS_TF, 0) = 1, 1, 0), p_FILE_PATH1, p_AdminCode);
-  UPDATE Velsaza.Academy SET SmsRemain = GREATEST(SmsRemain - 1, 0) WHERE AdminCode = p_AdminCode;
 END//
--- ValreTra (DF.fnSmsSend_Talnemex): queues one message, now or at TR_SENDDATE.
+-- ValreTra (DF.fnSmsSend_Talnemex): queues one message, now or at TR_SENDDATE. For an academy it is counted off
+-- as above (none left: an error, nothing queued); with no academy code (the mobile check's message) nothing is counted.
 CREATE PROCEDURE SP_SEND_SMS_FOR_TALNEMEX(p_AdminCode VARCHAR(20), p_TR_PHONE VARCHAR(20), p_TR_CALLBACK VARCHAR(20),
   p_TR_MSG VARCHAR(4000), p_ReserveTF BIT, p_TR_SENDDATE DATETIME, p_TR_ETC1 VARCHAR(100), p_TR_ETC2 VARCHAR(100),
   p_TR_ETC3 VARCHAR(100), p_TR_ETC4 VARCHAR(100), p_TR_ETC5 VARCHAR(100), p_TR_ETC6 VARCHAR(100))
 BEGIN
+  IF TRIM(IFNULL(p_AdminCode, '')) <> '' THEN
+    UPDATE Velsaza.Academy SET SmsRemain = SmsRemain - 1 WHERE AdminCode = TRIM(p_AdminCode) AND SmsRemain >= 1;
+    IF ROW_COUNT() = 0 THEN
+      SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'SMS 잔여 건수가 없습니다.';
+    END IF;
+  END IF;
   INSERT INTO em_tran(tran_phone, tran_callback, tran_date, tran_msg, tran_etc1, tran_etc2, tran_etc3, tran_etc4, tran_etc5,
     tran_etc6, AdminCode)
   VALUES(p_TR_PHONE, p_TR_CALLBACK, IF(IFNULL(p_ReserveTF, 0) = 1, p_TR_SENDDATE, NOW()), p_TR_MSG, p_TR_ETC1, p_TR_ETC2,
