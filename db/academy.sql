@@ -18,7 +18,7 @@ CREATE TABLE Member (
   EduregDeposit INT NOT NULL DEFAULT 0,
   RegDate DATETIME DEFAULT CURRENT_TIMESTAMP, RegReason VARCHAR(200),
   EndDate DATETIME, EndReason VARCHAR(200),
-  CounselReserve BIT NOT NULL DEFAULT 0, CounselDate DATETIME,
+  CounselReserve BIT NOT NULL DEFAULT 0, CounselDate DATETIME DEFAULT CURRENT_TIMESTAMP,
   UNIQUE KEY UX_Member_Code (Code)
 )//
 -- Staff logins of the academy (frmUserAdd2); Velsaza.Users_Used says which academy an id belongs to.
