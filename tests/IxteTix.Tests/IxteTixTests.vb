@@ -55,9 +55,18 @@ Public Class IxteTixTests
             "(2902, '지문학생', '정상', '000102-4990002', '010-8888-0002', '010-9999-0002')")
         ' The SMS templates, as the login loads them.
         Run(New frmLogin, "UpdateLog")
+        ' SMS credit is paid for: the tests give the demo academy their own, and Dispose takes back what is left of it.
+        Sql("UPDATE Velsaza..Academy SET SmsRemain = SmsRemain + 10 WHERE AdminCode='DemoAcademy'")
+        Credit = 10
     End Sub
 
+    Private Credit As Integer = 0
+
     Public Sub Dispose() Implements IDisposable.Dispose
+        If Credit > 0 Then
+            Sql("UPDATE Velsaza..Academy SET SmsRemain = SmsRemain - " & Credit & " + (SELECT COUNT(*) FROM Emma..em_tran WHERE tran_etc4 IN ('2901', '2902')) WHERE AdminCode='DemoAcademy'")
+            Credit = 0
+        End If
         Sql("DELETE FROM Attend WHERE Code IN (2901, 2902); DELETE FROM FingerPrints WHERE IdentityNO IN " &
             "(SELECT No FROM Member WHERE Code IN (2901, 2902)); DELETE FROM Member WHERE Code IN (2901, 2902); " &
             "DELETE FROM Emma..em_tran WHERE tran_etc4 IN ('2901', '2902')")

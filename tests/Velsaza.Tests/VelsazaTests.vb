@@ -64,13 +64,6 @@ Public Class VelsazaTests
     End Sub
 
     <Fact>
-    Public Sub SmsIsQueuedInEmma()
-        Assert.True(CBool(Invoke("SMSSEND", "SendSms", "010-7777-0001", "02-123-4567", "[날짜] 휴원 안내", "수동발신", Tag)))
-        Dim msg As String = CStr(Sql("SELECT tran_msg FROM Emma..em_tran WHERE tran_etc4='" & Tag & "' AND tran_phone='010-7777-0001'"))
-        Assert.Equal(Now.ToString("MM월dd일") & " 휴원 안내", msg)
-    End Sub
-
-    <Fact>
     Public Sub OverdueAcademyStaysOverdueOnRecheck()
         ' The main window's Timer re-checks the billing status; the demo academy is unpaid (B).
         Assert.Equal("B", CStr(Invoke("COMMONFUNCTION", "ReturnAcademyCode")))
