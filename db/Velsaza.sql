@@ -258,6 +258,7 @@ INSERT IGNORE INTO Talnemex_FeeSmsPolicy VALUES('00', '기본 문자 없음', 0,
 CREATE TABLE IF NOT EXISTS SalesInfo_User (
   InputCode CHAR(6) NOT NULL PRIMARY KEY, CompanyTitle VARCHAR(100) NOT NULL, UserName VARCHAR(50) NOT NULL
 )//
+INSERT IGNORE INTO SalesInfo_User VALUES('SC1001', '본사 영업부', '박영업')//
 CREATE PROCEDURE IF NOT EXISTS SP_SALESINFO_USER_INPUTCODE_CHECK(p_InputCode CHAR(6))
 BEGIN
   SELECT CompanyTitle, UserName FROM SalesInfo_User WHERE InputCode = p_InputCode;
@@ -281,8 +282,54 @@ BEGIN
       VALUES(p_ID, p_ID, p_AcaName, p_AcaDiv, p_Mobile, p_Tel, p_Fax, p_Zip, p_Address1, p_Address2, 'N', p_Email, p_AcaPDName, p_Homepage,
              p_CompanyTitle, p_CompanyName, p_CompanyNum, p_CompanyCondition, p_CompanyItem, p_CompanyAddress, p_PayMasterName,
              p_PayMasterEmail, p_PayMasterMobile, p_AdminReport, p_AdminSmsReport, IFNULL(p_MemberLimit, 0));
+    CALL SP_CREATE_ACADEMY_DB(p_ID);
     SELECT 1;
   END IF;
+END//
+-- The new academy's own database (named by its AdminCode): the per-academy schema's tables, views and procedures, copied from
+-- VelsazaGuest, which holds db/academy.sql. MariaDB has no statement that creates a procedure from text at run time,
+-- so the procedures are copied as rows of mysql.proc.
+CREATE PROCEDURE IF NOT EXISTS SP_CREATE_ACADEMY_DB(p_AdminCode VARCHAR(20))
+BEGIN
+  DECLARE done INT DEFAULT 0;
+  DECLARE v_name, v_specific VARCHAR(64);
+  DECLARE v_view INT;
+  DECLARE v_access, v_determ, v_security, v_definer, v_charset, v_collation, v_dbcoll VARCHAR(384);
+  DECLARE v_mode VARCHAR(1000);
+  DECLARE v_params, v_returns, v_body, v_comment LONGBLOB;
+  DECLARE tables CURSOR FOR SELECT table_name, table_type = 'VIEW' FROM information_schema.tables WHERE table_schema = 'VelsazaGuest'
+    ORDER BY table_type;
+  DECLARE procs CURSOR FOR SELECT name, specific_name, sql_data_access, is_deterministic, security_type, param_list, returns, body,
+    definer, sql_mode, comment, character_set_client, collation_connection, db_collation
+    FROM mysql.proc WHERE db = 'velsazaguest' AND type = 'PROCEDURE';
+  DECLARE CONTINUE HANDLER FOR NOT FOUND SET done = 1;
+  SET @db = CONCAT('`', REPLACE(p_AdminCode, '`', ''), '`');
+  SET @s = CONCAT('CREATE DATABASE ', @db); PREPARE st FROM @s; EXECUTE st; DEALLOCATE PREPARE st;
+  OPEN tables;
+  t: LOOP
+    FETCH tables INTO v_name, v_view;
+    IF done THEN LEAVE t; END IF;
+    IF v_view THEN
+      SELECT CONCAT('CREATE VIEW ', @db, '.`', v_name, '` AS ', REPLACE(view_definition, '`velsazaguest`.', CONCAT(@db, '.'))) INTO @s
+        FROM information_schema.views WHERE table_schema = 'VelsazaGuest' AND table_name = v_name;
+    ELSE
+      SET @s = CONCAT('CREATE TABLE ', @db, '.`', v_name, '` LIKE VelsazaGuest.`', v_name, '`');
+    END IF;
+    PREPARE st FROM @s; EXECUTE st; DEALLOCATE PREPARE st;
+  END LOOP;
+  CLOSE tables;
+  SET done = 0;
+  OPEN procs;
+  p: LOOP
+    FETCH procs INTO v_name, v_specific, v_access, v_determ, v_security, v_params, v_returns, v_body, v_definer, v_mode, v_comment,
+      v_charset, v_collation, v_dbcoll;
+    IF done THEN LEAVE p; END IF;
+    INSERT INTO mysql.proc(db, name, type, specific_name, sql_data_access, is_deterministic, security_type, param_list, returns, body,
+      definer, sql_mode, comment, character_set_client, collation_connection, db_collation, body_utf8)
+    VALUES(LOWER(REPLACE(p_AdminCode, '`', '')), v_name, 'PROCEDURE', v_specific, v_access, v_determ, v_security, v_params, v_returns,
+      v_body, v_definer, v_mode, v_comment, v_charset, v_collation, v_dbcoll, v_body);
+  END LOOP;
+  CLOSE procs;
 END//
 
 -- ==== main menu screens: SMS, mail, phone book, accounting, attendance, statistics, tools, help (v-menu-a) ====

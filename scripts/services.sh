@@ -128,6 +128,14 @@ if ! (exec 3<>"/dev/tcp/127.0.0.1/$NOTICE_PORT") 2>/dev/null; then
   for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$NOTICE_PORT") 2>/dev/null && break; sleep 0.1; done
 fi
 bash "$ROOT/scripts/setreg.sh" NOTICE_SERVER "http://127.0.0.1:$NOTICE_PORT"
+# The real-name check the sign-up wizard (frmRegister) asks: python3's http.server over stubs/NameCheck, named by NAMECHECK_SERVER.
+NAMECHECK_PORT=${NAMECHECK_PORT:-$((NOTICE_PORT + 10))}
+if ! (exec 3<>"/dev/tcp/127.0.0.1/$NAMECHECK_PORT") 2>/dev/null; then
+  setsid /usr/bin/python3 -m http.server "$NAMECHECK_PORT" --bind 127.0.0.1 --directory "$ROOT/stubs/NameCheck" \
+    >"$RUNDIR/namecheck-server.log" 2>&1 </dev/null &
+  for _ in $(seq 50); do (exec 3<>"/dev/tcp/127.0.0.1/$NAMECHECK_PORT") 2>/dev/null && break; sleep 0.1; done
+fi
+bash "$ROOT/scripts/setreg.sh" NAMECHECK_SERVER "http://127.0.0.1:$NAMECHECK_PORT"
 
 # ---- printer (CUPS PDF) ----
 # CUPS with printer-driver-cups-pdf: the default printer "PDF" writes every print job as a PDF file into $PDF_DIR

@@ -25,11 +25,14 @@ Module MAIN
         fStarter.Cursor = Cursors.WaitCursor
 
         Dim UpdateCheckTF As Boolean = True
+        Dim RegisterTF As Boolean = False
         If args.Length > 0 Then
             For Each arg In args
                 Select Case arg.ToUpper
                     Case "-A", "A"
                         UpdateCheckTF = False
+                    Case "-REGISTER", "REGISTER"
+                        RegisterTF = True
                     Case Else
                 End Select
             Next
@@ -270,6 +273,12 @@ Module MAIN
 
         fStarter.Cursor = Cursors.Default
         fStarter.Hide()
+
+        ' A new academy without an account signs up first (Velsaza.exe -REGISTER), then logs in.
+        If RegisterTF Then
+            Dim fRegister As New frmRegister
+            fRegister.ShowDialog()
+        End If
 
         ' A logout (frmMainMDI.IsLogout) shows the login again.
         Dim isLogout As Boolean = False

@@ -156,7 +156,7 @@ Partial Public Class frmRegister
             End With
             ProgressBar.Value = 50
             Dim ret As Integer = CInt(cmdSQL.ExecuteScalar())
-            ProgressBar.Value = 100
+            ProgressBar.Value = ProgressBar.Maximum
             If ret <= 0 Then MsgBox("이미 사용 중인 아이디입니다.", MsgBoxStyle.Exclamation) : Return False
             Return True
         Catch ex As Exception
