@@ -240,6 +240,11 @@ CREATE TABLE IF NOT EXISTS Academy_OrderInfo_Detail (
   Idx INT AUTO_INCREMENT PRIMARY KEY, OrderIdx INT NOT NULL, GoodsTitle VARCHAR(100), GoodsAmount INT NOT NULL DEFAULT 0,
   GoodsPrice INT NOT NULL DEFAULT 0
 )//
+-- The vendor's unit prices of the equipment an academy orders (frmCardOrder).
+CREATE TABLE IF NOT EXISTS Talnemex_GoodsPrice (
+  GoodsTitle VARCHAR(100) NOT NULL PRIMARY KEY, GoodsPrice INT NOT NULL DEFAULT 0
+)//
+INSERT IGNORE INTO Talnemex_GoodsPrice VALUES('출입카드', 2000), ('지문인식기', 165000), ('카드리더기', 110000)//
 CREATE TABLE IF NOT EXISTS Academy_SmsCharge (
   Idx INT AUTO_INCREMENT PRIMARY KEY, AdminCode VARCHAR(20) NOT NULL, SmsAmount INT NOT NULL DEFAULT 0, PayMethod VARCHAR(20),
   Status CHAR(1) NOT NULL DEFAULT 'A', RegDate DATETIME

@@ -59,17 +59,27 @@ Partial Public Class frmAcaConfiguration
     End Function
 
     Private Sub UpdateTeacherGrid()
-        FillList(lvTeacher, "SELECT no, name, major, mobile, ISNULL(islogin, 0) islogin FROM Teacher ORDER BY name ", False, _
-            Sub(r) AddRow(lvTeacher, r("no"), r("name"), r("major"), r("mobile"), IIf(CBool(r("islogin")), "로그인", "일반")))
+        FillList(lvTeacher, "SELECT no, name, major, mobile, ISNULL(islogin, 0) islogin FROM Teacher ORDER BY name ", False, AddressOf AddTeacherRow)
+    End Sub
+
+    Private Sub AddTeacherRow(ByVal r As SqlDataReader)
+        AddRow(lvTeacher, r("no"), r("name"), r("major"), r("mobile"), IIf(CBool(r("islogin")), "로그인", "일반"))
     End Sub
 
     Private Sub UpdateClassGrid()
-        FillList(lvClass, "SP_GET_CLASS_LIST", True, Sub(r) AddRow(lvClass, r("no"), r("Class"), r("ClassDetail")))
+        FillList(lvClass, "SP_GET_CLASS_LIST", True, AddressOf AddClassRow)
+    End Sub
+
+    Private Sub AddClassRow(ByVal r As SqlDataReader)
+        AddRow(lvClass, r("no"), r("Class"), r("ClassDetail"))
     End Sub
 
     Private Sub UpdateLevelGrid()
-        FillList(lvLevel, "SELECT no, levelorder, levelname, BonusPointPayment, BonusPointLicense, LevelDetail FROM Level ORDER BY levelorder ", False, _
-            Sub(r) AddRow(lvLevel, r("no"), r("levelorder"), r("levelname"), r("BonusPointPayment"), r("BonusPointLicense"), r("LevelDetail")))
+        FillList(lvLevel, "SELECT no, levelorder, levelname, BonusPointPayment, BonusPointLicense, LevelDetail FROM Level ORDER BY levelorder ", False, AddressOf AddLevelRow)
+    End Sub
+
+    Private Sub AddLevelRow(ByVal r As SqlDataReader)
+        AddRow(lvLevel, r("no"), r("levelorder"), r("levelname"), r("BonusPointPayment"), r("BonusPointLicense"), r("LevelDetail"))
     End Sub
 
     Private Shared Function SubjectCount(ByVal r As SqlDataReader) As Integer
@@ -81,50 +91,71 @@ Partial Public Class frmAcaConfiguration
     End Function
 
     Private Sub UpdateExampleGrid()
-        FillList(lvExample, "SELECT * FROM Example ORDER BY ExampleName ", False, _
-            Sub(r) AddRow(lvExample, r("no"), r("ExampleName"), (r("ClassDiv").ToString & " " & r("ClassNum").ToString).Trim, SubjectCount(r), r("no")))
+        FillList(lvExample, "SELECT * FROM Example ORDER BY ExampleName ", False, AddressOf AddExampleRow)
+    End Sub
+
+    Private Sub AddExampleRow(ByVal r As SqlDataReader)
+        AddRow(lvExample, r("no"), r("ExampleName"), (r("ClassDiv").ToString & " " & r("ClassNum").ToString).Trim, SubjectCount(r), r("no"))
     End Sub
 
     Private Sub UpdateExampleSchoolGrid()
-        FillList(lvExampleSchool, "SELECT * FROM ExampleSchool ORDER BY ExampleName ", False, _
-            Sub(r) AddRow(lvExampleSchool, r("no"), r("ExampleName"), SubjectCount(r), r("no")))
+        FillList(lvExampleSchool, "SELECT * FROM ExampleSchool ORDER BY ExampleName ", False, AddressOf AddExampleSchoolRow)
+    End Sub
+
+    Private Sub AddExampleSchoolRow(ByVal r As SqlDataReader)
+        AddRow(lvExampleSchool, r("no"), r("ExampleName"), SubjectCount(r), r("no"))
     End Sub
 
     Private Sub UpdateCarGrid()
-        FillList(lvCar, "SELECT no, car_div, car_num, point1, point2, point3, car_driver FROM Car ORDER BY car_div ", False, _
-            Sub(r) AddRow(lvCar, r("no"), r("car_div"), r("car_num"), r("point1"), r("point2"), r("point3"), r("car_driver")))
+        FillList(lvCar, "SELECT no, car_div, car_num, point1, point2, point3, car_driver FROM Car ORDER BY car_div ", False, AddressOf AddCarRow)
+    End Sub
+
+    Private Sub AddCarRow(ByVal r As SqlDataReader)
+        AddRow(lvCar, r("no"), r("car_div"), r("car_num"), r("point1"), r("point2"), r("point3"), r("car_driver"))
     End Sub
 
     Private Sub UpdateCreditGrid()
         Dim total As Integer = 0
-        FillList(lvCard, "SELECT CardName, CardRate, UseCount, Idx FROM CreditCard ORDER BY OrderNumber, Idx ", False, _
-            Sub(r)
-                AddRow(lvCard, r("Idx"), r("CardName"), r("CardRate") & "%", r("UseCount"), "", r("Idx"))
-                total += CInt(r("UseCount"))
-            End Sub)
+        FillList(lvCard, "SELECT CardName, CardRate, UseCount, Idx FROM CreditCard ORDER BY OrderNumber, Idx ", False, AddressOf AddCardRow)
+        For Each item As ListViewItem In lvCard.Items
+            total += CInt(item.SubItems(2).Text)
+        Next
         For Each item As ListViewItem In lvCard.Items
             item.SubItems(3).Text = IIf(total = 0, "0%", Math.Round(CInt(item.SubItems(2).Text) * 100 / Math.Max(total, 1), 1) & "%")
         Next
         CreditIdx = 0
     End Sub
 
+    Private Sub AddCardRow(ByVal r As SqlDataReader)
+        AddRow(lvCard, r("Idx"), r("CardName"), r("CardRate") & "%", r("UseCount"), "", r("Idx"))
+    End Sub
+
     Private Sub UpdateMoneyInOutGrid()
-        FillList(lvInOutDiv, "SP_GET_Imcome_AccountDiv", True, _
-            Sub(r) AddRow(lvInOutDiv, New clsMyList(r("Idx").ToString, r("Idx").ToString), IIf(CBool(r("IncomeTF")), "수입", "지출"), r("AccountText")))
+        FillList(lvInOutDiv, "SP_GET_Imcome_AccountDiv", True, AddressOf AddInOutDivRow)
         InOutIdx = 0
     End Sub
 
+    Private Sub AddInOutDivRow(ByVal r As SqlDataReader)
+        AddRow(lvInOutDiv, New clsMyList(r("Idx").ToString, r("Idx").ToString), IIf(CBool(r("IncomeTF")), "수입", "지출"), r("AccountText"))
+    End Sub
+
     Private Sub UpdateDiscount()
-        FillList(lvDiscount, "SELECT Idx, ProgramName, DiscountDiv, DiscountPrice, CutTF, PriceOnlyTF FROM DiscountProgram ORDER BY OrderNumber ", False, _
-            Sub(r) AddRow(lvDiscount, r("Idx"), r("ProgramName"), FormatNumber(r("DiscountPrice"), 0) & r("DiscountDiv"), _
-                          IIf(CBool(r("CutTF")), "O", "X"), IIf(CBool(r("PriceOnlyTF")), "O", "X"), r("Idx")))
+        FillList(lvDiscount, "SELECT Idx, ProgramName, DiscountDiv, DiscountPrice, CutTF, PriceOnlyTF FROM DiscountProgram ORDER BY OrderNumber ", False, AddressOf AddDiscountRow)
+    End Sub
+
+    Private Sub AddDiscountRow(ByVal r As SqlDataReader)
+        AddRow(lvDiscount, r("Idx"), r("ProgramName"), FormatNumber(r("DiscountPrice"), 0) & r("DiscountDiv"), _
+               IIf(CBool(r("CutTF")), "O", "X"), IIf(CBool(r("PriceOnlyTF")), "O", "X"), r("Idx"))
     End Sub
 
     ''' <summary>No goes in Tag and in the hidden SubItems(2) that the order buttons read.</summary>
     Private Sub UpdateSavedMessage()
-        FillList(lvSavedMessage, "SELECT No, s_div, s_message FROM SavedMessage ORDER BY OrderNumber ", False, _
-            Sub(r) AddRow(lvSavedMessage, r("No"), r("s_div"), r("s_message"), r("No")))
+        FillList(lvSavedMessage, "SELECT No, s_div, s_message FROM SavedMessage ORDER BY OrderNumber ", False, AddressOf AddSavedMessageRow)
         SelectedIdx = 0
+    End Sub
+
+    Private Sub AddSavedMessageRow(ByVal r As SqlDataReader)
+        AddRow(lvSavedMessage, r("No"), r("s_div"), r("s_message"), r("No"))
     End Sub
 
     Private Sub lvSavedMessage_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvSavedMessage.SelectedIndexChanged
@@ -410,12 +441,12 @@ Partial Public Class frmAcaConfiguration
 #Region " 포인트, 발신번호, 출력물, 편리기능 "
     Private Sub chkEpScore_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
             Handles chkEpScore100.CheckedChanged, chkEpScore90.CheckedChanged, chkEpScore80.CheckedChanged, chkEpScore70.CheckedChanged, chkEpScore60.CheckedChanged, chkEPisScore.CheckedChanged
-        Dim rows As New Dictionary(Of CheckBox, TextBox) From {{chkEpScore100, txtEpScore100}, {chkEpScore90, txtEpScore90}, _
-            {chkEpScore80, txtEpScore80}, {chkEpScore70, txtEpScore70}, {chkEpScore60, txtEpScore60}}
+        Dim chks() As CheckBox = {chkEpScore100, chkEpScore90, chkEpScore80, chkEpScore70, chkEpScore60}
+        Dim txts() As TextBox = {txtEpScore100, txtEpScore90, txtEpScore80, txtEpScore70, txtEpScore60}
         ' Points regardless of the score use the 100-point row only.
-        For Each kv As KeyValuePair(Of CheckBox, TextBox) In rows
-            kv.Key.Enabled = Not chkEPisScore.Checked OrElse kv.Key Is chkEpScore100
-            kv.Value.Enabled = kv.Key.Enabled And kv.Key.Checked
+        For i As Integer = 0 To chks.Length - 1
+            chks(i).Enabled = Not chkEPisScore.Checked OrElse chks(i) Is chkEpScore100
+            txts(i).Enabled = chks(i).Enabled And chks(i).Checked
         Next
     End Sub
 

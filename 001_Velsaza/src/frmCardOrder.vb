@@ -26,7 +26,8 @@ Public Class frmCardOrder
 
     Protected Overrides Sub AfterSave(ByVal cmd As SqlCommand)
         cmd.CommandText = "INSERT INTO Velsaza..Academy_OrderInfo_Detail(OrderIdx, GoodsTitle, GoodsAmount, GoodsPrice) " & _
-                          "SELECT MAX(OrderIdx), @GoodsTitle, @GoodsAmount, 0 FROM Velsaza..Academy_OrderInfo WHERE AdminCode=@AdminCode "
+                          "SELECT MAX(OrderIdx), @GoodsTitle, @GoodsAmount, @GoodsAmount * (SELECT GoodsPrice FROM Velsaza..Talnemex_GoodsPrice WHERE GoodsTitle=@GoodsTitle) " & _
+                          "FROM Velsaza..Academy_OrderInfo WHERE AdminCode=@AdminCode "
         cmd.ExecuteNonQuery()
     End Sub
 End Class

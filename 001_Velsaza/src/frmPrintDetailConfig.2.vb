@@ -13,16 +13,17 @@ Partial Public Class frmPrintDetailConfig
     ''' <summary>The per-document options, kept in the registry under PRINT_OPT_ + the control's name.</summary>
     Private Function OptionControls() As List(Of Control)
         Dim list As New List(Of Control)
-        Dim walk As Action(Of Control) = Sub(c)
-                                             For Each child As Control In c.Controls
-                                                 If (TypeOf child Is CheckBox OrElse TypeOf child Is RadioButton) AndAlso (child.Name.StartsWith("chkCom") _
-                                                    OrElse child.Name.StartsWith("chkExt") OrElse child.Name.StartsWith("chkBill") OrElse child.Name.StartsWith("rdo")) Then list.Add(child)
-                                                 walk(child)
-                                             Next
-                                         End Sub
-        walk(Me)
+        AddOptionControls(Me, list)
         Return list
     End Function
+
+    Private Sub AddOptionControls(ByVal c As Control, ByVal list As List(Of Control))
+        For Each child As Control In c.Controls
+            If (TypeOf child Is CheckBox OrElse TypeOf child Is RadioButton) AndAlso (child.Name.StartsWith("chkCom") _
+               OrElse child.Name.StartsWith("chkExt") OrElse child.Name.StartsWith("chkBill") OrElse child.Name.StartsWith("rdo")) Then list.Add(child)
+            AddOptionControls(child, list)
+        Next
+    End Sub
 
     Private Sub frmPrintDetailConfig_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         COMMONFUNCTION.fnAddWorking("[실행] " & Me.Text)
@@ -135,8 +136,12 @@ Partial Public Class frmPrintDetailConfig
         PRINT_OR_NOT_DATE = chkComPrintDate.Checked
         PRINT_OR_NOT_ACANAME = chkComAcaName.Checked
         PRINT_LANG = IIf(rdoLangKorean.Checked, "Kor", "Eng")
-        rk.SetValue("PRINT_FONTS", String.Join("|", Array.ConvertAll(New Font() {PRINT_TITLE_FONT, PRINT_TABLE_TITLE_FONT, PRINT_TABLE_SUBTITLE_FONT, PRINT_TABLE_CONTENTS_FONT, PRINT_FOOTER_FONT}, _
-            Function(f) f.Name & "," & f.SizeInPoints & "," & CInt(f.Style))))
+        Dim fonts() As Font = {PRINT_TITLE_FONT, PRINT_TABLE_TITLE_FONT, PRINT_TABLE_SUBTITLE_FONT, PRINT_TABLE_CONTENTS_FONT, PRINT_FOOTER_FONT}
+        Dim fontTexts(fonts.Length - 1) As String
+        For i As Integer = 0 To fonts.Length - 1
+            fontTexts(i) = fonts(i).Name & "," & fonts(i).SizeInPoints & "," & CInt(fonts(i).Style)
+        Next
+        rk.SetValue("PRINT_FONTS", String.Join("|", fontTexts))
         rk.SetValue("PRINT_COLORS", String.Join(",", New Object() {BRUSH_TABLE_TITLE.Color.ToArgb, BRUSH_TABLE_SUBTITLE.Color.ToArgb, PEN_TABLE_OUTLINE.Color.ToArgb, PEN_TABLE_INLINE.Color.ToArgb}))
         rk.SetValue("PRINT_ITEMS", String.Join(",", New Object() {PRINT_OR_NOT_DATE, PRINT_OR_NOT_ACANAME, PRINT_LANG}))
         For Each c As Control In OptionControls()

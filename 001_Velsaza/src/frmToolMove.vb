@@ -72,9 +72,26 @@ Public Class frmToolMove
                 n = fnMemberExec("UPDATE Member_Subject SET PayDate=DATEADD(dd, @Days, PayDate) WHERE Subject=@From AND Status IN ('정상', '연기') AND PayDate IS NOT NULL", _
                                  "@Days", CInt(nudDays.Value), "@From", cboFrom.Text)
             Case MoveKind.TimetableMove
-                n = fnMemberTable("SELECT Code FROM Member_Subject WHERE Subject=@From AND Status='정상'", "@From", cboFrom.Text).Rows.Count
-                If Not FNUpdaetMemberTimetable(cboFrom.Text, "") Then n = -1
+                Dim before() As String = TimetableTexts(cboFrom.Text)
+                If Not FNUpdaetMemberTimetable(cboFrom.Text, "") Then Return -1
+                Dim after() As String = TimetableTexts(cboFrom.Text)
+                For i As Integer = 0 To after.Length - 1
+                    If i >= before.Length OrElse after(i) <> before(i) Then n += 1
+                Next
         End Select
         Return n
+    End Function
+
+    ''' <summary>Each weekly timetable of the class's students as text (days held and their times), by Code.</summary>
+    Private Function TimetableTexts(ByVal sSubject As String) As String()
+        Dim dt As DataTable = fnMemberTable("SELECT * FROM Member_TimeTable WHERE Code IN (SELECT Code FROM Member_Subject WHERE Subject=@From AND Status='정상') ORDER BY Code", "@From", sSubject)
+        Dim texts(dt.Rows.Count - 1) As String
+        For i As Integer = 0 To dt.Rows.Count - 1
+            texts(i) = dt.Rows(i)("Code").ToString
+            For Each d As String In New String() {"Sun", "Mon", "Tue", "Wed", "Thu", "Fri", "Sat"}
+                If dt.Rows(i)("Week" & d).Equals(True) Then texts(i) &= " " & d & Format(dt.Rows(i)("Start" & d), "HH:mm") & "-" & Format(dt.Rows(i)("End" & d), "HH:mm")
+            Next
+        Next
+        Return texts
     End Function
 End Class

@@ -335,6 +335,7 @@ Public Class frmAttendCheck2
             Dim line As String = sp.ReadLine().Replace(vbLf, "").Trim
             If line.Length > 0 Then Me.BeginInvoke(New Action(Of String, Integer)(AddressOf CheckNumber), line, HOWTO_RFCARD)
         Catch ex As Exception
+            ErrorReports(Me.Name & ":Reader_DataReceived", ex.Message, ex.StackTrace)
         End Try
     End Sub
 #End Region
@@ -582,7 +583,9 @@ Public Class frmAttendCheck2
             End While
             rd.Close()
             info.AttendDiv = IIf(lastDiv = 0, 1, 0)
-            sameDivToday = divs.FindAll(Function(d) d = info.AttendDiv).Count
+            For Each d As Integer In divs
+                If d = info.AttendDiv Then sameDivToday += 1
+            Next
 
             If kind = CHECK_MEMBER Then
                 ' Today's start and end from the member's weekly timetable, e.g. StartMon/EndMon.
@@ -617,6 +620,7 @@ Public Class frmAttendCheck2
                 rd.Close()
                 If IS_VIEW_CLASS Then info.ClassText = String.Join(", ", subjects.ToArray)
             Catch ex As Exception
+                ErrorReports(Me.Name & ":CheckPerson(" & code & ")", ex.Message, ex.StackTrace)
             End Try
         End If
 

@@ -134,6 +134,8 @@ Public Class ucUpdateList
                             Case "M"
                                 .ImageIndex = 2
                                 .SubItems.Add("개선").ForeColor = Color.Blue
+                            Case Else
+                                .SubItems.Add(dr("JobDiv").ToString)
                         End Select
                         .SubItems.Add(dr("FormNameHan"))
                         .SubItems.Add(dr("JobTitle"))
