@@ -15,6 +15,8 @@ Public Class frmSubjectAdd2
         Define("과목", "Subject", "No", New String() {"Subject;과목명;T;1", "Class;강의실;T;0", "Teacher;선생님;T;0", "Price;수강료;N;0", _
                "SubjectTime;시간표;C:사용안함|시간표 구성 #1|시간표 구성 #2|시간표 구성 #3|시간표 구성 #4|시간표 구성 #5|시간표 구성 #6|시간표 구성 #7;0"})
         If ActionCode = 0 Then FixedValues("Status") = "진행"
+        ' No screen sets a subject's group; 반 이동 (frmMemberSubjectMove) reads it as text.
+        FixedValues("s_group") = ""
     End Sub
 
     Public ReadOnly Property txtSubject() As TextBox
