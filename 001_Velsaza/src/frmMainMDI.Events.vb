@@ -107,25 +107,31 @@ Partial Public Class frmMainMDI
             IS_GUEST_USER = (ACADEMY_CODE = "VelsazaGuest")
             IS_ADMIN_USER = (LOGIN_USER_ID = ADMIN_ID)
 
-            ' The Permission table names the permission groups only, so every group may use the screens;
-            ' the academy's administrator and the '관리자' group get the top level.
-            Dim level As Integer = 2
+            ' The academy's administrator (and the guest academy) may do everything; a staff user what the group
+            ' named in Users.permission may (도구 > 권한 설정), and only look when that group is not there.
+            PERMIT_LEVEL = 2
             VAR_IS_ALLSUBJECT = True
+            PERMIT_SMS = True : PERMIT_EMAIL = True : PERMIT_EXCEL = True : PERMIT_PRINT = True
+            PERMIT_ATTEND = True : PERMIT_MEMBERMEMO = True : PERMIT_SUBJECTMODIFY = True : PERMIT_MEMBERPAY = True
+            PERMIT_PAYMENT = True : PERMIT_PAYMODIFY = True : PERMIT_OVERMEMBER = True
             If Not (IS_ADMIN_USER Or IS_GUEST_USER) Then
-                cmd.CommandText = "SELECT ISNULL(permission, '') permission, AllSubjectTF FROM Users WHERE id=@id"
+                cmd.CommandText = "SELECT U.AllSubjectTF, P.* FROM Users U LEFT JOIN Permission P ON P.p_name=U.permission WHERE U.id=@id"
                 cmd.Parameters.Clear()
                 cmd.Parameters.Add("@id", SqlDbType.VarChar).Value = LOGIN_USER_ID
                 Using dr As SqlDataReader = cmd.ExecuteReader
                     If dr.Read Then
-                        level = IIf(dr("permission").ToString = "관리자", 2, 1)
+                        Dim g As Boolean = Not IsDBNull(dr("p_name"))
+                        PERMIT_LEVEL = IIf(g, dr("p_level"), -1)
                         VAR_IS_ALLSUBJECT = CBool(IIf(IsDBNull(dr("AllSubjectTF")), False, dr("AllSubjectTF")))
+                        PERMIT_SMS = g AndAlso CBool(dr("p_sms")) : PERMIT_EMAIL = g AndAlso CBool(dr("p_email"))
+                        PERMIT_EXCEL = g AndAlso CBool(dr("p_excel")) : PERMIT_PRINT = g AndAlso CBool(dr("p_print"))
+                        PERMIT_ATTEND = g AndAlso CBool(dr("p_attend")) : PERMIT_MEMBERMEMO = g AndAlso CBool(dr("p_membermemo"))
+                        PERMIT_SUBJECTMODIFY = g AndAlso CBool(dr("p_subjectmodify")) : PERMIT_MEMBERPAY = g AndAlso CBool(dr("p_memberpay"))
+                        PERMIT_PAYMENT = g AndAlso CBool(dr("p_payment")) : PERMIT_PAYMODIFY = g AndAlso CBool(dr("p_paymodify"))
+                        PERMIT_OVERMEMBER = g AndAlso CBool(dr("p_overmember"))
                     End If
                 End Using
             End If
-            PERMIT_LEVEL = level
-            PERMIT_SMS = True : PERMIT_EMAIL = True : PERMIT_EXCEL = True : PERMIT_PRINT = True
-            PERMIT_ATTEND = True : PERMIT_MEMBERMEMO = True : PERMIT_SUBJECTMODIFY = True : PERMIT_MEMBERPAY = True
-            PERMIT_PAYMENT = True : PERMIT_PAYMODIFY = True : PERMIT_OVERMEMBER = True
         Catch ex As Exception
             ErrorReports(Me.Text & ":LoadUserPermission", ex.Message, ex.StackTrace)
         Finally
@@ -139,7 +145,7 @@ Partial Public Class frmMainMDI
         Dim cmd As SqlCommand = conn.CreateCommand
         Try
             conn.Open()
-            cmd.CommandText = "SELECT A.tel, A.EtcTitle1, A.EtcTitle2, A.EtcTitle3, ISNULL(B.homepage, '') homepage FROM Velsaza..Academy A LEFT JOIN Velsaza..Admin B ON A.ID=B.id WHERE A.AdminCode=@AdminCode"
+            cmd.CommandText = "SELECT A.tel, A.EtcTitle1, A.EtcTitle2, A.EtcTitle3, ISNULL(A.Homepage, '') homepage FROM Velsaza..Academy A WHERE A.AdminCode=@AdminCode"
             cmd.Parameters.Add("@AdminCode", SqlDbType.VarChar).Value = ACADEMY_CODE
             Using dr As SqlDataReader = cmd.ExecuteReader
                 If dr.Read Then

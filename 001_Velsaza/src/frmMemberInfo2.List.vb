@@ -78,7 +78,7 @@ Partial Public Class frmMemberInfo2
             Dim tail() As String = {"Mobile1", "Mobile2", "Email"}
             Dim strFrom As String = "FROM Member M JOIN Member_Subject S ON M.Code=S.Code "
             ' 납입 예정: 오늘부터 cboOptionDay일 안에 납부일이 오는(지난 것 포함) 과목
-            Dim days As Integer = Math.Max(cboOptionDay.SelectedIndex, 0) + 1
+            Dim days As Integer = CInt(Val(cboOptionDay.Text))
             FillList(lvMember1, BaseSelect & strFrom & "WHERE S.Status='정상' AND S.PayDate <= @Limit " & _
                      CStr(IIf(chkResetPreDate.Checked, "", "AND S.PayDate >= @Today ")) & FilterSQL() & "ORDER BY S.PayDate, M.Name", _
                      Concat(common, New String() {"PayDate"}, tail, New String() {"Uncollect", "PriceNum"}), Params("@Limit", Now.Date.AddDays(days), "@Today", Now.Date))

@@ -136,9 +136,7 @@ Partial Public Class frmMemberSearch
     End Sub
 
     Private Sub ucEmailSend_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ucEmailSend.Click
-        If Not CheckMember() Then Exit Sub
-        If MemberEmail.Trim.Length = 0 Then MsgBox("이메일 주소가 없는 수강생입니다.", MsgBoxStyle.Exclamation) : Exit Sub
-        fnViewWebPage("mailto:" & MemberEmail)
+        SendListEmail(CurrentList)
     End Sub
 
     Private Sub ucPhoneCall_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ucPhoneCall.Click
@@ -177,21 +175,26 @@ Partial Public Class frmMemberSearch
         If items.Count = 0 Then Exit Sub
         Dim pd As New PrintDocument
         pd.DocumentName = "DM 주소 라벨"
-        Dim idx As Integer = 0
-        AddHandler pd.PrintPage, Sub(s As Object, ev As PrintPageEventArgs)
-                                     ev.Graphics.PageUnit = GraphicsUnit.Millimeter
-                                     For n As Integer = 0 To 23
-                                         If idx >= items.Count Then Exit For
-                                         Dim x As Single = 8 + (n Mod 3) * 66, y As Single = 10 + (n \ 3) * 34
-                                         fnDrawString(ev.Graphics, items(idx).SubItems(5).Text, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, New RectangleF(x, y, 62, 20))
-                                         fnDrawString(ev.Graphics, items(idx).SubItems(1).Text & " 학부모님 귀하", VARS.PRINT_TABLE_TITLE_FONT, Brushes.Black, x, y + 20)
-                                         idx += 1
-                                     Next
-                                     ev.HasMorePages = idx < items.Count
-                                 End Sub
+        DMItems = items : DMIndex = 0
+        AddHandler pd.PrintPage, AddressOf pdDM_PrintPage
         Dim dlg As New PrintPreviewDialog
         dlg.Document = pd
-        If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then idx = 0 : pd.Print()
+        If dlg.ShowDialog = Windows.Forms.DialogResult.OK Then DMIndex = 0 : pd.Print()
+    End Sub
+
+    Private DMItems As List(Of ListViewItem)
+    Private DMIndex As Integer = 0
+
+    Private Sub pdDM_PrintPage(ByVal sender As Object, ByVal ev As PrintPageEventArgs)
+        ev.Graphics.PageUnit = GraphicsUnit.Millimeter
+        For n As Integer = 0 To 23
+            If DMIndex >= DMItems.Count Then Exit For
+            Dim x As Single = 8 + (n Mod 3) * 66, y As Single = 10 + (n \ 3) * 34
+            fnDrawString(ev.Graphics, DMItems(DMIndex).SubItems(5).Text, VARS.PRINT_TABLE_CONTENTS_FONT, Brushes.Black, New RectangleF(x, y, 62, 20))
+            fnDrawString(ev.Graphics, DMItems(DMIndex).SubItems(1).Text & " 학부모님 귀하", VARS.PRINT_TABLE_TITLE_FONT, Brushes.Black, x, y + 20)
+            DMIndex += 1
+        Next
+        ev.HasMorePages = DMIndex < DMItems.Count
     End Sub
 
     Private Sub ucClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ucClose.Click

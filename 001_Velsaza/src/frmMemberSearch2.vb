@@ -5,13 +5,13 @@
 ''' </summary>
 Public Class frmMemberSearch2
     Private isLoaded As Boolean = False
-    ' frmColumnEdit의 체크상자와 dtMember의 열
-    Private ReadOnly ColumnOfCheck As New Dictionary(Of String, String) From {
-        {"chkCodeTF", "Code"}, {"chkEduCardTF", "EduCard"}, {"chkNameTF", "Name"}, {"chkNicknameTF", "Nickname"}, {"chkLevelTF", "Level"},
-        {"chkStatusTF", "Status"}, {"chkJuminTF", "Jumin"}, {"chkSexTF", "Sex"}, {"chkBirthTF", "Birth"}, {"chkLunarTF", "Lunar"},
-        {"chkTelTF", "Tel"}, {"chkMobile1TF", "Mobile1"}, {"chkMobile2TF", "Mobile2"}, {"chkZipTF", "Zip"}, {"chkAddress1TF", "Address1"},
-        {"chkAddress2TF", "Address2"}, {"chkSchoolDivTF", "Student"}, {"chkSchoolNameTF", "SchoolName"}, {"chkGradeTF", "SchoolGrade"},
-        {"chkJobTF", "Job"}, {"chkRegDateTF", "RegDate"}}
+    ' frmColumnEdit의 체크상자와 (같은 자리의) dtMember의 열
+    Private ReadOnly CheckNames() As String = {"chkCodeTF", "chkEduCardTF", "chkNameTF", "chkNicknameTF", "chkLevelTF", "chkStatusTF", "chkJuminTF", _
+        "chkSexTF", "chkBirthTF", "chkLunarTF", "chkTelTF", "chkMobile1TF", "chkMobile2TF", "chkZipTF", "chkAddress1TF", "chkAddress2TF", _
+        "chkSchoolDivTF", "chkSchoolNameTF", "chkGradeTF", "chkJobTF", "chkRegDateTF"}
+    Private ReadOnly ColumnNames() As String = {"Code", "EduCard", "Name", "Nickname", "Level", "Status", "Jumin", _
+        "Sex", "Birth", "Lunar", "Tel", "Mobile1", "Mobile2", "Zip", "Address1", "Address2", _
+        "Student", "SchoolName", "SchoolGrade", "Job", "RegDate"}
 
     Private Sub frmMemberSearch2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         fnAddWorking("[실행] " & Me.Text)
@@ -45,9 +45,9 @@ Public Class frmMemberSearch2
     End Sub
 
     Private Sub ApplyColumns()
-        For Each kv As KeyValuePair(Of String, String) In ColumnOfCheck
-            Dim isShow As Boolean = CBool(DBCONN.rk.GetValue("ColumnEdit_" & kv.Key, True))
-            dtMember.Columns(kv.Value).ColumnMapping = IIf(isShow, MappingType.Element, MappingType.Hidden)
+        For i As Integer = 0 To CheckNames.Length - 1
+            Dim isShow As Boolean = CBool(DBCONN.rk.GetValue("ColumnEdit_" & CheckNames(i), True))
+            dtMember.Columns(ColumnNames(i)).ColumnMapping = IIf(isShow, MappingType.Element, MappingType.Hidden)
         Next
     End Sub
 
@@ -70,7 +70,8 @@ Public Class frmMemberSearch2
 
     Private Sub ucExcelOutput_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ucExcelOutput.Click
         ' 표를 목록으로 옮겨 엑셀 파일로 쓴다.
-        Dim lv As New ListView With {.View = View.Details}
+        Dim lv As New ListView
+        lv.View = View.Details
         For Each c As DataColumn In dtMember.Columns
             If c.ColumnMapping <> MappingType.Hidden Then lv.Columns.Add(c.ColumnName, 80)
         Next
