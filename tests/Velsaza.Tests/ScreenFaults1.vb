@@ -25,7 +25,7 @@ Public Class ScreenFaults1
     Private Sub CleanUpMine()
         Sql("DELETE FROM Member_Subject WHERE Code=" & Code & "; DELETE FROM Member_TimeTable WHERE Code=" & Code & "; " &
             "DELETE FROM Subject WHERE Subject='" & Tag & "'; DELETE FROM Subject_Timetable WHERE subject='" & Tag & "'; " &
-            "DELETE FROM TimeTable WHERE timediv='" & Tag & "'; DELETE FROM SMS WHERE SmsDiv='" & Tag & "'")
+            "DELETE FROM TimeTable WHERE timediv='" & Tag & "'; DELETE FROM SMS WHERE SmsDiv='" & Tag & "'; DELETE FROM Users_Attend WHERE AttendResult='" & Tag & "'")
     End Sub
 
     Private Shared Function Var(ByVal name As String) As FieldInfo
@@ -50,10 +50,12 @@ Public Class ScreenFaults1
     End Sub
 
     <Fact>
-    Public Sub ManualStaffAttendanceWithNoRowSelectedIsForTheLoggedInUser()
+    Public Sub StaffAttendanceIsListedAndManualEntryWithNoRowIsForTheLoggedInUser()
+        Sql("INSERT INTO Users_Attend(Id, Attend, AttendDiv, AttendResult) VALUES('teacher1', GETDATE(), 0, '" & Tag & "')")
         Dim frm As New frmStaList
         frm.StaDiv = frmStaList.StaKind.UserAttend
         Run(frm, "frmStaList_Load")
+        Assert.Contains(Ctl(Of ListView)(frm, "lvList").Items.Cast(Of ListViewItem)(), Function(i) i.SubItems(4).Text = Tag)
         Dim userId As String = Nothing
         WithDialog(Of frmUserAttendCheck)(frm, "btnAction_Click", Sub(d)
                                                                        userId = d.UserId
