@@ -6,7 +6,7 @@ INSERT INTO Velsaza.Admin(id, pw, name) VALUES('demoadmin', 'demo1234', '데모 
 INSERT INTO Velsaza.Academy(AdminCode, ID, Aca_Name, aca_div, tel, zip, address1, address2, Status, SmsRemain)
   VALUES('DemoAcademy', 'demoadmin', '데모학원', '보습학원', '02-123-4567', '00000', '서울시 데모구 데모로 1', '2층', 'B', 0);
 INSERT INTO Velsaza.Users_Used(UserID, AdminCode) VALUES('teacher1', 'DemoAcademy');
-INSERT INTO DemoAcademy.Users(id, pw, name, status, teacherdiv) VALUES('teacher1', '1234', '김선생', '재직', '강사');
+INSERT INTO DemoAcademy.Users(id, pw, name, status, teacherdiv, permission) VALUES('teacher1', '1234', '김선생', '재직', '강사', '선생님');
 -- The automatic SMS go out with the academy's phone as the sender number.
 UPDATE DemoAcademy.SMS SET Sender = '02-123-4567';
 UPDATE DemoAcademy.SMS_User SET Sender = '02-123-4567';

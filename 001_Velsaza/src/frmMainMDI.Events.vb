@@ -361,7 +361,8 @@ Partial Public Class frmMainMDI
                 While dr.Read
                     Dim phone As String = dr("p_phone").ToString
                     Dim item As New MenuItem(dr("p_Office").ToString & "  " & phone)
-                    AddHandler item.Click, Sub() txtPhoneNumber.Text = phone.Replace("-", "")
+                    item.Tag = phone
+                    AddHandler item.Click, AddressOf PhoneBookItem_Click
                     menu.MenuItems.Add(item)
                 End While
             End Using
@@ -372,6 +373,10 @@ Partial Public Class frmMainMDI
         End Try
         If menu.MenuItems.Count = 0 Then menu.MenuItems.Add("(전화번호부가 비어 있습니다)").Enabled = False
         menu.Show(btnPhoneBook, New Point(0, btnPhoneBook.Height))
+    End Sub
+
+    Private Sub PhoneBookItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        txtPhoneNumber.Text = CType(sender, MenuItem).Tag.ToString.Replace("-", "")
     End Sub
 
     ''' <summary>Puts one number into the quick-SMS panel (SMSSEND.SendMemberCodeSms).</summary>

@@ -142,11 +142,11 @@ Public Class frmStaList
                     "GROUP BY a.Code, m.Name ORDER BY m.Name", p)
             Case StaKind.AttendPersonal
                 If txtKeyword.Text.Trim = "" Then Return Nothing
-                Return fnMemberTable("SELECT a.Attend, a.Code, ISNULL(m.Name, '') AS Name, CASE WHEN a.AttendDiv=0 THEN '등원' ELSE '하원' END AS DivName, ISNULL(a.AttendResult, '') AS Result " & _
+                Return fnMemberTable("SELECT a.Attend, a.Code, ISNULL(m.Name, '') AS Name, CASE WHEN a.AttendDiv=0 THEN '등원' ELSE '하원' END AS Div, ISNULL(a.AttendResult, '') AS Result " & _
                     "FROM Attend a LEFT JOIN Member m ON m.Code=a.Code WHERE a.Attend>=@StartDate AND a.Attend<@EndDate " & _
                     "AND (ISNULL(m.Name, '') LIKE @kw OR a.Code=@Code) ORDER BY a.Attend", "@StartDate", p(1), "@EndDate", p(3), "@kw", p(5), "@Code", txtKeyword.Text.Trim)
             Case StaKind.UserAttend
-                Return fnMemberTable("SELECT a.Attend, a.Id, ISNULL(u.name, '') AS Name, CASE WHEN a.AttendDiv=0 THEN '출근' ELSE '퇴근' END AS DivName, ISNULL(a.AttendResult, '') AS Result " & _
+                Return fnMemberTable("SELECT a.Attend, a.Id, ISNULL(u.name, '') AS Name, CASE WHEN a.AttendDiv=0 THEN '출근' ELSE '퇴근' END AS Div, ISNULL(a.AttendResult, '') AS Result " & _
                     "FROM Users_Attend a LEFT JOIN Users u ON u.id=a.Id WHERE a.Attend>=@StartDate AND a.Attend<@EndDate AND (ISNULL(u.name, '') LIKE @kw OR a.Id LIKE @kw) ORDER BY a.Attend", p)
             Case StaKind.SmsRecharge
                 Return fnMemberTable("SELECT RegDate, SmsAmount, ISNULL(PayMethod, '') AS PayMethod, CASE Status WHEN 'A' THEN '신청' WHEN 'B' THEN '충전완료' ELSE Status END AS Status " & _
