@@ -69,7 +69,11 @@ Public Class DatabaseSchema
     Public Sub StudentScreenListsTheStudentsMessagesAndAttendance()
         Dim send As MethodInfo = App.GetType("Velsaza.SMSSEND").GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static) _
             .First(Function(m) m.Name = "SendSms" AndAlso m.GetParameters().Length = 5)
-        Assert.True(CBool(send.Invoke(Nothing, New Object() {"010-7171-0002", "02-123-4567", Tag, "수동발신", CStr(Code)})))
+        ' SMS credit is paid for: the test gives the demo academy the one its message uses.
+        Sql("UPDATE Velsaza..Academy SET SmsRemain = SmsRemain + 1 WHERE AdminCode='DemoAcademy'")
+        Dim sent As Boolean = CBool(send.Invoke(Nothing, New Object() {"010-7171-0002", "02-123-4567", Tag, "수동발신", CStr(Code)}))
+        If Not sent Then Sql("UPDATE Velsaza..Academy SET SmsRemain = SmsRemain - 1 WHERE AdminCode='DemoAcademy'")
+        Assert.True(sent)
         Sql("INSERT INTO Attend(Code, Attend, AttendDiv, AttendResult) VALUES('" & Code & "', GETDATE(), 0, '지각')")
         Dim frm As New frmMemberInfo
         frm.MemberCode = CStr(Code)
