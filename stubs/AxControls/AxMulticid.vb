@@ -23,7 +23,12 @@ Namespace AxMULTICIDLib
             End Get
         End Property
 
-        Private WithEvents Handset As New Timer With {.Interval = 3000, .Enabled = True}
+        Private WithEvents Handset As New Timer
+
+        Public Sub New()
+            Handset.Interval = 3000
+            Handset.Enabled = True
+        End Sub
 
         Private Sub Handset_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Handset.Tick
             If FindForm() Is Nothing OrElse Not FindForm().Visible Then Exit Sub

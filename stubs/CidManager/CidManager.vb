@@ -14,9 +14,9 @@ Module Program
         Dim listener As New TcpListener(IPAddress.Loopback, port)
         listener.Start()
         Console.WriteLine("CID manager stand-in listening on 127.0.0.1:" & port)
-        Dim acceptor As New Threading.Thread(Sub() Accept(listener))
+        Dim acceptor As New Threading.Thread(AddressOf Accept)
         acceptor.IsBackground = True
-        acceptor.Start()
+        acceptor.Start(listener)
         Do
             Dim line As String = Console.ReadLine()
             If line Is Nothing Then Exit Do
@@ -25,20 +25,22 @@ Module Program
         Loop
     End Sub
 
-    Private Sub Accept(ByVal listener As TcpListener)
+    Private Sub Accept(ByVal state As Object)
+        Dim listener As TcpListener = CType(state, TcpListener)
         Do
             Dim client As TcpClient = listener.AcceptTcpClient()
             SyncLock Clients
                 Clients.Add(client)
             End SyncLock
-            Dim reader As New Threading.Thread(Sub() Receive(client))
+            Dim reader As New Threading.Thread(AddressOf Receive)
             reader.IsBackground = True
-            reader.Start()
+            reader.Start(client)
         Loop
     End Sub
 
     ''' <summary>Reads the client's CR- or LF-ended commands until it disconnects.</summary>
-    Private Sub Receive(ByVal client As TcpClient)
+    Private Sub Receive(ByVal state As Object)
+        Dim client As TcpClient = CType(state, TcpClient)
         Dim pending As New StringBuilder
         Dim buffer(255) As Byte
         Try

@@ -26,7 +26,8 @@ Module Program
             Dim client As TcpClient = listener.AcceptTcpClient
             client.NoDelay = True
             Dim s As New Session(client, mariaDb)
-            Dim t As New Thread(AddressOf s.Run) With {.IsBackground = True}
+            Dim t As New Thread(AddressOf s.Run)
+            t.IsBackground = True
             t.Start()
         Loop
     End Sub

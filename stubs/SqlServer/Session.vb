@@ -300,7 +300,8 @@ Public Class Session
         Dim cols As New List(Of ColInfo)
         For Each dc In rd.GetColumnSchema
             ' An expression without an alias has no name on SQL Server (MariaDB names it by its text).
-            Dim c As New ColInfo With {.Name = If(dc.ColumnName.IndexOfAny("()'+-*/ ".ToCharArray) >= 0, "", dc.ColumnName)}
+            Dim c As New ColInfo
+            c.Name = If(dc.ColumnName.IndexOfAny("()'+-*/ ".ToCharArray) >= 0, "", dc.ColumnName)
             Dim t As Type = If(dc.DataType, GetType(String))
             Dim size As Integer = If(dc.ColumnSize.HasValue, dc.ColumnSize.Value, -1)
             Dim mc = TryCast(dc, MySqlDbColumn)

@@ -215,7 +215,7 @@ Public Class Translator
             cur.Add(tk)
             If tk.Kind <> TokKind.Ws Then prevSig = tk
         Next
-        If cur.Exists(Function(x) x.Kind <> TokKind.Ws) Then parts.Add(cur)
+        If NextSig(cur, 0) >= 0 Then parts.Add(cur)
         Return parts
     End Function
 
@@ -254,7 +254,8 @@ Public Class Translator
 
     ''' <summary>EXEC proc arg, arg | EXEC proc @p = arg: the session orders the arguments as the procedure declares them.</summary>
     Private Function TranslateExec(t As List(Of Tok), i As Integer) As Stmt
-        Dim st As New Stmt With {.Action = "EXEC"}
+        Dim st As New Stmt
+        st.Action = "EXEC"
         Dim k As Integer = NextSig(t, i)
         Dim name As New StringBuilder
         While k >= 0 AndAlso k < t.Count AndAlso (t(k).Kind = TokKind.Ident OrElse t(k).Kind = TokKind.Dot)
@@ -501,20 +502,20 @@ Public Class Translator
         Return r
     End Function
 
-    Private Shared ReadOnly Funcs As New HashSet(Of String) From {
+    Private Shared ReadOnly Funcs As New HashSet(Of String)(New String() {
         "ISNULL", "GETDATE", "CONVERT", "CAST", "DATEADD", "DATEDIFF", "LEN", "CHARINDEX", "SCOPE_IDENTITY",
-        "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER"}
+        "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER"})
 
     ''' <summary>Words MariaDB reserves that T-SQL neither reserves nor uses as keywords: in T-SQL they are names.</summary>
-    Private Shared ReadOnly MariaDbReserved As New HashSet(Of String) From {
+    Private Shared ReadOnly MariaDbReserved As New HashSet(Of String)(New String() {
         "ACCESSIBLE", "ANALYZE", "BOTH", "CHANGE", "CONDITION", "DATABASES", "DELAYED", "DESCRIBE", "DISTINCTROW", "DIV", "DUAL",
         "EACH", "ELSEIF", "EXPLAIN", "FORCE", "GENERAL", "IGNORE", "INOUT", "ITERATE", "KEYS", "LEADING", "LEAVE",
         "LIMIT", "LINES", "LOCK", "LONG", "LOOP", "MATCH", "MAXVALUE", "MOD", "OPTIMIZE", "OUT", "POSITION", "PURGE", "READS",
         "REGEXP", "RELEASE", "RENAME", "REPEAT", "REQUIRE", "RLIKE", "SCHEMAS", "SEPARATOR", "SHOW", "SIGNAL", "SLOW", "SQL",
-        "SSL", "STARTING", "TERMINATED", "TRAILING", "UNDO", "UNLOCK", "USAGE", "WRITE", "XOR"}
+        "SSL", "STARTING", "TERMINATED", "TRAILING", "UNDO", "UNLOCK", "USAGE", "WRITE", "XOR"})
 
-    Private Shared ReadOnly StringFuncs As New HashSet(Of String) From {
-        "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER"}
+    Private Shared ReadOnly StringFuncs As New HashSet(Of String)(New String() {
+        "LEFT", "RIGHT", "SUBSTRING", "LTRIM", "RTRIM", "REPLACE", "UPPER", "LOWER"})
 
     Private Shared Function DatePart(part As String) As String
         Select Case Unquote(part).ToUpperInvariant
