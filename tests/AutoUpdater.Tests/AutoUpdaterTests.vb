@@ -39,16 +39,19 @@ Public Class AutoUpdaterTests
         Dim listener As New HttpListener()
         listener.Prefixes.Add(address)
         listener.Start()
-        Threading.Tasks.Task.Run(Sub()
-                                     Do
-                                         Dim context = listener.GetContext()
-                                         Dim body = File.ReadAllBytes(Path.Combine(Served, context.Request.Url.AbsolutePath.TrimStart("/"c)))
-                                         context.Response.OutputStream.Write(body, 0, body.Length)
-                                         context.Response.Close()
-                                     Loop
-                                 End Sub)
+        Threading.Tasks.Task.Factory.StartNew(AddressOf Answer, listener)
         Return address
     End Function
+
+    Private Sub Answer(ByVal state As Object)
+        Dim listener As HttpListener = CType(state, HttpListener)
+        Do
+            Dim context = listener.GetContext()
+            Dim body = File.ReadAllBytes(Path.Combine(Served, context.Request.Url.AbsolutePath.TrimStart("/"c)))
+            context.Response.OutputStream.Write(body, 0, body.Length)
+            context.Response.Close()
+        Loop
+    End Sub
 
     Private Sub WriteList(ByVal address As String, ByVal ParamArray rows As String())
         File.WriteAllText(Path.Combine(Served, "UpdateList.xml"), "<ObjectList><ServerConfig><ServerStatus>true</ServerStatus><SetIp>127.0.0.1</SetIp>" &
@@ -71,7 +74,11 @@ Public Class AutoUpdaterTests
     End Function
 
     Private Function Listed(ByVal form As frmAutoUpdater2) As String()
-        Return CType(form.Controls.Find("lvUpdateFiles", True)(0), ListView).Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
+        Dim names As New List(Of String)
+        For Each i As ListViewItem In CType(form.Controls.Find("lvUpdateFiles", True)(0), ListView).Items
+            names.Add(i.Text)
+        Next
+        Return names.ToArray()
     End Function
 
     <Fact>

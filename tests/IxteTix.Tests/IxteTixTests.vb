@@ -169,22 +169,30 @@ Public Class IxteTixTests
         End Try
     End Sub
 
+    Private ReadOnly Messages As New List(Of String)
+
+    ' The login's message box is answered as a user would: its text is kept and it is closed.
+    Private Sub AnswerMessageBox(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Dim texts As New List(Of String)
+                For Each c As Control In f.Controls
+                    texts.Add(c.Text)
+                Next
+                Messages.Add(String.Join(" ", texts) & f.Text)
+                f.Close()
+            End If
+        Next
+    End Sub
+
     <Fact>
     Public Sub LoginRefusesASuspendedAcademy()
         ' The academy's billing status as this test's own call sets it: F (suspended) is refused.
         Sql("UPDATE Velsaza..Academy SET Status='F' WHERE AdminCode='DemoAcademy'")
         Dim login As New frmLogin
-        Dim messages As New List(Of String)
-        ' The login's message box is answered as a user would: its text is kept and it is closed.
-        Dim answer As New Timer With {.Interval = 200}
-        AddHandler answer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                        If f.GetType().Name = "MessageBoxForm" Then
-                                            messages.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & f.Text)
-                                            f.Close()
-                                        End If
-                                    Next
-                                End Sub
+        Dim answer As New Timer
+        answer.Interval = 200
+        AddHandler answer.Tick, AddressOf AnswerMessageBox
         Try
             login.Show()
             CType(login.Controls.Find("txtUserID", True)(0), TextBox).Text = "demoadmin"
@@ -192,7 +200,7 @@ Public Class IxteTixTests
             answer.Start()
             Run(login, "Login")
             Assert.NotEqual(DialogResult.OK, login.DialogResult)
-            Assert.Equal(1, messages.Count)
+            Assert.Equal(1, Messages.Count)
         Finally
             answer.Stop()
             login.Close()

@@ -57,7 +57,7 @@ Public Class AcademicsTests
     Public Sub ScheduleListShowsOpenScheduleAndRemovesIt()
         Sql("INSERT INTO Schedule(sch_div, sch_title, sch_date, id, idopen) VALUES('일정', '" & Tag & "', GETDATE(), 'teacher1', 1)")
         Dim frm As New frmScheduleManager
-        Dim r As DataRow = Rows(frm).Cast(Of DataRow).Single(Function(x) x("제목").ToString = Tag)
+        Dim r As DataRow = Assert.Single(RowsWith(Rows(frm), "제목", Tag))
         Assert.Equal("teacher1", r("작성자").ToString)
         frm.GetType().BaseType.GetMethod("DeleteRow", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {r})
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Schedule WHERE sch_title='" & Tag & "'")))
@@ -66,12 +66,12 @@ Public Class AcademicsTests
     <Fact>
     Public Sub OrderedWorkIsAcknowledgedByItsReceiver()
         Sql("INSERT INTO Users_BizLog(id, bizdiv, bizid, bizdate, bizcontents, bizrecogn) VALUES('teacher1', '업무 지시', 'demoadmin', GETDATE(), '" & Tag & "', '미수신')")
-        Dim r As DataRow = Rows(New frmBizLogList).Cast(Of DataRow).Single(Function(x) x("업무내용").ToString = Tag)
+        Dim r As DataRow = Assert.Single(RowsWith(Rows(New frmBizLogList), "업무내용", Tag))
         Dim agree As New frmBizLogAgree
         agree.idx = CInt(r("no"))
         Run(agree, "frmBizLogAdd_Load")
         Run(agree, "btnOK_Click")
-        r = Rows(New frmBizLogList).Cast(Of DataRow).Single(Function(x) x("업무내용").ToString = Tag)
+        r = Assert.Single(RowsWith(Rows(New frmBizLogList), "업무내용", Tag))
         Assert.NotEqual("미수신", r("확인").ToString)
     End Sub
 
@@ -82,7 +82,7 @@ Public Class AcademicsTests
         Run(frm, "frmCounselAdd_Load")
         CType(Member(frm, "txtCounsel"), TextBox).Text = Tag
         Run(frm, "btnOK_Click")
-        Dim r As DataRow = Rows(New frmCounselManager).Cast(Of DataRow).Single(Function(x) x("상담내용").ToString = Tag)
+        Dim r As DataRow = Assert.Single(RowsWith(Rows(New frmCounselManager), "상담내용", Tag))
         Assert.Equal("김민준", r("학생명").ToString)
     End Sub
 
@@ -90,7 +90,7 @@ Public Class AcademicsTests
     Public Sub ScoreRankOrdersAnExamsStudents()
         Sql("INSERT INTO Member_Example(Code, ExampleDiv, ExampleName, ExampleDate, TotalScore) VALUES('02001', 1, '" & Tag & "', GETDATE(), 70), " &
             "('02002', 1, '" & Tag & "', GETDATE(), 95)")
-        Dim ranked = Rows(New frmScoreRank).Cast(Of DataRow).Where(Function(x) x("시험").ToString = Tag).ToList
+        Dim ranked As List(Of DataRow) = RowsWith(Rows(New frmScoreRank), "시험", Tag)
         Assert.Equal("이서연", ranked(0)("학생명").ToString)
         Assert.Equal(1, CInt(ranked(0)("석차")))
         Assert.Equal(2, CInt(ranked(1)("석차")))
@@ -112,7 +112,7 @@ Public Class AcademicsTests
         Dim frm As New frmHomepageManager
         Run(frm, "frmHomepageManager_Load")
         Dim lv As ListView = CType(Member(frm, "lvSubjectCounsel"), ListView)
-        Assert.Contains(lv.Items.Cast(Of ListViewItem), Function(i) i.SubItems(4).Text = Tag AndAlso i.SubItems(2).Text = "이도윤")
+        Assert.NotEmpty(ItemsWith(ItemsWith(lv.Items, 4, Tag), 2, "이도윤"))
     End Sub
     <Fact>
     Public Sub StudentDiaryKeepsOneEntryPerDayInTheWeeklyList()
@@ -123,7 +123,10 @@ Public Class AcademicsTests
             CType(Member(frm, "txtScheduleContents"), TextBox).Text = text
             Run(frm, "btnOK_Click")
         Next
-        Dim mine = Rows(New frmMemberWeeklySchedule).Cast(Of DataRow).Where(Function(x) x("일정").ToString.StartsWith(Tag)).ToList
+        Dim mine As New List(Of DataRow)
+        For Each x As DataRow In Rows(New frmMemberWeeklySchedule)
+            If x("일정").ToString.StartsWith(Tag) Then mine.Add(x)
+        Next
         Assert.Equal(1, mine.Count)
         Assert.Equal(Tag & " 2", mine(0)("일정").ToString)
     End Sub
@@ -132,9 +135,9 @@ Public Class AcademicsTests
     Public Sub LinkedStudentShowsInTheOnlineListUntilUnlinked()
         Sql("UPDATE Member SET WebID='" & Tag & "' WHERE Code=2003")
         Dim frm As New frmHomeschoolManager
-        Dim r As DataRow = Rows(frm).Cast(Of DataRow).Single(Function(x) x("아이디").ToString = Tag)
+        Dim r As DataRow = Assert.Single(RowsWith(Rows(frm), "아이디", Tag))
         Assert.Equal("이도윤", r("학생명").ToString)
         frm.GetType().BaseType.GetMethod("DeleteRow", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {r})
-        Assert.DoesNotContain(Rows(frm).Cast(Of DataRow), Function(x) x("학생명").ToString = "이도윤")
+        Assert.Empty(RowsWith(Rows(frm), "학생명", "이도윤"))
     End Sub
 End Class

@@ -29,14 +29,23 @@ Public Class DatabaseSchema
         frm.StaDiv = frmStaList.StaKind.AttendPersonal
         Ctl(Of TextBox)(frm, "txtKeyword").Text = Tag
         Run(frm, "frmStaList_Load")
-        Assert.Contains(Items(frm, "lvList"), Function(i) i.SubItems(2).Text = Tag AndAlso i.SubItems(3).Text = "등원")
+        Assert.NotEmpty(ItemsWith(ItemsWith(Items(frm, "lvList"), 2, Tag), 3, "등원"))
     End Sub
+
+    ''' <summary>The module's static method of that name taking that many arguments.</summary>
+    Private Shared Function Method(ByVal moduleName As String, ByVal name As String, ByVal count As Integer) As MethodInfo
+        For Each m As MethodInfo In App.GetType("Velsaza." & moduleName).GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static)
+            If m.Name = name AndAlso m.GetParameters().Length = count Then Return m
+        Next
+        Throw New MissingMethodException(moduleName, name)
+    End Function
+
+    Private Shared Function Invoke(ByVal moduleName As String, ByVal name As String, ByVal args As Object()) As Object
+        Return Method(moduleName, name, args.Length).Invoke(Nothing, args)
+    End Function
 
     <Fact>
     Public Sub NewStudentsCodeIsKeptAsWrittenAndTheArrivalShowsInTheMainWindow()
-        Dim invoke As Func(Of String, String, Object(), Object) =
-            Function(m, n, a) App.GetType("Velsaza." & m).GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static) _
-                .First(Function(x) x.Name = n AndAlso x.GetParameters().Length = a.Length).Invoke(Nothing, a)
         Dim newCode As String = CStr(invoke("COMMONFUNCTION", "GenerateMemberCode", New Object() {}))
         Assert.Equal(5, newCode.Length)
         Assert.True(CBool(invoke("COMMONFUNCTION", "CallMemberRegisterData", New Object() {newCode, "정상", Tag & "2", "", "", "남자", 2012, "03/04", "양력",
@@ -48,7 +57,7 @@ Public Class DatabaseSchema
         App.GetType("Velsaza.VARS").GetField("VAR_IS_ALLSUBJECT").SetValue(Nothing, True)
         Dim frm As New frmMainMDI
         Run(frm, "RefreshInfoWinAttend")
-        Assert.Contains(Items(frm, "lvMember"), Function(i) i.Text = Tag & "2")
+        Assert.NotEmpty(ItemsWith(Items(frm, "lvMember"), 0, Tag & "2"))
     End Sub
 
     <Fact>
@@ -67,17 +76,16 @@ Public Class DatabaseSchema
 
     <Fact>
     Public Sub StudentScreenListsTheStudentsMessagesAndAttendance()
-        Dim send As MethodInfo = App.GetType("Velsaza.SMSSEND").GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static) _
-            .First(Function(m) m.Name = "SendSms" AndAlso m.GetParameters().Length = 5)
+        Dim send As MethodInfo = Method("SMSSEND", "SendSms", 5)
         Assert.True(CBool(send.Invoke(Nothing, New Object() {"010-7171-0002", "02-123-4567", Tag, "수동발신", CStr(Code)})))
         Sql("INSERT INTO Attend(Code, Attend, AttendDiv, AttendResult) VALUES('" & Code & "', GETDATE(), 0, '지각')")
         Dim frm As New frmMemberInfo
         frm.MemberCode = CStr(Code)
         Run(frm, "UpdateMemberDetail_SMS")
-        Assert.Contains(Items(frm, "lvSMS"), Function(i) i.SubItems(3).Text = Tag)
+        Assert.NotEmpty(ItemsWith(Items(frm, "lvSMS"), 3, Tag))
         Assert.Equal("전체전송 : 1건", Ctl(Of StatusBarPanel)(frm, "StatusBarPanel2").Text)
         Run(frm, "GeneCalendar") : Run(frm, "InitCalendar")
-        Assert.Contains(Items(frm, "lvAttend"), Function(i) i.SubItems(2).Text = "지각")
+        Assert.NotEmpty(ItemsWith(Items(frm, "lvAttend"), 2, "지각"))
     End Sub
 
     <Fact>
@@ -92,6 +100,6 @@ Public Class DatabaseSchema
         Assert.Equal(Tag, Ctl(Of TextBox)(cert, "txtPdName").Text)
         Dim tax As New frmTaxPubList
         Run(tax, "frmTaxPubList_Load")
-        Assert.Contains(Items(tax, "lvAcademy"), Function(i) i.Text = Today.Year & "-00042")
+        Assert.NotEmpty(ItemsWith(Items(tax, "lvAcademy"), 0, Today.Year & "-00042"))
     End Sub
 End Class

@@ -17,12 +17,16 @@ Public Class FinalizerTests
         End Sub
     End Class
 
+    Private Shared Sub CloseShown(ByVal sender As Object, ByVal e As EventArgs)
+        CType(sender, Form).Close()
+    End Sub
+
     ' The child process's Main: the dialog opened with an owner and closed, then the collector and the finalizers.
     Public Shared Sub OpenCloseAndCollect()
         Dim owner As New Form
         owner.Show()
         Dim frm As New FailingFamilyMemberAdd
-        AddHandler frm.Shown, Sub(s, e) frm.Close()
+        AddHandler frm.Shown, AddressOf CloseShown
         frm.ShowDialog(owner)
         frm = Nothing
         GC.Collect() : GC.WaitForPendingFinalizers() : GC.Collect()

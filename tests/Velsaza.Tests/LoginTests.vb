@@ -31,6 +31,14 @@ Public Class LoginTests
         Next
     End Sub
 
+    Private Messages As Integer
+
+    Private Sub AnswerMessageBox(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If f.GetType().Name = "MessageBoxForm" Then Messages += 1 : f.Close()
+        Next
+    End Sub
+
     <Fact>
     Public Sub BillingStatusRefusesOrWarnsAndIsRechecked()
         For Each status As String In New String() {"F", "X", "B", "C"}
@@ -39,13 +47,10 @@ Public Class LoginTests
             Ctl(Of TextBox)(login, "txtUserID").Text = "logintest"
             Ctl(Of TextBox)(login, "txtUserPwd").Text = "pw-1"
             ' The login's message boxes are answered as a user would: counted and closed.
-            Dim messages As Integer = 0
-            Dim answer As New Timer With {.Interval = 200}
-            AddHandler answer.Tick, Sub()
-                                        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                            If f.GetType().Name = "MessageBoxForm" Then messages += 1 : f.Close()
-                                        Next
-                                    End Sub
+            Messages = 0
+            Dim answer As New Timer
+            answer.Interval = 200
+            AddHandler answer.Tick, AddressOf AnswerMessageBox
             answer.Start()
             Try
                 Run(login, "btnLogin_Click")
@@ -53,8 +58,8 @@ Public Class LoginTests
                 answer.Stop()
             End Try
             Dim goesOn As Boolean = status = "B" OrElse status = "C"
-            Assert.True(messages = 1 AndAlso (login.DialogResult = DialogResult.OK) = goesOn,
-                        "status " & status & ": " & messages & " message(s), DialogResult " & login.DialogResult.ToString)
+            Assert.True(Messages = 1 AndAlso (login.DialogResult = DialogResult.OK) = goesOn,
+                        "status " & status & ": " & Messages & " message(s), DialogResult " & login.DialogResult.ToString)
         Next
         ' The main window's Timer re-checks the status of the academy logged in (ReturnAcademyCode), here
         ' suspended meanwhile.

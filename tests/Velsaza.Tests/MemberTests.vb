@@ -15,8 +15,10 @@ Public Class MemberTests
     Private Const Code As String = "99001"
 
     Private Shared Function Invoke(ByVal moduleName As String, ByVal name As String, ByVal ParamArray args() As Object) As Object
-        Return App.GetType("Velsaza." & moduleName).GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static) _
-            .First(Function(m) m.Name = name AndAlso m.GetParameters().Length = args.Length).Invoke(Nothing, args)
+        For Each m As MethodInfo In App.GetType("Velsaza." & moduleName).GetMethods(BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static)
+            If m.Name = name AndAlso m.GetParameters().Length = args.Length Then Return m.Invoke(Nothing, args)
+        Next
+        Throw New MissingMethodException(moduleName, name)
     End Function
 
     Private Shared Function Sql(ByVal text As String) As Object

@@ -17,14 +17,14 @@ Public Class MenuCms
     Public Sub RegisteredAccountGetsADebitRequest()
         Dim frm As New frmCmsManager
         frm.Show()
-        Dim item As ListViewItem = Ctl(Of ListView)(frm, "lvList").Items.Cast(Of ListViewItem).Single(Function(i) i.Text = CStr(Code))
+        Dim item As ListViewItem = Assert.Single(ItemsWith(Ctl(Of ListView)(frm, "lvList").Items, 0, CStr(Code)))
         item.Selected = True
         Run(frm, "lvList_SelectedIndexChanged")
         Ctl(Of ComboBox)(frm, "cboBank").SelectedIndex = 1
         Ctl(Of TextBox)(frm, "txtAccount").Text = "123-456-7890"
         Ctl(Of TextBox)(frm, "txtOwner").Text = Tag
         Run(frm, "btnSave_Click")
-        item = Ctl(Of ListView)(frm, "lvList").Items.Cast(Of ListViewItem).Single(Function(i) i.Text = CStr(Code))
+        item = Assert.Single(ItemsWith(Ctl(Of ListView)(frm, "lvList").Items, 0, CStr(Code)))
         Assert.Equal("정상", item.SubItems(5).Text)
         item.Checked = True
         Ctl(Of TextBox)(frm, "txtPrice").Text = "50,000"
@@ -35,7 +35,7 @@ Public Class MenuCms
         Run(list, "frmCmsRequestList_Load")
         Ctl(Of DateTimePicker)(list, "dtpEnd").Value = Today.AddDays(7)
         Run(list, "btnSearch_Click")
-        Dim req As ListViewItem = Ctl(Of ListView)(list, "lvList").Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(1).Text = CStr(Code))
+        Dim req As ListViewItem = Assert.Single(ItemsWith(Ctl(Of ListView)(list, "lvList").Items, 1, CStr(Code)))
         Assert.Equal("50,000", req.SubItems(3).Text)
         Assert.Equal("신청중", req.SubItems(5).Text)
         frm.Close()

@@ -20,7 +20,7 @@ Public Class MenuMail
         Dim before As Integer = Directory.GetFiles(folder).Length
         Dim send As MethodInfo = App.GetType("Velsaza.COMMONFUNCTION").GetMethod("SendMail", {GetType(String), GetType(String), GetType(String), GetType(String), GetType(String), GetType(String)})
         Assert.True(CBool(send.Invoke(Nothing, New Object() {CStr(Code), "student@example.test", "office@example.test", Tag, "본문 " & Tag, ""})))
-        Dim mail As String = Directory.GetFiles(folder).Select(Function(f) File.ReadAllText(f)).Last(Function(t) t.Contains("Subject: " & Tag))
+        Dim mail As String = Mails("Subject: " & Tag).Last
         Assert.Contains("student@example.test", mail)
         Assert.Equal("student@example.test", CStr(Sql("SELECT Email FROM Member_Mail WHERE m_Title='" & Tag & "'")))
         Assert.True(Directory.GetFiles(folder).Length > before)

@@ -20,7 +20,7 @@ Public Class MenuSmsListSend
         Dim frm As New frmSmsListSend
         Run(frm, "frmSmsListSend_Load")
         Dim lv As ListView = Ctl(Of ListView)(frm, "lvMember")
-        lv.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = CStr(Code)).Checked = True
+        Assert.Single(ItemsWith(lv.Items, 0, CStr(Code))).Checked = True
         Ctl(Of TextBox)(frm, "txtMessage").Text = "[학생] [날짜] " & Tag
         Assert.Equal(1, CInt(Run(frm, "SendToChecked")))
         Assert.Equal("010-7171-0002", CStr(Sql("SELECT tran_phone FROM Emma..em_tran WHERE tran_etc4='" & Code & "' AND tran_etc3='단체발송'")))

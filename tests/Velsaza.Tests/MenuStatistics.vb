@@ -17,7 +17,7 @@ Public Class MenuStatistics
         Dim frm As New frmStaList
         frm.StaDiv = frmStaList.StaKind.School
         Run(frm, "frmStaList_Load")
-        Dim row As ListViewItem = Ctl(Of ListView)(frm, "lvList").Items.Cast(Of ListViewItem).Single(Function(i) i.Text = Tag)
+        Dim row As ListViewItem = Assert.Single(ItemsWith(Ctl(Of ListView)(frm, "lvList").Items, 0, Tag))
         Assert.Equal("중2", row.SubItems(1).Text)
         Assert.Equal("1", row.SubItems(2).Text)
     End Sub

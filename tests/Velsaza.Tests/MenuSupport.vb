@@ -4,7 +4,7 @@ Imports Velsaza
 
 ' Shared by the Menu*.vb tests (the main menu's screens for messages, accounting, attendance, statistics
 ' and tools): the demo academy's administrator logged in, SQL against DemoAcademy, and reflection into the
-' forms' handlers and controls as the program reaches them. Rows the tests add carry the name/text "Menu.Tests".
+' forms' handlers and controls as the program reaches them, and the items, rows and mails the other Velsaza tests look for too. Rows the tests add carry the name/text "Menu.Tests".
 Friend Module MenuSupport
     Friend ReadOnly App As [Assembly] = GetType(frmMainMDI).Assembly
     Friend Const Tag As String = "Menu.Tests"
@@ -34,6 +34,38 @@ Friend Module MenuSupport
 
     Friend Function Ctl(Of T)(ByVal target As Object, ByVal name As String) As T
         Return CType(target.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(target), T)
+    End Function
+
+    ''' <summary>The list items whose column (0: the item's own text) shows text.</summary>
+    Friend Function ItemsWith(ByVal items As IEnumerable, ByVal column As Integer, ByVal text As String) As List(Of ListViewItem)
+        Dim found As New List(Of ListViewItem)
+        For Each i As ListViewItem In items
+            If i.SubItems(column).Text = text Then found.Add(i)
+        Next
+        Return found
+    End Function
+
+    ''' <summary>The rows whose column holds text.</summary>
+    Friend Function RowsWith(ByVal rows As IEnumerable, ByVal column As String, ByVal text As String) As List(Of DataRow)
+        Dim found As New List(Of DataRow)
+        For Each r As DataRow In rows
+            If r(column).ToString = text Then found.Add(r)
+        Next
+        Return found
+    End Function
+
+    ''' <summary>The mails the mail server holds that contain all the words, oldest file first.</summary>
+    Friend Function Mails(ByVal ParamArray words() As String) As List(Of String)
+        Dim found As New List(Of String)
+        For Each f As String In IO.Directory.GetFiles(IO.Path.Combine(Environment.GetEnvironmentVariable("MAIL_DIR"), "new"))
+            Dim text As String = IO.File.ReadAllText(f)
+            Dim all As Boolean = True
+            For Each w As String In words
+                If Not text.Contains(w) Then all = False
+            Next
+            If all Then found.Add(text)
+        Next
+        Return found
     End Function
 
     ''' <summary>A test student (Code 99071) with the given columns, e.g. "SchoolName='...'".</summary>

@@ -25,7 +25,7 @@ Public Class MenuTodayTotal
 
         Dim frm As New frmTodayTotal
         Run(frm, "frmTodayTotal_Load")
-        Dim row As ListViewItem = Ctl(Of ListView)(frm, "lvIncome").Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(3).Text = Tag)
+        Dim row As ListViewItem = Assert.Single(ItemsWith(Ctl(Of ListView)(frm, "lvIncome").Items, 3, Tag))
         Assert.Equal("교재비", row.SubItems(2).Text)
         Assert.Equal("12,000", row.SubItems(4).Text)
         Assert.Contains("12,000", Ctl(Of TextBox)(frm, "txtPayBook").Text)

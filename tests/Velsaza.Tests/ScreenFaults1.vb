@@ -32,21 +32,42 @@ Public Class ScreenFaults1
         Return App.GetType("Velsaza.VARS").GetField(name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static)
     End Function
 
+    ' The dialog type being waited for, the method that answers it, and what an answer read.
+    Private DialogType As Type
+    Private Answer As [Delegate]
+    Private UserId As String
+
     ''' <summary>Runs a handler that shows a dialog of type T modally; answer gets the dialog once it is up.</summary>
-    Private Shared Sub WithDialog(Of T As Form)(ByVal target As Object, ByVal handler As String, ByVal answer As Action(Of T))
-        Dim idle As EventHandler = Nothing
-        idle = Sub(s, e)
-                   Dim dlg As T = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                   If dlg Is Nothing OrElse Not dlg.Visible Then Exit Sub
-                   RemoveHandler Application.Idle, idle
-                   answer(dlg)
-               End Sub
-        AddHandler Application.Idle, idle
+    Private Sub WithDialog(Of T As Form)(ByVal target As Object, ByVal handler As String, ByVal answer As Action(Of T))
+        DialogType = GetType(T) : Me.Answer = answer
+        AddHandler Application.Idle, AddressOf AnswerDialog
         Try
             Run(target, handler)
         Finally
-            RemoveHandler Application.Idle, idle
+            RemoveHandler Application.Idle, AddressOf AnswerDialog
         End Try
+    End Sub
+
+    Private Sub AnswerDialog(ByVal sender As Object, ByVal e As EventArgs)
+        For Each dlg As Form In Application.OpenForms
+            If DialogType.IsInstanceOfType(dlg) Then
+                If Not dlg.Visible Then Exit Sub
+                RemoveHandler Application.Idle, AddressOf AnswerDialog
+                Answer.DynamicInvoke(dlg)
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    Private Sub CancelAttendCheck(ByVal d As frmUserAttendCheck)
+        UserId = d.UserId
+        d.DialogResult = DialogResult.Cancel
+    End Sub
+
+    Private Sub SendMail(ByVal d As frmSendMail)
+        Ctl(Of TextBox)(d, "txtMailSender").Text = "office@example.test"
+        Ctl(Of TextBox)(d, "txtMailTitle").Text = Tag
+        Run(d, "btnOK_Click")
     End Sub
 
     <Fact>
@@ -55,13 +76,9 @@ Public Class ScreenFaults1
         Dim frm As New frmStaList
         frm.StaDiv = frmStaList.StaKind.UserAttend
         Run(frm, "frmStaList_Load")
-        Assert.Contains(Ctl(Of ListView)(frm, "lvList").Items.Cast(Of ListViewItem)(), Function(i) i.SubItems(4).Text = Tag)
-        Dim userId As String = Nothing
-        WithDialog(Of frmUserAttendCheck)(frm, "btnAction_Click", Sub(d)
-                                                                       userId = d.UserId
-                                                                       d.DialogResult = DialogResult.Cancel
-                                                                   End Sub)
-        Assert.Equal("demoadmin", userId)
+        Assert.NotEmpty(ItemsWith(Ctl(Of ListView)(frm, "lvList").Items, 4, Tag))
+        WithDialog(Of frmUserAttendCheck)(frm, "btnAction_Click", AddressOf CancelAttendCheck)
+        Assert.Equal("demoadmin", UserId)
     End Sub
 
     <Fact>
@@ -122,22 +139,16 @@ Public Class ScreenFaults1
         Ctl(Of ComboBox)(frm, "cboOptionDay").SelectedIndex = 2
         frm.GetType().GetField("FormLoadComplete", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(frm, True)
         Run(frm, "UpdateMemberListAll")
-        Assert.Contains(Ctl(Of ListView)(frm, "lvMember1").Items.Cast(Of ListViewItem)(), Function(i) i.Text = CStr(Code))
+        Assert.NotEmpty(ItemsWith(Ctl(Of ListView)(frm, "lvMember1").Items, 0, CStr(Code)))
     End Sub
 
     <Fact>
     Public Sub RegisterMailButtonSendsTheProgramsMail()
         AddStudent("Email='scr1.student@example.test'")
-        Dim folder As String = Path.Combine(Environment.GetEnvironmentVariable("MAIL_DIR"), "new")
         Dim frm As New frmMemberSearch
         Run(frm, "frmMemberSearch_Load")
-        Ctl(Of ListView)(frm, "lvMember").Items.Cast(Of ListViewItem)().First(Function(i) i.Text = CStr(Code)).Checked = True
-        WithDialog(Of frmSendMail)(frm, "ucEmailSend_Click", Sub(d)
-                                                               Ctl(Of TextBox)(d, "txtMailSender").Text = "office@example.test"
-                                                               Ctl(Of TextBox)(d, "txtMailTitle").Text = Tag
-                                                               Run(d, "btnOK_Click")
-                                                           End Sub)
-        Assert.Contains(Directory.GetFiles(folder).Select(Function(f) File.ReadAllText(f)),
-                        Function(t) t.Contains("Subject: " & Tag) AndAlso t.Contains("scr1.student@example.test"))
+        ItemsWith(Ctl(Of ListView)(frm, "lvMember").Items, 0, CStr(Code))(0).Checked = True
+        WithDialog(Of frmSendMail)(frm, "ucEmailSend_Click", AddressOf SendMail)
+        Assert.NotEmpty(Mails("Subject: " & Tag, "scr1.student@example.test"))
     End Sub
 End Class

@@ -56,7 +56,7 @@ Public Class SettingsTests
 
         Dim frm As New frmAcaConfiguration
         Call_(frm, "UpdateClassGrid")
-        Assert.Contains(CType(Member(frm, "lvClass"), ListView).Items.Cast(Of ListViewItem)(), Function(i) i.Text = Tag)
+        Assert.NotEmpty(ItemsWith(CType(Member(frm, "lvClass"), ListView).Items, 0, Tag))
     End Sub
 
     <Fact>

@@ -31,7 +31,7 @@ Public Class SmsCredit
         ' To the student and the parent with one message left: the first goes, the second counts as failed.
         Dim frm As New frmSmsListSend
         Run(frm, "frmSmsListSend_Load")
-        Ctl(Of ListView)(frm, "lvMember").Items.Cast(Of ListViewItem).Single(Function(i) i.Text = CStr(Code)).Checked = True
+        Assert.Single(ItemsWith(Ctl(Of ListView)(frm, "lvMember").Items, 0, CStr(Code))).Checked = True
         Ctl(Of ComboBox)(frm, "cboReceiver").SelectedIndex = 2
         Ctl(Of TextBox)(frm, "txtMessage").Text = Tag
         Assert.Equal(1, CInt(Run(frm, "SendToChecked")))

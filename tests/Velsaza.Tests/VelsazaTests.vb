@@ -17,7 +17,7 @@ Public Class VelsazaTests
     End Function
 
     Private Shared Function Invoke(ByVal moduleName As String, ByVal name As String, ByVal ParamArray args() As Object) As Object
-        Dim types As Type() = args.Select(Function(a) a.GetType()).ToArray()
+        Dim types As Type() = Type.GetTypeArray(args)
         Return App.GetType("Velsaza." & moduleName).GetMethod(name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Static, Nothing, types, Nothing).Invoke(Nothing, args)
     End Function
 
@@ -63,6 +63,12 @@ Public Class VelsazaTests
             "DELETE FROM Book_Group WHERE BookGroup='" & Tag & "'")
     End Sub
 
+    Private FtpCode As Integer
+
+    Private Sub FtpComplete(ByVal local As String, ByVal remote As String, ByVal code As Integer)
+        FtpCode = code
+    End Sub
+
     <Fact>
     Public Sub BoardAttachmentGoesToFtpServerAndBack()
         Dim local As String = Path.GetTempFileName()
@@ -70,10 +76,10 @@ Public Class VelsazaTests
         File.WriteAllText(local, "첨부 " & Guid.NewGuid.ToString)
         Try
             Dim ftp As New ClsFileUpDown(ClsFileUpDown.FtpSelect.AcademyBoard, Nothing)
-            Dim code As Integer = -1
-            AddHandler ftp.eventComplite, Sub(l As String, d As String, e As Integer) code = e
+            FtpCode = -1
+            AddHandler ftp.eventComplite, AddressOf FtpComplete
             Assert.True(ftp.fnfileUpLoad(local, "999999.AcaBoard"))
-            Assert.Equal(0, code)
+            Assert.Equal(0, FtpCode)
             Assert.True(ftp.fnfileDownLoad("999999.AcaBoard", back))
             Assert.Equal(File.ReadAllText(local), File.ReadAllText(back))
             Assert.True(ftp.fnfileDelete("999999.AcaBoard"))
