@@ -21,29 +21,62 @@ Public Class LibraryJobs
         Return CType(root.Controls.Find(name, True)(0), T)
     End Function
 
-    ' Runs a job that opens a modal form of type F; the form is read and closed once it is shown.
-    Private Shared Function WhileShown(Of F As Form)(ByVal job As Action, ByVal read As Func(Of F, String)) As String
-        Return WhileShown(Of F)(job, read, Function(frm) True)
-    End Function
+    ' The form a job waits on: its type, the job's own window (not taken), how it is read and what was read;
+    ' what the jobs work with; whether the calendar raised its click.
+    Private Waited As Type
+    Private JobForm As Form
+    Private Read As [Delegate]
+    Private Result As String
+    Private User As String
+    Private Flag As String
+    Private Clicked As Boolean
 
-    Private Shared Function WhileShown(Of F As Form)(ByVal job As Action, ByVal read As Func(Of F, String), ByVal match As Func(Of Form, Boolean)) As String
-        Dim result As String = Nothing
-        Dim tmr As New Timer With {.Interval = 200}
-        AddHandler tmr.Tick, Sub()
-                                 For Each frm As Form In Application.OpenForms
-                                     If TypeOf frm Is F AndAlso match(frm) Then
-                                         tmr.Stop()
-                                         result = read(CType(frm, F))
-                                         frm.Close()
-                                         Exit For
-                                     End If
-                                 Next
-                             End Sub
+    ' Runs a job that opens a modal form of type F; the form is read and closed once it is shown.
+    Private Function WhileShown(Of F As Form)(ByVal job As Action, ByVal read As Func(Of F, String), Optional ByVal jobForm As Form = Nothing) As String
+        Waited = GetType(F) : Me.Read = read : Me.JobForm = jobForm : Result = Nothing
+        Dim tmr As New Timer
+        tmr.Interval = 200
+        AddHandler tmr.Tick, AddressOf ReadShown
         tmr.Start()
         job()
         tmr.Stop()
-        Return result
+        Return Result
     End Function
+
+    Private Sub ReadShown(ByVal sender As Object, ByVal e As EventArgs)
+        For Each frm As Form In Application.OpenForms
+            If Waited.IsInstanceOfType(frm) AndAlso frm IsNot JobForm Then
+                CType(sender, Timer).Stop()
+                Result = CStr(Read.DynamicInvoke(frm))
+                frm.Close()
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Private Shared Function NoticeTitle(ByVal f As frmNoticeView) As String
+        Return Find(Of Label)(f, "txtNoticeTitle").Text
+    End Function
+
+    Private Shared Function Title(ByVal f As Form) As String
+        Return f.Text
+    End Function
+
+    Private Sub CheckNotice()
+        DF_NOTICE.fnNewNoticeCheck("libtest", User)
+    End Sub
+
+    Private Sub CheckCommonNotice()
+        Flag = DF_NOTICE.fnNewNoticeCheck_XML("LIBTEST", Flag)
+    End Sub
+
+    Private Sub SendAuthCode()
+        Find(Of Button)(JobForm, "btnAuthSend").PerformClick()
+    End Sub
+
+    Private Sub CellClicked()
+        Clicked = True
+    End Sub
 
     <Fact>
     Public Sub ResidentNumberAndEmailRules()
@@ -75,19 +108,17 @@ Public Class LibraryJobs
     <Fact>
     Public Sub NewNoticeIsShownOncePerUser()
         Sql("PJ_TalnemexServerDB", "INSERT INTO Talnemex_Notice (TargetProgram, NoticeTitle, NoticeContents) VALUES ('LIBTEST', 'notice " & Tag & "', 'body')")
-        Dim user As String = "u" & Tag
-        Dim read As Func(Of frmNoticeView, String) = Function(f) Find(Of Label)(f, "txtNoticeTitle").Text
-        Assert.Equal("notice " & Tag, WhileShown(Sub() DF_NOTICE.fnNewNoticeCheck("libtest", user), read))
-        Assert.NotEqual("notice " & Tag, WhileShown(Sub() DF_NOTICE.fnNewNoticeCheck("libtest", user), read))
+        User = "u" & Tag
+        Assert.Equal("notice " & Tag, WhileShown(Of frmNoticeView)(AddressOf CheckNotice, AddressOf NoticeTitle))
+        Assert.NotEqual("notice " & Tag, WhileShown(Of frmNoticeView)(AddressOf CheckNotice, AddressOf NoticeTitle))
     End Sub
 
     <Fact>
     Public Sub CommonNoticeFromTheNoticeServerIsShownOncePerDay()
-        Dim read As Func(Of frmNoticeView, String) = Function(f) Find(Of Label)(f, "txtNoticeTitle").Text
-        Dim flag As String = Nothing
-        Assert.Equal("서비스 점검 안내", WhileShown(Sub() flag = DF_NOTICE.fnNewNoticeCheck_XML("LIBTEST", ""), read))
-        Assert.StartsWith(Now.ToString("yyyyMMdd") & "|1^", flag)
-        Assert.Null(WhileShown(Sub() DF_NOTICE.fnNewNoticeCheck_XML("LIBTEST", flag), read))
+        Flag = ""
+        Assert.Equal("서비스 점검 안내", WhileShown(Of frmNoticeView)(AddressOf CheckCommonNotice, AddressOf NoticeTitle))
+        Assert.StartsWith(Now.ToString("yyyyMMdd") & "|1^", Flag)
+        Assert.Null(WhileShown(Of frmNoticeView)(AddressOf CheckCommonNotice, AddressOf NoticeTitle))
     End Sub
 
     <Fact>
@@ -122,7 +153,8 @@ Public Class LibraryJobs
     Public Sub UpdateListShowsRecentNotes()
         Sql("VelsazaSolution", "INSERT INTO Program_UpdateInfo (ProgramName, ProgramNameHan, JobDiv, JobTitle, JobContents, UserName) VALUES ('UPD" & Tag & "', '프로그램', 'E', 'fixed', 'text', 'dev')")
         Using host As New Form
-            Dim uc As New ucUpdateList With {.fnSetProgramName = "UPD" & Tag}
+            Dim uc As New ucUpdateList
+            uc.fnSetProgramName = "UPD" & Tag
             host.Controls.Add(uc)
             host.Show()
             Dim lv As ListView = Find(Of ListView)(uc, "lvUpdateList")
@@ -137,10 +169,11 @@ Public Class LibraryJobs
 
     <Fact>
     Public Sub CalendarClickSelectsTheDayAndShowsHolidays()
-        Using host As New Form With {.Size = New Drawing.Size(800, 600)}
-            Dim cal As New NControlCalendar With {.Dock = DockStyle.Fill}
-            Dim clicked As Boolean = False
-            AddHandler cal.CarCellClick, Sub() clicked = True
+        Using host As New Form
+            host.Size = New Drawing.Size(800, 600)
+            Dim cal As New NControlCalendar
+            cal.Dock = DockStyle.Fill
+            AddHandler cal.CarCellClick, AddressOf CellClicked
             host.Controls.Add(cal)
             host.Show()
             ' September 2023 starts on a Friday; 추석 fell on the 28th to the 30th.
@@ -151,7 +184,7 @@ Public Class LibraryJobs
             Next
             Assert.Equal("추석", Find(Of Label)(cell, "lblHoliday").Text)
             cell.GetType().GetMethod("lblHoliday_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cell, {Nothing, EventArgs.Empty})
-            Assert.True(clicked)
+            Assert.True(Clicked)
             Assert.Equal(New Date(2023, 9, 29), cal.fnSetDate)
         End Using
     End Sub
@@ -168,7 +201,11 @@ Public Class LibraryJobs
     Public Sub MailReachesTheServer()
         Assert.True(DF_EMAIL.fnSendMail("parent@school.co.kr", "academy@school.co.kr", "mail " & Tag, "<b>안녕하세요</b>", ""))
         Dim folder As String = Environment.GetEnvironmentVariable("MAIL_DIR")
-        Assert.Contains(IO.Directory.GetFiles(IO.Path.Combine(folder, "new")), Function(f) IO.File.ReadAllText(f).Contains("parent@school.co.kr"))
+        Dim found As Boolean = False
+        For Each f As String In IO.Directory.GetFiles(IO.Path.Combine(folder, "new"))
+            If IO.File.ReadAllText(f).Contains("parent@school.co.kr") Then found = True
+        Next
+        Assert.True(found)
     End Sub
 
     <Fact>
@@ -177,7 +214,8 @@ Public Class LibraryJobs
         ' text (pdftotext) holds the row.
         Dim folder As String = Environment.GetEnvironmentVariable("PDF_DIR")
         Dim before As String() = IO.Directory.GetFiles(folder)
-        Using lv As New ListView With {.View = View.Details}
+        Using lv As New ListView
+            lv.View = View.Details
             lv.Columns.Add("이름", 100)
             lv.Items.Add("홍길동")
             Dim prn As New DF_LIST_PRINT("수강생 목록", "2024-09", "2024-09-17", False, "", lv, 30)
@@ -187,7 +225,9 @@ Public Class LibraryJobs
         For i As Integer = 1 To 50
             For Each pdf As String In IO.Directory.GetFiles(folder)
                 If Array.IndexOf(before, pdf) >= 0 Then Continue For
-                Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = System.Text.Encoding.UTF8})
+                Dim info As New ProcessStartInfo("pdftotext", """" & pdf & """ -")
+                info.UseShellExecute = False : info.RedirectStandardOutput = True : info.StandardOutputEncoding = System.Text.Encoding.UTF8
+                Dim p As Process = Process.Start(info)
                 text &= p.StandardOutput.ReadToEnd()
                 p.WaitForExit()
             Next
@@ -205,7 +245,7 @@ Public Class LibraryJobs
         Using frm As New frmMobileAuth(conn, "LibTest")
             frm.Show()
             Find(Of NControlPhoneValue)(frm, "txtPhone").Text = phone
-            Dim shown As String = WhileShown(Of Form)(Sub() Find(Of Button)(frm, "btnAuthSend").PerformClick(), Function(f) f.Text, Function(f) f IsNot frm)
+            Dim shown As String = WhileShown(Of Form)(AddressOf SendAuthCode, AddressOf Title, frm)
             Assert.Equal("LibTest", shown)
         End Using
         Assert.Contains("인증번호", CStr(Sql("Emma", "SELECT tran_msg FROM em_tran WHERE tran_phone = '" & phone & "'")))
@@ -223,7 +263,10 @@ Public Class LibraryJobs
             kb.fnSetKeyTypeHangleTF = True
             Dim click As Reflection.MethodInfo = kb.GetType().GetMethod("lblKey1_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             For Each jamo As String In {"ㅎ", "ㅏ", "ㄴ"}
-                Dim key As Label = AllLabels(kb).First(Function(l) TypeOf l.Tag Is CodeItems AndAlso CType(l.Tag, CodeItems).ToString = jamo)
+                Dim key As Label = Nothing
+                For Each l As Label In AllLabels(kb)
+                    If key Is Nothing AndAlso TypeOf l.Tag Is CodeItems AndAlso CType(l.Tag, CodeItems).ToString = jamo Then key = l
+                Next
                 click.Invoke(kb, {key, EventArgs.Empty})
             Next
             Assert.Equal("한", tb.Text)
@@ -279,7 +322,8 @@ Public Class LibraryJobs
 
     <Fact>
     Public Sub ChartDrawsBarsOnThePanel()
-        Using pnl As New Panel With {.Size = New Drawing.Size(400, 300)}
+        Using pnl As New Panel
+            pnl.Size = New Drawing.Size(400, 300)
             Dim chart As New DF_CHART(pnl)
             chart.fnSetXAxisItemCount = 2
             chart.fnSetXAxisItemGraphCount = 1
