@@ -6,9 +6,13 @@ Public Class MenuSmsDeny
 
     Public Sub New()
         Login() : CleanUp()
+        ' SMS credit is paid for: the test gives the demo academy one message, so that only the deny list can stop
+        ' the text, and takes back what is left of it.
+        Sql("UPDATE Velsaza..Academy SET SmsRemain = SmsRemain + 1 WHERE AdminCode='DemoAcademy'")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Sql("UPDATE Velsaza..Academy SET SmsRemain = SmsRemain - 1 + (SELECT COUNT(*) FROM Emma..em_tran WHERE tran_etc4='" & Code & "') WHERE AdminCode='DemoAcademy'")
         CleanUp()
     End Sub
 
