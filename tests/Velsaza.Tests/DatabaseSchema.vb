@@ -1,8 +1,8 @@
 Imports System.Reflection
 Imports Velsaza
 
-' What the screens read from db/ (issue 21): names the stand-in must quote, student codes as the program writes
-' them, and the tables, columns and procedures the screens name. Uses MenuSupport's test student (Code 99071).
+' What the screens read from db/ (issue 21): student codes as the program writes them, and the tables, columns and
+' procedures the screens name (the names the stand-in must quote: ScreenFaults1's staff attendance list). Uses MenuSupport's test student (Code 99071).
 Public Class DatabaseSchema
     Implements IDisposable
 
@@ -20,17 +20,6 @@ Public Class DatabaseSchema
     Private Shared Function Items(ByVal frm As Object, ByVal name As String) As List(Of ListViewItem)
         Return Ctl(Of ListView)(frm, name).Items.Cast(Of ListViewItem).ToList
     End Function
-
-    <Fact>
-    Public Sub PersonalAttendanceListsTheArrival()
-        ' The list's SQL names its column "Div", which MariaDB reserves.
-        Sql("INSERT INTO Attend(Code, Attend, AttendDiv, AttendResult) VALUES('" & Code & "', GETDATE(), 0, '출석')")
-        Dim frm As New frmStaList
-        frm.StaDiv = frmStaList.StaKind.AttendPersonal
-        Ctl(Of TextBox)(frm, "txtKeyword").Text = Tag
-        Run(frm, "frmStaList_Load")
-        Assert.NotEmpty(ItemsWith(ItemsWith(Items(frm, "lvList"), 2, Tag), 3, "등원"))
-    End Sub
 
     ''' <summary>The module's static method of that name taking that many arguments.</summary>
     Private Shared Function Method(ByVal moduleName As String, ByVal name As String, ByVal count As Integer) As MethodInfo
@@ -58,13 +47,6 @@ Public Class DatabaseSchema
         Dim frm As New frmMainMDI
         Run(frm, "RefreshInfoWinAttend")
         Assert.NotEmpty(ItemsWith(Items(frm, "lvMember"), 0, Tag & "2"))
-    End Sub
-
-    <Fact>
-    Public Sub ChartCountsAStudentByItsSchoolLevel()
-        Sql("UPDATE Member SET Student='중학생', SchoolGrade='1' WHERE Code='" & Code & "'")
-        Run(New frmMStaMember, "frmMStaMember_Load")
-        Assert.True(CInt(Sql("SELECT s_middle FROM MonthlyData WHERE s_year=" & Today.Year & " AND s_month=" & Today.Month)) >= 1)
     End Sub
 
     <Fact>

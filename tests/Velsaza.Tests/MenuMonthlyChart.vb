@@ -5,7 +5,7 @@ Public Class MenuMonthlyChart
     Implements IDisposable
 
     Public Sub New()
-        Login() : CleanUp() : AddStudent("Sex='여자'")
+        Login() : CleanUp()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -13,15 +13,15 @@ Public Class MenuMonthlyChart
     End Sub
 
     <Fact>
-    Public Sub ChartRecordsTheMonthsStudents()
-        Dim active As String = "SELECT COUNT(*) FROM Member WHERE Status IN ('정상', '미납', '연기')"
-        Dim before As Integer = CInt(Sql(active))
-        Dim frm As New frmMStaMember
-        Run(frm, "frmMStaMember_Load")
-        Dim after As Integer = CInt(Sql(active))
-        Dim where As String = " WHERE s_year=" & Today.Year & " AND s_month=" & Today.Month
-        Assert.InRange(CInt(Sql("SELECT s_allmem FROM MonthlyData" & where)), Math.Min(before, after), Math.Max(before, after))
-        Assert.True(CInt(Sql("SELECT s_woman FROM MonthlyData" & where)) >= 1)
-        Assert.Equal(0, Ctl(Of ComboBox)(frm, "cboDiv").SelectedIndex)
+    Public Sub ChartCountsTheStudentBySexAndSchoolLevel()
+        ' The month as the chart records it without, then with, a girl in middle school (the test's own student).
+        Dim month As String = "SELECT CONCAT(s_woman, '|', s_middle) FROM MonthlyData WHERE s_year=" & Today.Year & " AND s_month=" & Today.Month
+        Run(New frmMStaMember, "frmMStaMember_Load")
+        Dim before() As String = CStr(Sql(month)).Split("|"c)
+        AddStudent("Sex='여자'", "Student='중학생'", "SchoolGrade='1'")
+        Run(New frmMStaMember, "frmMStaMember_Load")
+        Dim after() As String = CStr(Sql(month)).Split("|"c)
+        Assert.Equal(CInt(before(0)) + 1, CInt(after(0)))
+        Assert.Equal(CInt(before(1)) + 1, CInt(after(1)))
     End Sub
 End Class

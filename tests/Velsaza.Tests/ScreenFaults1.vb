@@ -8,17 +8,17 @@ Public Class ScreenFaults1
     Implements IDisposable
 
     Private ReadOnly OldPermission As Object
-    Private ReadOnly OldHomepage As Object
+    ' The settings test's own academy (the settings save an academy's details whole), on the demo academy's database.
+    Private Const HomeAcademy As String = "HomepageT"
 
     Public Sub New()
         Login() : CleanUp() : CleanUpMine()
         OldPermission = Sql("SELECT permission FROM Users WHERE id='teacher1'")
-        OldHomepage = Sql("SELECT Homepage FROM Velsaza..Academy WHERE AdminCode='DemoAcademy'")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Sql("UPDATE Users SET permission=" & If(IsDBNull(OldPermission), "NULL", "'" & CStr(OldPermission) & "'") & " WHERE id='teacher1'; " &
-            "UPDATE Velsaza..Academy SET Homepage='" & CStr(OldHomepage) & "' WHERE AdminCode='DemoAcademy'")
+            "DELETE FROM Velsaza..Academy WHERE AdminCode='" & HomeAcademy & "'")
         Login() : CleanUp() : CleanUpMine()
     End Sub
 
@@ -126,9 +126,21 @@ Public Class ScreenFaults1
 
     <Fact>
     Public Sub AcademyHomepageIsTheOneTheSettingsSave()
-        Sql("UPDATE Velsaza..Academy SET Homepage='http://menu-tests.example/' WHERE AdminCode='DemoAcademy'")
-        Run(New frmMainMDI, "LoadAcademyConfig")
-        Assert.Equal("http://menu-tests.example/", CStr(Var("ACADEMY_HOMEPAGE").GetValue(Nothing)))
+        Sql("INSERT INTO Velsaza..Academy(AdminCode, ID, Aca_Name, tel, Status) VALUES('" & HomeAcademy & "', 'demoadmin', '" & Tag & "', '02-123-4567', 'B')")
+        Var("ACADEMY_CODE").SetValue(Nothing, HomeAcademy)
+        Var("IS_ADMIN_USER").SetValue(Nothing, True)
+        Global.InternetExplorer.Application.LastAddress = ""
+        ' 환경 설정: the homepage typed in and saved (확인).
+        Dim cfg As New frmAcaConfiguration
+        Run(cfg, "frmAcaConfiguration_Load")
+        Ctl(Of TextBox)(cfg, "txtHomepage").Text = "http://menu-tests.example/"
+        Run(cfg, "btnOK_Click")
+        Assert.Equal(DialogResult.OK, cfg.DialogResult)
+        ' The main window as it starts, then 도움말 > 학원 홈페이지.
+        Dim main As New frmMainMDI
+        Run(main, "LoadAcademyConfig")
+        Run(main, "mnuAcaHP_Click")
+        Assert.Equal("http://menu-tests.example/", Global.InternetExplorer.Application.LastAddress)
     End Sub
 
     <Fact>
