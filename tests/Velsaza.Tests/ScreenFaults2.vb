@@ -1,8 +1,9 @@
 Imports System.Reflection
 Imports Velsaza
 
-' Screens mended after use (issue 24, items 8-12): equipment order price, staff rule times, the saved-message
-' and class-move dialogs, the update notes list, the timetable bulk change. Rows the tests add carry Tag.
+' Screens mended after use (issue 24, items 8-12): equipment order price, the saved-message and class-move dialogs,
+' the update notes list, the timetable bulk change (the staff rule times are in Settings.vb's staff account test).
+' Rows the tests add carry Tag.
 Public Class ScreenFaults2
     Implements IDisposable
 
@@ -12,8 +13,7 @@ Public Class ScreenFaults2
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CleanUp()
-        Sql("DELETE FROM Velsaza..Academy_OrderInfo_Detail WHERE GoodsAmount=71; DELETE FROM Users WHERE id='ScrT'; DELETE FROM Teacher WHERE name='" & Tag & "'; " &
-            "DELETE FROM Velsaza..Users_Used WHERE UserID='ScrT'; DELETE FROM SavedMessage WHERE s_message='" & Tag & "'; DELETE FROM Subject WHERE Subject LIKE 'ScrT%'; " &
+        Sql("DELETE FROM Velsaza..Academy_OrderInfo_Detail WHERE GoodsAmount=71; DELETE FROM SavedMessage WHERE s_message='" & Tag & "'; DELETE FROM Subject WHERE Subject LIKE 'ScrT%'; " &
             "DELETE FROM Subject_Timetable WHERE subject='ScrT1'; DELETE FROM TimeTable WHERE timediv='ScrT'; DELETE FROM Member_Subject WHERE Code=" & Code & "; " &
             "DELETE FROM Member_TimeTable WHERE Code='" & Code & "'; DELETE FROM VelsazaSolution..Program_UpdateInfo WHERE JobTitle='" & Tag & "'")
     End Sub
@@ -37,28 +37,6 @@ Public Class ScreenFaults2
         Assert.Equal(DialogResult.OK, dlg.DialogResult)
         Assert.Equal(71 * 165000, CInt(Sql("SELECT GoodsPrice FROM Velsaza..Academy_OrderInfo_Detail WHERE GoodsAmount=71")))
         Sql("DELETE FROM Velsaza..Academy_OrderInfo WHERE OrderIdx=(SELECT OrderIdx FROM Velsaza..Academy_OrderInfo_Detail WHERE GoodsAmount=71)")
-    End Sub
-
-    <Fact>
-    Public Sub NewStaffRuleTimesAreWhatTheRuleScreenReads()
-        Dim frm As New frmUserAdd2
-        Run(frm, "frmUserAdd2_Load")
-        Ctl(Of TextBox)(frm, "txtName").Text = Tag
-        Ctl(Of TextBox)(frm, "txtID").Text = "ScrT"
-        Ctl(Of TextBox)(frm, "txtPwd").Text = "pw12"
-        Ctl(Of TextBox)(frm, "txtRePwd").Text = "pw12"
-        Run(frm, "btnOK_Click")
-
-        Dim rule As New frmUserAttendRuleTime
-        Run(rule, "GetList")
-        Dim lv As ListView = Ctl(Of ListView)(rule, "lvList")
-        Assert.NotEqual(IntPtr.Zero, lv.Handle)
-        For Each item As ListViewItem In lv.Items
-            If item.Text = "ScrT" Then item.Selected = True : Assert.Matches("^\d\d:\d\d$", item.SubItems(2).Text)
-        Next
-        Assert.Equal(1, lv.SelectedItems.Count)
-        Run(rule, "lvList_SelectedIndexChanged")
-        Assert.Equal(lv.SelectedItems(0).SubItems(2).Text, Ctl(Of DateTimePicker)(rule, "dtpIn").Value.ToString("HH:mm"))
     End Sub
 
     <Fact>

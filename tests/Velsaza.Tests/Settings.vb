@@ -71,7 +71,7 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub StaffAccountIsMadeAndCanLogIn()
+    Public Sub StaffAccountIsMadeWithTheRuleTimesItsScreenReadsAndCanLogIn()
         Dim frm As New frmUserAdd2
         Call_(frm, "frmUserAdd2_Load", Nothing, EventArgs.Empty)
         CType(Member(frm, "txtName"), TextBox).Text = Tag
@@ -82,6 +82,16 @@ Public Class SettingsTests
 
         Assert.Equal("DemoAcademy", CStr(Sql("SELECT AdminCode FROM Velsaza..Users_Used WHERE UserID='" & Tag & "'")))
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Teacher WHERE name='" & Tag & "' AND IsLogin=1")))
+        ' 근무 규칙 (frmUserAttendRuleTime) lists the new account's rule times and shows them when it is picked.
+        Dim rule As New frmUserAttendRuleTime
+        Call_(rule, "GetList")
+        Dim lv As ListView = CType(Member(rule, "lvList"), ListView)
+        Assert.NotEqual(IntPtr.Zero, lv.Handle)
+        Dim mine As ListViewItem = Assert.Single(ItemsWith(lv.Items, 0, Tag))
+        Assert.Matches("^\d\d:\d\d$", mine.SubItems(2).Text)
+        mine.Selected = True
+        Call_(rule, "lvList_SelectedIndexChanged", Nothing, EventArgs.Empty)
+        Assert.Equal(mine.SubItems(2).Text, CType(Member(rule, "dtpIn"), DateTimePicker).Value.ToString("HH:mm"))
         ' The login's staff check (frmLogin.LoginChecking) takes the new account, only with its
         ' password, and gives its name.
         Dim login As New frmLogin
