@@ -4,8 +4,8 @@ Imports System.Reflection
 Imports IxteTix
 
 ' IxteTix's jobs through its own code, against the demo academy (DemoAcademy) that scripts/services.sh loads
-' and serves through the SQL Server stand-in. Each test adds its own students (codes 2901-2903) and removes
-' them, their attendance rows and their queued SMS afterwards. IxteTix's modules are Friend: they are reached
+' and serves through the SQL Server stand-in. Each test adds its own students (codes 2901-2902; 2903 in the
+' no-credit test's own academy) and removes them, their attendance rows and their queued SMS afterwards. IxteTix's modules are Friend: they are reached
 ' by reflection, as the program's own forms reach them.
 Public Class IxteTixTests
     Implements IDisposable
@@ -83,12 +83,17 @@ Public Class IxteTixTests
         Assert.EndsWith("에 등원하였습니다.", sms)
     End Sub
 
+    Private Shared Function Shown(ByVal screen As Form, ByVal name As String) As String
+        Return screen.Controls.Find(name, True)(0).Text
+    End Function
+
     <Fact>
     Public Sub NumberMatchingNoOneIsRefused()
-        Dim before As Integer = CInt(Sql("SELECT COUNT(*) FROM Attend"))
         Dim screen As New frmAttendCheck2
         screen.CheckNumber("3990999", Keyboard)
-        Assert.Equal(before, CInt(Sql("SELECT COUNT(*) FROM Attend")))
+        Assert.Equal("등록되지 않은 번호입니다.", Shown(screen, "lblResult"))
+        Assert.Equal("3990999", Shown(screen, "lblCardNumber"))
+        Assert.EndsWith("등록되지 않은 번호입니다. (3990999)", Shown(screen, "lblStatus"))
     End Sub
 
     <Fact>
@@ -221,10 +226,53 @@ Public Class IxteTixTests
     End Sub
 
     <Fact>
-    Public Sub Sol2LunGivesALunarDateCDateReads()
-        ' 2024-02-10 was the lunar new year; AutoSendSms_User_Birthday passes the result through CDate.
-        Dim lunar As String = CStr(Invoke("COMMONFUNCTION", "sol2lun", 2024, 2, 10))
-        Assert.Equal(#1/1/2024#, CDate(lunar))
+    Public Sub LunarBirthdayIsGreetedOnItsDay()
+        ' Today's lunar month and day (the attendance day starts at 04:00), read off .NET's Korean lunisolar calendar.
+        Dim day As Date = frmAttendCheck2.AttendDayStart(Now).Date
+        Dim lunar As New Globalization.KoreanLunisolarCalendar
+        Dim month As Integer = lunar.GetMonth(day)
+        Dim leap As Integer = lunar.GetLeapMonth(lunar.GetYear(day))
+        If leap > 0 AndAlso month >= leap Then month -= 1
+        Sql("UPDATE Member SET Birth='2000-" & month & "-" & lunar.GetDayOfMonth(day) & "', Lunar=1 WHERE Code=2901")
+        Dim screen As New frmAttendCheck2
+        screen.CheckNumber("3990001", Keyboard)
+        Assert.Equal("생일!", Shown(screen, "lblMessage"))
+    End Sub
+
+    Private Const NoCredit As String = "ixtenocredit"
+
+    <Fact>
+    Public Sub ArrivalWithNoCreditLeftIsRecordedAndItsSmsCountedAsFailed()
+        ' A new academy, with its own database as the sign-up makes it, has no SMS credit.
+        Sql("DROP DATABASE IF EXISTS " & NoCredit & "; DELETE FROM Velsaza..Academy WHERE AdminCode='" & NoCredit & "'; " &
+            "INSERT INTO Velsaza..Academy(AdminCode, ID, Aca_Name, Status) VALUES('" & NoCredit & "', 'demoadmin', '시험학원', 'N')")
+        Try
+            Using cn As New SqlConnection(CStr(Invoke("DBCONN", "ConnectionString")))
+                cn.Open()
+                Dim cmd As New SqlCommand("Velsaza..SP_CREATE_ACADEMY_DB", cn)
+                cmd.CommandType = CommandType.StoredProcedure
+                cmd.Parameters.Add("@AdminCode", SqlDbType.VarChar).Value = NoCredit
+                cmd.ExecuteNonQuery()
+            End Using
+            Sql("INSERT INTO " & NoCredit & "..Member(Code, Name, Status, Jumin, Mobile1, Mobile2) VALUES(2903, '무료학생', '정상', '000103-3990003', '010-8888-0003', '010-9999-0003')")
+            Field("VARS", "ACADEMY_CODE").SetValue(Nothing, NoCredit)
+            Field("DBCONN", "dbconnName").SetValue(Nothing, NoCredit)
+            ' The kiosk's check (CheckNumber: the number's student, then the check), with the SMS templates loaded.
+            Dim screen As New frmAttendCheck2
+            Dim code As String = ""
+            Dim kind As Integer = screen.FindPerson("3990003", Keyboard, code)
+            Dim info As frmAttendCheck2.AttendInfo = screen.CheckPerson(kind, code, "3990003", Keyboard)
+            Assert.Equal("출석", info.Result)
+            Assert.Equal("출석", Sql("SELECT AttendResult FROM " & NoCredit & "..Attend WHERE Code=2903 AND AttendDiv=0"))
+            Assert.False(info.SmsSent)
+            Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Emma..em_tran WHERE tran_etc2='" & NoCredit & "'")))
+            Assert.Equal(0, CInt(Sql("SELECT SmsRemain FROM Velsaza..Academy WHERE AdminCode='" & NoCredit & "'")))
+        Finally
+            Field("VARS", "ACADEMY_CODE").SetValue(Nothing, "DemoAcademy")
+            Field("DBCONN", "dbconnName").SetValue(Nothing, "DemoAcademy")
+            Sql("DROP DATABASE IF EXISTS " & NoCredit & "; DELETE FROM Velsaza..Academy WHERE AdminCode='" & NoCredit & "'; " &
+                "DELETE FROM Emma..em_tran WHERE tran_etc2='" & NoCredit & "'")
+        End Try
     End Sub
 
 End Class
