@@ -306,21 +306,6 @@ Public Class LibraryJobs
     End Sub
 
     <Fact>
-    Public Sub MoneyBoxFormatsTheAmount()
-        Using host As New Form
-            Dim box As New NControlLibrary.NControlMoneyBox
-            host.Controls.Add(box)
-            host.Show()
-            box.MoneyValue = 1234567
-            Dim txt As TextBox = Find(Of TextBox)(box, "txtMoney")
-            Assert.Equal("1,234,567", txt.Text)
-            txt.Text = "2500000"
-            Assert.Equal("2,500,000", txt.Text)
-            Assert.Equal(2500000, box.MoneyValue)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub ChartDrawsBarsOnThePanel()
         Using pnl As New Panel
             pnl.Size = New Drawing.Size(400, 300)

@@ -77,6 +77,23 @@ Public Class MemberTests
     End Sub
 
     <Fact>
+    Public Sub ClassFeeTypedInTheChangeDialogIsSavedAndOwed()
+        AddStudent()
+        Sql("INSERT INTO Member_Subject(Code, Status, Subject, Price, PayDate) VALUES('" & Code & "', '정상', '테스트반', 150000, CURDATE())")
+        Dim frm As New frmMemberSubjectModify
+        frm.Idx = CInt(Sql("SELECT No FROM Member_Subject WHERE Code='" & Code & "'"))
+        frm.GetType().GetMethod("frmMemberSubjectModify_Load", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+        ' The fee box (a money box) shows the fee with commas and takes the new one typed in.
+        Dim fee As TextBox = CType(CType(frm.GetType().GetProperty("txtPrice", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), Control).Controls.Find("txtMoney", True)(0), TextBox)
+        Assert.Equal("150,000", fee.Text)
+        fee.Text = "180000"
+        frm.GetType().GetMethod("btnOK_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+        Assert.Equal(DialogResult.OK, frm.DialogResult)
+        Assert.Equal(180000, CInt(Sql("SELECT Price FROM Member_Subject WHERE Code='" & Code & "'")))
+        Assert.Equal(180000, CInt(Sql("SELECT Uncollect FROM Member_Subject WHERE Code='" & Code & "'")))
+    End Sub
+
+    <Fact>
     Public Sub BookSoldIsRecordedWithItsIncome()
         AddStudent()
         Dim idx As String = CStr(Invoke("MEMBERSTATUS", "MemberBookAdd", Code, "테스트교재", "판매", 12000, "완납", "현금 결제", "", Now, "", 0, False, 0))
