@@ -63,31 +63,47 @@ Public Class VelsazaTests
             "DELETE FROM Book_Group WHERE BookGroup='" & Tag & "'")
     End Sub
 
-    Private FtpCode As Integer
-
-    Private Sub FtpComplete(ByVal local As String, ByVal remote As String, ByVal code As Integer)
-        FtpCode = code
-    End Sub
+    ''' <summary>What the FTP server holds in the academy's board folder (Nothing: no such file), read as Sql reads the database.</summary>
+    Private Shared Function FtpFile(ByVal name As String) As String
+        Dim server As String = CStr(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램", "FTP_SERVER", ""))
+        Using web As New Net.WebClient
+            Try
+                Return web.DownloadString("ftp://" & server & "/AcademyBoard/DemoAcademy/" & name)
+            Catch ex As Net.WebException
+                Return Nothing
+            End Try
+        End Using
+    End Function
 
     <Fact>
-    Public Sub BoardAttachmentGoesToFtpServerAndBack()
+    Public Sub PostsAttachmentGoesToTheFtpServerAndTheFileManagerRemovesIt()
         Dim local As String = Path.GetTempFileName()
-        Dim back As String = local & ".back"
-        File.WriteAllText(local, "첨부 " & Guid.NewGuid.ToString)
+        Dim content As String = "attachment " & Guid.NewGuid.ToString
+        File.WriteAllText(local, content)
         Try
-            Dim ftp As New ClsFileUpDown(ClsFileUpDown.FtpSelect.AcademyBoard, Nothing)
-            FtpCode = -1
-            AddHandler ftp.eventComplite, AddressOf FtpComplete
-            Assert.True(ftp.fnfileUpLoad(local, "999999.AcaBoard"))
-            Assert.Equal(0, FtpCode)
-            Assert.True(ftp.fnfileDownLoad("999999.AcaBoard", back))
-            Assert.Equal(File.ReadAllText(local), File.ReadAllText(back))
-            Assert.True(ftp.fnfileDelete("999999.AcaBoard"))
-            Assert.False(ftp.fnfileDownLoad("999999.AcaBoard", back & "2"))
-        Finally
-            For Each f As String In {local, back, back & "2"}
-                If File.Exists(f) Then File.Delete(f)
+            ' 글쓰기 with a file attached (what 찾기, btnOpen_Click, leaves for the chosen file), then 확인.
+            Dim write As New frmAcademyBoardWrite
+            Run(write, "frmLoad_Load")
+            CType(Member(write, "txtBoardTitle"), TextBox).Text = Tag
+            CType(Member(write, "txtContents"), TextBox).Text = "본문"
+            Dim attach As TextBox = CType(Member(write, "txtFileName"), TextBox)
+            attach.Tag = local : attach.Text = Path.GetFileName(local)
+            SetField(write, "isFileUpdate", True)
+            SetField(write, "intFileSize", content.Length)
+            Run(write, "btnOK_Click")
+            Assert.Equal(DialogResult.OK, write.DialogResult)
+            Dim idx As Integer = CInt(Sql("SELECT ArticleIdx FROM Aca_Board_Article WHERE ArticleTitle='" & Tag & "'"))
+            Assert.Equal(content, FtpFile(idx & ".AcaBoard"))
+            ' 첨부파일 관리: the checked post's file is taken off the server.
+            Dim files As New frmAcademyBoardFileList
+            Run(files, "frmLoad_Load")
+            For Each item As ListViewItem In CType(Member(files, "lvList"), ListView).Items
+                item.Checked = CInt(item.Tag) = idx
             Next
+            Assert.Equal(1, CInt(CallPrivate(files, "lfnDeleteArticleFile")))
+            Assert.Null(FtpFile(idx & ".AcaBoard"))
+        Finally
+            File.Delete(local)
         End Try
     End Sub
 
