@@ -293,7 +293,9 @@ CREATE PROCEDURE IF NOT EXISTS SP_SALESINFO_USER_INPUTCODE_CHECK(p_InputCode CHA
 BEGIN
   SELECT CompanyTitle, UserName FROM SalesInfo_User WHERE InputCode = p_InputCode;
 END//
--- New academy with its administrator; the AdminCode is the administrator's id. Returns 1, or 0 when the id is taken.
+-- New academy with its administrator; the AdminCode is the administrator's id, which names no login and no database.
+-- Returns 1, or 0 when the id is taken. When any part fails, what it made is taken back and the error goes to the caller.
+ALTER TABLE Academy ADD COLUMN IF NOT EXISTS SalesCode VARCHAR(10) NOT NULL DEFAULT ''//
 CREATE PROCEDURE IF NOT EXISTS SP_SET_ACADEMY_REGISTER(p_ID VARCHAR(50), p_Pwd VARCHAR(50), p_Name VARCHAR(50), p_Email VARCHAR(100),
   p_Mobile VARCHAR(20), p_AcaName VARCHAR(100), p_AcaPDName VARCHAR(50), p_AcaDiv VARCHAR(50), p_Tel VARCHAR(20), p_Fax VARCHAR(20),
   p_Zip VARCHAR(10), p_Address1 VARCHAR(200), p_Address2 VARCHAR(200), p_Homepage VARCHAR(200), p_CompanyNum VARCHAR(20),
@@ -301,24 +303,38 @@ CREATE PROCEDURE IF NOT EXISTS SP_SET_ACADEMY_REGISTER(p_ID VARCHAR(50), p_Pwd V
   p_CompanyAddress VARCHAR(200), p_PayMasterName VARCHAR(50), p_PayMasterEmail VARCHAR(100), p_PayMasterMobile VARCHAR(20),
   p_MemberLimit INT, p_AdminReport BIT, p_AdminSmsReport BIT, p_SalesCode VARCHAR(10))
 BEGIN
+  DECLARE v_made INT DEFAULT 0;
+  DECLARE EXIT HANDLER FOR SQLEXCEPTION
+  BEGIN
+    ROLLBACK;
+    IF v_made THEN
+      SET @s = CONCAT('DROP DATABASE IF EXISTS `', REPLACE(p_ID, '`', ''), '`'); PREPARE st FROM @s; EXECUTE st; DEALLOCATE PREPARE st;
+    END IF;
+    RESIGNAL;
+  END;
   IF EXISTS (SELECT 1 FROM Admin WHERE id = p_ID) OR EXISTS (SELECT 1 FROM Users_Used WHERE UserID = p_ID)
-     OR EXISTS (SELECT 1 FROM Academy WHERE AdminCode = p_ID) THEN
+     OR EXISTS (SELECT 1 FROM Academy WHERE AdminCode = p_ID)
+     OR EXISTS (SELECT 1 FROM information_schema.schemata WHERE schema_name = REPLACE(p_ID, '`', '')) THEN
     SELECT 0;
   ELSE
+    SET v_made = 1;
+    CALL SP_CREATE_ACADEMY_DB(p_ID);
+    START TRANSACTION;
     INSERT INTO Admin(id, pw, name, homepage) VALUES(p_ID, p_Pwd, p_Name, p_Homepage);
     INSERT INTO Academy(AdminCode, ID, Aca_Name, aca_div, Mobile, tel, fax, zip, address1, address2, Status, Email, AcaPDName, Homepage,
                         CompanyTitle, CompanyName, CompanyNum, CompanyCondition, CompanyItem, CompanyAddress, PayMasterName,
-                        PayMasterEmail, PayMasterMobile, AdminReport, AdminSmsReport, MemberLimit)
+                        PayMasterEmail, PayMasterMobile, AdminReport, AdminSmsReport, MemberLimit, SalesCode)
       VALUES(p_ID, p_ID, p_AcaName, p_AcaDiv, p_Mobile, p_Tel, p_Fax, p_Zip, p_Address1, p_Address2, 'N', p_Email, p_AcaPDName, p_Homepage,
              p_CompanyTitle, p_CompanyName, p_CompanyNum, p_CompanyCondition, p_CompanyItem, p_CompanyAddress, p_PayMasterName,
-             p_PayMasterEmail, p_PayMasterMobile, p_AdminReport, p_AdminSmsReport, IFNULL(p_MemberLimit, 0));
-    CALL SP_CREATE_ACADEMY_DB(p_ID);
+             p_PayMasterEmail, p_PayMasterMobile, p_AdminReport, p_AdminSmsReport, IFNULL(p_MemberLimit, 0), IFNULL(p_SalesCode, ''));
+    COMMIT;
     SELECT 1;
   END IF;
 END//
--- The new academy's own database (named by its AdminCode): the per-academy schema's tables, views and procedures, copied from
--- VelsazaGuest, which holds db/academy.sql. MariaDB has no statement that creates a procedure from text at run time,
--- so the procedures are copied as rows of mysql.proc.
+-- The new academy's own database (named by its AdminCode): the per-academy schema's tables with their default rows, views and
+-- procedures, copied from AcademyTemplate, which holds a fresh load of db/academy.sql that no academy uses (VelsazaGuest is the
+-- guest academy's own). MariaDB has no statement that creates a procedure from text at run time, so the procedures are
+-- copied as rows of mysql.proc.
 CREATE PROCEDURE IF NOT EXISTS SP_CREATE_ACADEMY_DB(p_AdminCode VARCHAR(20))
 BEGIN
   DECLARE done INT DEFAULT 0;
@@ -327,11 +343,11 @@ BEGIN
   DECLARE v_access, v_determ, v_security, v_definer, v_charset, v_collation, v_dbcoll VARCHAR(384);
   DECLARE v_mode VARCHAR(1000);
   DECLARE v_params, v_returns, v_body, v_comment LONGBLOB;
-  DECLARE tables CURSOR FOR SELECT table_name, table_type = 'VIEW' FROM information_schema.tables WHERE table_schema = 'VelsazaGuest'
+  DECLARE tables CURSOR FOR SELECT table_name, table_type = 'VIEW' FROM information_schema.tables WHERE table_schema = 'AcademyTemplate'
     ORDER BY table_type;
   DECLARE procs CURSOR FOR SELECT name, specific_name, sql_data_access, is_deterministic, security_type, param_list, returns, body,
     definer, sql_mode, comment, character_set_client, collation_connection, db_collation
-    FROM mysql.proc WHERE db = 'velsazaguest' AND type = 'PROCEDURE';
+    FROM mysql.proc WHERE db = 'academytemplate' AND type = 'PROCEDURE';
   DECLARE CONTINUE HANDLER FOR NOT FOUND SET done = 1;
   SET @db = CONCAT('`', REPLACE(p_AdminCode, '`', ''), '`');
   SET @s = CONCAT('CREATE DATABASE ', @db); PREPARE st FROM @s; EXECUTE st; DEALLOCATE PREPARE st;
@@ -340,10 +356,12 @@ BEGIN
     FETCH tables INTO v_name, v_view;
     IF done THEN LEAVE t; END IF;
     IF v_view THEN
-      SELECT CONCAT('CREATE VIEW ', @db, '.`', v_name, '` AS ', REPLACE(view_definition, '`velsazaguest`.', CONCAT(@db, '.'))) INTO @s
-        FROM information_schema.views WHERE table_schema = 'VelsazaGuest' AND table_name = v_name;
+      SELECT CONCAT('CREATE VIEW ', @db, '.`', v_name, '` AS ', REPLACE(view_definition, '`academytemplate`.', CONCAT(@db, '.'))) INTO @s
+        FROM information_schema.views WHERE table_schema = 'AcademyTemplate' AND table_name = v_name;
     ELSE
-      SET @s = CONCAT('CREATE TABLE ', @db, '.`', v_name, '` LIKE VelsazaGuest.`', v_name, '`');
+      SET @s = CONCAT('CREATE TABLE ', @db, '.`', v_name, '` LIKE AcademyTemplate.`', v_name, '`');
+      PREPARE st FROM @s; EXECUTE st; DEALLOCATE PREPARE st;
+      SET @s = CONCAT('INSERT INTO ', @db, '.`', v_name, '` SELECT * FROM AcademyTemplate.`', v_name, '`');
     END IF;
     PREPARE st FROM @s; EXECUTE st; DEALLOCATE PREPARE st;
   END LOOP;

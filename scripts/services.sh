@@ -7,7 +7,8 @@ mkdir -p "$RUNDIR"
 
 # ---- database: MariaDB, the schema in db/, the SQL Server stand-in, the DB_SERVER setting ----
 # A private MariaDB (data in $RUNDIR/mariadb, unix socket only), loaded with db/*.sql (again whenever db/ changes):
-# one database per SQL Server database, db/academy.sql in VelsazaGuest and DemoAcademy, then db/seed.sql.
+# one database per SQL Server database, db/academy.sql in VelsazaGuest, DemoAcademy and AcademyTemplate (the schema and
+# default rows a new academy's database is copied from: Velsaza..SP_CREATE_ACADEMY_DB), then db/seed.sql.
 # The SQL Server stand-in (stubs/SqlServer) listens on 127.0.0.1:$SQL_PORT; the registry value DB_SERVER
 # (HKLM\SOFTWARE\cytalia\에듀그램) points the programs at it.
 SQL_PORT=${SQL_PORT:-11433}
@@ -36,7 +37,7 @@ if [ "$(cat "$RUNDIR/db.sum" 2>/dev/null)" != "$_dbsum" ]; then
     case "$(basename "$_f")" in academy.sql|seed.sql) continue ;; esac
     _mdb <"$_f" || { echo "services.sh: loading $_f failed" >&2; return 1 2>/dev/null || exit 1; }
   done
-  for _a in VelsazaGuest DemoAcademy; do
+  for _a in VelsazaGuest DemoAcademy AcademyTemplate; do
     _mdb -e "CREATE DATABASE \`$_a\`" && _mdb "$_a" <"$ROOT/db/academy.sql" ||
       { echo "services.sh: loading db/academy.sql into $_a failed" >&2; return 1 2>/dev/null || exit 1; }
   done

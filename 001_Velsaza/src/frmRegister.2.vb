@@ -562,6 +562,7 @@ Partial Public Class frmRegister
             If strRetData = CStr(0) Then
                 MsgBox(txtName.Text & "님의 실명 확인되었습니다.", MsgBoxStyle.Information)
                 IsValidName = True
+                txtCompanyName.Text = txtName.Text
                 lblName.Enabled = False
                 txtName.Enabled = False
                 lblJumin.Enabled = False

@@ -1523,7 +1523,7 @@ Partial Class frmRegister
         '
         Me.lblWorking.Location = New System.Drawing.Point(16, 32)
         Me.lblWorking.Name = "lblWorking"
-        Me.lblWorking.Size = New System.Drawing.Size(192, 23)
+        Me.lblWorking.Size = New System.Drawing.Size(408, 23)
         Me.lblWorking.TabIndex = 3
         Me.lblWorking.Text = "Create Table"
         Me.lblWorking.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -158,9 +158,11 @@ Partial Public Class frmRegister
             Dim ret As Integer = CInt(cmdSQL.ExecuteScalar())
             ProgressBar.Value = ProgressBar.Maximum
             If ret <= 0 Then MsgBox("이미 사용 중인 아이디입니다.", MsgBoxStyle.Exclamation) : Return False
+            SaveRequests()
             Return True
         Catch ex As Exception
             ErrorReports(Text, ex.Message, ex.StackTrace)
+            MsgBox("학원 등록에 실패하였습니다. 다시 시도하여 주세요.", MsgBoxStyle.Exclamation)
             Return False
         Finally
             cmdSQL.CommandType = CommandType.Text
@@ -169,13 +171,55 @@ Partial Public Class frmRegister
         End Try
     End Function
 
-    ''' <summary>An id is free when no administrator or staff login uses it.</summary>
+    ''' <summary>
+    ''' The equipment chosen on step 7 as one order of the new academy (status A, a line per item with the amount and price
+    ''' shown, as 부가장비 신청 records it) and the fee's auto-debit account (as 출금이체 신청 records it): requests only.
+    ''' </summary>
+    Private Sub SaveRequests()
+        cmdSQL.CommandType = CommandType.Text
+        cmdSQL.Parameters.Clear()
+        cmdSQL.Parameters.Add("@AdminCode", SqlDbType.VarChar).Value = txtID.Text
+        cmdSQL.Parameters.Add("@GoodsTitle", SqlDbType.VarChar)
+        cmdSQL.Parameters.Add("@GoodsAmount", SqlDbType.Int)
+        cmdSQL.Parameters.Add("@GoodsPrice", SqlDbType.Int)
+        Dim ordered As Boolean = False
+        For Each g As GoodsSell In GoodsOrder
+            If g.GoodsTitle <> "" Then
+                If Not ordered Then
+                    cmdSQL.CommandText = "INSERT INTO Velsaza..Academy_OrderInfo(AdminCode, OrderStatus, SellLogisDiv, SellLogisNum, PayMethod, CreditNum, RegDate) " & _
+                                         "VALUES(@AdminCode, 'A', '', '', '무통장입금', '', GETDATE()) "
+                    cmdSQL.ExecuteNonQuery()
+                    ordered = True
+                End If
+                cmdSQL.Parameters("@GoodsTitle").Value = g.GoodsTitle
+                cmdSQL.Parameters("@GoodsAmount").Value = g.Amount
+                cmdSQL.Parameters("@GoodsPrice").Value = g.Price
+                cmdSQL.CommandText = "INSERT INTO Velsaza..Academy_OrderInfo_Detail(OrderIdx, GoodsTitle, GoodsAmount, GoodsPrice) " & _
+                                     "SELECT MAX(OrderIdx), @GoodsTitle, @GoodsAmount, @GoodsPrice FROM Velsaza..Academy_OrderInfo WHERE AdminCode=@AdminCode "
+                cmdSQL.ExecuteNonQuery()
+            End If
+        Next
+        If txtAutoAcount.Text.Trim.Length > 0 Then
+            cmdSQL.Parameters.Clear()
+            cmdSQL.Parameters.Add("@AdminCode", SqlDbType.VarChar).Value = txtID.Text
+            cmdSQL.Parameters.Add("@BankName", SqlDbType.VarChar).Value = cboAutoBank.Text
+            cmdSQL.Parameters.Add("@AccountNum", SqlDbType.VarChar).Value = txtAutoAcount.Text
+            cmdSQL.Parameters.Add("@AccountName", SqlDbType.VarChar).Value = txtAutoName.Text
+            cmdSQL.Parameters.Add("@BirthNum", SqlDbType.VarChar).Value = txtAutoNumber.Text
+            cmdSQL.CommandText = "INSERT INTO Velsaza..Academy_AutoBanking(AdminCode, BankName, AccountNum, AccountName, BirthNum, RegDate) " & _
+                                 "VALUES(@AdminCode, @BankName, @AccountNum, @AccountName, @BirthNum, GETDATE()) "
+            cmdSQL.ExecuteNonQuery()
+        End If
+    End Sub
+
+    ''' <summary>An id is free when no administrator or staff login uses it and it names no database (a new academy's database takes its name).</summary>
     Private Sub btnDuplicate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDuplicate.Click
         If txtID.Text.Trim.Length < 4 Then MsgBox("아이디는 4자 이상입니다.", MsgBoxStyle.Exclamation) : txtID.Focus() : Exit Sub
         Try
             strConn.Open()
             cmdSQL.CommandType = CommandType.Text
-            cmdSQL.CommandText = "SELECT (SELECT COUNT(*) FROM Velsaza..Admin WHERE id=@ID) + (SELECT COUNT(*) FROM Velsaza..Users_Used WHERE UserID=@ID) "
+            cmdSQL.CommandText = "SELECT (SELECT COUNT(*) FROM Velsaza..Admin WHERE id=@ID) + (SELECT COUNT(*) FROM Velsaza..Users_Used WHERE UserID=@ID) " & _
+                                 "+ (SELECT COUNT(*) FROM information_schema.schemata WHERE schema_name=@ID) "
             cmdSQL.Parameters.Clear()
             cmdSQL.Parameters.Add("@ID", SqlDbType.VarChar).Value = txtID.Text.Trim
             IsValidID = (CInt(cmdSQL.ExecuteScalar()) = 0)
