@@ -30,7 +30,8 @@ CREATE TABLE Users (
   school VARCHAR(100), major VARCHAR(100), tel VARCHAR(20), mobile VARCHAR(20), email VARCHAR(100),
   zip VARCHAR(10), address1 VARCHAR(200), address2 VARCHAR(200),
   p_base INT, p_add1 INT, p_add2 INT, p_add3 INT, p_add4 INT, p_add5 INT, p_bank VARCHAR(50), p_acount VARCHAR(50),
-  a_in VARCHAR(10), a_in_check BIT NOT NULL DEFAULT 0, a_out VARCHAR(10), a_out_check BIT NOT NULL DEFAULT 0,
+  a_in DATETIME, a_in_check BIT NOT NULL DEFAULT 0, a_out DATETIME, a_out_check BIT NOT NULL DEFAULT 0,
+  a_in_rule VARCHAR(10), a_out_rule VARCHAR(10),
   regdate DATETIME DEFAULT CURRENT_TIMESTAMP, enddate DATETIME,
   SecretMemo TEXT, HomeSchoolShowTF BIT NOT NULL DEFAULT 0, LastSchoolCode VARCHAR(20), AllSubjectTF BIT NOT NULL DEFAULT 1,
   UNIQUE KEY UX_Users_id (id)

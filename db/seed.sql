@@ -3,10 +3,20 @@
 -- SMS left; no paid status, coupon or key is shipped.
 --   administrator login: demoadmin / demo1234      staff login: teacher1 / 1234
 INSERT INTO Velsaza.Admin(id, pw, name) VALUES('demoadmin', 'demo1234', '데모 원장');
-INSERT INTO Velsaza.Academy(AdminCode, ID, Aca_Name, aca_div, tel, zip, address1, address2, Status, SmsRemain)
-  VALUES('DemoAcademy', 'demoadmin', '데모학원', '보습학원', '02-123-4567', '00000', '서울시 데모구 데모로 1', '2층', 'B', 0);
+-- The company details as the sign-up (SP_SET_ACADEMY_REGISTER) stores them; the payment certificate prints them.
+INSERT INTO Velsaza.Academy(AdminCode, ID, Aca_Name, aca_div, tel, zip, address1, address2, Status, SmsRemain,
+  CompanyTitle, CompanyName, CompanyNum, CompanyCondition, CompanyItem, CompanyAddress)
+  VALUES('DemoAcademy', 'demoadmin', '데모학원', '보습학원', '02-123-4567', '00000', '서울시 데모구 데모로 1', '2층', 'B', 0,
+  '데모학원', '김데모', '123-45-67890', '서비스', '교육', '서울시 데모구 데모로 1 2층');
 INSERT INTO Velsaza.Users_Used(UserID, AdminCode) VALUES('teacher1', 'DemoAcademy');
-INSERT INTO DemoAcademy.Users(id, pw, name, status, teacherdiv, permission) VALUES('teacher1', '1234', '김선생', '재직', '강사', '선생님');
+-- teacher1 as 사용자 설정 (frmUserAdd2) stores a staff user: every column it writes (tel "--" with no number, lunar
+-- the 1 its 양력 text becomes in the BIT column), and the Teacher row it adds for a working 선생님.
+INSERT INTO DemoAcademy.Users(id, pw, name, status, permission, teacherdiv, Educard, Realcard, jumin, sex, birth, lunar, school, major,
+  tel, mobile, email, zip, address1, address2, p_base, p_add1, p_add2, p_add3, p_add4, p_add5, p_bank, p_acount, a_in, a_in_check,
+  a_out, a_out_check, regdate, enddate, SecretMemo, HomeSchoolShowTF, LastSchoolCode, AllSubjectTF)
+  VALUES('teacher1', '1234', '김선생', '재직', '선생님', '선생님', '', '', '', '남', NULL, 1, '', '', '--', '010-3333-0001', '', '', '', '',
+  0, 0, 0, 0, 0, 0, '국민은행', '', NOW(), 0, NOW(), 0, '2026-03-02', NOW(), '', 0, 'F', 1);
+INSERT INTO DemoAcademy.Teacher(name, major, mobile, islogin) VALUES('김선생', '', '010-3333-0001', 1);
 -- The automatic SMS go out with the academy's phone as the sender number.
 UPDATE DemoAcademy.SMS SET Sender = '02-123-4567';
 UPDATE DemoAcademy.SMS_User SET Sender = '02-123-4567';
@@ -25,9 +35,10 @@ INSERT INTO DemoAcademy.Member(Code, Status, Name, Jumin, NickName, Sex, BirthYe
   ('02003', '미납', '이도윤', '130303-3345678', '', '남자', 2013, '03/03', '2013-03-03', 0, '', '010-1111-0003', '010-2222-0002',
    '', '', '중학생', '', 0, '', '10000003', '90000003', '', '', '', '', '', '', '', '2026-03-02', 0);
 INSERT INTO DemoAcademy.Member_EtcInfo(Code, Etc1, Etc2, Etc3) VALUES('02001', '', '', ''), ('02002', '', '', ''), ('02003', '', '', '');
+INSERT INTO DemoAcademy.Member_TimeTable(Code) VALUES('02001'), ('02002'), ('02003');
 -- One class (as 과목 설정 adds it), the three students enrolled in it as 수강 과목 등록 (frmMemberSubjectAdd) enrols
 -- them: the next due date, and as unpaid the fee whose due date has come (이도윤, 미납). No payments are made.
-INSERT INTO DemoAcademy.Subject(Subject, Class, Teacher, Price, SubjectTime, Status) VALUES('수학 기초반', '1강의실', '김선생', 150000, '사용안함', '진행');
+INSERT INTO DemoAcademy.Subject(Subject, Class, Teacher, Price, SubjectTime, Status, s_group) VALUES('수학 기초반', '1강의실', '김선생', 150000, '사용안함', '진행', '');
 INSERT INTO DemoAcademy.Member_Subject(Code, Status, Subject, SubjectIdx, Price, PriceNum, Teacher, Class, Uncollect, PayDate, RegDate,
   s_group, IsAutoPay, PriceDiv, SubjectMemo)
   SELECT m.Code, '정상', s.Subject, s.No, s.Price, s.PriceNum, s.Teacher, s.Class, IF(m.Status = '미납', s.Price, 0),

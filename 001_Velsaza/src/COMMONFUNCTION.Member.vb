@@ -77,6 +77,14 @@ Partial Module COMMONFUNCTION
             End If
             If comDB.ExecuteNonQuery() = 0 Then Return False
 
+            ' 신규 수강생은 빈 주간 시간표 행을 갖는다(수업 시간표로 갱신이 채운다).
+            If IsModify = False Then
+                comDB.CommandText = "DELETE FROM Member_TimeTable WHERE Code=@Code"
+                comDB.ExecuteNonQuery()
+                comDB.CommandText = "INSERT INTO Member_TimeTable(Code) VALUES(@Code)"
+                comDB.ExecuteNonQuery()
+            End If
+
             comDB.CommandText = "DELETE FROM Member_EtcInfo WHERE Code=@Code"
             comDB.ExecuteNonQuery()
             comDB.CommandText = "INSERT INTO Member_EtcInfo(Code, Etc1, Etc2, Etc3) VALUES(@Code, @Etc1, @Etc2, @Etc3)"

@@ -45,7 +45,9 @@ Public Class frmMemberAttendCheck
         chkSmsAttend.Text = "문자" : chkSmsHome.Text = "문자" : chkSmsNoattend.Text = "문자"
         chkSchoolBusNotify.Text = "차량 알림"
         chkAttend.Checked = True : chkSmsAttend.Checked = True : chkSmsHome.Checked = True
-        Place(New Control() {New Label With {.Text = "날짜"}, dtpDate}, 10)
+        Dim lblDate As New Label
+        lblDate.Text = "날짜"
+        Place(New Control() {lblDate, dtpDate}, 10)
         Place(New Control() {chkAttend, dtpAttend, cboAttendResult, chkSmsAttend}, 40)
         Place(New Control() {chkHome, dtpHome, cboHomeResult, chkSmsHome}, 70)
         Place(New Control() {chkNoAttend, txtNoAttendResult, chkSmsNoattend, chkSchoolBusNotify}, 100)

@@ -336,12 +336,12 @@ Partial Public Class frmMemberInfo
         If Not isLoaded Then Exit Sub
         Dim strSQL As String = "SELECT Code, Name, Mobile1, Mobile2 FROM Member WHERE (Name LIKE @Keyword OR Code LIKE @Keyword " & _
                                "OR Mobile1 LIKE @Keyword OR Mobile2 LIKE @Keyword OR Tel LIKE @Keyword) "
-        If cboSearchMemberDiv.SelectedIndex > 0 Then strSQL &= "AND Status=@Status "
-        strSQL &= "ORDER BY Name"
         Dim strStatus As String = ""
         If cboSearchMemberDiv.SelectedItem IsNot Nothing AndAlso TypeOf cboSearchMemberDiv.SelectedItem Is VARS.clsMyList Then
             strStatus = CType(cboSearchMemberDiv.SelectedItem, VARS.clsMyList).CodeData
         End If
+        If strStatus <> "" Then strSQL &= "AND Status=@Status "
+        strSQL &= "ORDER BY Name"
         Dim dt As DataTable = GetTable(strSQL, New SqlParameter("@Keyword", "%" & txtKeyword.Text.Trim & "%"), New SqlParameter("@Status", strStatus))
         lvSearch.BeginUpdate()
         lvSearch.Items.Clear()

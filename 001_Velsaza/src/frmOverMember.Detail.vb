@@ -12,11 +12,16 @@ Partial Public Class frmOverMember
         Dim w As Integer = Math.Max(pnlContent.ClientSize.Width \ 7, 10)
         Dim h As Integer = Math.Max((pnlContent.ClientSize.Height - 20) \ 6, 10)
         For i As Integer = 0 To 48
-            pnlDayContent(i) = New Panel With {.Parent = pnlContent, .BorderStyle = BorderStyle.FixedSingle, .BackColor = Color.White, .Tag = i}
+            pnlDayContent(i) = New Panel
+            pnlDayContent(i).Parent = pnlContent : pnlDayContent(i).BorderStyle = BorderStyle.FixedSingle
+            pnlDayContent(i).BackColor = Color.White : pnlDayContent(i).Tag = i
             pnlDayContent(i).Anchor = AnchorStyles.Top Or AnchorStyles.Left
             If i < 7 Then pnlDayContent(i).SetBounds(i * w, 0, w, 20) Else pnlDayContent(i).SetBounds((i Mod 7) * w, 20 + ((i \ 7) - 1) * h, w, h)
-            lblDay(i) = New Label With {.Parent = pnlDayContent(i), .Dock = DockStyle.Top, .Height = 14, .Tag = i}
-            picAttend(i) = New Label With {.Parent = pnlDayContent(i), .Dock = DockStyle.Fill, .ImageList = imgAttendTextIcon, .ImageAlign = ContentAlignment.MiddleCenter, .Tag = i}
+            lblDay(i) = New Label
+            lblDay(i).Parent = pnlDayContent(i) : lblDay(i).Dock = DockStyle.Top : lblDay(i).Height = 14 : lblDay(i).Tag = i
+            picAttend(i) = New Label
+            picAttend(i).Parent = pnlDayContent(i) : picAttend(i).Dock = DockStyle.Fill : picAttend(i).ImageList = imgAttendTextIcon
+            picAttend(i).ImageAlign = ContentAlignment.MiddleCenter : picAttend(i).Tag = i
             picAttend(i).ImageIndex = -1
             If i < 7 Then
                 lblDay(i).Dock = DockStyle.Fill : lblDay(i).TextAlign = ContentAlignment.MiddleCenter

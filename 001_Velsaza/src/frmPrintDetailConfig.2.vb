@@ -160,11 +160,15 @@ Partial Public Class frmPrintDetailConfig
                     cboTableContentsFont.SelectedIndexChanged, cboPrintFooterFont.SelectedIndexChanged, _
                     chkPrintTitleBold.CheckedChanged, chkTableTitleBold.CheckedChanged, chkTableSubTitleBold.CheckedChanged, chkTableContentsBold.CheckedChanged
         If Not IsFormLoad Then Exit Sub
-        lblPreview1.Font = GetFont(cboPrintTitleFont, New ComboBox With {.Text = "12"}, chkPrintTitleBold)
-        lblPreview2.Font = GetFont(cboTableTitleFont, New ComboBox With {.Text = "10"}, chkTableTitleBold)
-        lblPreview3.Font = GetFont(cboTableSubTitleFont, New ComboBox With {.Text = "10"}, chkTableSubTitleBold)
-        lblPreview4.Font = GetFont(cboTableContentsFont, New ComboBox With {.Text = "10"}, chkTableContentsBold)
-        lblPreview5.Font = GetFont(cboPrintFooterFont, New ComboBox With {.Text = "9"}, New CheckBox)
+        Dim cboSize As New ComboBox
+        cboSize.Text = "12"
+        lblPreview1.Font = GetFont(cboPrintTitleFont, cboSize, chkPrintTitleBold)
+        cboSize.Text = "10"
+        lblPreview2.Font = GetFont(cboTableTitleFont, cboSize, chkTableTitleBold)
+        lblPreview3.Font = GetFont(cboTableSubTitleFont, cboSize, chkTableSubTitleBold)
+        lblPreview4.Font = GetFont(cboTableContentsFont, cboSize, chkTableContentsBold)
+        cboSize.Text = "9"
+        lblPreview5.Font = GetFont(cboPrintFooterFont, cboSize, New CheckBox)
         lblPreview2.BackColor = colTableTitleBackground.BackColor
         lblPreview3.BackColor = colTableSubTitleBackground.BackColor
     End Sub

@@ -177,8 +177,8 @@ Partial Public Class frmUserAdd2
                 .Add("@p_bank", SqlDbType.VarChar).Value = cboPriceBank.Text
                 .Add("@p_acount", SqlDbType.VarChar).Value = txtPriceAcount.Text
 
-                .Add("@a_in", SqlDbType.VarChar).Value = Now.ToString("HH:mm")
-                .Add("@a_out", SqlDbType.VarChar).Value = Now.ToString("HH:mm")
+                .Add("@a_in", SqlDbType.DateTime).Value = Now()
+                .Add("@a_out", SqlDbType.DateTime).Value = Now()
 
                 .Add("@a_in_check", SqlDbType.Bit).Value = chkIsLoginAttend.Checked
                 .Add("@a_out_check", SqlDbType.Bit).Value = chkIsLogoutHome.Checked

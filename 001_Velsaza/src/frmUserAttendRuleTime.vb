@@ -1,5 +1,5 @@
 ''' <summary>
-''' Each staff member's set arrival and leaving times (Users.a_in/a_out, checked when
+''' Each staff member's set arrival and leaving times (Users.a_in_rule/a_out_rule, checked when
 ''' a_in_check/a_out_check), which staff attendance is measured against.
 ''' </summary>
 Public Class frmUserAttendRuleTime
@@ -10,7 +10,7 @@ Public Class frmUserAttendRuleTime
 
     Private Sub GetList()
         lvList.Items.Clear()
-        For Each r As DataRow In fnMemberTable("SELECT id, ISNULL(name, '') AS name, ISNULL(a_in, '') AS a_in, a_in_check, ISNULL(a_out, '') AS a_out, a_out_check " & _
+        For Each r As DataRow In fnMemberTable("SELECT id, ISNULL(name, '') AS name, ISNULL(a_in_rule, '') AS a_in, a_in_check, ISNULL(a_out_rule, '') AS a_out, a_out_check " & _
             "FROM Users WHERE ISNULL(status, '')<>'퇴직' ORDER BY name").Rows
             Dim item As New ListViewItem(r("id").ToString)
             item.SubItems.Add(r("name").ToString)
@@ -38,7 +38,7 @@ Public Class frmUserAttendRuleTime
             Exit Sub
         End If
         Dim id As String = lvList.SelectedItems(0).Text
-        fnMemberExec("UPDATE Users SET a_in=@a_in, a_in_check=@a_in_check, a_out=@a_out, a_out_check=@a_out_check WHERE id=@id", _
+        fnMemberExec("UPDATE Users SET a_in_rule=@a_in, a_in_check=@a_in_check, a_out_rule=@a_out, a_out_check=@a_out_check WHERE id=@id", _
                      "@a_in", dtpIn.Value.ToString("HH:mm"), "@a_in_check", chkIn.Checked, "@a_out", dtpOut.Value.ToString("HH:mm"), _
                      "@a_out_check", chkOut.Checked, "@id", id)
         GetList()

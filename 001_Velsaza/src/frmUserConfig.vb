@@ -13,7 +13,7 @@ Public Class frmUserConfig
         lvList.BeginUpdate()
         lvList.Items.Clear()
         For Each r As DataRow In fnMemberTable("SELECT no, id, ISNULL(name, '') AS name, ISNULL(permission, '') AS permission, ISNULL(teacherdiv, '') AS teacherdiv, " & _
-            "ISNULL(mobile, '') AS mobile, ISNULL(status, '') AS status, ISNULL(a_in, '') AS a_in, ISNULL(a_out, '') AS a_out FROM Users " & _
+            "ISNULL(mobile, '') AS mobile, ISNULL(status, '') AS status, ISNULL(a_in_rule, '') AS a_in, ISNULL(a_out_rule, '') AS a_out FROM Users " & _
             "WHERE @All=1 OR ISNULL(status, '')<>'퇴직' ORDER BY name", "@All", IIf(chkEnd.Checked, 1, 0)).Rows
             Dim item As New ListViewItem(r("id").ToString)
             For Each c As String In New String() {"name", "permission", "teacherdiv", "mobile", "status", "a_in", "a_out"}

@@ -14,7 +14,7 @@ Public Class DatabaseSchema
         CleanUp()
         Sql("DELETE FROM Member_Subject WHERE Code='" & Code & "'; DELETE FROM Member WHERE Name='" & Tag & "2'; " &
             "DELETE FROM Velsaza..Academy_TaxInfo WHERE ServiceItem='" & Tag & "'; " &
-            "UPDATE Velsaza..Academy SET CompanyName='', CompanyNum='', CompanyAddress='' WHERE AdminCode='DemoAcademy'")
+            "UPDATE Velsaza..Academy SET CompanyName='김데모', CompanyNum='123-45-67890', CompanyAddress='서울시 데모구 데모로 1 2층' WHERE AdminCode='DemoAcademy'")
     End Sub
 
     Private Shared Function Items(ByVal frm As Object, ByVal name As String) As List(Of ListViewItem)

@@ -54,11 +54,11 @@ Public Class ScreenFaults2
         Dim lv As ListView = Ctl(Of ListView)(rule, "lvList")
         Assert.NotEqual(IntPtr.Zero, lv.Handle)
         For Each item As ListViewItem In lv.Items
-            If item.Text = "ScrT" Then item.Selected = True : Assert.Matches("^\d\d:\d\d$", item.SubItems(2).Text)
+            If item.Text = "ScrT" Then item.Selected = True : Assert.Equal("", item.SubItems(2).Text)
         Next
         Assert.Equal(1, lv.SelectedItems.Count)
         Run(rule, "lvList_SelectedIndexChanged")
-        Assert.Equal(lv.SelectedItems(0).SubItems(2).Text, Ctl(Of DateTimePicker)(rule, "dtpIn").Value.ToString("HH:mm"))
+        Assert.Equal("09:00", Ctl(Of DateTimePicker)(rule, "dtpIn").Value.ToString("HH:mm"))
     End Sub
 
     <Fact>
