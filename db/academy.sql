@@ -26,7 +26,7 @@ CREATE TABLE Users (
   no INT AUTO_INCREMENT PRIMARY KEY,
   id VARCHAR(50) NOT NULL, pw VARCHAR(50) NOT NULL, name VARCHAR(50),
   status VARCHAR(20), permission VARCHAR(50), teacherdiv VARCHAR(20),
-  Educard VARCHAR(50), Realcard VARCHAR(50), jumin VARCHAR(20), sex VARCHAR(10), birth DATETIME, lunar BIT NOT NULL DEFAULT 0,
+  Educard VARCHAR(50), Realcard VARCHAR(50), jumin VARCHAR(20), sex VARCHAR(10), birth DATETIME, lunar VARCHAR(10) NOT NULL DEFAULT '양력',
   school VARCHAR(100), major VARCHAR(100), tel VARCHAR(20), mobile VARCHAR(20), email VARCHAR(100),
   zip VARCHAR(10), address1 VARCHAR(200), address2 VARCHAR(200),
   p_base INT, p_add1 INT, p_add2 INT, p_add3 INT, p_add4 INT, p_add5 INT, p_bank VARCHAR(50), p_acount VARCHAR(50),

@@ -560,7 +560,7 @@ Public Class frmAttendCheck2
             cmd.Parameters.Add("@Code", SqlDbType.VarChar).Value = code
             cmd.Parameters.Add("@Today", SqlDbType.DateTime).Value = dayStart
             If kind = CHECK_USER Then
-                cmd.CommandText = "SELECT Name, '' AS Level, '' AS Status, Birth, Lunar FROM Users WHERE Id=@Code "
+                cmd.CommandText = "SELECT Name, '' AS Level, '' AS Status, Birth, CASE WHEN Lunar='음력' THEN 1 ELSE 0 END AS Lunar FROM Users WHERE Id=@Code "
             Else
                 cmd.CommandText = "SELECT Name, ISNULL(Level, '') AS Level, ISNULL(Status, '') AS Status, Birth, Lunar FROM Member WHERE Code=@Code "
             End If

@@ -120,7 +120,15 @@ Public Class ScreenFaults3
             Run(frm, "btnOK_Click")
             Assert.Equal(reports, CInt(Sql("SELECT COUNT(*) FROM Velsaza..ErrorReport")))
             Assert.Equal("선생님|010-3333-0001", CStr(Sql("SELECT CONCAT(teacherdiv, '|', mobile) FROM Users WHERE id='teacher1'")))
+            ' 음력 chosen and saved opens as 음력 again.
+            Ctl(Of ComboBox)(frm, "cboLunar").Text = "음력"
+            Run(frm, "btnOK_Click")
+            Dim again As New frmUserAdd2
+            again.ActionCode = 1 : again.UserId = "teacher1"
+            Run(again, "frmUserAdd2_Load")
+            Assert.Equal("음력", Ctl(Of ComboBox)(again, "cboLunar").Text)
         Finally
+            Sql("UPDATE Users SET lunar='양력' WHERE id='teacher1'")
             If Not IsDBNull(before) Then
                 Dim v() As String = CStr(before).Split("|"c)
                 Sql("UPDATE Users SET a_in='" & v(0) & "', a_out='" & v(1) & "', enddate='" & v(2) & "' WHERE id='teacher1'")
