@@ -147,11 +147,13 @@ Public Class Session
         r.ReadUInt16()
         Dim names As New List(Of String)
         Dim values As New List(Of Object)
+        Dim unsent As String = Nothing
         While r.BaseStream.Position < m.Length
             Dim nb As Byte = m(CInt(r.BaseStream.Position))
             If nb = &HFF OrElse nb = &H80 Then Exit While
             Dim pn As String = Encoding.Unicode.GetString(r.ReadBytes(r.ReadByte * 2))
-            r.ReadByte()
+            ' status flag 2: the parameter is sent with no value (SqlParameter.Value never set)
+            If (r.ReadByte() And 2) <> 0 AndAlso unsent Is Nothing Then unsent = pn
             names.Add(pn.TrimStart("@"c))
             values.Add(TdsReader.ReadTypedValue(r))
         End While
@@ -161,7 +163,11 @@ Public Class Session
             For i As Integer = 2 To names.Count - 1
                 pars(names(i)) = values(i)
             Next
-            ok = RunStatements(w, CStr(values(0)), pars, &HFF)
+            If unsent IsNot Nothing Then
+                ok = Fail(w, 8178, "The parameterized query expects the parameter '" & unsent & "', which was not supplied.", &HFF)
+            Else
+                ok = RunStatements(w, CStr(values(0)), pars, &HFF)
+            End If
         Else
             Dim args As New List(Of KeyValuePair(Of String, String))
             For i As Integer = 0 To names.Count - 1

@@ -437,8 +437,14 @@ Public Class Translator
                         lastWasString = emittedString
                         Continue While
                     End If
-                    ' db..table, db.dbo.table, dbo.table; db..SYSOBJECTS lists the database's tables
+                    ' db..table, db.dbo.table, dbo.table; db..SYSOBJECTS lists the database's tables, sys.databases the databases
                     Dim d1 As Integer = i + 1
+                    If up = "SYS" AndAlso d1 + 1 < i1 AndAlso t(d1).Kind = TokKind.Dot AndAlso t(d1 + 1).Is_("DATABASES") Then
+                        sb.Append("(SELECT SCHEMA_NAME AS name FROM information_schema.SCHEMATA) AS `databases`")
+                        i = d1 + 2
+                        lastSig = t(d1 + 1)
+                        Continue While
+                    End If
                     If d1 + 2 < i1 AndAlso t(d1).Kind = TokKind.Dot AndAlso t(d1 + 1).Kind = TokKind.Dot AndAlso t(d1 + 2).Is_("SYSOBJECTS") Then
                         sb.Append("(SELECT TABLE_NAME AS NAME, 'U' AS TYPE FROM information_schema.TABLES WHERE TABLE_SCHEMA='" & Unquote(tk.Text).ToLowerInvariant & "') AS SYSOBJECTS")
                         i = d1 + 3
