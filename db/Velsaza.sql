@@ -317,6 +317,7 @@ BEGIN
      OR EXISTS (SELECT 1 FROM information_schema.schemata WHERE schema_name = REPLACE(p_ID, '`', '')) THEN
     SELECT 0;
   ELSE
+    SET @s = CONCAT('CREATE DATABASE `', REPLACE(p_ID, '`', ''), '`'); PREPARE st FROM @s; EXECUTE st; DEALLOCATE PREPARE st;
     SET v_made = 1;
     CALL SP_CREATE_ACADEMY_DB(p_ID);
     START TRANSACTION;
@@ -350,7 +351,7 @@ BEGIN
     FROM mysql.proc WHERE db = 'academytemplate' AND type = 'PROCEDURE';
   DECLARE CONTINUE HANDLER FOR NOT FOUND SET done = 1;
   SET @db = CONCAT('`', REPLACE(p_AdminCode, '`', ''), '`');
-  SET @s = CONCAT('CREATE DATABASE ', @db); PREPARE st FROM @s; EXECUTE st; DEALLOCATE PREPARE st;
+  SET @s = CONCAT('CREATE DATABASE IF NOT EXISTS ', @db); PREPARE st FROM @s; EXECUTE st; DEALLOCATE PREPARE st;
   OPEN tables;
   t: LOOP
     FETCH tables INTO v_name, v_view;

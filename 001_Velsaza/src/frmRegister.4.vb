@@ -158,7 +158,11 @@ Partial Public Class frmRegister
             Dim ret As Integer = CInt(cmdSQL.ExecuteScalar())
             ProgressBar.Value = ProgressBar.Maximum
             If ret <= 0 Then MsgBox("이미 사용 중인 아이디입니다.", MsgBoxStyle.Exclamation) : Return False
-            SaveRequests()
+            Try
+                SaveRequests()
+            Catch ex As Exception
+                ErrorReports(Text, ex.Message, ex.StackTrace)
+            End Try
             Return True
         Catch ex As Exception
             ErrorReports(Text, ex.Message, ex.StackTrace)
@@ -179,9 +183,6 @@ Partial Public Class frmRegister
         cmdSQL.CommandType = CommandType.Text
         cmdSQL.Parameters.Clear()
         cmdSQL.Parameters.Add("@AdminCode", SqlDbType.VarChar).Value = txtID.Text
-        cmdSQL.Parameters.Add("@GoodsTitle", SqlDbType.VarChar)
-        cmdSQL.Parameters.Add("@GoodsAmount", SqlDbType.Int)
-        cmdSQL.Parameters.Add("@GoodsPrice", SqlDbType.Int)
         Dim ordered As Boolean = False
         For Each g As GoodsSell In GoodsOrder
             If g.GoodsTitle <> "" Then
@@ -190,6 +191,9 @@ Partial Public Class frmRegister
                                          "VALUES(@AdminCode, 'A', '', '', '무통장입금', '', GETDATE()) "
                     cmdSQL.ExecuteNonQuery()
                     ordered = True
+                    cmdSQL.Parameters.Add("@GoodsTitle", SqlDbType.VarChar)
+                    cmdSQL.Parameters.Add("@GoodsAmount", SqlDbType.Int)
+                    cmdSQL.Parameters.Add("@GoodsPrice", SqlDbType.Int)
                 End If
                 cmdSQL.Parameters("@GoodsTitle").Value = g.GoodsTitle
                 cmdSQL.Parameters("@GoodsAmount").Value = g.Amount
@@ -215,13 +219,14 @@ Partial Public Class frmRegister
     ''' <summary>An id is free when no administrator or staff login uses it and it names no database (a new academy's database takes its name).</summary>
     Private Sub btnDuplicate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDuplicate.Click
         If txtID.Text.Trim.Length < 4 Then MsgBox("아이디는 4자 이상입니다.", MsgBoxStyle.Exclamation) : txtID.Focus() : Exit Sub
+        If Not ValreTra.DF.fnValidUserID(txtID.Text) Then MsgBox("아이디는 영문자로 시작하여 영문자, 숫자, _만 쓸 수 있습니다.", MsgBoxStyle.Exclamation) : txtID.Focus() : Exit Sub
         Try
             strConn.Open()
             cmdSQL.CommandType = CommandType.Text
             cmdSQL.CommandText = "SELECT (SELECT COUNT(*) FROM Velsaza..Admin WHERE id=@ID) + (SELECT COUNT(*) FROM Velsaza..Users_Used WHERE UserID=@ID) " & _
-                                 "+ (SELECT COUNT(*) FROM information_schema.schemata WHERE schema_name=@ID) "
+                                 "+ (SELECT COUNT(*) FROM sys.databases WHERE name=@ID) "
             cmdSQL.Parameters.Clear()
-            cmdSQL.Parameters.Add("@ID", SqlDbType.VarChar).Value = txtID.Text.Trim
+            cmdSQL.Parameters.Add("@ID", SqlDbType.VarChar).Value = txtID.Text
             IsValidID = (CInt(cmdSQL.ExecuteScalar()) = 0)
         Catch ex As Exception
             ErrorReports(Text, ex.Message, ex.StackTrace)

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Velsaza
 
-' Issues 25, 29: the sign-up wizard (frmRegister, which Velsaza.exe -REGISTER starts) through its own steps and handlers,
+' Issues 25, 29, 34: the sign-up wizard (frmRegister, which Velsaza.exe -REGISTER starts) through its own steps and handlers,
 ' its message boxes answered as a user would (counted and closed, as in LoginTests); then the new administrator's login.
 ' The registry values the login writes are put back afterwards.
 Public Class RegisterTests
@@ -136,6 +136,61 @@ Public Class RegisterTests
         frm.Dispose()
         Assert.Equal("0|0|0", Sql("SELECT CONCAT((SELECT COUNT(*) FROM Velsaza..Admin WHERE id='" & FailId & "'), '|', (SELECT COUNT(*) FROM Velsaza..Academy WHERE ID='" & FailId & "'), '|', " &
             "(SELECT COUNT(*) FROM information_schema.schemata WHERE schema_name='" & FailId & "'))"))
+    End Sub
+
+    <Fact>
+    Public Sub IdOutsideTheLibraryRuleIsRefusedAtTheDuplicateCheck()
+        Dim frm As frmRegister = Wizard(FailId & " ")
+        Assert.Equal(1, Answered(frm, "btnDuplicate_Click"))
+        Assert.Equal(1, Answered(frm, "btnNext_Click"))
+        Assert.Equal(4, StepNum(frm))
+        frm.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RequestsFailingAfterTheAcademyIsMadeAreReportedAndTheRegistrationToldDone()
+        Dim frm As frmRegister = Wizard(FailId)
+        Assert.Equal(1, Answered(frm, "btnDuplicate_Click"))
+        Ctl(Of TextBox)(frm, "txtAutoAcount").Text = "123-45-6789"
+        For i As Integer = 4 To 7
+            Run(frm, "btnNext_Click")
+        Next
+        Sql("ALTER TABLE Velsaza..Academy_AutoBanking ADD CONSTRAINT RegTestRefused CHECK (AdminCode <> '" & FailId & "')")
+        Try
+            Assert.Equal(0, Answered(frm, "btnNext_Click"))
+        Finally
+            Sql("ALTER TABLE Velsaza..Academy_AutoBanking DROP CONSTRAINT RegTestRefused")
+        End Try
+        Assert.Equal(9, StepNum(frm))
+        frm.Dispose()
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Velsaza..Admin WHERE id='" & FailId & "'")))
+        Assert.Contains("RegTestRefused", CStr(Sql("SELECT TOP 1 Message FROM Velsaza..ErrorReport ORDER BY Idx DESC")))
+    End Sub
+
+    Private Lock As SqlClient.SqlConnection
+
+    ''' <summary>Makes FailId's database (a folder in the data directory) while 등록 waits behind the DDL block, then lets it go on.</summary>
+    Private Sub MakeDatabase()
+        Threading.Thread.Sleep(1500)
+        IO.Directory.CreateDirectory(IO.Path.Combine(CStr(Sql("SELECT @@datadir")), FailId))
+        Call New SqlClient.SqlCommand("BACKUP STAGE END", Lock).ExecuteNonQuery()
+        Lock.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ADatabaseMadeByAnotherWhileRegisteringIsNotDropped()
+        Dim frm As frmRegister = Wizard(FailId)
+        Assert.Equal(1, Answered(frm, "btnDuplicate_Click"))
+        For i As Integer = 4 To 7
+            Run(frm, "btnNext_Click")
+        Next
+        Lock = New SqlClient.SqlConnection(CStr(App.GetType("Velsaza.DBCONN").GetMethod("ConnectionString", Type.EmptyTypes).Invoke(Nothing, Nothing)))
+        Lock.Open()
+        Call New SqlClient.SqlCommand("BACKUP STAGE START; BACKUP STAGE BLOCK_DDL", Lock).ExecuteNonQuery()
+        Call New Threading.Thread(AddressOf MakeDatabase).Start()
+        Assert.Equal(1, Answered(frm, "btnNext_Click"))
+        frm.Dispose()
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM information_schema.schemata WHERE schema_name='" & FailId & "'")))
     End Sub
 
 End Class
