@@ -111,7 +111,7 @@ Partial Public Class frmOverMember
     End Sub
 
     Private Sub ucRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ucRefresh.Click, cboSubjectList.SelectedIndexChanged, _
-        chkEnddate.CheckedChanged, cboStudentDiv.SelectedIndexChanged
+        chkEnddate.CheckedChanged
         dtpEnddateStart.Enabled = chkEnddate.Checked
         dtpEnddateEnd.Enabled = chkEnddate.Checked
         If Me.Visible Then UpdateMemberList(lvMember, 0)
