@@ -333,7 +333,6 @@ Partial Public Class frmMemberInfo
 #Region " 왼쪽 목록: 검색, 출입 "
 
     Public Sub UpdateMemberSearch()
-        If Not isLoaded Then Exit Sub
         Dim strSQL As String = "SELECT Code, Name, Mobile1, Mobile2 FROM Member WHERE (Name LIKE @Keyword OR Code LIKE @Keyword " & _
                                "OR Mobile1 LIKE @Keyword OR Mobile2 LIKE @Keyword OR Tel LIKE @Keyword) "
         Dim strStatus As String = ""

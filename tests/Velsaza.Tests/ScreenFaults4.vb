@@ -1,0 +1,44 @@
+Imports Velsaza
+
+' Faults found by use (issue 36): 퇴원생 관리's first click and the caller pop-up's click, through the screens' own handlers.
+Public Class ScreenFaults4
+    Implements IDisposable
+
+    Public Sub New()
+        Login() : CleanUp()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CleanUp()
+    End Sub
+
+    <Fact>
+    Public Sub WithdrawnStudentsFirstClickShowsThemAndKeepsTheList()
+        AddStudent("Status='퇴교'", "Student='초등학생'", "EndDate=GETDATE()")
+        Dim reports As Integer = CInt(Sql("SELECT COUNT(*) FROM Velsaza..ErrorReport"))
+        Dim frm As New frmOverMember
+        frm.Show()
+        Dim lv As ListView = Ctl(Of ListView)(frm, "lvMember")
+        Dim count As Integer = lv.Items.Count
+        ItemsWith(lv.Items, 0, CStr(Code))(0).Selected = True
+        Assert.Equal(Tag, Ctl(Of TextBox)(frm, "txtName").Text)
+        Assert.Equal(count, lv.Items.Count)
+        Assert.Equal(reports, CInt(Sql("SELECT COUNT(*) FROM Velsaza..ErrorReport")))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CallerPopupsClickListsTheCaller()
+        Dim main As New Form
+        main.IsMdiContainer = True
+        main.Show()
+        Dim alert As New frmPhoneAlert
+        alert.MemberDiv = "m" : alert.MemberCode = "02001" : alert.MemberPhoneNumber = "010-2222-0001"
+        alert.Owner = main
+        Run(alert, "lblPhoneNumber_Click")
+        Dim frm As Form = main.MdiChildren(0)
+        Assert.Equal("0001", Ctl(Of TextBox)(frm, "txtKeyword").Text)
+        Assert.NotEmpty(ItemsWith(Ctl(Of ListView)(frm, "lvSearch").Items, 0, "02001"))
+        main.Close()
+    End Sub
+End Class
