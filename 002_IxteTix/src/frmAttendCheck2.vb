@@ -720,8 +720,9 @@ Public Class frmAttendCheck2
     ''' <summary>The birth month and day fall on the day (on its lunar date for a lunar birthday).</summary>
     Public Shared Function IsBirthday(ByVal birth As Object, ByVal lunar As Boolean, ByVal day As Date) As Boolean
         If birth Is Nothing OrElse IsDBNull(birth) Then Return False
-        If lunar Then day = CDate(sol2lun(day.Year, day.Month, day.Day))
-        Return CDate(birth).Month = day.Month AndAlso CDate(birth).Day = day.Day
+        Dim monthDay As String = day.ToString("MM-dd")
+        If lunar Then monthDay = sol2lun(day.Year, day.Month, day.Day).Substring(5)
+        Return CDate(birth).ToString("MM-dd") = monthDay
     End Function
 
     Private Function SendAttendSms(ByVal info As AttendInfo) As Boolean

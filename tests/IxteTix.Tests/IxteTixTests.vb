@@ -239,6 +239,13 @@ Public Class IxteTixTests
         Assert.Equal("생일!", Shown(screen, "lblMessage"))
     End Sub
 
+    <Fact>
+    Public Sub LunarBirthdayCheckHoldsOnLunarFebruary29And30()
+        ' 2021-04-10 and 2021-04-11 are lunar 2021-02-29 and 2021-02-30, dates no solar calendar has.
+        Assert.True(frmAttendCheck2.IsBirthday(#2/29/2000#, True, #4/10/2021#))
+        Assert.False(frmAttendCheck2.IsBirthday(#2/29/2000#, True, #4/11/2021#))
+    End Sub
+
     Private Const NoCredit As String = "ixtenocredit"
 
     <Fact>
