@@ -79,8 +79,6 @@ Partial Module COMMONFUNCTION
 
             ' 신규 수강생은 빈 주간 시간표 행을 갖는다(수업 시간표로 갱신이 채운다).
             If IsModify = False Then
-                comDB.CommandText = "DELETE FROM Member_TimeTable WHERE Code=@Code"
-                comDB.ExecuteNonQuery()
                 comDB.CommandText = "INSERT INTO Member_TimeTable(Code) VALUES(@Code)"
                 comDB.ExecuteNonQuery()
             End If
@@ -112,7 +110,7 @@ Partial Module COMMONFUNCTION
             comDB.CommandText = "SELECT COUNT(*) FROM Member WHERE Code=@Code AND Status='퇴교'"
             If CInt(comDB.ExecuteScalar()) = 0 Then Return False
             For Each strTable As String In New String() {"Member_Subject", "Member_Payment", "Member_BookLending", "Member_Counsel", "Member_Family", _
-                                                          "Member_Photo", "Member_EtcInfo", "Member_Car", "Member_License", "Member_Expire", "Attend"}
+                                                          "Member_Photo", "Member_EtcInfo", "Member_Car", "Member_License", "Member_Expire", "Member_TimeTable", "Attend"}
                 comDB.CommandText = "DELETE FROM " & strTable & " WHERE Code=@Code"
                 comDB.ExecuteNonQuery()
             Next

@@ -40,7 +40,7 @@ Public Class DatabaseSchema
         Assert.True(CBool(invoke("COMMONFUNCTION", "CallMemberRegisterData", New Object() {newCode, "정상", Tag & "2", "", "", "남자", 2012, "03/04", "양력",
             "", "010-1111-2222", "010-3333-4444", "", "", "초등학생", "", 2, "", "", "", "", "", "", "", "", "", "", Now, "", "", "", False})))
         Assert.Equal(newCode, CStr(Sql("SELECT Code FROM Member WHERE Name='" & Tag & "2'")))
-        Sql("DELETE FROM Member WHERE Name='" & Tag & "'; UPDATE Member SET Code='" & Code & "' WHERE Name='" & Tag & "2'; " &
+        Sql("DELETE FROM Member WHERE Name='" & Tag & "'; UPDATE Member SET Code='" & Code & "' WHERE Name='" & Tag & "2'; DELETE FROM Member_TimeTable WHERE Code='" & newCode & "'; " &
             "INSERT INTO Member_Subject(Code, Status, Subject) VALUES('" & Code & "', '정상', '" & Tag & "'); " &
             "INSERT INTO Attend(Code, Attend, AttendDiv, AttendResult) VALUES('" & Code & "', GETDATE(), 0, '출석')")
         App.GetType("Velsaza.VARS").GetField("VAR_IS_ALLSUBJECT").SetValue(Nothing, True)

@@ -37,7 +37,7 @@ Public Class MemberTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Sql("DELETE FROM Member WHERE Code='" & Code & "'; DELETE FROM Member_Subject WHERE Code='" & Code & "'; " &
             "DELETE FROM Member_Payment WHERE Code='" & Code & "'; DELETE FROM Member_BookLending WHERE Code='" & Code & "'; " &
-            "DELETE FROM Member_EtcInfo WHERE Code='" & Code & "'; DELETE FROM Attend WHERE Code='" & Code & "'; DELETE FROM Income WHERE memo LIKE '%(" & Code & ")'")
+            "DELETE FROM Member_EtcInfo WHERE Code='" & Code & "'; DELETE FROM Member_TimeTable WHERE Code='" & Code & "'; DELETE FROM Attend WHERE Code='" & Code & "'; DELETE FROM Income WHERE memo LIKE '%(" & Code & ")'")
     End Sub
 
     Private Shared Sub AddStudent()
@@ -47,13 +47,14 @@ Public Class MemberTests
     End Sub
 
     <Fact>
-    Public Sub OnlyAWithdrawnStudentIsRemoved()
+    Public Sub OnlyAWithdrawnStudentIsRemovedWithItsTimetableRow()
         AddStudent()
         Assert.Equal("2012-03-04", CDate(Sql("SELECT Birth FROM Member WHERE Code='" & Code & "'")).ToString("yyyy-MM-dd"))
         Assert.False(CBool(Invoke("COMMONFUNCTION", "MemberRemove", Code)))
         Sql("UPDATE Member SET Status='퇴교' WHERE Code='" & Code & "'")
         Assert.True(CBool(Invoke("COMMONFUNCTION", "MemberRemove", Code)))
         Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Member WHERE Code='" & Code & "'")))
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Member_TimeTable WHERE Code='" & Code & "'")))
     End Sub
 
     <Fact>

@@ -15,7 +15,7 @@ Public Class RegisteredStudentScreens
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Sql("DELETE FROM Member WHERE Code='" & NewCode & "'; DELETE FROM Member_EtcInfo WHERE Code='" & NewCode & "'")
+        Sql("DELETE FROM Member WHERE Code='" & NewCode & "'; DELETE FROM Member_EtcInfo WHERE Code='" & NewCode & "'; DELETE FROM Member_TimeTable WHERE Code='" & NewCode & "'")
     End Sub
 
     <Fact>
