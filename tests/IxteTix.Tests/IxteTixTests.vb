@@ -5,7 +5,7 @@ Imports IxteTix
 
 ' IxteTix's jobs through its own code, against the demo academy (DemoAcademy) that scripts/services.sh loads
 ' and serves through the SQL Server stand-in. Each test adds its own students (codes 2901-2902; 2903 in the
-' no-credit test's own academy) and removes them, their attendance rows and their queued SMS afterwards. IxteTix's modules are Friend: they are reached
+' no-credit test's academy) and removes them, their attendance rows and their queued SMS afterwards. IxteTix's modules are Friend: they are reached
 ' by reflection, as the program's own forms reach them.
 Public Class IxteTixTests
     Implements IDisposable
@@ -233,27 +233,22 @@ Public Class IxteTixTests
         Dim month As Integer = lunar.GetMonth(day)
         Dim leap As Integer = lunar.GetLeapMonth(lunar.GetYear(day))
         If leap > 0 AndAlso month >= leap Then month -= 1
-        Sql("UPDATE Member SET Birth='2000-" & month & "-" & lunar.GetDayOfMonth(day) & "', Lunar=1 WHERE Code=2901")
+        ' A lunar 2/30 is no date (DateSerial makes it 3/1): no birthday falls on it, and the arrival is greeted as on any day.
+        Dim birth As Date = DateSerial(2000, month, lunar.GetDayOfMonth(day))
+        Sql("UPDATE Member SET Birth='" & birth.ToString("yyyy-MM-dd") & "', Lunar=1 WHERE Code=2901")
         Dim screen As New frmAttendCheck2
         screen.CheckNumber("3990001", Keyboard)
-        Assert.Equal("생일!", Shown(screen, "lblMessage"))
+        Assert.Equal(If(birth.Day = lunar.GetDayOfMonth(day), "생일!", "안녕!"), Shown(screen, "lblMessage"))
     End Sub
 
-    Private Const NoCredit As String = "ixtenocredit"
+    ' The guest academy's database (the per-academy schema with its default rows), here an academy with no SMS credit.
+    Private Const NoCredit As String = "VelsazaGuest"
 
     <Fact>
     Public Sub ArrivalWithNoCreditLeftIsRecordedAndItsSmsCountedAsFailed()
-        ' A new academy, with its own database as the sign-up makes it, has no SMS credit.
-        Sql("DROP DATABASE IF EXISTS " & NoCredit & "; DELETE FROM Velsaza..Academy WHERE AdminCode='" & NoCredit & "'; " &
-            "INSERT INTO Velsaza..Academy(AdminCode, ID, Aca_Name, Status) VALUES('" & NoCredit & "', 'demoadmin', '시험학원', 'N')")
+        Sql("DELETE FROM Velsaza..Academy WHERE AdminCode='" & NoCredit & "'; " &
+            "INSERT INTO Velsaza..Academy(AdminCode, ID, Aca_Name, Status, SmsRemain) VALUES('" & NoCredit & "', 'demoadmin', '시험학원', 'N', 0)")
         Try
-            Using cn As New SqlConnection(CStr(Invoke("DBCONN", "ConnectionString")))
-                cn.Open()
-                Dim cmd As New SqlCommand("Velsaza..SP_CREATE_ACADEMY_DB", cn)
-                cmd.CommandType = CommandType.StoredProcedure
-                cmd.Parameters.Add("@AdminCode", SqlDbType.VarChar).Value = NoCredit
-                cmd.ExecuteNonQuery()
-            End Using
             Sql("INSERT INTO " & NoCredit & "..Member(Code, Name, Status, Jumin, Mobile1, Mobile2) VALUES(2903, '무료학생', '정상', '000103-3990003', '010-8888-0003', '010-9999-0003')")
             Field("VARS", "ACADEMY_CODE").SetValue(Nothing, NoCredit)
             Field("DBCONN", "dbconnName").SetValue(Nothing, NoCredit)
@@ -270,8 +265,8 @@ Public Class IxteTixTests
         Finally
             Field("VARS", "ACADEMY_CODE").SetValue(Nothing, "DemoAcademy")
             Field("DBCONN", "dbconnName").SetValue(Nothing, "DemoAcademy")
-            Sql("DROP DATABASE IF EXISTS " & NoCredit & "; DELETE FROM Velsaza..Academy WHERE AdminCode='" & NoCredit & "'; " &
-                "DELETE FROM Emma..em_tran WHERE tran_etc2='" & NoCredit & "'")
+            Sql("DELETE FROM " & NoCredit & "..Attend WHERE Code=2903; DELETE FROM " & NoCredit & "..Member WHERE Code=2903; " &
+                "DELETE FROM Velsaza..Academy WHERE AdminCode='" & NoCredit & "'; DELETE FROM Emma..em_tran WHERE tran_etc2='" & NoCredit & "'")
         End Try
     End Sub
 

@@ -77,13 +77,14 @@ Public Class DatabaseSchema
     <Fact>
     Public Sub PaymentCertificateAndTaxListReadTheAcademysCompany()
         Sql("UPDATE Member SET Jumin='' WHERE Code='" & Code & "'")
-        Sql("UPDATE Velsaza..Academy SET CompanyName='" & Tag & "', CompanyNum='123-45-67890', CompanyAddress='주소' WHERE AdminCode='DemoAcademy'; " &
+        Sql("UPDATE Velsaza..Academy SET CompanyName='" & Tag & "', CompanyNum='987-65-43210', CompanyAddress='주소' WHERE AdminCode='DemoAcademy'; " &
             "INSERT INTO Velsaza..Academy_TaxInfo(AdminCode, Status, TaxSerialNo, ServiceItem, ServicePrice, TaxPrice, ServiceDate, BuildDate, CommitDate) " &
             "VALUES('DemoAcademy', 'A', 42, '" & Tag & "', 20000, 2000, GETDATE(), GETDATE(), GETDATE())")
         Dim cert As New frmPaymentCeritfi
         cert.MemberCode = CStr(Code)
         Run(cert, "frmPaymentCeritfi_Load")
         Assert.Equal(Tag, Ctl(Of TextBox)(cert, "txtPdName").Text)
+        Assert.Equal("987-65-43210", CStr(GetType(frmPaymentCeritfi).GetField("strAcademyNymber", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(cert)))
         Dim tax As New frmTaxPubList
         Run(tax, "frmTaxPubList_Load")
         Assert.NotEmpty(ItemsWith(Items(tax, "lvAcademy"), 0, Today.Year & "-00042"))

@@ -7,13 +7,9 @@ Imports Velsaza
 Public Class LoginTests
     Implements IDisposable
 
-    Private ReadOnly Rk As Microsoft.Win32.RegistryKey = CType(App.GetType("Velsaza.DBCONN").GetField("rk").GetValue(Nothing), Microsoft.Win32.RegistryKey)
-    Private ReadOnly Saved As New Dictionary(Of String, Object)
+    Private ReadOnly Saved As Dictionary(Of String, Object) = SaveRegistry()
 
     Public Sub New()
-        For Each name As String In Rk.GetValueNames()
-            Saved(name) = Rk.GetValue(name)
-        Next
         Dispose()
         Sql("INSERT INTO Velsaza..Admin(id, pw, name) VALUES('logintest', 'pw-1', '시험 원장'); " &
             "INSERT INTO Velsaza..Academy(AdminCode, ID, Aca_Name, Status) VALUES('LoginTest', 'logintest', '시험학원', 'A'); CREATE DATABASE LoginTest")
@@ -23,20 +19,7 @@ Public Class LoginTests
         Login()
         Sql("DELETE FROM Velsaza..Admin WHERE id='logintest'; DELETE FROM Velsaza..Academy WHERE AdminCode='LoginTest'; " &
             "DELETE FROM Velsaza..SysLog WHERE AdminCode='LoginTest'; DROP DATABASE IF EXISTS LoginTest")
-        For Each name As String In Rk.GetValueNames()
-            If Not Saved.ContainsKey(name) Then Rk.DeleteValue(name)
-        Next
-        For Each pair As KeyValuePair(Of String, Object) In Saved
-            Rk.SetValue(pair.Key, pair.Value)
-        Next
-    End Sub
-
-    Private Messages As Integer
-
-    Private Sub AnswerMessageBox(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If f.GetType().Name = "MessageBoxForm" Then Messages += 1 : f.Close()
-        Next
+        RestoreRegistry(Saved)
     End Sub
 
     <Fact>
@@ -46,20 +29,11 @@ Public Class LoginTests
             Dim login As New frmLogin
             Ctl(Of TextBox)(login, "txtUserID").Text = "logintest"
             Ctl(Of TextBox)(login, "txtUserPwd").Text = "pw-1"
-            ' The login's message boxes are answered as a user would: counted and closed.
-            Messages = 0
-            Dim answer As New Timer
-            answer.Interval = 200
-            AddHandler answer.Tick, AddressOf AnswerMessageBox
-            answer.Start()
-            Try
-                Run(login, "btnLogin_Click")
-            Finally
-                answer.Stop()
-            End Try
+            ' The login's message boxes are answered as a user would.
+            Dim messages As Integer = Answered(login, "btnLogin_Click")
             Dim goesOn As Boolean = status = "B" OrElse status = "C"
-            Assert.True(Messages = 1 AndAlso (login.DialogResult = DialogResult.OK) = goesOn,
-                        "status " & status & ": " & Messages & " message(s), DialogResult " & login.DialogResult.ToString)
+            Assert.True(messages = 1 AndAlso (login.DialogResult = DialogResult.OK) = goesOn,
+                        "status " & status & ": " & messages & " message(s), DialogResult " & login.DialogResult.ToString)
         Next
         ' The main window's Timer re-checks the status of the academy logged in (ReturnAcademyCode), here
         ' suspended meanwhile.

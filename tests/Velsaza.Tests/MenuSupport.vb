@@ -4,7 +4,8 @@ Imports Velsaza
 
 ' Shared by the Menu*.vb tests (the main menu's screens for messages, accounting, attendance, statistics
 ' and tools): the demo academy's administrator logged in, SQL against DemoAcademy, and reflection into the
-' forms' handlers and controls as the program reaches them, and the items, rows and mails the other Velsaza tests look for too. Rows the tests add carry the name/text "Menu.Tests".
+' forms' handlers and controls as the program reaches them, and the items, rows and mails the other Velsaza tests look for too, the registry
+' put back and message boxes answered. Rows the tests add carry the name/text "Menu.Tests".
 Friend Module MenuSupport
     Friend ReadOnly App As [Assembly] = GetType(frmMainMDI).Assembly
     Friend Const Tag As String = "Menu.Tests"
@@ -75,6 +76,50 @@ Friend Module MenuSupport
             Sql("UPDATE Member SET " & c & " WHERE Code=" & Code)
         Next
     End Sub
+
+    Private ReadOnly Rk As Microsoft.Win32.RegistryKey = CType(App.GetType("Velsaza.DBCONN").GetField("rk").GetValue(Nothing), Microsoft.Win32.RegistryKey)
+
+    ''' <summary>The program's registry values (DBCONN.rk) as they are now, for RestoreRegistry.</summary>
+    Friend Function SaveRegistry() As Dictionary(Of String, Object)
+        Dim saved As New Dictionary(Of String, Object)
+        For Each name As String In Rk.GetValueNames()
+            saved(name) = Rk.GetValue(name)
+        Next
+        Return saved
+    End Function
+
+    Friend Sub RestoreRegistry(ByVal saved As Dictionary(Of String, Object))
+        For Each name As String In Rk.GetValueNames()
+            If Not saved.ContainsKey(name) Then Rk.DeleteValue(name)
+        Next
+        For Each pair As KeyValuePair(Of String, Object) In saved
+            Rk.SetValue(pair.Key, pair.Value)
+        Next
+    End Sub
+
+    Private Messages As Integer
+    Private Answer As DialogResult
+
+    Private Sub AnswerMessageBox(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            If f.GetType().Name = "MessageBoxForm" Then Messages += 1 : f.DialogResult = Answer
+        Next
+    End Sub
+
+    ''' <summary>Runs a handler of the form, its message boxes answered (OK, or the answer given) as a user would, and gives how many it showed.</summary>
+    Friend Function Answered(ByVal frm As Object, ByVal handler As String, Optional ByVal answer As DialogResult = DialogResult.OK) As Integer
+        Messages = 0 : MenuSupport.Answer = answer
+        Dim timer As New Timer
+        timer.Interval = 200
+        AddHandler timer.Tick, AddressOf AnswerMessageBox
+        timer.Start()
+        Try
+            Run(frm, handler)
+        Finally
+            timer.Stop()
+        End Try
+        Return Messages
+    End Function
 
     Friend Sub CleanUp()
         Sql("DELETE FROM Member WHERE Code=" & Code & "; DELETE FROM Emma..em_tran WHERE tran_etc4='" & Code & "' OR tran_msg LIKE '%" & Tag & "%'; " &

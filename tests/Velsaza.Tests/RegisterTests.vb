@@ -2,21 +2,16 @@ Imports System.Reflection
 Imports Velsaza
 
 ' Issues 25, 29: the sign-up wizard (frmRegister, which Velsaza.exe -REGISTER starts) through its own steps and handlers,
-' its message boxes answered as a user would (counted and closed, as in LoginTests); then the new administrator's login.
+' its message boxes answered as a user would (MenuSupport.Answered); then the new administrator's login.
 ' The registry values the login writes are put back afterwards.
 Public Class RegisterTests
     Implements IDisposable
 
     Private Const NewId As String = "regtest1"
     Private Const FailId As String = "regtest2"
-    Private ReadOnly Rk As Microsoft.Win32.RegistryKey = CType(App.GetType("Velsaza.DBCONN").GetField("rk").GetValue(Nothing), Microsoft.Win32.RegistryKey)
-    Private ReadOnly Saved As New Dictionary(Of String, Object)
-    Private Messages As Integer
+    Private ReadOnly Saved As Dictionary(Of String, Object) = SaveRegistry()
 
     Public Sub New()
-        For Each name As String In Rk.GetValueNames()
-            Saved(name) = Rk.GetValue(name)
-        Next
         Dispose()
     End Sub
 
@@ -28,34 +23,9 @@ Public Class RegisterTests
                 "DELETE FROM Velsaza..Admin WHERE id='" & id & "'; DELETE FROM Velsaza..Academy WHERE AdminCode='" & id & "'; " &
                 "DELETE FROM Velsaza..SysLog WHERE AdminCode='" & id & "'; DROP DATABASE IF EXISTS " & id & "; DELETE FROM mysql.proc WHERE db='" & id & "'")
         Next
-        For Each name As String In Rk.GetValueNames()
-            If Not Saved.ContainsKey(name) Then Rk.DeleteValue(name)
-        Next
-        For Each pair As KeyValuePair(Of String, Object) In Saved
-            Rk.SetValue(pair.Key, pair.Value)
-        Next
+        Sql("ALTER TABLE Velsaza..Academy DROP CONSTRAINT IF EXISTS RegTestFail")
+        RestoreRegistry(Saved)
     End Sub
-
-    Private Sub AnswerMessageBox(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If f.GetType().Name = "MessageBoxForm" Then Messages += 1 : f.Close()
-        Next
-    End Sub
-
-    ''' <summary>Runs a handler of the form and gives the number of message boxes it showed.</summary>
-    Private Function Answered(ByVal frm As Object, ByVal handler As String) As Integer
-        Messages = 0
-        Dim answer As New Timer
-        answer.Interval = 200
-        AddHandler answer.Tick, AddressOf AnswerMessageBox
-        answer.Start()
-        Try
-            Run(frm, handler)
-        Finally
-            answer.Stop()
-        End Try
-        Return Messages
-    End Function
 
     Private Shared Function StepNum(ByVal frm As frmRegister) As Integer
         Return CInt(GetType(frmRegister).GetField("FormStepNum", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm))
@@ -124,10 +94,10 @@ Public Class RegisterTests
         Assert.Equal(1, Answered(frm, "btnDuplicate_Click"))
         Assert.Equal(1, Answered(frm, "btnNext_Click"))
         Assert.Equal(4, StepNum(frm))
-        ' A free id passes; a routine left of an earlier database of that name makes the database's creation fail midway.
+        ' A free id passes; a check that refuses its Academy row fails the registration after its database and Admin row are made.
         Ctl(Of TextBox)(frm, "txtID").Text = FailId
         Assert.Equal(1, Answered(frm, "btnDuplicate_Click"))
-        Sql("INSERT INTO mysql.proc(db, name, type, specific_name, body) VALUES('" & FailId & "', 'SP_INSERT_ADDWORKING', 'PROCEDURE', 'SP_INSERT_ADDWORKING', '')")
+        Sql("ALTER TABLE Velsaza..Academy ADD CONSTRAINT RegTestFail CHECK (AdminCode <> '" & FailId & "')")
         For i As Integer = 4 To 7
             Run(frm, "btnNext_Click")
         Next

@@ -23,9 +23,8 @@ Public Class ScreenFaults1
     End Sub
 
     Private Sub CleanUpMine()
-        Sql("DELETE FROM Member_Subject WHERE Code=" & Code & "; DELETE FROM Member_TimeTable WHERE Code=" & Code & "; " &
-            "DELETE FROM Subject WHERE Subject='" & Tag & "'; DELETE FROM Subject_Timetable WHERE subject='" & Tag & "'; " &
-            "DELETE FROM TimeTable WHERE timediv='" & Tag & "'; DELETE FROM SMS WHERE SmsDiv='" & Tag & "'; DELETE FROM Users_Attend WHERE AttendResult='" & Tag & "'")
+        Sql("DELETE FROM Member_Subject WHERE Code=" & Code & "; " &
+            "DELETE FROM SMS WHERE SmsDiv='" & Tag & "'; DELETE FROM Users_Attend WHERE AttendResult='" & Tag & "'")
     End Sub
 
     Private Shared Function Var(ByVal name As String) As FieldInfo
@@ -79,21 +78,6 @@ Public Class ScreenFaults1
         Assert.NotEmpty(ItemsWith(Ctl(Of ListView)(frm, "lvList").Items, 4, Tag))
         WithDialog(Of frmUserAttendCheck)(frm, "btnAction_Click", AddressOf CancelAttendCheck)
         Assert.Equal("demoadmin", UserId)
-    End Sub
-
-    <Fact>
-    Public Sub RuleTimesAreRebuiltFromTheClassTimetable()
-        AddStudent()
-        Sql("INSERT INTO Subject(Subject, SubjectTime) VALUES('" & Tag & "', '" & Tag & "'); " &
-            "INSERT INTO TimeTable(timediv, timeorder, timestart, timeend) VALUES('" & Tag & "', 0, '2000-01-01 14:00', '2000-01-01 15:30'); " &
-            "INSERT INTO Subject_Timetable(subject, d_weekday, d_timetable) VALUES('" & Tag & "', '월요일', 1); " &
-            "INSERT INTO Member_Subject(Code, Status, Subject) VALUES(" & Code & ", '정상', '" & Tag & "'); INSERT INTO Member_TimeTable(Code) VALUES(" & Code & ")")
-        Dim frm As New frmStaList
-        frm.StaDiv = frmStaList.StaKind.AttendRule
-        Run(frm, "frmStaList_Load")
-        Run(frm, "btnAction_Click")
-        Assert.True(CBool(Sql("SELECT WeekMon FROM Member_TimeTable WHERE Code=" & Code)))
-        Assert.Equal("14:00", CDate(Sql("SELECT StartMon FROM Member_TimeTable WHERE Code=" & Code)).ToString("HH:mm"))
     End Sub
 
     <Fact>

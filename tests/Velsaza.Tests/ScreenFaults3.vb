@@ -26,13 +26,6 @@ Public Class ScreenFaults3
             "UPDATE Member_TimeTable SET " & reset.Substring(2) & " WHERE Code IN ('02001', '02002', '02003')")
     End Sub
 
-    ''' <summary>Answers the message box (정말로 변경하시겠습니까?) with Yes, as a user would.</summary>
-    Private Sub AnswerYes(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-            If f.GetType().Name = "MessageBoxForm" Then f.DialogResult = DialogResult.Yes
-        Next
-    End Sub
-
     Private Shared Function Codes(ByVal lv As ListView) As List(Of String)
         Dim found As New List(Of String)
         For Each i As ListViewItem In lv.Items
@@ -69,7 +62,7 @@ Public Class ScreenFaults3
         Dim rule As New frmUserAttendRuleTime
         Run(rule, "GetList")
         Dim lv As ListView = Ctl(Of ListView)(rule, "lvList")
-        Assert.NotEqual(IntPtr.Zero, lv.Handle)
+        Dim handle As IntPtr = lv.Handle ' the list's handle, which its items' selection needs
         For Each item As ListViewItem In lv.Items
             If item.Text = "ScrT3" Then item.Selected = True
         Next
@@ -97,28 +90,22 @@ Public Class ScreenFaults3
         frm.SourceSubjectIdx = CInt(Sql("SELECT No FROM Member_Subject WHERE Code=" & Code))
         Run(frm, "frmMemberSubjectMove_Load")
         Ctl(Of ComboBox)(frm, "cboTargetSubject").SelectedItem = "수학 기초반"
-        Dim answer As New Timer
-        answer.Interval = 200
-        AddHandler answer.Tick, AddressOf AnswerYes
-        answer.Start()
-        Try
-            Run(frm, "btnOK_Click")
-        Finally
-            answer.Stop()
-        End Try
+        Answered(frm, "btnOK_Click", DialogResult.Yes)
         Assert.Equal("수학 기초반", CStr(Sql("SELECT Subject FROM Member_Subject WHERE Code=" & Code)))
     End Sub
 
     <Fact>
     Public Sub DemoStaffUserOpensAndSavesUnchanged()
-        Dim reports As Integer = CInt(Sql("SELECT COUNT(*) FROM Velsaza..ErrorReport"))
+        Dim frm As New frmUserAdd2
+        ' The screen's own error reports (other test assemblies report at the same time).
+        Dim count As String = "SELECT COUNT(*) FROM Velsaza..ErrorReport WHERE Sender='" & frm.Text & "'"
+        Dim reports As Integer = CInt(Sql(count))
         Dim before As Object = Sql("SELECT CONCAT(a_in, '|', a_out, '|', enddate) FROM Users WHERE id='teacher1'")
         Try
-            Dim frm As New frmUserAdd2
             frm.ActionCode = 1 : frm.UserId = "teacher1"
             Run(frm, "frmUserAdd2_Load")
             Run(frm, "btnOK_Click")
-            Assert.Equal(reports, CInt(Sql("SELECT COUNT(*) FROM Velsaza..ErrorReport")))
+            Assert.Equal(reports, CInt(Sql(count)))
             Assert.Equal("선생님|010-3333-0001", CStr(Sql("SELECT CONCAT(teacherdiv, '|', mobile) FROM Users WHERE id='teacher1'")))
             ' 음력 chosen and saved opens as 음력 again.
             Ctl(Of ComboBox)(frm, "cboLunar").Text = "음력"
@@ -137,15 +124,6 @@ Public Class ScreenFaults3
     End Sub
 
     <Fact>
-    Public Sub CertificateHasTheDemoAcademysCompany()
-        Dim cert As New frmPaymentCeritfi
-        cert.MemberCode = "02001"
-        Run(cert, "frmPaymentCeritfi_Load")
-        Assert.Equal("김데모", Ctl(Of TextBox)(cert, "txtPdName").Text)
-        Assert.Equal("123-45-67890", CStr(GetType(frmPaymentCeritfi).GetField("strAcademyNymber", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(cert)))
-    End Sub
-
-    <Fact>
     Public Sub ClassTimesReachDemoAndNewlyRegisteredStudents()
         Dim register As MethodInfo = App.GetType("Velsaza.COMMONFUNCTION").GetMethod("CallMemberRegisterData")
         Assert.True(CBool(register.Invoke(Nothing, New Object() {NewCode, "정상", Tag, "", "", "남자", 0, "", "양력", "", "010-7171-0093", "", "",
@@ -159,6 +137,7 @@ Public Class ScreenFaults3
         Run(frm, "frmStaList_Load")
         Run(frm, "btnAction_Click")
         For Each c As String In New String() {"02001", NewCode}
+            Assert.True(CBool(Sql("SELECT WeekMon FROM Member_TimeTable WHERE Code='" & c & "'")))
             Assert.Equal("14:00", CDate(Sql("SELECT StartMon FROM Member_TimeTable WHERE Code='" & c & "'")).ToString("HH:mm"))
         Next
     End Sub

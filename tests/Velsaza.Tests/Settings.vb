@@ -71,7 +71,7 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
-    Public Sub StaffAccountIsMadeWithTheRuleTimesItsScreenReadsAndCanLogIn()
+    Public Sub StaffAccountIsMadeAndCanLogIn()
         Dim frm As New frmUserAdd2
         Call_(frm, "frmUserAdd2_Load", Nothing, EventArgs.Empty)
         CType(Member(frm, "txtName"), TextBox).Text = Tag
@@ -82,16 +82,6 @@ Public Class SettingsTests
 
         Assert.Equal("DemoAcademy", CStr(Sql("SELECT AdminCode FROM Velsaza..Users_Used WHERE UserID='" & Tag & "'")))
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Teacher WHERE name='" & Tag & "' AND IsLogin=1")))
-        ' 사용자 규정 시간 (frmUserAttendRuleTime) lists the new account with no rule time yet (the account form writes none) and offers 09:00.
-        Dim rule As New frmUserAttendRuleTime
-        Call_(rule, "GetList")
-        Dim lv As ListView = CType(Member(rule, "lvList"), ListView)
-        Assert.NotEqual(IntPtr.Zero, lv.Handle)
-        Dim mine As ListViewItem = Assert.Single(ItemsWith(lv.Items, 0, Tag))
-        Assert.Equal("", mine.SubItems(2).Text)
-        mine.Selected = True
-        Call_(rule, "lvList_SelectedIndexChanged", Nothing, EventArgs.Empty)
-        Assert.Equal("09:00", CType(Member(rule, "dtpIn"), DateTimePicker).Value.ToString("HH:mm"))
         ' The login's staff check (frmLogin.LoginChecking) takes the new account, only with its
         ' password, and gives its name.
         Dim login As New frmLogin
