@@ -238,6 +238,7 @@ Public Class IxteTixTests
         Sql("UPDATE Member SET Birth='" & birth.ToString("yyyy-MM-dd") & "', Lunar=1 WHERE Code=2901")
         Dim screen As New frmAttendCheck2
         screen.CheckNumber("3990001", Keyboard)
+        Assert.Equal("출석", Sql("SELECT AttendResult FROM Attend WHERE Code=2901 AND AttendDiv=0"))
         Assert.Equal(If(birth.Day = lunar.GetDayOfMonth(day), "생일!", "안녕!"), Shown(screen, "lblMessage"))
     End Sub
 
