@@ -591,13 +591,16 @@ Public Class frmAttendCheck2
                 ' Today's start and end from the member's weekly timetable, e.g. StartMon/EndMon.
                 Dim day As String = dayStart.DayOfWeek.ToString.Substring(0, 3)
                 cmd.CommandText = "SELECT Start" & day & " AS StartTime, End" & day & " AS EndTime FROM Member_TimeTable WHERE Code=@Code "
-                rd = cmd.ExecuteReader
-                If rd.Read Then
-                    If Not IsDBNull(rd("StartTime")) Then startTime = CDate(rd("StartTime"))
-                    If Not IsDBNull(rd("EndTime")) Then endTime = CDate(rd("EndTime"))
-                End If
-                rd.Close()
+            Else
+                ' Staff: the set arrival and leaving times (사용자 규정 시간); an empty one is not measured.
+                cmd.CommandText = "SELECT NULLIF(a_in_rule, '') AS StartTime, NULLIF(a_out_rule, '') AS EndTime FROM Users WHERE Id=@Code "
             End If
+            rd = cmd.ExecuteReader
+            If rd.Read Then
+                If Not IsDBNull(rd("StartTime")) Then startTime = CDate(rd("StartTime"))
+                If Not IsDBNull(rd("EndTime")) Then endTime = CDate(rd("EndTime"))
+            End If
+            rd.Close()
         Catch ex As Exception
             ErrorReports(Me.Name & ":CheckPerson(" & code & ")", ex.Message, ex.StackTrace)
             cn.Close()
@@ -636,30 +639,30 @@ Public Class frmAttendCheck2
 
             Dim nowTime As TimeSpan = info.AttendTime.TimeOfDay
             If info.AttendDiv = 0 Then
-                If startTime IsNot Nothing AndAlso AttendRuleTimeCheck AndAlso nowTime < CDate(startTime).TimeOfDay.Subtract(TimeSpan.FromMinutes(AttendRuleTime)) Then
+                If kind = CHECK_MEMBER AndAlso startTime IsNot Nothing AndAlso AttendRuleTimeCheck AndAlso nowTime < CDate(startTime).TimeOfDay.Subtract(TimeSpan.FromMinutes(AttendRuleTime)) Then
                     info.Kind = CHECK_ERROR
                     ShowStatus(info.Name & " : 등원 시간(" & CDate(startTime).ToString("HH:mm") & ")보다 너무 일찍 체크하였습니다.")
                     PlayEffect(UnRegCardFile)
                     Return info
                 End If
-                If kind = CHECK_USER Then
-                    info.Result = "출근"
-                ElseIf startTime IsNot Nothing AndAlso nowTime > CDate(startTime).TimeOfDay Then
+                If startTime IsNot Nothing AndAlso nowTime > CDate(startTime).TimeOfDay Then
                     info.Result = "지각"
+                ElseIf kind = CHECK_USER Then
+                    info.Result = "출근"
                 Else
                     info.Result = "출석"
                 End If
             Else
-                If endTime IsNot Nothing AndAlso HomeRuleTimeCheck AndAlso nowTime > CDate(endTime).TimeOfDay.Add(TimeSpan.FromMinutes(HomeRuleTime)) Then
+                If kind = CHECK_MEMBER AndAlso endTime IsNot Nothing AndAlso HomeRuleTimeCheck AndAlso nowTime > CDate(endTime).TimeOfDay.Add(TimeSpan.FromMinutes(HomeRuleTime)) Then
                     info.Kind = CHECK_ERROR
                     ShowStatus(info.Name & " : 귀가 시간(" & CDate(endTime).ToString("HH:mm") & ")보다 너무 늦게 체크하였습니다.")
                     PlayEffect(UnRegCardFile)
                     Return info
                 End If
-                If kind = CHECK_USER Then
-                    info.Result = "퇴근"
-                ElseIf endTime IsNot Nothing AndAlso nowTime < CDate(endTime).TimeOfDay Then
+                If endTime IsNot Nothing AndAlso nowTime < CDate(endTime).TimeOfDay Then
                     info.Result = "조퇴"
+                ElseIf kind = CHECK_USER Then
+                    info.Result = "퇴근"
                 Else
                     info.Result = "귀가"
                 End If
@@ -725,13 +728,16 @@ Public Class frmAttendCheck2
     End Function
 
     Private Function SendAttendSms(ByVal info As AttendInfo) As Boolean
+        ' Staff get the staff messages whether on time or not (지각 and 조퇴 included).
+        If info.Kind = CHECK_USER Then
+            If info.AttendDiv = 0 Then Return SMSSEND.AutoSendSms_User_Attend(info.Code, info.AttendTime)
+            Return SMSSEND.AutoSendSms_User_Home(info.Code, info.AttendTime)
+        End If
         Select Case info.Result
             Case "출석" : Return SMSSEND.AutoSendSms_Attend(info.Code)
             Case "지각" : Return SMSSEND.AutoSendSms_Delay(info.Code, info.AttendTime)
             Case "귀가" : Return SMSSEND.AutoSendSms_Home(info.Code)
             Case "조퇴" : Return SMSSEND.AutoSendSms_Early(info.Code, info.AttendTime)
-            Case "출근" : Return SMSSEND.AutoSendSms_User_Attend(info.Code, info.AttendTime)
-            Case "퇴근" : Return SMSSEND.AutoSendSms_User_Home(info.Code, info.AttendTime)
         End Select
         Return False
     End Function

@@ -69,7 +69,7 @@ Public Class IxteTixTests
         End If
         Sql("DELETE FROM Attend WHERE Code IN (2901, 2902); DELETE FROM FingerPrints WHERE IdentityNO IN " &
             "(SELECT No FROM Member WHERE Code IN (2901, 2902)); DELETE FROM Member WHERE Code IN (2901, 2902); " &
-            "DELETE FROM Emma..em_tran WHERE tran_etc4 IN ('2901', '2902')")
+            "DELETE FROM Emma..em_tran WHERE tran_etc4 IN ('2901', '2902'); DELETE FROM Users WHERE id='ixtestaff'; DELETE FROM Users_Attend WHERE Id='ixtestaff'")
         If Directory.Exists(FingerDir) Then Directory.Delete(FingerDir, True)
     End Sub
 
@@ -105,6 +105,18 @@ Public Class IxteTixTests
         Assert.Equal("귀가", Sql("SELECT AttendResult FROM Attend WHERE Code=2901 AND AttendDiv=1"))
         Assert.Equal(2, CInt(Sql("SELECT COUNT(*) FROM Attend WHERE Code=2901")))
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Emma..em_tran WHERE tran_etc4='2901' AND tran_etc3='귀가'")))
+    End Sub
+
+    <Fact>
+    Public Sub StaffCardIsMeasuredAgainstTheRuleTimes()
+        ' 사용자 규정 시간 00:00 and 23:59: a card read now is 지각, and read again 40 minutes on, 조퇴.
+        Sql("INSERT INTO Users(id, pw, name, status, Realcard, a_in_rule, a_out_rule) VALUES('ixtestaff', '', '시험직원', '재직', '90002901', '00:00', '23:59')")
+        Dim screen As New frmAttendCheck2
+        screen.CheckNumber("90002901", 0) ' VARS.HOWTO_RFCARD
+        Sql("UPDATE Users_Attend SET Attend=DATEADD(minute, -40, Attend) WHERE Id='ixtestaff'")
+        screen.CheckNumber("90002901", 0)
+        Assert.Equal("지각", Sql("SELECT AttendResult FROM Users_Attend WHERE Id='ixtestaff' AND AttendDiv=0"))
+        Assert.Equal("조퇴", Sql("SELECT AttendResult FROM Users_Attend WHERE Id='ixtestaff' AND AttendDiv=1"))
     End Sub
 
     <Fact>
