@@ -1,6 +1,6 @@
 ''' <summary>
-''' Each staff member's set arrival and leaving times (Users.a_in_rule/a_out_rule, checked when
-''' a_in_check/a_out_check), which staff attendance is measured against.
+''' Each staff member's set arrival and leaving times (Users.a_in_rule/a_out_rule), which staff attendance is
+''' measured against; a time whose box (출근 확인/퇴근 확인) is cleared is saved empty and not measured.
 ''' </summary>
 Public Class frmUserAttendRuleTime
 
@@ -10,14 +10,14 @@ Public Class frmUserAttendRuleTime
 
     Private Sub GetList()
         lvList.Items.Clear()
-        For Each r As DataRow In fnMemberTable("SELECT id, ISNULL(name, '') AS name, ISNULL(a_in_rule, '') AS a_in, a_in_check, ISNULL(a_out_rule, '') AS a_out, a_out_check " & _
+        For Each r As DataRow In fnMemberTable("SELECT id, ISNULL(name, '') AS name, ISNULL(a_in_rule, '') AS a_in, ISNULL(a_out_rule, '') AS a_out " & _
             "FROM Users WHERE ISNULL(status, '')<>'퇴직' ORDER BY name").Rows
             Dim item As New ListViewItem(r("id").ToString)
             item.SubItems.Add(r("name").ToString)
             item.SubItems.Add(r("a_in").ToString)
-            item.SubItems.Add(IIf(CBool(r("a_in_check")), "예", ""))
+            item.SubItems.Add(IIf(r("a_in").ToString <> "", "예", ""))
             item.SubItems.Add(r("a_out").ToString)
-            item.SubItems.Add(IIf(CBool(r("a_out_check")), "예", ""))
+            item.SubItems.Add(IIf(r("a_out").ToString <> "", "예", ""))
             lvList.Items.Add(item)
         Next
     End Sub
@@ -38,9 +38,8 @@ Public Class frmUserAttendRuleTime
             Exit Sub
         End If
         Dim id As String = lvList.SelectedItems(0).Text
-        fnMemberExec("UPDATE Users SET a_in_rule=@a_in, a_in_check=@a_in_check, a_out_rule=@a_out, a_out_check=@a_out_check WHERE id=@id", _
-                     "@a_in", dtpIn.Value.ToString("HH:mm"), "@a_in_check", chkIn.Checked, "@a_out", dtpOut.Value.ToString("HH:mm"), _
-                     "@a_out_check", chkOut.Checked, "@id", id)
+        fnMemberExec("UPDATE Users SET a_in_rule=@a_in, a_out_rule=@a_out WHERE id=@id", _
+                     "@a_in", IIf(chkIn.Checked, dtpIn.Value.ToString("HH:mm"), ""), "@a_out", IIf(chkOut.Checked, dtpOut.Value.ToString("HH:mm"), ""), "@id", id)
         GetList()
         For Each item As ListViewItem In lvList.Items
             If item.Text = id Then item.Selected = True

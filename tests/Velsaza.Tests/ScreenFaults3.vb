@@ -23,7 +23,7 @@ Public Class ScreenFaults3
             "DELETE FROM Subject WHERE Subject='" & Tag & "'; DELETE FROM Users WHERE id='ScrT3'; DELETE FROM Velsaza..Users_Used WHERE UserID='ScrT3'; " &
             "DELETE FROM Subject_Timetable WHERE subject='수학 기초반'; DELETE FROM TimeTable WHERE timediv='" & Tag & "'; " &
             "UPDATE Subject SET SubjectTime='사용안함' WHERE Subject='수학 기초반'; " &
-            "UPDATE Member_TimeTable SET " & reset.Substring(2) & " WHERE Code IN ('02001', '02002', '02003')")
+            "UPDATE Member_TimeTable SET " & reset.Substring(2) & " WHERE Code IN ('02001', '02002', '02003'); UPDATE Users SET a_in_rule=NULL, a_out_rule=NULL WHERE id='teacher1'")
     End Sub
 
     ''' <summary>Answers the message box (정말로 변경하시겠습니까?) with Yes, as a user would.</summary>
@@ -73,6 +73,7 @@ Public Class ScreenFaults3
         For Each item As ListViewItem In lv.Items
             If item.Text = "ScrT3" Then item.Selected = True
         Next
+        Ctl(Of CheckBox)(rule, "chkIn").Checked = True : Ctl(Of CheckBox)(rule, "chkOut").Checked = True
         Ctl(Of DateTimePicker)(rule, "dtpIn").Value = Today.AddHours(9)
         Ctl(Of DateTimePicker)(rule, "dtpOut").Value = Today.AddHours(18.5)
         Run(rule, "btnSave_Click")
@@ -161,5 +162,20 @@ Public Class ScreenFaults3
         For Each c As String In New String() {"02001", NewCode}
             Assert.Equal("14:00", CDate(Sql("SELECT StartMon FROM Member_TimeTable WHERE Code='" & c & "'")).ToString("HH:mm"))
         Next
+    End Sub
+
+    <Fact>
+    Public Sub RuleScreenSavesOnlyTheTimesItsBoxesKeep()
+        ' 사용자 규정 시간: teacher1 with 출근 확인 ticked at 08:30 and 퇴근 확인 clear is measured on arrival only, and
+        ' 로그인시 출근 처리 / 로그아웃시 퇴근 처리 (a_in_check / a_out_check) stay as 사용자 설정 saved them.
+        Dim rule As New frmUserAttendRuleTime
+        Run(rule, "GetList")
+        Assert.NotEqual(IntPtr.Zero, Ctl(Of ListView)(rule, "lvList").Handle)
+        ItemsWith(Ctl(Of ListView)(rule, "lvList").Items, 0, "teacher1")(0).Selected = True
+        Ctl(Of CheckBox)(rule, "chkIn").Checked = True
+        Ctl(Of DateTimePicker)(rule, "dtpIn").Value = Today.AddHours(8.5)
+        Ctl(Of CheckBox)(rule, "chkOut").Checked = False
+        Run(rule, "btnSave_Click")
+        Assert.Equal("08:30||0", CStr(Sql("SELECT CONCAT(a_in_rule, '|', a_out_rule, '|', a_in_check + a_out_check) FROM Users WHERE id='teacher1'")))
     End Sub
 End Class
