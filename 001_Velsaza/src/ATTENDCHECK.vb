@@ -338,4 +338,24 @@ Module ATTENDCHECK
 
     End Sub
 
+    ''' <summary>
+    ''' 로그인시 출근 처리 / 로그아웃시 퇴근 처리 (Users.a_in_check / a_out_check, set in 사용자 설정): the
+    ''' logged-in staff user's arrival (AttendDiv 0) at login, once an attendance day (from 04:00), or leaving
+    ''' (1) at logout and closing, in Users_Attend as the kiosk records it: 지각 after the arrival rule time
+    ''' (a_in_rule), 조퇴 before the leaving one (a_out_rule), otherwise 출근 / 퇴근.
+    ''' </summary>
+    Public Sub AttendCheckLoginUser(ByVal AttendDiv As Integer)
+        Dim col As String = IIf(AttendDiv = 0, "a_in", "a_out")
+        Dim dt As DataTable = fnMemberTable("SELECT ISNULL(" & col & "_rule, '') AS RuleTime, (SELECT COUNT(*) FROM Users_Attend WHERE Id=@id AND AttendDiv=0 AND Attend>=@Today) AS Arrivals " & _
+                                            "FROM Users WHERE id=@id AND " & col & "_check=1", "@id", VARS.LOGIN_USER_ID, "@Today", Now.AddHours(-4).Date.AddHours(4))
+        If dt.Rows.Count = 0 OrElse (AttendDiv = 0 AndAlso CInt(dt.Rows(0)("Arrivals")) > 0) Then Exit Sub
+
+        Dim ruleTime As String = dt.Rows(0)("RuleTime").ToString
+        Dim result As String = IIf(AttendDiv = 0, "출근", "퇴근")
+        If IsDate(ruleTime) AndAlso AttendDiv = 0 AndAlso Now.TimeOfDay > CDate(ruleTime).TimeOfDay Then result = "지각"
+        If IsDate(ruleTime) AndAlso AttendDiv = 1 AndAlso Now.TimeOfDay < CDate(ruleTime).TimeOfDay Then result = "조퇴"
+        fnMemberExec("INSERT INTO Users_Attend(ID, Attend, AttendDiv, AttendResult) VALUES(@UserID, @Attend, @AttendDiv, @AttendResult) ", _
+                     "@UserID", VARS.LOGIN_USER_ID, "@Attend", Now, "@AttendDiv", AttendDiv, "@AttendResult", result)
+    End Sub
+
 End Module

@@ -161,6 +161,8 @@ Public Class frmLogin
 
         '로그기록 - 로그인 기록 작성
         Call COMMONFUNCTION.WritingSystemLog(VARS.ACADEMY_CODE, VARS.LOGIN_USER_ID, strhostname)
+        '로그인시 출근 처리
+        Call ATTENDCHECK.AttendCheckLoginUser(0)
 
         If chkIsIDsave.Checked Then
             DBCONN.rk.SetValue("IsSaved", CBool(True))            '아이디저장 여부 여부

@@ -89,6 +89,8 @@ Partial Public Class frmMainMDI
             TimerCID.Enabled = False
             MemoSave()
             SaveSplitter()
+            ' 로그아웃시 퇴근 처리: a logout and the program's closing both come here.
+            AttendCheckLoginUser(1)
         Catch ex As Exception
             ErrorReports(Me.Text & ":Closing", ex.Message, ex.StackTrace)
         End Try

@@ -39,24 +39,29 @@ Public Class LoginTests
         Next
     End Sub
 
+    ''' <summary>The login (로그인) with the id and password; its message boxes are answered as a user would: counted and closed.</summary>
+    Private Function SignIn(ByVal id As String, ByVal pw As String) As frmLogin
+        Dim login As New frmLogin
+        Ctl(Of TextBox)(login, "txtUserID").Text = id
+        Ctl(Of TextBox)(login, "txtUserPwd").Text = pw
+        Messages = 0
+        Dim answer As New Timer
+        answer.Interval = 200
+        AddHandler answer.Tick, AddressOf AnswerMessageBox
+        answer.Start()
+        Try
+            Run(login, "btnLogin_Click")
+        Finally
+            answer.Stop()
+        End Try
+        Return login
+    End Function
+
     <Fact>
     Public Sub BillingStatusRefusesOrWarnsAndIsRechecked()
         For Each status As String In New String() {"F", "X", "B", "C"}
             Sql("UPDATE Velsaza..Academy SET Status='" & status & "' WHERE AdminCode='LoginTest'")
-            Dim login As New frmLogin
-            Ctl(Of TextBox)(login, "txtUserID").Text = "logintest"
-            Ctl(Of TextBox)(login, "txtUserPwd").Text = "pw-1"
-            ' The login's message boxes are answered as a user would: counted and closed.
-            Messages = 0
-            Dim answer As New Timer
-            answer.Interval = 200
-            AddHandler answer.Tick, AddressOf AnswerMessageBox
-            answer.Start()
-            Try
-                Run(login, "btnLogin_Click")
-            Finally
-                answer.Stop()
-            End Try
+            Dim login As frmLogin = SignIn("logintest", "pw-1")
             Dim goesOn As Boolean = status = "B" OrElse status = "C"
             Assert.True(Messages = 1 AndAlso (login.DialogResult = DialogResult.OK) = goesOn,
                         "status " & status & ": " & Messages & " message(s), DialogResult " & login.DialogResult.ToString)
@@ -65,5 +70,22 @@ Public Class LoginTests
         ' suspended meanwhile.
         Sql("UPDATE Velsaza..Academy SET Status='F' WHERE AdminCode='LoginTest'")
         Assert.Equal("F", CStr(App.GetType("Velsaza.COMMONFUNCTION").GetMethod("ReturnAcademyCode").Invoke(Nothing, Nothing)))
+    End Sub
+
+    <Fact>
+    Public Sub StaffLoginRecordsTheArrivalOnceADayAndLogoutTheLeaving()
+        ' teacher1 with 로그인시 출근 처리 and 로그아웃시 퇴근 처리 (사용자 설정), arrival rule 00:00, logs in twice, then 로그아웃.
+        Sql("UPDATE DemoAcademy..Users SET a_in_check=1, a_out_check=1, a_in_rule='00:00' WHERE id='teacher1'; DELETE FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")
+        Try
+            Assert.Equal(DialogResult.OK, SignIn("teacher1", "1234").DialogResult)
+            SignIn("teacher1", "1234")
+            Assert.Equal("지각", CStr(Sql("SELECT GROUP_CONCAT(AttendResult) FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")))
+            Dim main As New frmMainMDI
+            Assert.NotEqual(IntPtr.Zero, main.Handle)
+            Run(main, "mnuLogout_Click")
+            Assert.Equal("지각,퇴근", CStr(Sql("SELECT GROUP_CONCAT(AttendResult ORDER BY AttendDiv) FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")))
+        Finally
+            Sql("UPDATE DemoAcademy..Users SET a_in_check=0, a_out_check=0, a_in_rule=NULL WHERE id='teacher1'; DELETE FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")
+        End Try
     End Sub
 End Class
