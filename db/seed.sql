@@ -10,11 +10,11 @@ INSERT INTO Velsaza.Academy(AdminCode, ID, Aca_Name, aca_div, tel, zip, address1
   '데모학원', '김데모', '123-45-67890', '서비스', '교육', '서울시 데모구 데모로 1 2층');
 INSERT INTO Velsaza.Users_Used(UserID, AdminCode) VALUES('teacher1', 'DemoAcademy');
 -- teacher1 as 사용자 설정 (frmUserAdd2) stores a staff user: every column it writes (tel "--" with no number, lunar
--- as its 양력/음력 text), and the Teacher row it adds for a working 선생님.
+-- as its 양력/음력 text, its access card for the kiosk), and the Teacher row it adds for a working 선생님.
 INSERT INTO DemoAcademy.Users(id, pw, name, status, permission, teacherdiv, Educard, Realcard, jumin, sex, birth, lunar, school, major,
   tel, mobile, email, zip, address1, address2, p_base, p_add1, p_add2, p_add3, p_add4, p_add5, p_bank, p_acount, a_in, a_in_check,
   a_out, a_out_check, regdate, enddate, SecretMemo, HomeSchoolShowTF, LastSchoolCode, AllSubjectTF)
-  VALUES('teacher1', '1234', '김선생', '재직', '선생님', '선생님', '', '', '', '남', NULL, '양력', '', '', '--', '010-3333-0001', '', '', '', '',
+  VALUES('teacher1', '1234', '김선생', '재직', '선생님', '선생님', '10000101', '90000101', '', '남', NULL, '양력', '', '', '--', '010-3333-0001', '', '', '', '',
   0, 0, 0, 0, 0, 0, '국민은행', '', NOW(), 0, NOW(), 0, '2026-03-02', NOW(), '', 0, 'F', 1);
 INSERT INTO DemoAcademy.Teacher(name, major, mobile, islogin) VALUES('김선생', '', '010-3333-0001', 1);
 -- The automatic SMS go out with the academy's phone as the sender number.
