@@ -40,4 +40,26 @@ Public Class LoginTests
         Sql("UPDATE Velsaza..Academy SET Status='F' WHERE AdminCode='LoginTest'")
         Assert.Equal("F", CStr(App.GetType("Velsaza.COMMONFUNCTION").GetMethod("ReturnAcademyCode").Invoke(Nothing, Nothing)))
     End Sub
+
+    <Fact>
+    Public Sub StaffLoginRecordsTheArrivalOnceADayAndLogoutTheLeaving()
+        ' teacher1 with 로그인시 출근 처리 and 로그아웃시 퇴근 처리 (사용자 설정), arrival rule 00:00, logs in twice, then 로그아웃.
+        Sql("UPDATE DemoAcademy..Users SET a_in_check=1, a_out_check=1, a_in_rule='00:00' WHERE id='teacher1'; DELETE FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")
+        Try
+            For i As Integer = 1 To 2
+                Dim login As New frmLogin
+                Ctl(Of TextBox)(login, "txtUserID").Text = "teacher1"
+                Ctl(Of TextBox)(login, "txtUserPwd").Text = "1234"
+                Answered(login, "btnLogin_Click")
+                Assert.Equal(DialogResult.OK, login.DialogResult)
+            Next
+            Assert.Equal("지각", CStr(Sql("SELECT GROUP_CONCAT(AttendResult) FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")))
+            Dim main As New frmMainMDI
+            Dim handle As IntPtr = main.Handle
+            Run(main, "mnuLogout_Click")
+            Assert.Equal("지각,퇴근", CStr(Sql("SELECT GROUP_CONCAT(AttendResult ORDER BY AttendDiv) FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")))
+        Finally
+            Sql("UPDATE DemoAcademy..Users SET a_in_check=0, a_out_check=0, a_in_rule=NULL WHERE id='teacher1'; DELETE FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")
+        End Try
+    End Sub
 End Class
