@@ -39,6 +39,8 @@ Public Class IxteTixTests
         Field("VARS", "LOGIN_USER_ID").SetValue(Nothing, "teacher1")
         Field("VARS", "KeyType").SetValue(Nothing, 0S)
         Field("VARS", "HomeTime").SetValue(Nothing, 30S)
+        ' The attendance day starts an hour or two ago, so a check moved 40 minutes back is today's at any hour.
+        Field("VARS", "HomeClock").SetValue(Nothing, CShort(Now.AddHours(-1).Hour))
         ' What Sub Main reads from the registry before the login, with its defaults.
         For Each setting As String() In {New String() {"SkinsTitleColor", "black"}, New String() {"SkinsNameColor", "black"},
                                           New String() {"SkinsTitleFont", "돋움"}, New String() {"SkinsNameFont", "돋움"},
@@ -239,7 +241,7 @@ Public Class IxteTixTests
 
     <Fact>
     Public Sub LunarBirthdayIsGreetedOnItsDay()
-        ' Today's lunar month and day (the attendance day starts at 04:00), read off .NET's Korean lunisolar calendar.
+        ' Today's lunar month and day (the attendance day starts at HomeClock), read off .NET's Korean lunisolar calendar.
         Dim day As Date = frmAttendCheck2.AttendDayStart(Now).Date
         Dim lunar As New Globalization.KoreanLunisolarCalendar
         Dim month As Integer = lunar.GetMonth(day)
