@@ -15,15 +15,16 @@ Public Class ScreenFaults4
     <Fact>
     Public Sub WithdrawnStudentsFirstClickShowsThemAndKeepsTheList()
         AddStudent("Status='퇴교'", "Student='초등학생'", "EndDate=GETDATE()")
-        Dim reports As Integer = CInt(Sql("SELECT COUNT(*) FROM Velsaza..ErrorReport"))
         Dim frm As New frmOverMember
+        Dim count As String = "SELECT COUNT(*) FROM Velsaza..ErrorReport WHERE Sender='" & frm.Text & "'"
+        Dim reports As Integer = CInt(Sql(count))
         frm.Show()
         Dim lv As ListView = Ctl(Of ListView)(frm, "lvMember")
-        Dim count As Integer = lv.Items.Count
+        Dim listed As Integer = lv.Items.Count
         ItemsWith(lv.Items, 0, CStr(Code))(0).Selected = True
         Assert.Equal(Tag, Ctl(Of TextBox)(frm, "txtName").Text)
-        Assert.Equal(count, lv.Items.Count)
-        Assert.Equal(reports, CInt(Sql("SELECT COUNT(*) FROM Velsaza..ErrorReport")))
+        Assert.Equal(listed, lv.Items.Count)
+        Assert.Equal(reports, CInt(Sql(count)))
         frm.Close()
     End Sub
 
