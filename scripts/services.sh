@@ -139,17 +139,20 @@ fi
 bash "$ROOT/scripts/setreg.sh" NAMECHECK_SERVER "http://127.0.0.1:$NAMECHECK_PORT"
 
 # ---- printer (CUPS PDF) ----
-# CUPS with printer-driver-cups-pdf: the default printer "PDF" writes every print job as a PDF file into $PDF_DIR
-# (cups-pdf's Out directory); Mono's printing finds it through libcups.
+# CUPS with printer-driver-cups-pdf: each copy's queue PDF-<n> (n from RUNDIR) writes every print job as a PDF file
+# into its $PDF_DIR (cups-pdf:/<n> reads /etc/cups/cups-pdf-<n>.conf, cups-pdf's Out directory); PRINTER makes it the
+# programs' default printer (Mono's printing finds it through libcups), so copies running side by side keep their PDFs apart.
 PDF_DIR=${PDF_DIR:-$RUNDIR/pdf}
 mkdir -p "$PDF_DIR" && chmod 1777 "$PDF_DIR"
-if [ -w /etc/cups/cups-pdf.conf ] && ! grep -qx "Out $PDF_DIR" /etc/cups/cups-pdf.conf; then
-  sed -i -e "s#^Out .*#Out $PDF_DIR#" -e "s#^\#*AnonDirName .*#AnonDirName $PDF_DIR#" /etc/cups/cups-pdf.conf
+_pdfn=$(printf %s "$RUNDIR" | cksum | cut -d' ' -f1)
+PRINTER=PDF-$_pdfn
+if [ -w /etc/cups ] && ! grep -qx "Out $PDF_DIR" "/etc/cups/cups-pdf-$_pdfn.conf" 2>/dev/null; then
+  sed -e "s#^Out .*#Out $PDF_DIR#" -e "s#^\#*AnonDirName .*#AnonDirName $PDF_DIR#" /etc/cups/cups-pdf.conf >"/etc/cups/cups-pdf-$_pdfn.conf"
 fi
 if ! lpstat -r 2>/dev/null | grep -q "is running"; then
   "$(_sbin cupsd)" >/dev/null 2>&1 || true
   for _ in $(seq 50); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 0.1; done
 fi
-lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null || true
-[ "$(lpstat -d 2>/dev/null | sed "s/.*: //")" = PDF ] || lpadmin -d PDF 2>/dev/null || true
-export PDF_DIR
+lpstat -p "$PRINTER" >/dev/null 2>&1 || lpadmin -p "$PRINTER" -E -v "cups-pdf:/$_pdfn" -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd 2>/dev/null || true
+[ "$(lpstat -d 2>/dev/null | sed "s/.*: //")" = "$PRINTER" ] || lpadmin -d "$PRINTER" 2>/dev/null || true
+export PDF_DIR PRINTER

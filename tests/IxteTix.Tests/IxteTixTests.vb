@@ -111,8 +111,10 @@ Public Class IxteTixTests
 
     <Fact>
     Public Sub StaffCardIsMeasuredAgainstTheRuleTimes()
-        ' 사용자 규정 시간 00:00 and 23:59: a card read now is 지각, and read again 40 minutes on, 조퇴.
-        Sql("INSERT INTO Users(id, pw, name, status, Realcard, a_in_rule, a_out_rule) VALUES('ixtestaff', '', '시험직원', '재직', '90002901', '00:00', '23:59')")
+        ' 사용자 규정 시간 00:00 and 23:59:59: a card read now is 지각, and read again 40 minutes on, 조퇴 (in a day's
+        ' last seconds the test waits for the next day, as no leaving is before a later time then).
+        If Now.TimeOfDay.TotalSeconds > 86390 Then Threading.Thread.Sleep(10000)
+        Sql("INSERT INTO Users(id, pw, name, status, Realcard, a_in_rule, a_out_rule) VALUES('ixtestaff', '', '시험직원', '재직', '90002901', '00:00', '23:59:59')")
         Dim screen As New frmAttendCheck2
         screen.CheckNumber("90002901", 0) ' VARS.HOWTO_RFCARD
         Sql("UPDATE Users_Attend SET Attend=DATEADD(minute, -40, Attend) WHERE Id='ixtestaff'")
@@ -206,24 +208,32 @@ Public Class IxteTixTests
 
     <Fact>
     Public Sub LoginRefusesASuspendedAcademy()
-        ' The academy's billing status as this test's own call sets it: F (suspended) is refused.
-        Sql("UPDATE Velsaza..Academy SET Status='F' WHERE AdminCode='DemoAcademy'")
+        ' The test's own academy (IxteLogin) and administrator, suspended (F), is refused; the demo academy, which the
+        ' other test assemblies log in to meanwhile, keeps its status. The academy code the login records is put back.
+        Sql("DELETE FROM Velsaza..Admin WHERE id='ixtelogin'; DELETE FROM Velsaza..Academy WHERE AdminCode='IxteLogin'; " &
+            "INSERT INTO Velsaza..Admin(id, pw, name) VALUES('ixtelogin', 'pw-1', '시험 원장'); " &
+            "INSERT INTO Velsaza..Academy(AdminCode, ID, Aca_Name, Status) VALUES('IxteLogin', 'ixtelogin', '시험학원', 'F')")
+        Dim rk As Microsoft.Win32.RegistryKey = CType(Field("DBCONN", "rk").GetValue(Nothing), Microsoft.Win32.RegistryKey)
+        Dim savedCode As Object = rk.GetValue("ACADEMY_CODE")
         Dim login As New frmLogin
         Dim answer As New Timer
         answer.Interval = 200
         AddHandler answer.Tick, AddressOf AnswerMessageBox
         Try
             login.Show()
-            CType(login.Controls.Find("txtUserID", True)(0), TextBox).Text = "demoadmin"
-            CType(login.Controls.Find("txtUserPwd", True)(0), TextBox).Text = "demo1234"
+            CType(login.Controls.Find("txtUserID", True)(0), TextBox).Text = "ixtelogin"
+            CType(login.Controls.Find("txtUserPwd", True)(0), TextBox).Text = "pw-1"
             answer.Start()
             Run(login, "Login")
             Assert.NotEqual(DialogResult.OK, login.DialogResult)
             Assert.Equal(1, Messages.Count)
+            Assert.Equal("F", CStr(Field("VARS", "ACADEMY_STATUS").GetValue(Nothing)))
         Finally
             answer.Stop()
             login.Close()
-            Sql("UPDATE Velsaza..Academy SET Status='B' WHERE AdminCode='DemoAcademy'")
+            If savedCode Is Nothing Then rk.DeleteValue("ACADEMY_CODE", False) Else rk.SetValue("ACADEMY_CODE", savedCode)
+            Field("DBCONN", "dbconnName").SetValue(Nothing, "DemoAcademy")
+            Sql("DELETE FROM Velsaza..Admin WHERE id='ixtelogin'; DELETE FROM Velsaza..Academy WHERE AdminCode='IxteLogin'")
         End Try
     End Sub
 

@@ -222,7 +222,7 @@ Public Class LibraryJobs
             prn.sbPriceDocumnetDirect()
         End Using
         Dim text As String = ""
-        For i As Integer = 1 To 50
+        For i As Integer = 1 To 150
             For Each pdf As String In IO.Directory.GetFiles(folder)
                 If Array.IndexOf(before, pdf) >= 0 Then Continue For
                 Dim info As New ProcessStartInfo("pdftotext", """" & pdf & """ -")

@@ -43,8 +43,8 @@ Public Class LoginTests
 
     <Fact>
     Public Sub StaffLoginRecordsTheArrivalOnceADayAndLogoutTheLeaving()
-        ' teacher1 with 로그인시 출근 처리 and 로그아웃시 퇴근 처리 (사용자 설정), arrival rule 00:00, logs in twice, then 로그아웃.
-        Sql("UPDATE DemoAcademy..Users SET a_in_check=1, a_out_check=1, a_in_rule='00:00' WHERE id='teacher1'; DELETE FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")
+        ' teacher1 with 로그인시 출근 처리 and 로그아웃시 퇴근 처리 (사용자 설정), arrival rule 00:00 and no leaving rule, logs in twice, then 로그아웃.
+        Sql("UPDATE DemoAcademy..Users SET a_in_check=1, a_out_check=1, a_in_rule='00:00', a_out_rule=NULL WHERE id='teacher1'; DELETE FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")
         Try
             For i As Integer = 1 To 2
                 Dim login As New frmLogin
@@ -59,7 +59,7 @@ Public Class LoginTests
             Run(main, "mnuLogout_Click")
             Assert.Equal("지각,퇴근", CStr(Sql("SELECT GROUP_CONCAT(AttendResult ORDER BY AttendDiv) FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")))
         Finally
-            Sql("UPDATE DemoAcademy..Users SET a_in_check=0, a_out_check=0, a_in_rule=NULL WHERE id='teacher1'; DELETE FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")
+            Sql("UPDATE DemoAcademy..Users SET a_in_check=0, a_out_check=0, a_in_rule=NULL, a_out_rule=NULL WHERE id='teacher1'; DELETE FROM DemoAcademy..Users_Attend WHERE Id='teacher1'")
         End Try
     End Sub
 End Class

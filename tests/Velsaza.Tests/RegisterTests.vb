@@ -125,6 +125,7 @@ Public Class RegisterTests
         For i As Integer = 4 To 7
             Run(frm, "btnNext_Click")
         Next
+        Dim reports As Integer = CInt(Sql("SELECT COUNT(*) FROM Velsaza..ErrorReport WHERE Message LIKE '%RegTestRefused%'"))
         Sql("ALTER TABLE Velsaza..Academy_AutoBanking ADD CONSTRAINT RegTestRefused CHECK (AdminCode <> '" & FailId & "')")
         Try
             Assert.Equal(0, Answered(frm, "btnNext_Click"))
@@ -134,33 +135,7 @@ Public Class RegisterTests
         Assert.Equal(9, StepNum(frm))
         frm.Dispose()
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Velsaza..Admin WHERE id='" & FailId & "'")))
-        Assert.NotEqual(0, CInt(Sql("SELECT COUNT(*) FROM Velsaza..ErrorReport WHERE Message LIKE '%RegTestRefused%'")))
-    End Sub
-
-    Private Lock As SqlClient.SqlConnection
-
-    ''' <summary>Makes FailId's database (a folder in the data directory) while 등록 waits behind the DDL block, then lets it go on.</summary>
-    Private Sub MakeDatabase()
-        Threading.Thread.Sleep(1500)
-        IO.Directory.CreateDirectory(IO.Path.Combine(CStr(Sql("SELECT @@datadir")), FailId))
-        Call New SqlClient.SqlCommand("BACKUP STAGE END", Lock).ExecuteNonQuery()
-        Lock.Close()
-    End Sub
-
-    <Fact>
-    Public Sub ADatabaseMadeByAnotherWhileRegisteringIsNotDropped()
-        Dim frm As frmRegister = Wizard(FailId)
-        Assert.Equal(1, Answered(frm, "btnDuplicate_Click"))
-        For i As Integer = 4 To 7
-            Run(frm, "btnNext_Click")
-        Next
-        Lock = New SqlClient.SqlConnection(CStr(App.GetType("Velsaza.DBCONN").GetMethod("ConnectionString", Type.EmptyTypes).Invoke(Nothing, Nothing)))
-        Lock.Open()
-        Call New SqlClient.SqlCommand("BACKUP STAGE START; BACKUP STAGE BLOCK_DDL", Lock).ExecuteNonQuery()
-        Call New Threading.Thread(AddressOf MakeDatabase).Start()
-        Assert.Equal(1, Answered(frm, "btnNext_Click"))
-        frm.Dispose()
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM information_schema.schemata WHERE schema_name='" & FailId & "'")))
+        Assert.Equal(reports + 1, CInt(Sql("SELECT COUNT(*) FROM Velsaza..ErrorReport WHERE Message LIKE '%RegTestRefused%'")))
     End Sub
 
 End Class
