@@ -6,10 +6,12 @@ Imports AutoUpdater
 ' AutoUpdater's jobs through its own code: the list of out-of-date files read from a served UpdateList.xml,
 ' the download into Update\, the move into place and restore mode (-R). The code works in Application.StartupPath,
 ' which under dotnet test is the test host's folder: the tests put their files in its subfolder Local (and Update\)
-' and remove them afterwards.
+' and remove them afterwards. That folder is the .NET SDK's, shared by every checkout's test run on this machine: a test
+' holds the file AutoUpdater.Tests.lock there while it runs (one a run stopped midway left is taken after a minute).
 Public Class AutoUpdaterTests
     Implements IDisposable
 
+    Private ReadOnly Lock As FileStream = TakeLock()
     Private ReadOnly Updater As [Assembly] = GetType(frmAutoUpdater2).Assembly
     Private ReadOnly Served As String = Path.Combine(Path.GetTempPath(), "AutoUpdater.Tests." & Guid.NewGuid().ToString("N"))
     Private ReadOnly Program As String = Application.StartupPath
@@ -28,7 +30,21 @@ Public Class AutoUpdaterTests
         File.Delete(Path.Combine(Program, "Update", "fetched.txt"))
         File.Delete(Path.Combine(Program, "Velsaza.exe"))
         If UpdateMade Then Directory.Delete(Path.Combine(Program, "Update"), True)
+        File.Delete(Lock.Name)
+        Lock.Dispose()
     End Sub
+
+    Private Shared Function TakeLock() As FileStream
+        Dim name As String = Path.Combine(Application.StartupPath, "AutoUpdater.Tests.lock")
+        Do
+            Try
+                Return New FileStream(name, FileMode.CreateNew)
+            Catch ex As IOException
+                If File.Exists(name) AndAlso File.GetLastWriteTime(name) < Now.AddMinutes(-1) Then File.Delete(name)
+                Threading.Thread.Sleep(100)
+            End Try
+        Loop
+    End Function
 
     ' Serves the folder Served over HTTP on 127.0.0.1, as the update server does; returns its address.
     Private Function Serve() As String
