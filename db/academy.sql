@@ -651,7 +651,7 @@ END//
 CREATE PROCEDURE IF NOT EXISTS SP_GET_MEMBER_INFO_DETAIL(p_Code VARCHAR(20))
 BEGIN
   SELECT M.Name, IFNULL(M.Level, '') AS Level, IFNULL(M.Student, '') AS Student, IFNULL(M.SchoolName, '') AS SchoolName,
-         CAST(IFNULL(NULLIF(M.SchoolGrade, ''), -1) AS SIGNED) + 1 AS SchoolGrade, IFNULL(M.Job, '') AS Job, IFNULL(M.Sex, '') AS Sex,
+         CAST(IFNULL(NULLIF(M.SchoolGrade, ''), -1) AS SIGNED) AS SchoolGrade, IFNULL(M.Job, '') AS Job, IFNULL(M.Sex, '') AS Sex,
          CONCAT(IF(M.BirthYear > 0, CONCAT(M.BirthYear, '/'), ''), IFNULL(M.BirthDay, '')) AS Birth,
          IF(M.Lunar = 1, '음력', '양력') AS Lunar, M.EduCard, IFNULL(M.Jumin, '') AS Jumin, IFNULL(M.Tel, '') AS Tel,
          IFNULL(M.Mobile1, '') AS Mobile1, IFNULL(M.Mobile2, '') AS Mobile2, IFNULL(M.EMail, '') AS Email, M.Zip, M.Address1, M.Address2,

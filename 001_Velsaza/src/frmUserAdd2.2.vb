@@ -364,7 +364,7 @@ Partial Public Class frmUserAdd2
 
                 End If
 
-                If dlg.EduCard.Length > 8 Then
+                If dlg.EduCard.Length >= 8 Then
                     txtEducard.Text = String.Format("{0} {1}", dlg.EduCard.Substring(0, 4), dlg.EduCard.Substring(4, 4))
                 Else
                     txtEducard.Text = ""

@@ -2,8 +2,8 @@ Imports System.IO
 Imports System.Reflection
 Imports Velsaza
 
-' Faults found by use in the screens (issue 24, items 1-7), each through the screen's own handlers. A dialog the
-' screen opens modally is answered from Application.Idle, as a user would answer it.
+' Faults found by use in the screens (issue 24, items 1-7; issue 40: 사용자 설정's card box), each through the screen's own
+' handlers. A dialog the screen opens modally is answered from Application.Idle, as a user would answer it.
 Public Class ScreenFaults1
     Implements IDisposable
 
@@ -61,6 +61,19 @@ Public Class ScreenFaults1
     Private Sub CancelAttendCheck(ByVal d As frmUserAttendCheck)
         UserId = d.UserId
         d.DialogResult = DialogResult.Cancel
+    End Sub
+
+    Private Sub CloseCardDialog(ByVal d As frmMemberCardModify)
+        Ctl(Of Button)(d, "btnClose").PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub StaffCardBoxShowsTheCardAfterTheCardDialog()
+        Dim frm As New frmUserAdd2
+        frm.ActionCode = 1 : frm.UserId = "teacher1"
+        Run(frm, "frmUserAdd2_Load")
+        WithDialog(Of frmMemberCardModify)(frm, "btnCardModify_Click", AddressOf CloseCardDialog)
+        Assert.Equal("1000 0101", Ctl(Of TextBox)(frm, "txtEducard").Text)
     End Sub
 
     Private Sub SendMail(ByVal d As frmSendMail)

@@ -1,6 +1,7 @@
 Imports Velsaza
 
-' Faults found by use (issue 36): 퇴원생 관리's first click and the caller pop-up's click, through the screens' own handlers.
+' Faults found by use (issue 36): 퇴원생 관리's first click and the caller pop-up's click, and (issue 40) 퇴원생 관리's grade,
+' through the screens' own handlers.
 Public Class ScreenFaults4
     Implements IDisposable
 
@@ -24,6 +25,20 @@ Public Class ScreenFaults4
         ItemsWith(lv.Items, 0, CStr(Code))(0).Selected = True
         Assert.Equal(Tag, Ctl(Of TextBox)(frm, "txtName").Text)
         Assert.Equal(listed, lv.Items.Count)
+        Assert.Equal(reports, CInt(Sql(count)))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub WithdrawnStudentShowsTheGradeRegistered()
+        ' 신규등록 stores 6학년 as '5' (its list index less one).
+        AddStudent("Status='퇴교'", "SchoolGrade='5'", "EndDate=GETDATE()")
+        Dim frm As New frmOverMember
+        Dim count As String = "SELECT COUNT(*) FROM Velsaza..ErrorReport WHERE Sender='" & frm.Text & "'"
+        Dim reports As Integer = CInt(Sql(count))
+        frm.Show()
+        ItemsWith(Ctl(Of ListView)(frm, "lvMember").Items, 0, CStr(Code))(0).Selected = True
+        Assert.Equal("6학년", Ctl(Of ComboBox)(frm, "cboSchoolGrade").Text)
         Assert.Equal(reports, CInt(Sql(count)))
         frm.Close()
     End Sub
