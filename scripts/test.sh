@@ -9,7 +9,9 @@ source scripts/services.sh
 export MONO_IOMAP=all
 log=$(mktemp)
 set +e
-xvfb-run -a dotnet test Academy.sln --no-build -nologo --blame-hang-timeout 5min 2>&1 | tee "$log"
+# -noreset: Xvfb otherwise resets when its last client disconnects, and a test host connecting meanwhile fails to open
+# the display (every WinForms test of that assembly then fails).
+xvfb-run -a -s "-screen 0 1280x1024x24 -noreset" dotnet test Academy.sln --no-build -nologo --blame-hang-timeout 5min 2>&1 | tee "$log"
 rc=${PIPESTATUS[0]}
 set -e
 # One plain closing line for all test assemblies.
