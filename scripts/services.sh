@@ -17,6 +17,12 @@ export SQL_PORT MARIADB_SOCKET
 _mdb() { mariadb --no-defaults --socket="$MARIADB_SOCKET" -uroot "$@"; }
 _sbin() { command -v "$1" || echo "/usr/sbin/$1"; }
 if ! _mdb -e "SELECT 1" >/dev/null 2>&1; then
+  # A pid file whose server is gone means it was not shut down cleanly (killed, or the machine copied while it ran): its Aria
+  # tables (mysql.proc, the stored procedures) may have lost index entries, so it starts again from a new data directory.
+  _pid=$(cat "$RUNDIR/mariadb.pid" 2>/dev/null || true)
+  if [ -n "$_pid" ] && [ "$(cat "/proc/$_pid/comm" 2>/dev/null)" != mariadbd ]; then
+    rm -rf "$RUNDIR/mariadb" "$RUNDIR/mariadb.pid" "$RUNDIR/db.sum"
+  fi
   if [ ! -d "$RUNDIR/mariadb/mysql" ]; then
     "$(_sbin mariadb-install-db)" --no-defaults --user="$(id -un)" --datadir="$RUNDIR/mariadb" --lower-case-table-names=1 \
       --auth-root-authentication-method=normal --skip-test-db >"$RUNDIR/mariadb-install.log" 2>&1
