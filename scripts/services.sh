@@ -23,11 +23,15 @@ if ! _mdb -e "SELECT 1" >/dev/null 2>&1; then
   if [ -n "$_pid" ] && [ "$(cat "/proc/$_pid/comm" 2>/dev/null)" != mariadbd ]; then
     rm -rf "$RUNDIR/mariadb" "$RUNDIR/mariadb.pid" "$RUNDIR/db.sum"
   fi
+  # Its own tmpdir: a starting MariaDB (and mariadb-install-db's bootstrap) deletes every #sql* file in its tmpdir, which
+  # in a shared /tmp are the on-disk temporary tables of the queries another copy's server is running.
+  mkdir -p "$RUNDIR/mariadb-tmp"
   if [ ! -d "$RUNDIR/mariadb/mysql" ]; then
     "$(_sbin mariadb-install-db)" --no-defaults --user="$(id -un)" --datadir="$RUNDIR/mariadb" --lower-case-table-names=1 \
-      --auth-root-authentication-method=normal --skip-test-db >"$RUNDIR/mariadb-install.log" 2>&1
+      --auth-root-authentication-method=normal --skip-test-db --tmpdir="$RUNDIR/mariadb-tmp" >"$RUNDIR/mariadb-install.log" 2>&1
   fi
   setsid "$(_sbin mariadbd)" --no-defaults --user="$(id -un)" --datadir="$RUNDIR/mariadb" --socket="$MARIADB_SOCKET" \
+    --tmpdir="$RUNDIR/mariadb-tmp" \
     --skip-networking --lower-case-table-names=1 --character-set-server=utf8mb4 --collation-server=utf8mb4_general_ci \
     --sql-mode=NO_ENGINE_SUBSTITUTION --pid-file="$RUNDIR/mariadb.pid" --log-error="$RUNDIR/mariadb.log" \
     </dev/null >/dev/null 2>&1 &
