@@ -35,7 +35,7 @@ Public Class FinalizerTests
 
     <Fact>
     Public Sub DialogFinalizedOnTheCollectorsThreadLeavesTheProgramRunning()
-        Dim dir As String = Path.GetDirectoryName(GetType(FinalizerTests).Assembly.Location)
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
         Dim name As String = "FinalizerRun" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Dim ab As AssemblyBuilder = AppDomain.CurrentDomain.DefineDynamicAssembly(New AssemblyName(name), AssemblyBuilderAccess.Save, dir)
         Dim tb As TypeBuilder = ab.DefineDynamicModule(name, name & ".exe").DefineType("Run")
