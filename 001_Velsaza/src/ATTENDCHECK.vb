@@ -284,9 +284,11 @@ Module ATTENDCHECK
                 Next
 
 
+            Else
+                Exit Sub
             End If
 
-            ' This is also reached when the confirmation dialog is cancelled.
+            ' This is reached only when the confirmation dialog is accepted.
             ShowMsg("출입체크 처리가 완료되었습니다.", 2)
 
 
