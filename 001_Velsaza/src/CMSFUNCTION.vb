@@ -94,7 +94,9 @@ Module CMSFUNCTION
                 ' day. For example, serials 1 to 3 on that day give 4, and the first request of a
                 ' day gets 1. The final SELECT returns the new row's identity as the function
                 ' result.
-                .CommandText = "UPDATE Member_CMS_Info " + _
+                .CommandText = "SET XACT_ABORT ON " + _
+                               "BEGIN TRAN " + _
+                               "UPDATE Member_CMS_Info " + _
                                "SET CmsUncollect=CmsUncollect+@ReqPrice " + _
                                "WHERE Code=@Code " + _
                                "INSERT INTO Member_CMS_Request " + _
@@ -102,9 +104,10 @@ Module CMSFUNCTION
                                "SELECT " + _
                                "   @Code, '0000', @ReqPrice, @JobDate, 'N', ISNULL(MAX(SerialNum), 0)+1, 0, 0, GETDATE(), GETDATE() " + _
                                "FROM " + _
-                               "   Member_CMS_Request " + _
+                               "   Member_CMS_Request WITH (UPDLOCK, HOLDLOCK) " + _
                                "WHERE " + _
                                "   CONVERT(VARCHAR(10), JobDate, 120)=CONVERT(VARCHAR(10), @JobDate, 120) " + _
+                               "COMMIT TRAN " + _
                                "SELECT @@Identity "
 
                 With .Parameters

@@ -167,7 +167,7 @@ Public Class Translator
         Return result
     End Function
 
-    Private Shared ReadOnly Starters As String() = {"SELECT", "INSERT", "UPDATE", "DELETE", "EXEC", "EXECUTE", "SET", "USE"}
+    Private Shared ReadOnly Starters As String() = {"SELECT", "INSERT", "UPDATE", "DELETE", "EXEC", "EXECUTE", "SET", "USE", "BEGIN", "COMMIT"}
 
     Private Shared Function Split(toks As List(Of Tok)) As List(Of List(Of Tok))
         Dim parts As New List(Of List(Of Tok))
@@ -239,6 +239,10 @@ Public Class Translator
                     st.Action = "SKIP"
                     Return st
                 End If
+            Case "BEGIN", "COMMIT"
+                ' BEGIN TRAN / COMMIT TRAN in a batch (the CMS payment request)
+                st.Sql = If(w = "BEGIN", "START TRANSACTION", "COMMIT")
+                Return st
             Case "EXEC", "EXECUTE"
                 Return TranslateExec(t, f + 1)
         End Select
