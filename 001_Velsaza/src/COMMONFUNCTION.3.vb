@@ -188,10 +188,10 @@ Partial Module COMMONFUNCTION
                 If tempItem.GetType().ToString().ToUpper = "VELSAZA.VARS+CLSMYLIST" Then
                     itemData = tempItem
                     If itemData.TextData <> "전체 수강 과목" Then
-                        softSubject = softSubject & "'" & itemData.TextData & "',"
+                        softSubject = softSubject & "'" & itemData.TextData.Replace("'", "''") & "',"
                     End If
                 ElseIf Not tempItem = "전체 수강 과목" Then
-                    softSubject = softSubject & "'" & tempItem & "'" & ","
+                    softSubject = softSubject & "'" & tempItem.ToString().Replace("'", "''") & "'" & ","
                 End If
             Next
 
