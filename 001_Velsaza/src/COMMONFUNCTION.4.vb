@@ -184,8 +184,8 @@ Partial Module COMMONFUNCTION
                     For j = 0 To 6
                         ' Columns run Sunday to Saturday, matching DayOfWeek values 0 to 6. The
                         ' walk below relies on this when it indexes bIsPay with Now.DayOfWeek.
-                        bIsPay(j) = reader.Item(j)
-                        If bIsPay(j) Then
+                        If CBool(reader.Item(j)) AndAlso Not bIsPay(j) Then
+                            bIsPay(j) = True
                             ndayoff += 1
                         End If
                     Next
