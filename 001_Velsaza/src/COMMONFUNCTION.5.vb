@@ -219,6 +219,11 @@ Partial Module COMMONFUNCTION
                         End If
                 End Select
             End If
+            frmW1.Dispose()
+            frmW2.Dispose()
+            frmW3.Dispose()
+            frmW5.Dispose()
+            If Not frmW4.Visible Then frmW4.Dispose()
         Catch ex As Exception
             ErrorReports("CallScoreWizard", ex.Message, ex.StackTrace)
         End Try
