@@ -28,7 +28,9 @@ Partial Module COMMONFUNCTION
         ' Each lookup has its own Try, so a missing registry key or product info still lets the
         ' log row be written. The fields that failed keep their empty defaults.
         Try
-            _cpu = CType(Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor\0").GetValue("ProcessorNameString", ""), String).ToString
+            Using cpuKey As RegistryKey = Registry.LocalMachine.OpenSubKey("HARDWARE\DESCRIPTION\System\CentralProcessor\0")
+                _cpu = CType(cpuKey.GetValue("ProcessorNameString", ""), String).ToString
+            End Using
             _computername = System.Windows.Forms.SystemInformation.ComputerName.Trim.ToString
             _os = Environment.OSVersion.ToString.Trim.ToString
             ' WorkingSet is this process's memory in bytes, not the machine's installed memory.
@@ -219,6 +221,7 @@ Partial Module COMMONFUNCTION
             cmd.ExecuteNonQuery()
         Catch ex As Exception
             ErrorReports("fnAddWorking", ex.Message, ex.StackTrace)
+            Return False
         Finally
             cn.Close()
         End Try
@@ -484,6 +487,7 @@ Partial Module COMMONFUNCTION
 
                 fos = New FileStream(_sfd.FileName, FileMode.Create)
                 bw = New BinaryWriter(fos)
+                Try
 
                 sData = ""
                 i = 0
@@ -561,7 +565,11 @@ Partial Module COMMONFUNCTION
                         Next
                 End Select
 
-                bw.Close()
+                Finally
+                    bw.Close()
+                End Try
+            Else
+                Exit Sub
             End If
 
             MessageBox.Hide()
