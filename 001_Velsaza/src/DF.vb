@@ -215,8 +215,12 @@ Public NotInheritable Class DF
             SaveFileDialog.Filter = "Excel file (*.csv)|*.csv;*.xls|All files (*.*)|*.*"
 
             If SaveFileDialog.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+                ' The chosen path replaces FileName before the file is created, and that path is
+                ' what Process.Start opens.
+                FileName = SaveFileDialog.FileName
                 Dim Fs As New FileStream(SaveFileDialog.FileName, FileMode.Create)
                 Dim Fw As New BinaryWriter(Fs)
+                Try
                 Dim strExcelHead As String = ""
                 Dim strTemp As String = ""
                 Dim intColumnCount As Integer = 0
@@ -240,7 +244,7 @@ Public NotInheritable Class DF
                     ' stop lining up.
                     If blnTrigger AndAlso (Not ZeroWidthExceptTF Or _
                         ZeroWidthExceptTF And TargetList.Columns(intColumnCount).Width > 0) Then
-                        strExcelHead = strExcelHead & TargetList.Columns(intColumnCount).Text & ","
+                        strExcelHead = strExcelHead & """" & TargetList.Columns(intColumnCount).Text.Replace("""", """""") & """" & ","
                     End If
                 Next
                 strExcelHead = strExcelHead.TrimEnd(","c)
@@ -266,11 +270,10 @@ Public NotInheritable Class DF
                             Fw.Write(fnReturnExcelRowData(ListItem, TargetList, ZeroWidthExceptTF, blnExceptTF, strExceptKeyWord))
                         Next
                 End Select
-                ' The chosen path replaces FileName only here, after all rows are written, and
-                ' that path is what Process.Start opens.
-                FileName = SaveFileDialog.FileName
+                Finally
                 Fw.Close()
                 Fs.Close()
+                End Try
                 OutputMode = True
             Else
                 FileName = ""
