@@ -71,6 +71,10 @@ Module MAILSEND
                             Dim tmpHandPhone As String = _ListView.SelectedItems(0).SubItems(ColNumOfStudHandPhone).Text
                             SMSSEND.SendSms(tmpHandPhone, VARS.ACADEMY_TEL, tmpEmail & "로 메일을 보냈으니 확인해주세요. " & VARS.ACADEMY_NAME, "수동발신", tmpStudName)
                         End If
+                        If frmMail.chkSmsAlert2.Checked Then
+                            Dim tmpHandPhone As String = _ListView.SelectedItems(0).SubItems(ColNumOfParentHandPhone).Text
+                            SMSSEND.SendSms(tmpHandPhone, VARS.ACADEMY_TEL, tmpEmail & "로 메일을 보냈으니 확인해주세요. " & VARS.ACADEMY_NAME, "수동발신", tmpStudName)
+                        End If
                         RealAlertSend += 1
 
 
@@ -109,11 +113,14 @@ Module MAILSEND
                 If RealAlertSend > 0 Then
                     fnAddWorking("e-메일 전송(" & RealAlertSend & "건)")
                     GenerateSMS(RealAlertSend)
+                    Return True
                 End If
             End If
         Catch ex As Exception
             ' Mails sent before an exception stay sent, and no count summary is shown.
             ErrorReports("SendListEmail", ex.Message, ex.StackTrace)
+        Finally
+            frmMail.Dispose()
         End Try
 
     End Function
