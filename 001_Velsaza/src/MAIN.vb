@@ -55,7 +55,7 @@ Module MAIN
                 If aps.Length > 0 Then
                     aps(0).Kill()
                     aps(0).WaitForExit(5000)
-                    While aps(0).HasExited = False Or iRetry < 5
+                    While aps(0).HasExited = False And iRetry < 5
                         Thread.Sleep(500)
                         iRetry += 1
                     End While
@@ -126,7 +126,7 @@ Module MAIN
                     Else
                         sLocalVersion = FileVersionInfo.GetVersionInfo(fi.FullName).FileVersion
                         sLocalMakeDate = fi.LastWriteTime
-                        If (sUpdateVersion > sLocalVersion And (sUpdateObjectType = "exe" Or sUpdateObjectType = "dll")) _
+                        If (IsNewerVersion(sUpdateVersion, sLocalVersion) And (sUpdateObjectType = "exe" Or sUpdateObjectType = "dll")) _
                             Or (CDate(sUpdateMakeDate) > sLocalMakeDate And sUpdateObjectType <> "exe" And sUpdateObjectType <> "dll") Then
                             bFileUpdateCheck = True
                             Exit For
@@ -158,7 +158,9 @@ Module MAIN
         End If
 
         '서버 시간 체크
-        CheckingCurrentTime()
+        If CheckingCurrentTime() = False Then
+            End
+        End If
 
         Dim i As Integer = 0
 
@@ -251,6 +253,7 @@ Module MAIN
             dbconnFingerDBServer = rkAM.GetValue("FingerDBPath", ".\data\FingerDB.mdb")
             If System.IO.File.Exists(dbconnFingerDBServer) = False Then
                 rkAM.SetValue("FingerDBPath", ".\data\FingerDB.mdb")
+                dbconnFingerDBServer = ".\data\FingerDB.mdb"
             End If
         Catch ex As Exception
             ErrorReports("MAIN4:레지스트리 로드 실패", ex.Message & "//" & i, ex.StackTrace)
@@ -307,6 +310,15 @@ Module MAIN
         Loop While isLogout
 
     End Sub
+
+    Private Function IsNewerVersion(ByVal strNew As String, ByVal strOld As String) As Boolean
+        Dim verNew As Version = Nothing
+        Dim verOld As Version = Nothing
+        If Version.TryParse(strNew, verNew) AndAlso Version.TryParse(strOld, verOld) Then
+            Return verNew > verOld
+        End If
+        Return strNew > strOld
+    End Function
 
     Private Function CheckingCurrentTime() As Boolean
 
@@ -429,7 +441,8 @@ Module MAIN
 
             client.GetStream.BeginRead(readBuffer, 0, READ_BUFFER_SIZE, AddressOf DoRead, Nothing)
         Catch ex As Exception
-
+            SERVER_SOCKET_OPEN = False
+            ErrorReports("DoRead", ex.Message, ex.StackTrace)
         End Try
     End Sub
 
