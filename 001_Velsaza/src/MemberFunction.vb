@@ -108,6 +108,27 @@ Module MEMBERFUNCTION
                 .Add("@EndMemo", SqlDbType.VarChar).Value = strEndReason
             End With
 
+            ' The reset matches only the '정상' row of this member and subject, which is the row
+            ' ended just below, not rows ended earlier.
+            If isUncollectInit Or isUncollectRecal Then
+                ' 과목 미납금  계산 초기화
+                comDB.CommandText = "UPDATE B SET B.uncollect = 0 FROM Member_Subject B " &
+                                    "WHERE Code=@Code AND Subject=@Subject AND Status='정상' "
+                comDB.ExecuteNonQuery()
+
+                ' Recalculation runs only after the reset above, so ended rows it skips (split
+                ' payment, or PayDate not before the end date) keep an uncollected amount of
+                ' 0.
+                If isUncollectRecal Then
+                    ' 과목 미납금  재계산
+                    comDB.CommandText = "UPDATE B SET B.Uncollect = B.Price * ((DATEDIFF(DD, B.PayDate, @PayDate)/30)+1) FROM Member_Subject B " & _
+                                        "WHERE Code=@Code AND Subject=@Subject AND Status='정상' " & _
+                                        "AND CONVERT(CHAR(10), B.PayDate, 120) < CONVERT(CHAR(10), @PayDate, 120) " & _
+                                        "AND B.PriceDiv=0 "
+                    comDB.ExecuteNonQuery()
+                End If
+            End If
+
             comDB.CommandText = "UPDATE Member_Subject SET Status='종료', EndDate=@EndDate, EndMemo=@EndMemo " &
                                 "WHERE Code=@Code AND Subject=@Subject AND Status='정상' "
 
@@ -118,27 +139,6 @@ Module MEMBERFUNCTION
             End If
 
             If isSuccess Then
-                ' The reset matches every '종료' row for this member and subject, including rows
-                ' ended earlier, not only the row ended just now.
-                If isUncollectInit Or isUncollectRecal Then
-                    ' 과목 미납금  계산 초기화
-                    comDB.CommandText = "UPDATE B SET B.uncollect = 0 FROM Member_Subject B " &
-                                        "WHERE Code=@Code AND Subject=@Subject AND Status='종료' "
-                    comDB.ExecuteNonQuery()
-
-                    ' Recalculation runs only after the reset above, so ended rows it skips (split
-                    ' payment, or PayDate not before the end date) keep an uncollected amount of
-                    ' 0.
-                    If isUncollectRecal Then
-                        ' 과목 미납금  재계산
-                        comDB.CommandText = "UPDATE B SET B.Uncollect = B.Price * ((DATEDIFF(DD, B.PayDate, @PayDate)/30)+1) FROM Member_Subject B " & _
-                                            "WHERE Code=@Code AND Subject=@Subject AND Status='종료' " & _
-                                            "AND CONVERT(CHAR(10), B.PayDate, 120) < CONVERT(CHAR(10), @PayDate, 120) " & _
-                                            "AND B.PriceDiv=0 "
-                        comDB.ExecuteNonQuery()
-                    End If
-                End If
-
                 ' 과목 종료후 수강생의 다른 과목이 모두 '종료' 상태이면 '미등록' 처리
                 comDB.CommandText = "SELECT COUNT(Subject) FROM Member_Subject WHERE Code=@Code AND Status='정상' "
 
