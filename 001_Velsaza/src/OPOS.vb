@@ -2,7 +2,7 @@ Module OPOS
     ''' <summary>
     ''' Declare passes String arguments to the DLL as ANSI text by default.
     ''' </summary>
-    Declare Function OpenPort Lib "LKPosPrinter.dll" (ByVal dwModel As String, ByVal baudrate As Long) As Long
+    Declare Function OpenPort Lib "LKPosPrinter.dll" (ByVal dwModel As String, ByVal baudrate As Integer) As Long
     Declare Function OpenTcpip Lib "LKPosPrinter.dll" (ByVal dwIP As String) As Long
     Declare Function PrintString Lib "LKPosPrinter.dll" (ByVal byWrite As String) As Long
     Declare Function PrintBitmap Lib "LKPosPrinter.dll" (ByVal BitMap As String) As Integer
