@@ -77,8 +77,12 @@ Module PRINT_RECEIPT_ALL
             If rr = Windows.Forms.DialogResult.OK Then
                 pd.Print()
             End If
+            PrintForm.Icon.Dispose()
+            PrintForm.Dispose()
         Catch ex As System.Exception
             ErrorReports("PrintDocumentReceiptAll - 2", ex.Message, ex.StackTrace)
+        Finally
+            pd.Dispose()
         End Try
     End Sub
 
@@ -137,11 +141,12 @@ Module PRINT_RECEIPT_ALL
                 Dim tmpDocuBMP As New Bitmap(VARS.PRINT_RECEIPT_DOJANG_IMAGE)
                 tmpDocuBMP.MakeTransparent(Color.White)
                 ev.Graphics.DrawImage(tmpDocuBMP, rectFromLeft + 85, rectFromTop + 22, 14, 14)
+                tmpDocuBMP.Dispose()
                 If rectFromLeft = 10 Then
                     ' The strip is painted after the seal, so it trims the seal from x = 104.5 to
                     ' 109.5 between the columns. The dotted guides are drawn next so they stay on
                     ' top of it.
-                    ev.Graphics.FillRectangle(New SolidBrush(Color.White), rectFromLeft + 94.5F, rectFromTop, 5, 70)
+                    ev.Graphics.FillRectangle(Brushes.White, rectFromLeft + 94.5F, rectFromTop, 5, 70)
                 End If
             End If
             If rectFromLeft = 10 Then
@@ -243,7 +248,7 @@ Module PRINT_RECEIPT_ALL
             Finally
                 ' If an exception was thrown mid-read, the reader may still be open here. It must
                 ' be closed before the connection is closed.
-                If dr.IsClosed = False Then
+                If dr IsNot Nothing AndAlso dr.IsClosed = False Then
                     dr.Close()
                 End If
                 strConn.Close()
@@ -273,6 +278,8 @@ Module PRINT_RECEIPT_ALL
             items = 1
             pageno = 0
         End If
+        outlinePen.Dispose()
+        cFormat.Dispose() : rFormat.Dispose() : lFormat.Dispose() : normalStringFormat.Dispose()
     End Sub
 
 End Module
