@@ -1,8 +1,8 @@
 Module SOUND
-    Public Declare Function waveOutGetNumDevs Lib "winmm.dll" () As Long
+    Public Declare Function waveOutGetNumDevs Lib "winmm.dll" () As Integer
 
     Public Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" _
-   (ByVal lpszName As String, ByVal hModule As Long, ByVal dwFlags As Long) As Long
+   (ByVal lpszName As String, ByVal hModule As IntPtr, ByVal dwFlags As Integer) As Integer
 
     ''' <summary>
     ''' These are flags; combine them with Or.
