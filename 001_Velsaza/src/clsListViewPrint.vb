@@ -196,7 +196,7 @@ Public Class clsListViewPrint
 
         Try
 
-            Dim pdDlg As New PrintPreviewDialog
+            Using pdDlg As New PrintPreviewDialog
 
             pd.DocumentName = strTitle.Trim
             pd.DefaultPageSettings.Landscape = bWayWidth
@@ -219,6 +219,7 @@ Public Class clsListViewPrint
             If result = Windows.Forms.DialogResult.OK Then
                 pd.Print()
             End If
+            End Using
 
         Catch ex As Exception
             ErrorReports("PrintList::sbPrintDocument()", ex)
