@@ -148,16 +148,14 @@ Partial Public Class frmAcaConfiguration
                         txtacademy_name.Text = dr("AcaName")
                         txtPDName.Text = dr("AcaPDName")
                         ' Tel, Fax and PayMasterMobile are expected as three hyphen-separated
-                        ' parts, for example "02-123-4567". With fewer than two hyphens, Split
-                        ' returns fewer than three parts and index 1 or 2 throws. The catch for
-                        ' Try:2 then reports iErrCnt, and every field after this point stays
-                        ' unset.
+                        ' parts, for example "02-123-4567". With fewer than two hyphens, the
+                        ' missing parts are taken as empty strings.
                         fnSetComboIdx(cboTel1, dr("Tel").ToString.Split("-")(0))
-                        txtTel2.Text = dr("Tel").ToString.Split("-")(1)
-                        txtTel3.Text = dr("Tel").ToString.Split("-")(2)
+                        txtTel2.Text = (dr("Tel").ToString & "--").Split("-")(1)
+                        txtTel3.Text = (dr("Tel").ToString & "--").Split("-")(2)
                         fnSetComboIdx(cboFax1, dr("Fax").ToString.Split("-")(0))
-                        txtFax2.Text = dr("Fax").ToString.Split("-")(1)
-                        txtFax3.Text = dr("Fax").ToString.Split("-")(2)
+                        txtFax2.Text = (dr("Fax").ToString & "--").Split("-")(1)
+                        txtFax3.Text = (dr("Fax").ToString & "--").Split("-")(2)
                         txtZip.Text = dr("Zip")
                         txtAddress1.Text = dr("Address1")
                         txtAddress2.Text = dr("Address2")
@@ -184,8 +182,8 @@ Partial Public Class frmAcaConfiguration
                         txtPayName.Text = dr("PayMasterName").ToString.Trim
                         txtPayEmail.Text = dr("PayMasterEmail").ToString.Trim
                         cboPayMobile1.Text = dr("PayMasterMobile").ToString.Split("-")(0).ToString.Trim
-                        txtPayMobile2.Text = dr("PayMasterMobile").ToString.Split("-")(1).ToString.Trim
-                        txtPayMobile3.Text = dr("PayMasterMobile").ToString.Split("-")(2).ToString.Trim
+                        txtPayMobile2.Text = (dr("PayMasterMobile").ToString & "--").Split("-")(1).ToString.Trim
+                        txtPayMobile3.Text = (dr("PayMasterMobile").ToString & "--").Split("-")(2).ToString.Trim
 
                         iErrCnt = 11
                         chkAdminReport.Checked = dr("AdminReport")
