@@ -70,6 +70,7 @@ Partial Public Class frmAcaConfiguration
     Private Sub btnDiscountRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDiscountRemove.Click
         If lvDiscount.SelectedItems.Count = 0 Then MsgBox("삭제할 할인 프로그램을 먼저 선택하세요.", vbExclamation) : Exit Sub
         If MsgBox("할인 프로그램 정보를 삭제하시겠습니까?", vbQuestion + vbYesNo) = vbNo Then Exit Sub
+        Dim bDeleted As Boolean = False
         Try
             Me.Cursor = Cursors.WaitCursor
             strConn.Open()
@@ -83,6 +84,7 @@ Partial Public Class frmAcaConfiguration
             End With
 
             cmdSQL.ExecuteNonQuery()
+            bDeleted = True
 
             COMMONFUNCTION.ShowMsg("할인 프로그램이 삭제되었습니다.", 2)
         Catch ex As Exception
@@ -93,8 +95,8 @@ Partial Public Class frmAcaConfiguration
             strConn.Close()
             Me.Cursor = Cursors.Default
         End Try
-        ' The work log and refresh run even when the delete failed.
-        Call fnAddWorking("할인 프로그램 삭제")
+        ' The work log is written only after a successful delete; the refresh always runs.
+        If bDeleted Then Call fnAddWorking("할인 프로그램 삭제")
         Call UpdateDiscount()
     End Sub
 #End Region
