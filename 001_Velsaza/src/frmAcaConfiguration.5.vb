@@ -5,7 +5,7 @@ Partial Public Class frmAcaConfiguration
 
     Private Sub cboEPPay0_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboEPPay0.SelectedIndexChanged
         If cboEPPay0.SelectedIndex = 1 Then
-            If txtEPPay0.Text > 50 Then
+            If Val(txtEPPay0.Text) > 50 Then
                 txtEPPay0.Text = 50
                 txtEPPay0Card.Text = 50
             Else
@@ -17,7 +17,7 @@ Partial Public Class frmAcaConfiguration
 
     Private Sub cboEPPayBook_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboEPPayBook.SelectedIndexChanged
         If cboEPPayBook.SelectedIndex = 1 Then
-            If txtEPPayBook.Text > 50 Then
+            If Val(txtEPPayBook.Text) > 50 Then
                 txtEPPayBook.Text = 50
                 txtEPPayBookCard.Text = 50
             Else
@@ -29,7 +29,7 @@ Partial Public Class frmAcaConfiguration
 
     Private Sub cboEPPayTool_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboEPPayTool.SelectedIndexChanged
         If cboEPPayTool.SelectedIndex = 1 Then
-            If txtEPPayTool.Text > 50 Then
+            If Val(txtEPPayTool.Text) > 50 Then
                 txtEPPayTool.Text = 50
                 txtEPPayToolCard.Text = 50
             Else
@@ -41,7 +41,7 @@ Partial Public Class frmAcaConfiguration
 
     Private Sub cboEPPayExam_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboEPPayExam.SelectedIndexChanged
         If cboEPPayExam.SelectedIndex = 1 Then
-            If txtEPPayExam.Text > 50 Then
+            If Val(txtEPPayExam.Text) > 50 Then
                 txtEPPayExam.Text = 50
                 txtEPPayExamCard.Text = 50
             Else
@@ -53,7 +53,7 @@ Partial Public Class frmAcaConfiguration
 
     Private Sub cboEPPayEtc_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboEPPayEtc.SelectedIndexChanged
         If cboEPPayEtc.SelectedIndex = 1 Then
-            If txtEPPayEtc.Text > 50 Then
+            If Val(txtEPPayEtc.Text) > 50 Then
                 txtEPPayEtc.Text = 50
                 txtEPPayEtcCard.Text = 50
             Else
