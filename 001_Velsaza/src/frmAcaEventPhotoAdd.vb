@@ -72,9 +72,7 @@ Public Class frmAcaEventPhotoAdd
         Try
             ' Paths that no longer exist on this machine leave the previous preview in place.
             If System.IO.File.Exists(Filename) Then
-                Dim fs As System.IO.FileStream = System.IO.File.OpenRead(Filename)
-                picPreview.Image = Image.FromStream(fs)
-                fs.Close()
+                picPreview.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(Filename)))
             End If
         Catch ex As Exception
             Call COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
@@ -115,6 +113,7 @@ Public Class frmAcaEventPhotoAdd
                 ftp.Passive = True
                 ftp.Connect()
 
+                RemoveHandler ftp.pgbRefresh, AddressOf pgbRefreshCall
                 AddHandler ftp.pgbRefresh, AddressOf pgbRefreshCall
 
                 If ftp.IsConnected Then
@@ -147,6 +146,8 @@ Public Class frmAcaEventPhotoAdd
                                     lvFiles.Refresh()
                                 End If
                             Catch ex As Exception
+                                itm.SubItems(2).Text = "-1"
+                                itm.ImageIndex = 3
                                 Call COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
                             End Try
                         End If
@@ -159,6 +160,7 @@ Public Class frmAcaEventPhotoAdd
                 End If
             Catch ex As Exception
                 Call COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+                Exit Sub
             Finally
                 ' This forces the bar to full however many steps were raised, including when the
                 ' connection failed.
@@ -221,7 +223,7 @@ Public Class frmAcaEventPhotoAdd
                 For Each filename As String In OpenFileDialog1.FileNames()
                     OpenFileDialog1.FileName = filename
 
-                    Dim stream As System.IO.Stream = OpenFileDialog1.OpenFile()
+                    Using stream As System.IO.Stream = OpenFileDialog1.OpenFile()
                     ' The limit is 500000 bytes. Exit Sub skips the rest of the selection, but
                     ' files already added stay in the list.
                     If stream.Length > 500000 Then
@@ -232,6 +234,7 @@ Public Class frmAcaEventPhotoAdd
                         ' file adds CInt(292.97) = 293.
                         pgbFile.Maximum += CInt(stream.Length / 1024)
                     End If
+                    End Using
 
                     '파일타입 체크 (확장자)
                     FileNameCount = filename.Split(".").Length
@@ -256,9 +259,11 @@ Public Class frmAcaEventPhotoAdd
                         Call ViewImage(filename)
                     End If
 
-                    ' The count is checked after each add, and Exit For drops the remaining files
-                    ' in the selection.
+                    ' The count is checked after each add, a photo added over the limit is taken
+                    ' out again, and Exit For drops the remaining files in the selection.
                     If lvFiles.Items.Count > 20 Then
+                        lvFiles.Items(lvFiles.Items.Count - 1).Remove()
+                        ImageIdx -= 1
                         MsgBox("한 행사당 사진은 20개까지 첨부가 가능합니다.", MsgBoxStyle.Exclamation)
                         Exit For
                     End If
