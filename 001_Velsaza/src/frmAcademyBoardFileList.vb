@@ -14,8 +14,12 @@ Public Class frmAcademyBoardFileList
         lblRemaindFileSize.Text = NPASS.FormatComma(clsFtpInfo.CodeData / 1024).ToString & "KB"
         ' lblUseGraph sits over Label6, which is 400 wide, so the bar width is the
         ' CodeData2/CodeData ratio scaled to 400 px. For example, 250 over 1000 gives 100 px.
-        ' CodeData must not be zero.
-        lblUseGraph.Size = New Size(Math.Floor(CDbl(clsFtpInfo.CodeData2) / CDbl(clsFtpInfo.CodeData) * 400), 20)
+        ' When CodeData is zero the bar is left empty.
+        If CDbl(clsFtpInfo.CodeData) > 0 Then
+            lblUseGraph.Size = New Size(Math.Floor(CDbl(clsFtpInfo.CodeData2) / CDbl(clsFtpInfo.CodeData) * 400), 20)
+        Else
+            lblUseGraph.Size = New Size(0, 20)
+        End If
 
         Call lfnUpdateInfo(lvList)
     End Sub
@@ -157,7 +161,7 @@ Public Class frmAcademyBoardFileList
                     Else
                         lvItem.SubItems.Add(CDate(dr("RegDate")).ToString("yyyy-MM-dd")).BackColor = lviListSingleColor
                     End If
-                    lvItem.SubItems.Add(dr("FileName"))
+                    lvItem.SubItems.Add(dr("FileName").ToString()).BackColor = lviListSingleColor
                     lvItem.SubItems.Add(NPASS.FormatComma(dr("FileSize") / 1024) & "KB").BackColor = lviListSingleColor
                     lvItem.SubItems.Add(NPASS.FormatComma(dr("CommentCount"))).BackColor = lviListSingleColor
                 Loop
