@@ -61,7 +61,10 @@ Public Class frmAutoSending
             th.Name = "sound"
 
             ' No new sound starts while _sound is True.
-            If _sound = False Then th.Start()
+            If _sound = False Then
+                _sound = True
+                th.Start()
+            End If
 
         Catch ea As Exception
         End Try
