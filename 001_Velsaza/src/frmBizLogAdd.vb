@@ -132,6 +132,7 @@ Public Class frmBizLogAdd
                 For Each lvItem In frmBizLogUserSelect.lvUser.CheckedItems
                     cmdSQL.Parameters("@bizid").Value = lvItem.SubItems(0).Text
                     cmdSQL.ExecuteNonQuery()
+                    cmdSQL.CommandText = "INSERT INTO Users_BizLog(id, bizdiv, bizid, bizdate, bizcontents, bizplan, bizrecogn) VALUES(@id, @bizdiv, @bizid, @bizdate, @bizcontents, @bizplan, @bizrecogn) "
                 Next
                 ' DialogResult is set only after every statement succeeds. After an exception the
                 ' dialog stays open.
