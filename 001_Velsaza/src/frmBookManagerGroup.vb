@@ -216,6 +216,7 @@ Public Class frmBookManagerGroup
             intResult = CInt(Me.cmdSQL.ExecuteScalar)
         Catch exError As Exception
             COMMONFUNCTION.fnErrorReports(Me.Text, exError)
+            Return False
         Finally
             strConn.Close()
         End Try
