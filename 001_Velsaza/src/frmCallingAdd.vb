@@ -138,9 +138,9 @@ Public Class frmCallingAdd
 
     Private Sub btnSearchNumber_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchNumber.Click
         Try
-            ' Member codes longer than 4 characters open the member form. Otherwise the phone book
+            ' Member codes of 4 characters or more open the member form. Otherwise the phone book
             ' entry PhoneIdx is opened.
-            If MemberCode.Length() > 4 Then
+            If MemberCode.Length() >= 4 Then
                 Dim frm As New frmMemberInfo
                 frm.MemberCode = MemberCode
                 COMMONFUNCTION.AddUniqueForm(Me.ParentForm, frm)
