@@ -21,6 +21,8 @@ Public Class frmCardOrderList
 
     Private Sub UpdateGrid_Order() '부가장비 신청내역 조회
 
+        Dim bUpdating As Boolean = False
+
         Try
 
             Me.Cursor = Cursors.WaitCursor
@@ -53,6 +55,7 @@ Public Class frmCardOrderList
             Dim imgIndex As Short = 0
 
             lvAcademy.BeginUpdate()
+            bUpdating = True
             lvAcademy.Items.Clear()
 
             '[A:신청, B:입금, C:발송완료, D:택배인쇄, E:, F:, G:, R:반품, M:환불, X:취소]
@@ -135,6 +138,7 @@ Public Class frmCardOrderList
             End If
 
             lvAcademy.EndUpdate()
+            bUpdating = False
             dr.Close()
 
             Exit Sub
@@ -144,6 +148,7 @@ Public Class frmCardOrderList
             Exit Sub
 
         Finally
+            If bUpdating Then lvAcademy.EndUpdate()
             strConn.Close()
             Me.Cursor = Cursors.Default
 
@@ -177,11 +182,12 @@ Public Class frmCardOrderList
 
         Try
 
-            Dim oViewer As New frmCardOrder
-            ' The list is reloaded only when the order dialog closes with OK.
-            If oViewer.ShowDialog = Windows.Forms.DialogResult.OK Then
-                UpdateGrid_Order()
-            End If
+            Using oViewer As New frmCardOrder
+                ' The list is reloaded only when the order dialog closes with OK.
+                If oViewer.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    UpdateGrid_Order()
+                End If
+            End Using
 
         Catch ex As Exception
             COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
