@@ -207,10 +207,10 @@ Public Class frmCounselAdd
                     Else
                         Call COMMONFUNCTION.fnAddWorking("상담 기록 수정(" + MemberCode + "/" + txtName.Text + ")")
                     End If
+                    Me.DialogResult = DialogResult.OK
                 Else
                     COMMONFUNCTION.ErrorReports(Me.Text, "SP_INSERT_Member_Counsel", ReturnValue)
                 End If
-                Me.DialogResult = DialogResult.OK
             End With
         Catch ex As Exception
             Call COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
