@@ -145,6 +145,7 @@ Partial Public Class frmFingerReg
             tbxMessage.AppendText("UFDatabase Open: OK" & vbCrLf)
         Catch ex As Exception
             COMMONFUNCTION.ErrorReports(Me.Text, ex)
+            Return False
         End Try
 
         ' Create Matcher
@@ -288,6 +289,7 @@ Partial Public Class frmFingerReg
         Catch ex As Exception
             COMMONFUNCTION.ShowMsg("", 1)
             COMMONFUNCTION.ErrorReports(Me.Text, ex)
+            Return False
         End Try
         COMMONFUNCTION.ShowMsg("지문을 정상적으로 읽었습니다.", 2)
 
