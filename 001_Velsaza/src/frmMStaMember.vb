@@ -54,11 +54,11 @@ Public Class frmMStaMember
                                  "ORDER BY s_year ASC, s_month ASC  "
             With cmdSQL.Parameters
                 .Clear()
-                ' The window starts ten months before the picked month. For example, picking
-                ' 2024-05 gives year 2023 and month 7. With a row for every month, TOP 10
-                ' ascending then returns 2023-07 through 2024-04.
-                .Add("@s_year", SqlDbType.Int).Value = dtpDate.Value.AddMonths(-10).Year
-                .Add("@s_month", SqlDbType.Int).Value = dtpDate.Value.AddMonths(-10).Month
+                ' The window starts nine months before the picked month. For example, picking
+                ' 2024-05 gives year 2023 and month 8. With a row for every month, TOP 10
+                ' ascending then returns 2023-08 through 2024-05.
+                .Add("@s_year", SqlDbType.Int).Value = dtpDate.Value.AddMonths(-9).Year
+                .Add("@s_month", SqlDbType.Int).Value = dtpDate.Value.AddMonths(-9).Month
             End With
             da.SelectCommand = cmdSQL
             dsData.Tables("dtMonthlyData").Rows.Clear()
