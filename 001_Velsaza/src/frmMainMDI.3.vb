@@ -230,8 +230,9 @@ Partial Public Class frmMainMDI
     Private Sub mnuInfo_Click(ByVal sender As System.Object, _
                                  ByVal e As System.EventArgs) Handles mnuInfo.Click
 
-        Dim frm As New frmInfo
-        frm.ShowDialog()
+        Using frm As New frmInfo
+            frm.ShowDialog()
+        End Using
     End Sub
 
 #End Region
@@ -369,11 +370,11 @@ Partial Public Class frmMainMDI
                 ' TimerCID runs only while the caller-ID socket is open; just below, guest users
                 ' get it enabled anyway, along with the simulated calls of the next stage.
                 If IS_CID > 0 And SERVER_SOCKET_OPEN = True Then
-                    StatusBarPanel5.Icon = New Icon(currentAssem.GetManifestResourceStream("Velsaza.connect.ico"))
+                    SetCidIcon(currentAssem, "Velsaza.connect.ico")
                     StatusBarPanel5.ToolTipText = "CID 서버 접속중"
                     TimerCID.Enabled = True
                 Else
-                    StatusBarPanel5.Icon = New Icon(currentAssem.GetManifestResourceStream("Velsaza.disconnect.ico"))
+                    SetCidIcon(currentAssem, "Velsaza.disconnect.ico")
                     StatusBarPanel5.ToolTipText = "CID 서버 비접속"
                     TimerCID.Enabled = False
                 End If
@@ -468,6 +469,14 @@ Partial Public Class frmMainMDI
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message & "//" & iNum, ex.StackTrace)
         End Try
+    End Sub
+
+    Private Sub SetCidIcon(ByVal assem As System.Reflection.Assembly, ByVal resName As String)
+        Dim oldIcon As Icon = StatusBarPanel5.Icon
+        Using stream As System.IO.Stream = assem.GetManifestResourceStream(resName)
+            StatusBarPanel5.Icon = New Icon(stream)
+        End Using
+        If oldIcon IsNot Nothing Then oldIcon.Dispose()
     End Sub
 
 End Class
