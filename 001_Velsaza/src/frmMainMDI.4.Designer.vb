@@ -593,7 +593,7 @@ Partial Class frmMainMDI
         'mnuCounselManager
         '
         Me.mnuCounselManager.Index = 0
-        Me.mnuCounselManager.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftC
+        Me.mnuCounselManager.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftO
         Me.mnuCounselManager.Text = "상담 관리(&C)..."
         '
         'mnuSubjectPlan
@@ -795,7 +795,7 @@ Partial Class frmMainMDI
         'mnuMailList
         '
         Me.mnuMailList.Index = 15
-        Me.mnuMailList.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftE
+        Me.mnuMailList.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftM
         Me.mnuMailList.Text = "이메일 발송 현황..."
         '
         'mnuDMList
