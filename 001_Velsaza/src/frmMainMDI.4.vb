@@ -75,15 +75,16 @@ Partial Public Class frmMainMDI
                 If dbRd.HasRows Then
                     While dbRd.Read
                         With lvFastSMS.Items.Add(dbRd.Item("code"))
-                            .SubItems.Add(dbRd.Item("name"))
-                            .SubItems.Add(dbRd.Item("mobile1"))
-                            .SubItems.Add(dbRd.Item("mobile2"))
+                            .SubItems.Add(dbRd.Item("name").ToString)
+                            .SubItems.Add(dbRd.Item("mobile1").ToString)
+                            .SubItems.Add(dbRd.Item("mobile2").ToString)
                         End With
                     End While
                 End If
                 ' The reader is closed before the connection is closed in Finally.
                 dbRd.Close()
             Catch ex As Exception
+                lvFastSMS.Items.Clear()
                 COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
             Finally
                 dbConn.Close() : Me.Cursor = Cursors.Default
