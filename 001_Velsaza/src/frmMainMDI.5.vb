@@ -146,17 +146,17 @@ Partial Public Class frmMainMDI
 				.Add("@idopen", SqlDbType.Bit).Value = False
 			End With
 			MemoIdx = cmd.ExecuteScalar()
+			' These run only after the insert succeeded, so a failed save keeps the changed flag
+			' and label.
+			MemoChanged = False
+			FolderMemo.Text = " 메모(저장됨)"
+			FolderMemo.ForeColor = Color.Black
 
 		Catch ex As Exception
 			ErrorReports(Me.Text, ex.Message, ex.StackTrace)
 		Finally
 			If conn.State = ConnectionState.Open Then conn.Close()
 			Me.Cursor = Cursors.Default
-			' These run in Finally, so the changed flag and the "saved" label are reset whether or
-			' not the insert succeeded.
-			MemoChanged = False
-			FolderMemo.Text = " 메모(저장됨)"
-			FolderMemo.ForeColor = Color.Black
 		End Try
 	End Sub
 	Private Sub txtSimpleMemo_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
@@ -406,7 +406,10 @@ Partial Public Class frmMainMDI
 
 			trd.IsBackground = True
 			trd.Name = "Folding1"
-			If NowFolding = False Then trd.Start()
+			If NowFolding = False Then
+				NowFolding = True
+				trd.Start()
+			End If
 
 		Catch ex As Exception
 			ErrorReports(Me.Text, ex.Message, ex.StackTrace)
@@ -437,7 +440,10 @@ Partial Public Class frmMainMDI
 
 			trd.IsBackground = True
 			trd.Name = "Folding2"
-			If NowFolding = False Then trd.Start()
+			If NowFolding = False Then
+				NowFolding = True
+				trd.Start()
+			End If
 
 		Catch ex As Exception
 			ErrorReports(Me.Text, ex.Message, ex.StackTrace)
@@ -468,7 +474,10 @@ Partial Public Class frmMainMDI
 
 			trd.IsBackground = True
 			trd.Name = "Folding3"
-			If NowFolding = False Then trd.Start()
+			If NowFolding = False Then
+				NowFolding = True
+				trd.Start()
+			End If
 
 		Catch ex As Exception
 			ErrorReports(Me.Text, ex.Message, ex.StackTrace)
@@ -499,7 +508,10 @@ Partial Public Class frmMainMDI
 
 			trd.IsBackground = True
 			trd.Name = "Folding4"
-			If NowFolding = False Then trd.Start()
+			If NowFolding = False Then
+				NowFolding = True
+				trd.Start()
+			End If
 
 		Catch ex As Exception
 			ErrorReports(Me.Text, ex.Message, ex.StackTrace)
@@ -530,7 +542,10 @@ Partial Public Class frmMainMDI
 
 			trd.IsBackground = True
 			trd.Name = "Folding5"
-			If NowFolding = False Then trd.Start()
+			If NowFolding = False Then
+				NowFolding = True
+				trd.Start()
+			End If
 
 		Catch ex As Exception
 			ErrorReports(Me.Text, ex.Message, ex.StackTrace)
@@ -543,28 +558,30 @@ Partial Public Class frmMainMDI
 		Dim nowheight As Integer = 0
 		Dim targetheight As Integer = 0
 		Dim flg As Integer = 0
+		Dim pnl As Control = NowPnlName
+		Dim goal As Integer = NowTargetHeight
 
 		Try
-			nowheight = NowPnlName.Size.Height
+			nowheight = pnl.Size.Height
 			targetheight = nowheight
 			' The direction is chosen before the 24 clamp below. A target equal to the current
 			' height counts as shrinking.
-			If NowTargetHeight > nowheight Then
+			If goal > nowheight Then
 				flg = 1
 			Else
 				flg = -1
 			End If
-			If NowTargetHeight < 24 Then NowTargetHeight = 24
+			If goal < 24 Then goal = 24
 
-			Do While (flg > 0 And targetheight <= NowTargetHeight) _
-			Or (flg < 0 And targetheight >= NowTargetHeight)
+			Do While (flg > 0 And targetheight <= goal) _
+			Or (flg < 0 And targetheight >= goal)
 
-				NowPnlName.Size = New System.Drawing.Size(200, targetheight)
+				Me.Invoke(New Action(Of Control, Integer)(AddressOf SetFoldingHeight), pnl, targetheight)
 
 				' The step grows by one each pass, so the motion speeds up. From 24 toward 60 the
 				' heights run 24, 25, 27, 30, 34, 39, 45, 52, 60.
 				targetheight += flg
-				If NowTargetHeight > nowheight Then
+				If goal > nowheight Then
 					flg += 1
 				Else
 					flg += -1
@@ -573,12 +590,18 @@ Partial Public Class frmMainMDI
 
 			' The loop can stop short of the target or overshoot it, so the exact target height is
 			' set last. The width is always forced to 200.
-			NowPnlName.Size = New System.Drawing.Size(200, NowTargetHeight)
+			Me.Invoke(New Action(Of Control, Integer)(AddressOf SetFoldingHeight), pnl, goal)
 
 		Catch ex As Exception
 			ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+		Finally
+			NowFolding = False
 		End Try
 
+	End Sub
+
+	Private Sub SetFoldingHeight(ByVal pnl As Control, ByVal height As Integer)
+		pnl.Size = New System.Drawing.Size(200, height)
 	End Sub
 
 	Private Sub Splitter1_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs) _
