@@ -72,7 +72,8 @@ Public Class frmMemberAttendRemindCount
                                 "		INNER JOIN Subject 			A ON D.Subject=A.Subject " & _
                                 "		LEFT OUTER JOIN Subject_TimeTable 	C ON A.Subject = C.Subject  " & _
                                 "		LEFT OUTER JOIN TimeTable		B ON A.SubjectTime = B.TimeDiv AND C.d_timetable = B.timeorder+1" & _
-                                " WHERE 	D.Code=@Code AND D.Status='정상' AND D.Pricediv=1 "
+                                " WHERE 	D.Code=@Code AND D.Status='정상' AND D.Pricediv=1 " & _
+                                " ORDER BY A.Subject "
 
             dr = cmdSQL.ExecuteReader
             cboSubject.Items.Clear()
@@ -105,12 +106,16 @@ Public Class frmMemberAttendRemindCount
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
+        Dim tran As SqlTransaction = Nothing
+
         Try
 
             Dim strSubject As String
             Me.Cursor = Cursors.WaitCursor
 
             strConn.Open()
+            tran = strConn.BeginTransaction()
+            cmdSQL.Transaction = tran
 
             cmdSQL.CommandType = CommandType.Text
             cmdSQL.CommandText = "UPDATE Member_Subject SET PriceNum=PriceNum-@PriceCount WHERE Code=@Code AND Status='정상' AND PriceDiv=1 AND Subject=@Subject "
@@ -136,6 +141,8 @@ Public Class frmMemberAttendRemindCount
                 cmdSQL.ExecuteNonQuery()
             End If
 
+            tran.Commit()
+
             UpdatePayDay(MemberCode)
 
             fnAddWorking("횟수 차감 (" & MemberCode & "/" & cboCount.SelectedIndex & "회)")
@@ -144,8 +151,10 @@ Public Class frmMemberAttendRemindCount
             Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
         Catch ex As Exception
+            If tran IsNot Nothing AndAlso tran.Connection IsNot Nothing Then tran.Rollback()
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
+            cmdSQL.Transaction = Nothing
             strConn.Close()
             Me.Cursor = Cursors.Default
         End Try
