@@ -13,9 +13,9 @@ Public Class frmMemberBillDetailAdd
             MsgBox("항목명을 입력하여 주세요.", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
-        ' The field starts as "0", so an amount never typed is refused here; any other text
-        ' passes.
-        If Me.txtPrice.Text = "0" Then
+        ' The field starts as "0", so an amount never typed is refused here, as is any text
+        ' that is not a number.
+        If Me.txtPrice.Text = "0" OrElse Not IsNumeric(Me.txtPrice.Text) Then
             MsgBox("청구금액을 입력하여 주세요.", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
