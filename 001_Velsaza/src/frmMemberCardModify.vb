@@ -34,7 +34,7 @@ Public Class frmMemberCardModify
             If MemberCode.Length > 0 Or UserID.Length > 0 Then
                 If MemberCode.Length > 0 Then
                     lblCode.Text = "학생번호:"
-                    cmdSQL.CommandText = "SELECT name, jumin, ISNULL(Educard, '') Educard, ISNULL(Realcard, '') Realcard, EduregDeposit " & _
+                    cmdSQL.CommandText = "SELECT name, jumin, ISNULL(Educard, '') Educard, ISNULL(Realcard, '') Realcard, ISNULL(EduregDeposit, 0) EduregDeposit " & _
                         "FROM Member WHERE code=@code "
                 Else
                     If UserID.Length > 0 Then
@@ -219,9 +219,13 @@ Public Class frmMemberCardModify
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOk.Click
-        ' This only refuses an entry that is empty and was never marked valid.
-        If CardValid = False AndAlso txtEducard.Text.Trim.Length = 0 Then
+        ' This refuses an entry that is empty or was not marked valid.
+        If txtEducard.Text.Trim.Length = 0 Then
             MsgBox("입력한 카드 번호가 없습니다. 카드 번호를 입력하여 주세요.", MsgBoxStyle.Exclamation)
+            Return
+        End If
+        If CardValid = False Then
+            MsgBox(lblMent.Text, MsgBoxStyle.Exclamation)
             Return
         End If
 
@@ -251,7 +255,8 @@ Public Class frmMemberCardModify
                     .Add("@CardNum", SqlDbType.VarChar).Value = EduCard
                 End With
                 ' RealNum is looked up only among rows with IsHidden=0. If no row matches,
-                ' RealCard keeps the value it already had.
+                ' RealCard is left empty.
+                RealCard = ""
                 dr = cmdSQL.ExecuteReader
                 If dr.HasRows Then
                     While dr.Read
@@ -348,6 +353,7 @@ Public Class frmMemberCardModify
 
         Catch err As Exception
             COMMONFUNCTION.ErrorReports(Me.Text, err.Message, err.StackTrace)
+            Return
         Finally
             strConn.Close()
             Cursor = Cursors.Default
