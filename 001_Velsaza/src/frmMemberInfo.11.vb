@@ -338,6 +338,7 @@ Partial Public Class frmMemberInfo
             End With
 
             cmdSQL.ExecuteNonQuery()
+            MsgBox("사용자 메모가 수정되었습니다.", MsgBoxStyle.Information)
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
@@ -346,7 +347,6 @@ Partial Public Class frmMemberInfo
             Try
                 strConn.Close()
                 Me.Cursor = Cursors.Default
-                MsgBox("사용자 메모가 수정되었습니다.", MsgBoxStyle.Information)
 
                 txtMemo.ReadOnly = True
                 btnMemoModify.Text = "수정"
@@ -482,7 +482,7 @@ Partial Public Class frmMemberInfo
                         With .Parameters
                             .Clear()
                             .Add("@code", SqlDbType.VarChar).Value = MemberCode
-                            .Add("@attend", SqlDbType.DateTime).Value = dtpAttendDate.Value
+                            .Add("@attend", SqlDbType.DateTime).Value = dblOneDate
                         End With
                         .ExecuteNonQuery()
                     End If
@@ -491,6 +491,8 @@ Partial Public Class frmMemberInfo
             End If
 
             Call ShowMsg("출결 정보가 삭제 되었습니다.", 2)
+
+            Call fnAddWorking("수강생 출결 정보 삭제(" + MemberCode + "/" + txtName.Text + ")")
 
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
@@ -502,8 +504,6 @@ Partial Public Class frmMemberInfo
         ' Runs even when the delete raised an error, so the detail list is reloaded from the
         ' database either way.
         Call UpdateMemberDetail()
-
-        Call fnAddWorking("수강생 출결 정보 삭제(" + MemberCode + "/" + txtName.Text + ")")
 
     End Sub
 
