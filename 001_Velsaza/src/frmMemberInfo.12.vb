@@ -97,7 +97,7 @@ Partial Public Class frmMemberInfo
 
         Catch ex As Exception
 
-            COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+            Throw
 
         Finally
 
