@@ -500,7 +500,7 @@ Partial Public Class frmMemberInfo
         'DataGridTextBoxColumn42
         '
         Me.DataGridTextBoxColumn42.Alignment = System.Windows.Forms.HorizontalAlignment.Center
-        Me.DataGridTextBoxColumn42.Format = "hh시 mm분"
+        Me.DataGridTextBoxColumn42.Format = "HH시 mm분"
         Me.DataGridTextBoxColumn42.FormatInfo = Nothing
         Me.DataGridTextBoxColumn42.HeaderText = "출입시간"
         Me.DataGridTextBoxColumn42.MappingName = "attendtime"
