@@ -142,7 +142,8 @@ Partial Public Class frmMemberInfo
             dtpAttendDate.Value = Now()
             ' This index is the one saved when the status combo changes after load. It is set here
             ' while isLoaded is False, so no refresh fires yet.
-            cboMemberDiv.SelectedIndex = rk.GetValue("DEFAULT_MEMBER_DIV", 0)
+            Dim memberDiv As Integer = rk.GetValue("DEFAULT_MEMBER_DIV", 0)
+            If cboMemberDiv.Items.Count > 0 Then cboMemberDiv.SelectedIndex = If(memberDiv < cboMemberDiv.Items.Count, memberDiv, 0)
             cboSearchDiv.SelectedIndex = 0
             ' The payment range defaults to three months back through one month ahead of now.
             dtpPayStart.Value = Now().AddMonths(-3)
@@ -315,10 +316,11 @@ Partial Public Class frmMemberInfo
     Private Sub frmMemberInfo_Closing(sender As Object, e As CancelEventArgs) Handles Me.Closing
 
         'Windows 설정값
-        rk.SetValue("MemberInfoSizeWidth", Me.Size.Width)
-        rk.SetValue("MemberInfoSizeHeight", Me.Size.Height)
-        rk.SetValue("MemberInfoLocationX", Me.Location.X)
-        rk.SetValue("MemberInfoLocationY", Me.Location.Y)
+        Dim saveBounds As Rectangle = If(WindowState = FormWindowState.Minimized, Me.RestoreBounds, Me.Bounds)
+        rk.SetValue("MemberInfoSizeWidth", saveBounds.Width)
+        rk.SetValue("MemberInfoSizeHeight", saveBounds.Height)
+        rk.SetValue("MemberInfoLocationX", saveBounds.X)
+        rk.SetValue("MemberInfoLocationY", saveBounds.Y)
 
         ' The Tag is saved as whatever object it holds. The load step reads it back as the sort
         ' index, defaulting to 0.
