@@ -27,6 +27,8 @@ Partial Public Class frmMemberInfo
             Dim statusCode As Integer
 
             Cursor = Cursors.WaitCursor
+            lvSMS.BeginUpdate()
+            lvSMS.Items.Clear()
 
             strConn.Open()
             cmdSQL.CommandType = CommandType.Text
@@ -45,8 +47,6 @@ Partial Public Class frmMemberInfo
                     .Add("@code", SqlDbType.VarChar).Value = MemberCode
                 End With
                 dr = cmdSQL.ExecuteReader
-                lvSMS.BeginUpdate()
-                lvSMS.Items.Clear()
                 If dr.HasRows Then
                     Do Until Not dr.Read
                         ' Success is judged on the text from the CASE, so unknown codes count as
