@@ -129,8 +129,8 @@ Partial Public Class frmMemberInfo
 
         ' Right after a new enrolment, a payment is offered only for this version label and only
         ' when PERMIT_LEVEL is above 1.
-        If Result = System.Windows.Forms.DialogResult.OK And ACADEMY_VERSION = "에듀그램" Then
-            If PERMIT_LEVEL > 1 Then
+        If Result = System.Windows.Forms.DialogResult.OK Then
+            If PERMIT_LEVEL > 1 And ACADEMY_VERSION = "에듀그램" Then
                 Dim frm2 As New frmPayment
                 frm2.MemberCode = MemberCode
                 If frm2.ShowDialog = System.Windows.Forms.DialogResult.OK Then ShowMsg("정상적으로 납부 처리되었습니다.", 2)
@@ -481,7 +481,7 @@ Partial Public Class frmMemberInfo
             Cursor = Cursors.WaitCursor
             strConn.Open()
 
-            ' The first selected row's type decides the table for every selected row. Book fees
+            ' Each selected row's type decides the table for that row. Book fees
             ' are keyed by Idx and payments by No.
             If lvPayment.SelectedItems(0).SubItems(0).Text = "교재비" Then
                 cmdSQL.CommandType = CommandType.Text
@@ -497,6 +497,11 @@ Partial Public Class frmMemberInfo
             End With
             For Each item As ListViewItem In lvPayment.SelectedItems
                 ' The id text is passed to an Int parameter, so it must hold a whole number.
+                If item.SubItems(0).Text = "교재비" Then
+                    cmdSQL.CommandText = "DELETE FROM Member_BookLending WHERE Idx=@Idx"
+                Else
+                    cmdSQL.CommandText = "DELETE FROM Member_Payment WHERE No=@Idx"
+                End If
                 cmdSQL.Parameters("@Idx").Value = item.SubItems(lvPayment.Columns.Count).Text
                 cmdSQL.ExecuteNonQuery()
             Next
