@@ -146,6 +146,7 @@ Partial Public Class frmMemberInfo
             cmdSQL.ExecuteNonQuery()
 
             ShowMsg("자격증 정보가 삭제 되었습니다.", 2)
+            fnAddWorking("수강생 자격증 삭제(" & MemberCode & "/" & txtName.Text & ")")
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
@@ -153,9 +154,8 @@ Partial Public Class frmMemberInfo
             Me.Cursor = Cursors.Default
         End Try
 
-        ' The log entry and refresh sit after the Try block, so they run whether or not the delete
+        ' The refresh sits after the Try block, so it runs whether or not the delete
         ' succeeded.
-        fnAddWorking("수강생 자격증 삭제(" & MemberCode & "/" & txtName.Text & ")")
 
         UpdateMemberInfo()
         UpdateMemberDetail()
@@ -396,14 +396,13 @@ Partial Public Class frmMemberInfo
             cmdSQL.ExecuteNonQuery()
 
             ShowMsg("차량 이용 정보가 삭제 되었습니다.", 2)
+            fnAddWorking("수강생 차량 이용 정보 삭제(" & MemberCode & "/" & txtName.Text & ")")
 
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
             strConn.Close()
         End Try
-
-        fnAddWorking("수강생 차량 이용 정보 삭제(" & MemberCode & "/" & txtName.Text & ")")
 
         UpdateMemberInfo()
         UpdateMemberDetail()
@@ -524,6 +523,7 @@ Partial Public Class frmMemberInfo
         Try
             Me.Cursor = Cursors.WaitCursor
             strConn.Open()
+            cmdSQL.Transaction = strConn.BeginTransaction()
 
             '현재 수강과목의 납부일을 환원
             cmdSQL.CommandType = CommandType.Text
@@ -581,16 +581,23 @@ Partial Public Class frmMemberInfo
                 cmdSQL.ExecuteNonQuery()
             End If
 
+            cmdSQL.Transaction.Commit()
+
             ShowMsg("수강생 연기가 취소되었습니다.", 2)
+            fnAddWorking("수강생 연기 취소(" & MemberCode & "/" & txtName.Text & ")")
 
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+            Try
+                If cmdSQL.Transaction IsNot Nothing Then cmdSQL.Transaction.Rollback()
+            Catch exRollback As Exception
+                ErrorReports(Me.Text, exRollback.Message, exRollback.StackTrace)
+            End Try
         Finally
+            cmdSQL.Transaction = Nothing
             strConn.Close()
             Me.Cursor = Cursors.Default
         End Try
-
-        fnAddWorking("수강생 연기 취소(" & MemberCode & "/" & txtName.Text & ")")
 
         UpdateMemberList()
         UpdateMemberInfo()
