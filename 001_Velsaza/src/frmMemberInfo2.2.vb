@@ -95,11 +95,11 @@ Partial Public Class frmMemberInfo2
         frm.txtName.Text = mName
         Dim dlgResult As DialogResult : dlgResult = New DialogResult
         dlgResult = frm.ShowDialog
-        ' The payment prompt and the list reload happen only after OK and only under this academy
-        ' version. In any other case the list is not refreshed after adding a course.
-        If dlgResult = Windows.Forms.DialogResult.OK And ACADEMY_VERSION = "elvetia" Then
+        ' The payment prompt happens only after OK and only under this academy version. The list
+        ' is reloaded after any OK.
+        If dlgResult = Windows.Forms.DialogResult.OK Then
             'Accept
-            If PERMIT_LEVEL > 1 Then
+            If PERMIT_LEVEL > 1 And ACADEMY_VERSION = "elvetia" Then
                 Dim frmPayment As New frmPayment
                 frmPayment.MemberCode = mID
                 If frmPayment.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -142,6 +142,8 @@ Partial Public Class frmMemberInfo2
 
         If SelectedListView.SelectedItems.Count > 0 Then
             mID = SelectedListView.SelectedItems(0).SubItems(0).Text
+        ElseIf SelectedListView.CheckedItems.Count = 1 Then
+            mID = SelectedListView.CheckedItems(0).SubItems(0).Text
         End If
         Try
             Dim frm As New frmMemberBillAdd2
@@ -159,8 +161,8 @@ Partial Public Class frmMemberInfo2
                     frm.Idx = 0
                     ' The dialog is shown only while the previous answer was OK. After Yes, the
                     ' remaining members get the same entry through InitMemberInfo and
-                    ' PublicReceipt without showing the dialog. After Cancel, every remaining
-                    ' member triggers the continue prompt instead.
+                    ' PublicReceipt without showing the dialog. After Cancel, the user is asked
+                    ' whether to continue, and the dialog is shown again for the next member.
                     If dlgR = Windows.Forms.DialogResult.OK Then
                         dlgR = frm.ShowDialog
                     End If
@@ -174,6 +176,7 @@ Partial Public Class frmMemberInfo2
                         If MsgBox("입력을 계속하시겠습니까?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.No Then
                             Exit For
                         End If
+                        dlgR = Windows.Forms.DialogResult.OK
                     End If
                 Next
                 ' The completion message appears only if the loop ended on Yes. The list is
