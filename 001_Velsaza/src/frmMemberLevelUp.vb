@@ -93,8 +93,11 @@ Public Class frmMemberLevelUp
         Else
             '학생 등급 변경
             '--------------------------------------------------------------------------------
+            Dim trans As SqlTransaction = Nothing
             Try
                 strConn.Open()
+                trans = strConn.BeginTransaction()
+                cmdSQL.Transaction = trans
 
                 cmdSQL.CommandText = "UPDATE Member SET level=@level WHERE code=@code "
                 With cmdSQL.Parameters
@@ -114,13 +117,22 @@ Public Class frmMemberLevelUp
                     .Add("@levelreason", SqlDbType.VarChar).Value = txtLevelReason.Text
                 End With
                 cmdSQL.ExecuteNonQuery()
+                trans.Commit()
 
                 ' Set only after both writes succeed, so on an error the dialog stays open.
                 DialogResult = Windows.Forms.DialogResult.OK
 
             Catch ex As Exception
                 Call COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+                If Not trans Is Nothing AndAlso Not trans.Connection Is Nothing Then
+                    Try
+                        trans.Rollback()
+                    Catch exRollback As Exception
+                        Call COMMONFUNCTION.ErrorReports(Me.Text, exRollback.Message, exRollback.StackTrace)
+                    End Try
+                End If
             Finally
+                cmdSQL.Transaction = Nothing
                 strConn.Close()
             End Try
         End If
