@@ -99,7 +99,7 @@ Partial Public Class frmMemberRegister
                 '수강생 코드 생성
                 '======================================================================================
                 '학생명과 학부모 휴대폰 번호 중복 체크
-                If (cboPMobile1.Text & "-" & txtPMobile2.Text & "-" & txtPMobile3.Text).Length > 6 Then
+                If CStr(IIf(FormSimpleDetail = False, cboPMobile1.Text & "-" & txtPMobile2.Text & "-" & txtPMobile3.Text, cboSimpleMobile21.Text & "-" & txtSimpleMobile22.Text & "-" & txtSimpleMobile23.Text)).Length > 6 Then
                     cmdSQL.CommandType = CommandType.Text
                     ' ISNULL turns "no match" into '', so ExecuteScalar returns a string rather
                     ' than DBNull. MAX picks one code when several students match.
@@ -121,6 +121,7 @@ Partial Public Class frmMemberRegister
                         If MsgBox("학생명과 학부모휴대폰 번호가 일치하는 학생(" & MemberCode & ") 이 있습니다." & vbNewLine & "계속 하시겠습니까?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.No Then
                             ' This exits inside the Try, so the Finally block still closes the
                             ' connection and resets the cursor.
+                            MemberCode = ""
                             Exit Sub
                         End If
                     End If
@@ -309,7 +310,7 @@ Partial Public Class frmMemberRegister
                     End Try
 
                     '신규 수강생 알림
-                    Call fnAddWorking("신규 수강생 등록(" & MemberCode & "/" & txtName.Text & ")")
+                    Call fnAddWorking("신규 수강생 등록(" & MemberCode & "/" & sTmpName & ")")
                     GenerateStatic()
                 Else
                     '수강생 수정 알림
