@@ -173,5 +173,6 @@ Public Class frmMemberScheduleAdd
             strConn.Close()
             Me.Cursor = Cursors.Default
         End Try
+        UpdateScheduleInfo()
     End Sub
 End Class
