@@ -221,6 +221,11 @@ Partial Public Class frmMemberSearch
          ErrorReports(Text, ex.Message, ex.StackTrace)
       Finally
          ' This runs even when Open or the query fails.
+         If BeginUpdate Then
+            BeginUpdate = False
+            lvMember.EndUpdate()
+            lvMemberExt.EndUpdate()
+         End If
          strConn.Close()
          Cursor = Cursors.Default
       End Try
