@@ -123,7 +123,7 @@ Partial Public Class frmMemberSearch
 
                         .SubItems.Add(dr("Status"))
                         .SubItems.Add(dr("Nickname"))
-                        .SubItems.Add(dr("Status"))
+                        .SubItems.Add(dr("Level"))
                         .SubItems.Add(dr("Jumin"))
                         .SubItems.Add(dr("Sex"))
                         .SubItems.Add(dr("SchoolName"))
