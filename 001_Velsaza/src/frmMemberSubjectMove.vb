@@ -100,6 +100,7 @@ Public Class frmMemberSubjectMove
                 .Add("@Subject", SqlDbType.VarChar).value = cboTargetSubject.text 
             End with
             dr = cmdSQL.ExecuteReader
+            Dim TargetFound As Boolean = dr.HasRows
             if dr.hasrows Then
                 Do While dr.Read
                 TargetSubjectIdx = dr("SubjectIdx")
@@ -107,6 +108,10 @@ Public Class frmMemberSubjectMove
                 Loop
             End If
             dr.close
+            If Not TargetFound Then
+                msgbox("변경할 수강 과목이 없습니다.", vbExclamation)
+                Exit Sub
+            End If
 
             
             cmdSQL.CommandType = CommandType.Text
