@@ -45,6 +45,10 @@ Public Class frmMemberTMoneyCardModify
             ' If the port cannot be opened the form still loads, but no card can be read.
             COMMONFUNCTION.ErrorReports(Me.Text + ":PortOpenErr1(Port:" + CStr(AxMSComm.CommPort) + ")", ex.Message, ex.StackTrace)
             MsgBox("다른 장치에서 시리얼 포트를 사용중입니다." + ControlChars.CrLf + "출입매니져등의 프로그램을 먼저 종료하여 주세요.", MsgBoxStyle.Exclamation)
+        Finally
+            If hSub3 IsNot Nothing Then hSub3.Close()
+            If hSub2 IsNot Nothing Then hSub2.Close()
+            If hSub1 IsNot Nothing Then hSub1.Close()
         End Try
 
         Try
@@ -53,7 +57,7 @@ Public Class frmMemberTMoneyCardModify
             If MemberCode.Length > 0 Or UserID.Length > 0 Then
                 If MemberCode.Length > 0 Then
                     lblCode.Text = "학생번호:"
-                    cmdSQL.CommandText = "SELECT name, jumin, ISNULL(Educard, '') Educard, ISNULL(Realcard, '') Realcard, EduregDeposit FROM Member WHERE code=@code "
+                    cmdSQL.CommandText = "SELECT name, jumin, ISNULL(Educard, '') Educard, ISNULL(Realcard, '') Realcard, ISNULL(EduregDeposit, 0) EduregDeposit FROM Member WHERE code=@code "
                 ElseIf UserID.Length > 0 Then
                     lblCode.Text = "사용자ID:"
                     cmdSQL.CommandText = "SELECT name, ISNULL(Educard, '') Educard, ISNULL(Realcard, '') Realcard FROM Users WHERE id=@id "
@@ -223,6 +227,8 @@ Public Class frmMemberTMoneyCardModify
                 If MsgBox("현재 등록된 출입체크 카드가 있습니다.[예]를 선택하면 자동으로 반납처리가 됩니다. 계속 하시겠습니까?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
             End If
         End If
+        EduCard = txtEducard.Text.Trim
+        RealCard = EduCard
         Try
             Me.Cursor = Cursors.WaitCursor
             strConn.Open()
@@ -305,6 +311,7 @@ Public Class frmMemberTMoneyCardModify
             RealCard = ""
         Catch ex As Exception
             COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+            Exit Sub
         Finally
             strConn.Close()
             Me.Cursor = Cursors.Default
