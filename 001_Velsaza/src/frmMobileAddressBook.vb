@@ -132,7 +132,7 @@ Public Class frmMobileAddressBook
                             .SubItems.Add(dr("mobile2"))
                         End If
 
-                        .SubItems.Add(dr("email"))
+                        .SubItems.Add(dr("email").ToString)
 
                     End With
                 Loop
