@@ -258,12 +258,12 @@ Public Class frmNewAutoSmsConfig
         Dim lvsCount As Integer = 0
         Dim disCount As Integer = 0
 
+        lvSmsList.BeginUpdate()
         Try
             Me.Cursor = Cursors.WaitCursor
             strConn.Open()
             cmdSQL.CommandText = "SELECT SmsDiv, IsUse, SendTime, SendText FROM SMS "
             dr = cmdSQL.ExecuteReader
-            lvSmsList.BeginUpdate()
             If dr.HasRows Then
                 Do While dr.Read
                     For Each lvs As ListViewItem In lvSmsList.Items
@@ -338,7 +338,6 @@ Public Class frmNewAutoSmsConfig
                     Next
                 Loop
             End If
-            lvSmsList.EndUpdate()
             dr.Close()
 
             ' Changes are saved at once, but the status text says they only take effect after a
@@ -350,6 +349,7 @@ Public Class frmNewAutoSmsConfig
         Catch ex As Exception
             COMMONFUNCTION.ErrorReports(Text, ex.Message, ex.StackTrace)
         Finally
+            lvSmsList.EndUpdate()
             strConn.Close()
             Me.Cursor = Cursors.Default
         End Try
@@ -365,6 +365,7 @@ Public Class frmNewAutoSmsConfig
     End Sub
 
     Private Sub lvSmsList_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvSmsList.DoubleClick
+        If PERMIT_LEVEL < 1 Then Exit Sub
         ModifySms()
     End Sub
 
