@@ -138,6 +138,7 @@ Partial Public Class frmOverMember
 
             Me.Cursor = Cursors.WaitCursor
             lvListItem.BeginUpdate()
+            Try
             isListUpdating = True
             lvListItem.Items.Clear()
             Dim drNew As DataRow
@@ -178,8 +179,10 @@ Partial Public Class frmOverMember
                 Next
             End If
 
-            isListUpdating = False
-            lvListItem.EndUpdate()
+            Finally
+                isListUpdating = False
+                lvListItem.EndUpdate()
+            End Try
             If intMF >= 0 Then
                 lvListItem.Items(intMF).Selected = True
                 lvListItem.Items(intMF).EnsureVisible()
@@ -326,6 +329,7 @@ Partial Public Class frmOverMember
                         "WHERE Code=@Code ORDER BY Status, No DESC"
                 dr = cmdSQL.ExecuteReader
                 lvSubject.BeginUpdate()
+                Try
                 lvSubject.Items.Clear()
                 intIdx = 11
                 If dr.HasRows Then
@@ -350,7 +354,9 @@ Partial Public Class frmOverMember
                         End With
                     End While
                 End If
-                lvSubject.EndUpdate()
+                Finally
+                    lvSubject.EndUpdate()
+                End Try
                 dr.Close()
             End If
 
@@ -450,6 +456,7 @@ Partial Public Class frmOverMember
                 End With
                 dr = cmdSQL.ExecuteReader
                 lvCounsel.BeginUpdate()
+                Try
                 lvCounsel.Items.Clear()
                 If dr.HasRows Then
                     While dr.Read
@@ -464,7 +471,9 @@ Partial Public Class frmOverMember
                         End With
                     End While
                 End If
-                lvCounsel.EndUpdate()
+                Finally
+                    lvCounsel.EndUpdate()
+                End Try
                 dr.Close()
             End If
 
