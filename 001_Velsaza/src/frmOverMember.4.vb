@@ -114,7 +114,7 @@ Partial Public Class frmOverMember
             Dim stateColor As Color = Color.WhiteSmoke
             If dr.HasRows Then
                 Do While dr.Read
-                    state = dr("attendresult")
+                    state = dr("attendresult").ToString
                     ' The image index groups arrivals ('출석', '지각'), departures ('귀가', '조퇴') and
                     ' everything else.
                     If state = "출석" Or state = "지각" Then
@@ -141,7 +141,7 @@ Partial Public Class frmOverMember
                             End If
                         End If
                         .BackColor = stateColor
-                        state = dr("AttendResult")
+                        state = dr("AttendResult").ToString
                         If state = "출석" Or state = "지각" Then
                             .SubItems.Add(CDate(dr("Attend")).ToLongTimeString, Color.Black, stateColor, New Font("굴림", 9))
                             .SubItems.Add(dr("AttendResult"), Color.Green, stateColor, New Font("굴림", 9))
@@ -152,7 +152,7 @@ Partial Public Class frmOverMember
                             ' Results other than arrivals and departures show "-" instead of a
                             ' time.
                             .SubItems.Add("-", Color.Black, stateColor, New Font("굴림", 9))
-                            .SubItems.Add(dr("AttendResult"), Color.Red, stateColor, New Font("굴림", 9))
+                            .SubItems.Add(dr("AttendResult").ToString, Color.Red, stateColor, New Font("굴림", 9))
                         End If
                         ' The record No is kept as the last sub-item.
                         .SubItems.Add(dr("No"))
@@ -246,7 +246,7 @@ Partial Public Class frmOverMember
             frm.Show()
 
         Catch ex As Exception
-
+            Call COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         End Try
 
     End Sub
@@ -366,6 +366,7 @@ Partial Public Class frmOverMember
                 cmdSQL.ExecuteNonQuery()
             End If
             Call COMMONFUNCTION.ShowMsg("수강 등록 정보가 삭제 되었습니다.", 2)
+            Call COMMONFUNCTION.fnAddWorking("수강과목 삭제" & "(" & Me.MemberCode & "/" & txtName.Text & ")")
 
         Catch ex As Exception
             Call COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
@@ -374,7 +375,6 @@ Partial Public Class frmOverMember
             strConn.Close()
             Me.Cursor = Cursors.Default
         End Try
-        Call COMMONFUNCTION.fnAddWorking("수강과목 삭제" & "(" & Me.MemberCode & "/" & txtName.Text & ")")
         Call UpdateMemberInfo()
         Call UpdateMemberList(Me.lvMember, 0)
     End Sub
@@ -463,8 +463,8 @@ Partial Public Class frmOverMember
             Me.Cursor = Cursors.WaitCursor
             strConn.Open()
 
-            ' The table is chosen once, from the first selected row, and every selected key is
-            ' then deleted from that table.
+            ' The table is chosen again for each selected row, and its key is deleted from the
+            ' table that matches that row.
             If Me.lvPayment.SelectedItems(0).SubItems(0).Text = "교재비" Then
                 cmdSQL.CommandType = CommandType.Text
                 cmdSQL.CommandText = "DELETE FROM Member_BookLending WHERE Idx=@Idx"
@@ -481,10 +481,16 @@ Partial Public Class frmOverMember
 
             Dim item As ListViewItem
             For Each item In Me.lvPayment.SelectedItems
+                If item.SubItems(0).Text = "교재비" Then
+                    cmdSQL.CommandText = "DELETE FROM Member_BookLending WHERE Idx=@Idx"
+                Else
+                    cmdSQL.CommandText = "DELETE FROM Member_Payment WHERE No=@Idx"
+                End If
                 cmdSQL.Parameters("@Idx").Value = item.SubItems(5).Text
                 cmdSQL.ExecuteNonQuery()
             Next
             Call COMMONFUNCTION.ShowMsg("결제 정보가 삭제 되었습니다.", 2)
+            Call COMMONFUNCTION.fnAddWorking("수강생 결제 정보 삭제" & "(" & Me.MemberCode & "/" & txtName.Text & ")")
 
         Catch ex As Exception
             Call COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
@@ -495,7 +501,6 @@ Partial Public Class frmOverMember
         End Try
 
         Call UpdateMemberInfo()
-        Call COMMONFUNCTION.fnAddWorking("수강생 결제 정보 삭제" & "(" & Me.MemberCode & "/" & txtName.Text & ")")
     End Sub
 
     Private Sub btnReceiptYear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReceiptYear.Click
