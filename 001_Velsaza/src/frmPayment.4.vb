@@ -23,10 +23,10 @@ Partial Public Class frmPayment
         Dim PayDate As DateTime
         Dim TotalPriceWithUncollect As Integer = 0
 
+        lvUncollect.BeginUpdate()
         Try
             Cursor = Cursors.WaitCursor
             strConn.Open()
-            lvUncollect.BeginUpdate()
             lvUncollect.Items.Clear()
             If IS_CMS Then
                 Try
@@ -296,6 +296,10 @@ Partial Public Class frmPayment
                         If ETC_PAYMENT_MONTHDIV = 0 Then
                             PayYear = PayDate.Year
                             PayMonth = PayDate.Month
+                            If Month28Pay Then
+                                PayYear = PayDate.AddMonths(1).Year
+                                PayMonth = PayDate.AddMonths(1).Month
+                            End If
                         Else
                             If PayDate.Day >= ETC_PAYMENT_MONTHDIV Then
                                 PayYear = PayDate.AddMonths(1).Year
@@ -316,7 +320,6 @@ Partial Public Class frmPayment
                 End While
             End If
             dr.Close()
-            lvUncollect.EndUpdate()
             ' This total is provisional. UpdateListMoney below replaces it with the sum of ticked
             ' rows only.
             PaySubject = TotalPriceWithUncollect
@@ -324,6 +327,7 @@ Partial Public Class frmPayment
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
+            lvUncollect.EndUpdate()
             strConn.Close()
 
             Cursor = Cursors.Default
