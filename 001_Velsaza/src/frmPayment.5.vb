@@ -48,20 +48,6 @@ Partial Public Class frmPayment
 
 
         Try
-            ' The receipt is issued before any payment row is written. A result of 0 only warns,
-            ' and the payment goes on with receipt number 0 stored on every row. An exception is
-            ' logged and the payment also goes on.
-            If chkCashReceipt.Checked AndAlso CashTaxIdentity.Length > 0 Then
-                intCashReciptNum = CASHTAX.PublishCashTax(Me.MemberCode, Me.CashTaxIdentity, PriceRstTotal, AccountDate, AccountTime, "", "", CashTaxSms)
-                If intCashReciptNum = 0 Then
-                    MsgBox("국세청 현금영수증 발행에 실패하였습니다.", vbExclamation)
-                End If
-            End If
-        Catch ex As Exception
-            ErrorReports(Me.Text + ":현금영수증", ex.Message, ex.StackTrace)
-        End Try
-
-        Try
             Me.Cursor = Cursors.WaitCursor
 
             'CMS 신청일 경과
@@ -117,6 +103,20 @@ Partial Public Class frmPayment
                     dtpPaydate.Value = dtpCmsPayDate.Value
                 End If
             End If
+
+            Try
+                ' The receipt is issued before any payment row is written. A result of 0 only warns,
+                ' and the payment goes on with receipt number 0 stored on every row. An exception is
+                ' logged and the payment also goes on.
+                If chkCashReceipt.Checked AndAlso CashTaxIdentity.Length > 0 Then
+                    intCashReciptNum = CASHTAX.PublishCashTax(Me.MemberCode, Me.CashTaxIdentity, PriceRstTotal, AccountDate, AccountTime, "", "", CashTaxSms)
+                    If intCashReciptNum = 0 Then
+                        MsgBox("국세청 현금영수증 발행에 실패하였습니다.", vbExclamation)
+                    End If
+                End If
+            Catch ex As Exception
+                ErrorReports(Me.Text + ":현금영수증", ex.Message, ex.StackTrace)
+            End Try
 
             ' The connection is opened only after the receipt and CMS calls, which do not use it.
             strConn.Open()
