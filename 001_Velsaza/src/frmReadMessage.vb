@@ -50,8 +50,8 @@ Public Class frmReadMessage
                     ToNickname = CStr(dr.Item("to_nickname"))
 
                     Me.Text = FromNickname & "님의 쪽지"
-                    ' "hh" is a 12-hour clock with no AM/PM, so 14:05 shows as 02:05.
-                    Me.txtFromID.Text = FromNickname & "<" & FromID & "> (" & Format(CDate(dr.Item("regdate")), "yy-MM-dd hh:mm") & ")"
+                    ' "HH" is a 24-hour clock, so 14:05 shows as 14:05.
+                    Me.txtFromID.Text = FromNickname & "<" & FromID & "> (" & Format(CDate(dr.Item("regdate")), "yy-MM-dd HH:mm") & ")"
                     Me.txtToID.Text = ToNickname & "<" & ToID & ">"
                     Me.txtMemo.Text = CStr(dr.Item("b_message"))
                     Is_Read = CBool(dr.Item("b_read"))
