@@ -77,6 +77,7 @@ Public Class frmSatPrePrice
             ' 2 and "-" in both change columns.
             intPrevIncome = -1 : intPrevOutput = -1
             intIncome = 0 : intOutput = 0
+            lvMonth.BeginUpdate()
             Me.Cursor = Cursors.WaitCursor
             strConn.Open()
             ' The outer GROUP BY adds the Income totals and the payment totals for the same month
@@ -85,28 +86,31 @@ Public Class frmSatPrePrice
             cmdSQL.CommandText = "" & _
                                 "SELECT TOP 12 s_year, s_month, SUM(s_income) AS s_income, SUM(s_expense) AS s_expense " & _
                                 "FROM ( " & _
+                                "SELECT * FROM ( " & _
                                 "SELECT TOP 14 YEAR(regdate) AS s_year, MONTH(regdate) AS s_month, SUM(incomeprice) AS s_income, SUM(expenseprice) AS s_expense " & _
                                 "FROM Income " & _
                                 "WHERE YEAR(regdate)>@s_year OR (YEAR(regdate)=@s_year AND MONTH(regdate)>=@s_month) " & _
                                 "GROUP BY YEAR(regdate), MONTH(regdate) " & _
                                 "ORDER BY s_year, s_month " & _
-                                "UNION " & _
+                                ") B " & _
+                                "UNION ALL " & _
+                                "SELECT * FROM ( " & _
                                 "SELECT TOP 14  YEAR(paydate) AS s_year, MONTH(paydate) AS s_month, SUM(payment) AS s_income, 0 AS s_expense " & _
                                 "FROM Member_Payment " & _
                                 "WHERE YEAR(paydate)>@s_year OR (YEAR(paydate)=@s_year AND MONTH(paydate)>=@s_month) " & _
                                 "GROUP BY YEAR(paydate), MONTH(paydate) " & _
                                 "ORDER BY s_year, s_month " & _
+                                ") C " & _
                                 ") A " & _
                                 "GROUP by s_year, s_month " & _
                                 "ORDER by s_year, s_month " & _
                                 ""
             With cmdSQL.Parameters
                 .Clear()
-                .Add("@s_year", SqlDbType.Int).Value = Now.AddMonths(-12).Year
-                .Add("@s_month", SqlDbType.Int).Value = Now.AddMonths(-12).Month
+                .Add("@s_year", SqlDbType.Int).Value = Now.AddMonths(-11).Year
+                .Add("@s_month", SqlDbType.Int).Value = Now.AddMonths(-11).Month
             End With
             dr = cmdSQL.ExecuteReader
-            lvMonth.BeginUpdate()
             lvMonth.Items.Clear()
             If dr.HasRows Then
                 Do While dr.Read
@@ -143,11 +147,11 @@ Public Class frmSatPrePrice
                     End With
                 Loop
             End If
-            lvMonth.EndUpdate()
             dr.Close()
         Catch ex As Exception
             Call COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
+            lvMonth.EndUpdate()
             strConn.Close()
             Me.Cursor = Cursors.Default
         End Try
@@ -156,7 +160,7 @@ Public Class frmSatPrePrice
     Private Sub OnlyNumber(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRate.KeyPress
         If e.KeyChar = Chr(Keys.Back) Or e.KeyChar = Chr(127) Then Exit Sub
         If e.KeyChar = Chr(Keys.Enter) Then
-            Call UpdateRate()
+            Call txtRate_Leave(sender, EventArgs.Empty)
         ElseIf Not Char.IsNumber(e.KeyChar) Then
             e.Handled = True
         End If
