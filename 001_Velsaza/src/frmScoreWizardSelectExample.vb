@@ -36,6 +36,8 @@ Public Class frmScoreWizardSelectExample
 
         Catch ex As Exception
             COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+            Me.DialogResult = DialogResult.Cancel
+            Exit Sub
         Finally
             strConn.Close()
             Me.Cursor = Cursors.Default
@@ -50,6 +52,7 @@ Public Class frmScoreWizardSelectExample
 
     Private Sub cboExampleDiv_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboExampleDiv.SelectedIndexChanged
         Dim i As Integer
+        lvExample.BeginUpdate()
         Try
             Me.Cursor = Cursors.WaitCursor
             strConn.Open()
@@ -63,7 +66,6 @@ Public Class frmScoreWizardSelectExample
             End With
             dr = cmdSQL.ExecuteReader
 
-            lvExample.BeginUpdate()
             lvExample.Items.Clear()
             i = 0
 
@@ -85,11 +87,11 @@ Public Class frmScoreWizardSelectExample
                 End While
             End If
 
-            lvExample.EndUpdate()
             dr.Close()
         Catch ex As Exception
             COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
+            lvExample.EndUpdate()
             strConn.Close()
             Me.Cursor = Cursors.Default
         End Try
