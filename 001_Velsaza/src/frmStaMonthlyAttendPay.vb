@@ -10,6 +10,7 @@ Public Class frmStaMonthlyAttendPay
     Dim dr As SqlDataReader
 
     Dim MemberCode As String = ""
+    Dim LVFONTBOLD As New Font("굴림", 9, FontStyle.Bold)
 
     Private Sub frmStaMonthlyAttendPay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call fnAddWorking("[실행] " & Text)
@@ -118,7 +119,7 @@ Public Class frmStaMonthlyAttendPay
                     With LVITEM
                         .UseItemStyleForSubItems = False
                         .BackColor = LVBACKCOLOR
-                        .SubItems.Add(dr("name"), Color.Black, LVBACKCOLOR, New Font("굴림", 9, FontStyle.Bold))
+                        .SubItems.Add(dr("name"), Color.Black, LVBACKCOLOR, LVFONTBOLD)
                         .SubItems.Add("학생:" & IIf(dr("mobile1").length > 5, dr("mobile1"), ""), Color.Black, LVBACKCOLOR, LVFONT)
                         .SubItems.Add("등록", Color.Gray, LVBACKCOLOR, LVFONT)
                         For J As Integer = 4 To 19
@@ -162,7 +163,7 @@ Public Class frmStaMonthlyAttendPay
             cmdSQL.CommandText = "SELECT  A.code, A.attend, A.attendresult " & _
                                     "FROM Attend A " & _
                                     "WHERE A.attenddiv=0 AND A.code=@code AND A.attend>=@date " & _
-                                    "ORDER BY A.code "
+                                    "ORDER BY A.code, A.attend "
             With cmdSQL.Parameters
                 .Clear()
                 .Add("@code", SqlDbType.VarChar)
@@ -180,9 +181,9 @@ Public Class frmStaMonthlyAttendPay
                     If dr.HasRows = True Then
                         Do While dr.Read
                             For I As Integer = LI To 19
-                                ' Headers hold only month/day, so the picker's year is prefixed.
+                                ' Headers hold only month/day, so ColumnDate supplies the year.
                                 ' Comparing short date strings ignores the time of day.
-                                If CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I).Text).ToShortDateString = CDate(dr("attend")).ToShortDateString Then
+                                If ColumnDate(I).ToShortDateString = CDate(dr("attend")).ToShortDateString Then
                                     ' Other results leave the cell blank but still use up the
                                     ' column.
                                     If dr("attendresult") = "출석" Then
@@ -196,7 +197,7 @@ Public Class frmStaMonthlyAttendPay
                                     ' Once a column's date is later than the record's date, no
                                     ' later column can match, so the record is skipped. Records on
                                     ' days without a column are dropped this way.
-                                    If CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I).Text) > CDate(dr("attend")) Then Exit For
+                                    If ColumnDate(I) > CDate(dr("attend")) Then Exit For
                                 End If
                             Next
                         Loop
@@ -221,7 +222,7 @@ Public Class frmStaMonthlyAttendPay
             cmdSQL.CommandText = "SELECT  A.code, A.paydate, A.paydiv " & _
                                     "FROM Member_Payment A " & _
                                     "WHERE A.pricetitle='수강료' AND A.code=@code AND A.paydate>=@date AND A.subject=@subject " & _
-                                    "ORDER BY A.code "
+                                    "ORDER BY A.code, A.paydate "
             With cmdSQL.Parameters
                 .Clear()
                 .Add("@code", SqlDbType.VarChar)
@@ -246,25 +247,25 @@ Public Class frmStaMonthlyAttendPay
                                 ' under 3/6. The first column only takes exact-date matches.
                                 If I > 4 Then
                                     '월로 체크해야한다
-                                    If CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I).Text).ToShortDateString = CDate(dr("paydate")).ToShortDateString Then
+                                    If ColumnDate(I).ToShortDateString = CDate(dr("paydate")).ToShortDateString Then
                                         ' Shows the first two characters of the payment type in
                                         ' blue.
                                         LVITEM.SubItems.Item(I).Text = Mid(dr("paydiv"), 1, 2)
                                         LVITEM.SubItems.Item(I).ForeColor = Color.Blue
                                         LI = I + 1
-                                    ElseIf CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I - 1).Text) < CDate(dr("paydate").ToShortDateString) And CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I).Text) > CDate(dr("paydate")) Then
+                                    ElseIf ColumnDate(I - 1) < CDate(dr("paydate").ToShortDateString) And ColumnDate(I) > CDate(dr("paydate")) Then
                                         LVITEM.SubItems.Item(I).Text = Mid(dr("paydiv"), 1, 2)
                                         LVITEM.SubItems.Item(I).ForeColor = Color.Blue
                                         LI = I + 1
-                                    ElseIf CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I).Text) > CDate(dr("paydate")) Then
+                                    ElseIf ColumnDate(I) > CDate(dr("paydate")) Then
                                         Exit For
                                     End If
                                 Else
-                                    If CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I).Text).ToShortDateString = CDate(dr("paydate")).ToShortDateString Then
+                                    If ColumnDate(I).ToShortDateString = CDate(dr("paydate")).ToShortDateString Then
                                         LVITEM.SubItems.Item(I).Text = Mid(dr("paydiv"), 1, 2)
                                         LVITEM.SubItems.Item(I).ForeColor = Color.Blue
                                         LI = I + 1
-                                    ElseIf CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I).Text) > CDate(dr("paydate")) Then
+                                    ElseIf ColumnDate(I) > CDate(dr("paydate")) Then
                                         Exit For
                                     End If
                                 End If
@@ -310,23 +311,23 @@ Public Class frmStaMonthlyAttendPay
                             For I As Integer = LI To 19
                                 If I > 4 Then
                                     '월로 체크해야한다
-                                    If CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I).Text).ToShortDateString = CDate(dr("paydate")).ToShortDateString Then
+                                    If ColumnDate(I).ToShortDateString = CDate(dr("paydate")).ToShortDateString Then
                                         LVITEM.SubItems.Item(I).Text = "예정"
                                         LVITEM.SubItems.Item(I).ForeColor = Color.Red
                                         LI = I + 1
-                                    ElseIf CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I - 1).Text) < CDate(dr("paydate").ToShortDateString) And CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I).Text) > CDate(dr("paydate")) Then
+                                    ElseIf ColumnDate(I - 1) < CDate(dr("paydate").ToShortDateString) And ColumnDate(I) > CDate(dr("paydate")) Then
                                         LVITEM.SubItems.Item(I).Text = "예정"
                                         LVITEM.SubItems.Item(I).ForeColor = Color.Red
                                         LI = I + 1
-                                    ElseIf CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I).Text) > CDate(dr("paydate")) Then
+                                    ElseIf ColumnDate(I) > CDate(dr("paydate")) Then
                                         Exit For
                                     End If
                                 Else
-                                    If CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I).Text).ToShortDateString = CDate(dr("paydate")).ToShortDateString Then
+                                    If ColumnDate(I).ToShortDateString = CDate(dr("paydate")).ToShortDateString Then
                                         LVITEM.SubItems.Item(I).Text = "예정"
                                         LVITEM.SubItems.Item(I).ForeColor = Color.Red
                                         LI = I + 1
-                                    ElseIf CDate(dtpAttend.Value.Year & "/" & lvMember.Columns(I).Text) > CDate(dr("paydate")) Then
+                                    ElseIf ColumnDate(I) > CDate(dr("paydate")) Then
                                         Exit For
                                     End If
                                 End If
@@ -349,7 +350,7 @@ Public Class frmStaMonthlyAttendPay
 
     ''' <summary>
     ''' Fills the sixteen date headers (columns 4 to 19) with month/day text. UpdateGrid rebuilds
-    ''' full dates from them with the picker's year, so the format must stay month/day.
+    ''' full dates from them through ColumnDate, so the format must stay month/day.
     ''' </summary>
     Private Sub UpdateGridCulnum()
         Dim weekdaycheck() As Boolean = {True, True, True, True, True, True, True}
@@ -367,6 +368,7 @@ Public Class frmStaMonthlyAttendPay
             dr = cmdSQL.ExecuteReader
 
             If dr.HasRows = True Then
+                weekdaycheck = New Boolean(6) {}
                 Do While dr.Read
                     ' The array index follows DayOfWeek numbering, with Sunday as 0.
                     Select Case dr("d_weekday")
@@ -450,6 +452,13 @@ EndFor:
         End Try
 
     End Sub
+
+    Private Function ColumnDate(ByVal I As Integer) As Date
+        Dim P() As String = lvMember.Columns(I).Text.Split("/"c)
+        Dim Y As Integer = dtpAttend.Value.Year
+        If CInt(P(0)) < dtpAttend.Value.Month Then Y = Y + 1
+        Return New Date(Y, CInt(P(0)), CInt(P(1)))
+    End Function
 
     Private Sub ucRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ucRefresh.Click
         Call UpdateGrid()
