@@ -91,7 +91,9 @@ Public Class frmSubjectNameModify
          cmdSQL.CommandText &= "UPDATE Member_Plan SET p_subject=@TargetSubject WHERE p_subject=@SourceSubject; "
          cmdSQL.CommandText &= "UPDATE Member_Payment SET subject=@TargetSubject WHERE subject=@SourceSubject; "
 
+         cmdSQL.Transaction = strConn.BeginTransaction()
          cmdSQL.ExecuteNonQuery()
+         cmdSQL.Transaction.Commit()
 
          ShowMsg("수업명 수정이 완료되었습니다.", 2)
 
