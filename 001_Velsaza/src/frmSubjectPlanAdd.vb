@@ -69,10 +69,10 @@ Public Class frmSubjectPlanAdd
                     txtTerm.Text = dr("p_term")
                     cboTermDiv.Text = dr("p_termdiv")
                     txtTitle.Text = dr("p_title")
-                    txtDetail.Text = dr("p_detail")
+                    txtDetail.Text = dr("p_detail").ToString
                     cboBook.Text = dr("p_book")
                     txtBookPage.Text = dr("p_bookpage")
-                    txtHomework.Text = dr("p_homework")
+                    txtHomework.Text = dr("p_homework").ToString
                 End While
             End If
             dr.Close()
@@ -80,6 +80,7 @@ Public Class frmSubjectPlanAdd
         Catch ex As Exception
             'Err Report
             COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
         Finally
             strConn.Close()
         End Try
