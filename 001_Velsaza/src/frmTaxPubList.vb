@@ -19,6 +19,7 @@ Public Class frmTaxPubList
 
 #Region "그리드 업데이트"
     Private Sub UpdateGrid_TaxList()
+        lvAcademy.BeginUpdate() '화면 업데이트 중지
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -66,7 +67,6 @@ Public Class frmTaxPubList
 
             Dim ProcessState As Int16 = 0 '프로세스 상태
 
-            lvAcademy.BeginUpdate() '화면 업데이트 중지
             lvAcademy.Items.Clear() '목록제거
             ' When the year has no rows, the list stays empty after the clear above.
             If dr.HasRows = True Then
@@ -113,12 +113,12 @@ Public Class frmTaxPubList
 
             End If
 
-            lvAcademy.EndUpdate() '화면 업데이트 시작
             dr.Close()
 
         Catch ex As Exception
             Call ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
+            lvAcademy.EndUpdate() '화면 업데이트 시작
             ' Closing the connection here also ends a reader left open when an error skipped
             ' dr.Close.
             strConn.Close()
