@@ -285,6 +285,7 @@ Public Class frmTimetablePreview
                         lblTeacher(i).Text = ""
                         lblSubject(i).Text = ""
                         lblSubject(i).Tag = 0
+                        ttSubjectName.SetToolTip(lblSubject(i), "")
                         lblSubject(i).BackColor = Color.White
                         lblTeacher(i).BackColor = Color.White
                         lblSubject(i).Cursor = Cursors.Default
@@ -413,8 +414,11 @@ Public Class frmTimetablePreview
             If result = DialogResult.OK Then
                 pd.Print()
             End If
+            pv.Dispose()
         Catch ex As Exception
             COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+        Finally
+            pd.Dispose()
         End Try
     End Sub
 
@@ -540,7 +544,7 @@ Public Class frmTimetablePreview
 
 
         i = 0
-        For changeLine = 1 To countTime + 1
+        For changeLine = 1 To Math.Min(countTime, 15) + 1
             For changeWeekDay = 1 To 8
                 If changeWeekDay > 1 And changeLine > 1 Then
                     ' The page copies the on-screen labels, so it shows the truncated names and
