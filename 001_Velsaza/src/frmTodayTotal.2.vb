@@ -101,7 +101,7 @@ Partial Public Class frmTodayTotal
                 cmdSQL.CommandText &= "AND (IncomeDiv='수입' OR IncomeTitle = @Title2) "
             End If
             If cboPayMethod.SelectedIndex > 0 Then
-                cmdSQL.CommandText &= "AND PayDiv=@PayMethod "
+                cmdSQL.CommandText &= "AND ISNULL(A.PayDiv, '현금 결제')=@PayMethod "
             End If
             ' Index 0 adds no condition. Index 1 keeps every receipt-flagged row. Index 2 keeps
             ' flagged rows with result code '000'. Index 3 keeps flagged rows that have no
@@ -177,6 +177,7 @@ Partial Public Class frmTodayTotal
                                         intTotalCard += 1
                                         lguTotalIncomePrice += iIncomePrice
                                     Case "기타 결제"
+                                        intIconImageIndex = 0
                                         lguTotalEtc += iIncomePrice
                                         lguTotalEtcNum += 1
                                         lguTotalIncomePrice += iIncomePrice
