@@ -45,17 +45,16 @@ Public Class frmUseVelsazaNet
                 ' If several rows match, the last row's values are kept; if none match, every
                 ' field stays empty and OK inserts empty contact details.
                 While (dr.Read())
-                    ' A NULL column cannot be converted to String, so the read stops at that field
-                    ' and later fields keep their previous values.
-                    txtAcademyName.Text = dr("aca_name")
-                    strAcademyName = dr("aca_name")
-                    strAcademyDiv = dr("aca_div")
-                    strAcademyTel = dr("tel")
-                    strAcademyFax = dr("fax")
-                    strAcademyZip = dr("zip")
-                    strAcademyAddress1 = dr("address1")
-                    strAcademyAddress2 = dr("address2")
-                    strAcademyHomepage = dr("homepage")
+                    ' A NULL column is read as an empty string.
+                    txtAcademyName.Text = dr("aca_name").ToString()
+                    strAcademyName = dr("aca_name").ToString()
+                    strAcademyDiv = dr("aca_div").ToString()
+                    strAcademyTel = dr("tel").ToString()
+                    strAcademyFax = dr("fax").ToString()
+                    strAcademyZip = dr("zip").ToString()
+                    strAcademyAddress1 = dr("address1").ToString()
+                    strAcademyAddress2 = dr("address2").ToString()
+                    strAcademyHomepage = dr("homepage").ToString()
                 End While
             End If
             dr.Close()
@@ -70,6 +69,7 @@ Public Class frmUseVelsazaNet
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         If MsgBox("에듀그램넷으로 등록하시겠습니까?", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
 
+        Dim tran As SqlTransaction = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -101,14 +101,18 @@ Public Class frmUseVelsazaNet
                 Catch ex As Exception
                     MsgBox("파일 업로드에 실패하였습니다.(3)", MsgBoxStyle.Exclamation)
                     COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+                Finally
+                    If ftp.IsConnected = True Then ftp.Disconnect()
                 End Try
             End If
 
             '학원 등록
             strConn.Open()
+            tran = strConn.BeginTransaction()
+            cmdSQL.Transaction = tran
 
-            ' Delete then insert replaces the record; if the insert fails, the old row is already
-            ' gone.
+            ' Delete then insert replaces the record in one transaction; if the insert fails, the
+            ' old row is kept.
             cmdSQL.CommandText = "DELETE FROM VelsazaWeb..TB_Academy WHERE AdminCode=@admincode "
             With cmdSQL.Parameters
                 .Clear()
@@ -136,10 +140,12 @@ Public Class frmUseVelsazaNet
                 .Add("@RegID", SqlDbType.VarChar).Value = "에듀그램학원"
             End With
             cmdSQL.ExecuteNonQuery()
+            tran.Commit()
 
             ' Only set after both statements succeed; on any error the dialog stays open.
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
+            If tran IsNot Nothing AndAlso tran.Connection IsNot Nothing Then tran.Rollback()
             COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
             strConn.Close()
@@ -151,7 +157,7 @@ Public Class frmUseVelsazaNet
 
     Private Sub btnFileFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFileFind.Click
         Dim ofdImage As New OpenFileDialog
-        Dim Stream As Stream
+        Dim Stream As Stream = Nothing
 
         Try
             ofdImage.Title = "학원 이미지 선택"
@@ -167,14 +173,15 @@ Public Class frmUseVelsazaNet
                     ' "C:\img\a.jpg" has 2, giving "a.jpg".
                     Dim i As Integer = ofdImage.FileName.Length - ofdImage.FileName.Replace("\", "").Length
                     txtAcademyImageFile.Text = ofdImage.FileName.Split("\")(i)
-                    ' Copy does not overwrite, so a file of the same name already in tempimg
-                    ' throws, after the name is already shown.
-                    File.Copy(ofdImage.FileName, Application.StartupPath & "\tempimg\" & txtAcademyImageFile.Text)
+                    ' Copy overwrites a file of the same name already in tempimg.
+                    File.Copy(ofdImage.FileName, Application.StartupPath & "\tempimg\" & txtAcademyImageFile.Text, True)
                 End If
             End If
-            ofdImage.Dispose()
         Catch ex As Exception
             COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+        Finally
+            If Stream IsNot Nothing Then Stream.Close()
+            ofdImage.Dispose()
         End Try
     End Sub
 
