@@ -137,9 +137,12 @@ Partial Public Class frmUserAdd2
             Exit Sub
         End If
 
+        Dim tran As SqlTransaction = Nothing
         Try
             Me.Cursor = Cursors.WaitCursor
             strConn.Open()
+            tran = strConn.BeginTransaction()
+            cmdSQL.Transaction = tran
             With cmdSQL.Parameters
                 .Clear()
                 .Add("@AdminCode", SqlDbType.VarChar).Value = ACADEMY_CODE
@@ -302,7 +305,7 @@ Partial Public Class frmUserAdd2
             End If
 
             If chkUserOutLogin.Checked Then
-                cmdSQL.CommandText = "INSERT INTO Velsaza..Users_OutLogin(AdminCode, UserID) VALUES(@AdminCode, @ID) "
+                cmdSQL.CommandText = "INSERT INTO Velsaza..Users_OutLogin(AdminCode, UserID) SELECT @AdminCode, @ID WHERE NOT EXISTS (SELECT 1 FROM Velsaza..Users_OutLogin WHERE AdminCode=@AdminCode AND UserID=@ID) "
                 With cmdSQL.Parameters
                     .Clear()
                     .Add("@AdminCode", SqlDbType.VarChar).Value = ACADEMY_CODE
@@ -333,11 +336,14 @@ Partial Public Class frmUserAdd2
                 End Try
             End If
 
+            tran.Commit()
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         Catch ex As Exception
+            If tran IsNot Nothing AndAlso tran.Connection IsNot Nothing Then tran.Rollback()
             COMMONFUNCTION.ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
+            cmdSQL.Transaction = Nothing
             strConn.Close()
             Me.Cursor = Cursors.Default
         End Try
