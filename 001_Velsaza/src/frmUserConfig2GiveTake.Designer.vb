@@ -103,7 +103,7 @@ Partial Class frmUserConfig2GiveTake
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(128, 23)
         Me.Label1.TabIndex = 4
-        Me.Label1.Text = "인수(변경전) 선생님:"
+        Me.Label1.Text = "인수(변경후) 선생님:"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'cboNewTeacher
