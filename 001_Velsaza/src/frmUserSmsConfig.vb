@@ -193,6 +193,7 @@ Public Class frmUserSmsConfig
     End Sub
 
     Private Sub lvSmsList_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvSmsList.DoubleClick
+        If PERMIT_LEVEL < 1 Then Exit Sub
         ModifySms()
     End Sub
 
