@@ -21,8 +21,10 @@ Public Class ucCalendarCell
         Me.lvScheduleList.Scrollable = False
         Me.DockPadding.All = 0
 
-        ' This forgets the saved size without restoring it, so a cell reset while enlarged stays
-        ' at the enlarged size.
+        ' A cell reset while enlarged is first restored to its saved size.
+        If MySizeX <> 0 Then
+            Me.Size = New Size(MySizeX, MySizeY)
+        End If
         MySizeX = 0
         MySizeY = 0
     End Sub
