@@ -51,6 +51,7 @@ Public Class ucSubjectTop
 
         Try
 
+            _Tree.BeginUpdate()
             Me.Cursor = Cursors.WaitCursor
             strConn.Open()
 
@@ -73,8 +74,6 @@ Public Class ucSubjectTop
             Dim old_pname As String = ""
             Dim parent_idx As Integer = -1
             Dim node As New TreeNode
-            _Tree.BeginUpdate()
-
             If dr.HasRows Then
                 While dr.Read
 
@@ -107,8 +106,6 @@ Public Class ucSubjectTop
                 End While
             End If
 
-            _Tree.EndUpdate()
-
             ' AllExpand must be set before Load to affect the first fill.
             If _expand = True Then _Tree.ExpandAll()
 
@@ -117,6 +114,7 @@ Public Class ucSubjectTop
         Catch ex As Exception
             Call ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
+            _Tree.EndUpdate()
             strConn.Close()
             Me.Cursor = Cursors.Default
         End Try
@@ -212,15 +210,16 @@ Public Class ucSubjectTop
 
         '과목 수정 창
         Try
-            Dim subjectadd As New frmSubjectAdd2
-            subjectadd.ActionCode = 1
-            subjectadd.SubjectName = SubjectName
-            If subjectadd.ShowDialog = Windows.Forms.DialogResult.OK Then
-                '과목 재정렬
-                tvSubject.Nodes.Clear()
-                ' RefreshTreeView adds a new root each time, so the tree is cleared first.
-                Call RefreshTreeView()
-            End If
+            Using subjectadd As New frmSubjectAdd2
+                subjectadd.ActionCode = 1
+                subjectadd.SubjectName = SubjectName
+                If subjectadd.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    '과목 재정렬
+                    tvSubject.Nodes.Clear()
+                    ' RefreshTreeView adds a new root each time, so the tree is cleared first.
+                    Call RefreshTreeView()
+                End If
+            End Using
         Catch ex As Exception
             Call ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         End Try
