@@ -9,12 +9,22 @@ Module DBCONN
 
     ''' <summary>
     ''' CreateSubKey creates each missing key and opens it writable, which under LocalMachine needs
-    ''' administrator rights.
+    ''' administrator rights; without them the key is opened read-only instead.
     ''' </summary>
-    Public rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE").CreateSubKey("cytalia").CreateSubKey("에듀그램AM")
+    Public rk As Microsoft.Win32.RegistryKey = OpenMachineKey("SOFTWARE\cytalia\에듀그램AM")
 
-    Public rk_login As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE").CreateSubKey("cytalia").CreateSubKey("에듀그램")
-    Public srk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE").CreateSubKey("Microsoft").CreateSubKey("Windows").CreateSubKey("CurrentVersion").CreateSubKey("run")
+    Public rk_login As Microsoft.Win32.RegistryKey = OpenMachineKey("SOFTWARE\cytalia\에듀그램")
+    Public srk As Microsoft.Win32.RegistryKey = OpenMachineKey("SOFTWARE\Microsoft\Windows\CurrentVersion\run")
+
+    Private Function OpenMachineKey(ByVal path As String) As Microsoft.Win32.RegistryKey
+        Try
+            Return Microsoft.Win32.Registry.LocalMachine.CreateSubKey(path)
+        Catch ex As UnauthorizedAccessException
+            Return Microsoft.Win32.Registry.LocalMachine.OpenSubKey(path)
+        Catch ex As System.Security.SecurityException
+            Return Microsoft.Win32.Registry.LocalMachine.OpenSubKey(path)
+        End Try
+    End Function
 
     Public dbconnFingerDBServer As String = ".\data\FingerDB.mdb"
 
@@ -31,7 +41,7 @@ Module DBCONN
         Return builder.ConnectionString
     End Function
     Public Function ConnectionFingerDB() As String
-        ' The relative path resolves against the current directory, not the program folder.
-        Return "Provider=Microsoft.Jet.OLEDB.4.0;User ID=Admin;Data Source=" & dbconnFingerDBServer
+        ' A relative path resolves against the program folder, not the current directory.
+        Return "Provider=Microsoft.Jet.OLEDB.4.0;User ID=Admin;Data Source=" & System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, dbconnFingerDBServer)
     End Function
 End Module
