@@ -41,7 +41,7 @@ Module MAIN
                 If runningAutoUpdate.Length > 0 Then
                     runningAutoUpdate(0).Kill()
                     runningAutoUpdate(0).WaitForExit(5000)
-                    While runningAutoUpdate(0).HasExited = False Or checkCount < 5
+                    While runningAutoUpdate(0).HasExited = False And checkCount < 5
                         System.Threading.Thread.Sleep(500)
                         checkCount += 1
                     End While
@@ -104,7 +104,7 @@ Module MAIN
                         fileVersion = System.Diagnostics.FileVersionInfo.GetVersionInfo(file.FullName).FileVersion
                         lastdate = file.LastWriteTime
 
-                        If (Version > fileVersion And (ObjectType = "exe" Or ObjectType = "dll")) Or (CDate(LastMaketime) > lastdate And ObjectType <> "exe" And ObjectType <> "dll") Then
+                        If (IsNewerVersion(Version, fileVersion) And (ObjectType = "exe" Or ObjectType = "dll")) Or (CDate(LastMaketime) > lastdate And ObjectType <> "exe" And ObjectType <> "dll") Then
                             needToUpdate = True
                             Exit For
                         End If
@@ -155,7 +155,6 @@ Module MAIN
         End Try
 
         Try
-            AttendText = DBCONN.rk.GetValue("AttendText", "안녕! 오늘도 " & ACADEMY_NAME & "에서 열심히 공부해요!").ToString
             HomeText = DBCONN.rk.GetValue("HomeText", "안녕! 즐거운 하루되세요.").ToString
             DelayText = DBCONN.rk.GetValue("DelayText", "지각이에요. 좀더 일찍일찍 다니세요!").ToString
             BirthText = DBCONN.rk.GetValue("BirthText", "오늘은 기쁜날! 생일축하해요!").ToString
@@ -249,6 +248,7 @@ Module MAIN
 
             If Not IO.File.Exists(DBCONN.dbconnFingerDBServer) Then
                 DBCONN.rk.SetValue("FingerDBPath", ".\data\FingerDB.mdb")
+                DBCONN.dbconnFingerDBServer = ".\data\FingerDB.mdb"
             End If
         Catch ex As Exception
             ErrorReports("MAIN4:레지스트리 로드 실패", ex.Message, ex.StackTrace)
@@ -264,6 +264,8 @@ Module MAIN
                 End If
             End If
             If Login.ShowDialog = System.Windows.Forms.DialogResult.OK Then   '로그인이 성공적으로 수행되면
+                ' Built after the login, which loads the academy name when none is stored.
+                AttendText = DBCONN.rk.GetValue("AttendText", "안녕! 오늘도 " & ACADEMY_NAME & "에서 열심히 공부해요!").ToString
                 If CType(DBCONN.rk.GetValue("BasicMode", True), Boolean) Then
                     Application.Run(New frmAttendCheck2)
                 Else
@@ -320,6 +322,15 @@ Module MAIN
             sqlConnection.Close()
         End Try
         Return False
+    End Function
+
+    Private Function IsNewerVersion(ByVal strNew As String, ByVal strOld As String) As Boolean
+        Dim verNew As System.Version = Nothing
+        Dim verOld As System.Version = Nothing
+        If System.Version.TryParse(strNew, verNew) AndAlso System.Version.TryParse(strOld, verOld) Then
+            Return verNew > verOld
+        End If
+        Return strNew > strOld
     End Function
 
     Public Sub InitSocketOpen()
@@ -381,6 +392,8 @@ Module MAIN
         Try
             rcvd = client.GetStream.EndRead(ar)  '수신된 메시지의 길이를 반환
             If rcvd < 1 Then   '길이가 1보다 작으면 종료한다.
+                SERVER_SOCKET_OPEN = False
+                client.Close()
                 Exit Sub
             Else
                 '수신된 메시지를 스트링으로 변환후 패킷을 구분하여 처리하는 함수로 이동한다.
@@ -390,6 +403,9 @@ Module MAIN
             '다음 메시지 수신을 다시 시작한다.
             client.GetStream.BeginRead(readBuffer, 0, READ_BUFFER_SIZE, New AsyncCallback(AddressOf DoRead), Nothing)
         Catch ex As Exception
+            SERVER_SOCKET_OPEN = False
+            client.Close()
+            ErrorReports("DoRead", ex.Message, ex.StackTrace)
         End Try
     End Sub
     Public Sub SendData(ByVal data As String)
