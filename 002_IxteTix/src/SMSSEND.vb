@@ -27,7 +27,7 @@ Module SMSSEND
         ' 9:00 through 21:59.
         If VARS.SmsTimeCheck Then
 
-            If Now.Hour < VARS.TimeBefore Then Return False
+            If Now.Hour < VARS.TimeBefore AndAlso Not (VARS.TimeAfter <= 4 AndAlso Now.Hour <= VARS.TimeAfter) Then Return False
             ' A TimeAfter above 4 is treated as a same-day end hour, and hours 0 to 4 are refused
             ' outright.
             If VARS.TimeAfter > 4 Then
