@@ -12,7 +12,7 @@ Module SOUND
     Public Declare Function waveOutGetNumDevs Lib "winmm.dll" () As Long
 
     Public Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As String, _
-    ByVal hModule As Long, ByVal dwFlags As Long) As Long
+    ByVal hModule As IntPtr, ByVal dwFlags As Integer) As Integer
 
     ''' <summary>
     ''' Returns False when no wave output device exists, because a Boolean function without Return
