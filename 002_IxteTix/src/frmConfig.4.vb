@@ -22,7 +22,7 @@ Partial Public Class frmConfig
 
     ''' <summary>
     ''' WaveOpen is shared by every sound picker and the skin picker. The skin picker sets its
-    ''' Filter and nothing here resets it, so the last Filter set stays in effect.
+    ''' Filter and restores the previous Filter once its dialog closes.
     ''' </summary>
     Private Sub btnAttendFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAttendFind.Click
         '' ok 클릭시 파일경로와 파일명을 파일 패스 텍스트 박스에 기입
@@ -147,6 +147,7 @@ Partial Public Class frmConfig
 
     Private Sub btnAcaSkinFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAcaSkinFind.Click
         '' 출입 매니져에 표시될 배경화면 경로를 텍스트 박스에 기입
+        Dim sPrevFilter As String = WaveOpen.Filter
         Try
             ''이미지 파일 필터 (bmp 제외)
             WaveOpen.Filter = "Images Files(*.jpg; *.gif)|*.jpg; *.gif"
@@ -156,11 +157,15 @@ Partial Public Class frmConfig
                 Me.txtAcaFile.Text = WaveOpen.FileName
                 ' Image.FromFile keeps the file open while the image is alive. A file that is not
                 ' a valid image throws and is logged below.
+                Dim oldImage As Image = Me.picPreviewSkin.Image
                 Me.picPreviewSkin.Image = Image.FromFile(txtAcaFile.Text)
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End If
 
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
+        Finally
+            WaveOpen.Filter = sPrevFilter
         End Try
     End Sub
 
