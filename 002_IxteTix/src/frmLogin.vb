@@ -17,7 +17,7 @@ Public Class frmLogin
             txtUserID.Text = DBCONN.rk.GetValue("LOGIN_ID", "")
         End If
         chkIsPwdSave.Checked = DBCONN.rk.GetValue("LOGIN_PW_SAVE", False)
-        If chkIsIDsave.Checked = True AndAlso txtUserPwd.Text.Length = 0 Then
+        If chkIsPwdSave.Checked = True AndAlso txtUserPwd.Text.Length = 0 Then
             txtUserPwd.Text = DBCONN.rk.GetValue("LOGIN_PW", "")
         End If
 
@@ -168,10 +168,10 @@ Public Class frmLogin
         pnlLoading.Refresh()
 
         IS_GUEST_USER = True
-        UpdateLog()
         ACADEMY_CODE = "VelsazaGuest"
         ACADEMY_NAME = "elvetia"
         DBCONN.dbconnName = "VelsazaGuest"
+        UpdateLog()
 
         'MDI 부모폼 띄우기
         DialogResult = Windows.Forms.DialogResult.OK
@@ -215,6 +215,8 @@ Public Class frmLogin
 
                         Return True
                     Else
+                        pbLogin.Value = 0
+                        Me.Cursor = Cursors.Default
                         pnlLoading.Visible = False
                         pnlLogin.Enabled = True
                         txtUserID.Text = ""
