@@ -77,6 +77,8 @@ Public Class frmMemberSelect
             End If
 
         Catch ex As Exception
+            Me.txtMessage.Text = ex.Message
+            ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
             ' Runs on success or failure, so the shared connection is closed before the next Open.
             strConn.Close()
@@ -122,6 +124,8 @@ Public Class frmMemberSelect
             End If
 
         Catch ex As Exception
+            Me.txtMessage.Text = ex.Message
+            ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
             strConn.Close()
         End Try
@@ -135,14 +139,18 @@ Public Class frmMemberSelect
 
         If e.KeyData = Keys.NumPad1 Then
             ' 1번 회원 코드
-            Me.SelectedMemberCode = Me.txtName1.Tag.ToString()
-            ' Setting DialogResult closes the dialog when it is shown modally.
-            Me.DialogResult = DialogResult.OK
+            If Me.txtName1.Tag IsNot Nothing Then
+                Me.SelectedMemberCode = Me.txtName1.Tag.ToString()
+                ' Setting DialogResult closes the dialog when it is shown modally.
+                Me.DialogResult = DialogResult.OK
+            End If
 
         ElseIf e.KeyData = Keys.NumPad2 Then
             ' 2번 회원 코드
-            Me.SelectedMemberCode = Me.txtName2.Tag.ToString
-            Me.DialogResult = DialogResult.OK
+            If Me.txtName2.Tag IsNot Nothing Then
+                Me.SelectedMemberCode = Me.txtName2.Tag.ToString
+                Me.DialogResult = DialogResult.OK
+            End If
 
         ElseIf e.KeyData = Keys.NumPad3 Then        ' 3번 회원 코드
             If Num3Enabled Then
