@@ -11,6 +11,8 @@ Module COMMONFUNCTION
     Private intReadByte As Integer = 0          '파일에서 읽은 값
     Private intFileSize As Integer = 0          '하나의 파일 사이즈(다운된 양)
     Private intAllFileSize As Integer = 0       '모든 다운된 파일 사이즈.
+    Private lngFileBytes As Long = 0            '하나의 파일 다운된 바이트 수
+    Private lngAllFileBytes As Long = 0         '모든 다운된 바이트 수
 
     Public Sub ErrorReports(ByVal sender As String, ByVal ex As Exception)
     End Sub
@@ -43,15 +45,18 @@ Module COMMONFUNCTION
 
             '실제 다운된 용량 체크
             intFileSize = 0
+            lngFileBytes = 0
             '인터넷에서 읽은 정보를 파일에 쓴다. 
             Do
                 readCount = objStream.Read(downBuffer, OFFSET, BUFFERSIZE)
                 objFile.Write(downBuffer, OFFSET, readCount)
 
                 '하나의 파일 용량체크
-                intFileSize = intFileSize + CInt(readCount / 1024)
+                lngFileBytes = lngFileBytes + readCount
+                intFileSize = CInt(lngFileBytes \ 1024)
                 '전체 파일 용량체크
-                intAllFileSize = intAllFileSize + CInt(readCount / 1024)
+                lngAllFileBytes = lngAllFileBytes + readCount
+                intAllFileSize = CInt(lngAllFileBytes \ 1024)
                 Application.DoEvents()
             Loop While readCount <> 0
 
@@ -62,6 +67,10 @@ Module COMMONFUNCTION
             Thread.Sleep(50)
         Catch ex As Exception
             ErrorReports("mdCOMMONFUCTION::DownLoad", ex)
+        Finally
+            If objFile IsNot Nothing Then objFile.Close()
+            If objStream IsNot Nothing Then objStream.Close()
+            If objResp IsNot Nothing Then objResp.Close()
         End Try
     End Function
 
