@@ -41,7 +41,7 @@ Public Module NPASS
         For Each sCurrentChar In Value.ToCharArray()
             iCurrentValueHex = sCurrentChar
             iCurrentValueHex = CInt(Microsoft.VisualBasic.Asc(iCurrentValueHex)) + Microsoft.VisualBasic.Asc(iKeyAsciiValue(iKeyPosition))
-            sValueHex = sValueHex & iCurrentValueHex.PadRight(3, "0"c)
+            sValueHex = sValueHex & iCurrentValueHex.PadLeft(3, "0"c)
             iKeyPosition += 1
         Next
 
