@@ -13,15 +13,15 @@ Public Class frmAutoUpdater2
             Dim strPath As String = Application.StartupPath
 
             If DBCONN.RESTORE_MODE = True Then
-                If IO.File.Exists(strPath & "\Velsaza.exe") = True AndAlso IO.File.GetAttributes(strPath & "\Velsaza.exe") <> IO.FileAttributes.ReadOnly Then
+                If IO.File.Exists(strPath & "\Velsaza.exe") = True AndAlso (IO.File.GetAttributes(strPath & "\Velsaza.exe") And IO.FileAttributes.ReadOnly) <> IO.FileAttributes.ReadOnly Then
                     IO.File.Delete(strPath & "\Velsaza.exe")
                 End If
 
-                If IO.File.Exists(strPath & "\IxteTix.exe") = True AndAlso IO.File.GetAttributes(strPath & "\IxteTix.exe") <> IO.FileAttributes.ReadOnly Then
+                If IO.File.Exists(strPath & "\IxteTix.exe") = True AndAlso (IO.File.GetAttributes(strPath & "\IxteTix.exe") And IO.FileAttributes.ReadOnly) <> IO.FileAttributes.ReadOnly Then
                     IO.File.Delete(strPath & "\IxteTix.exe")
                 End If
 
-                If IO.File.Exists(strPath & "\VelsazaCID.exe") = True AndAlso IO.File.GetAttributes(strPath & "\VelsazaCID.exe") <> IO.FileAttributes.ReadOnly Then
+                If IO.File.Exists(strPath & "\VelsazaCID.exe") = True AndAlso (IO.File.GetAttributes(strPath & "\VelsazaCID.exe") And IO.FileAttributes.ReadOnly) <> IO.FileAttributes.ReadOnly Then
                     IO.File.Delete(strPath & "\VelsazaCID.exe")
                 End If
             End If
@@ -113,7 +113,7 @@ Public Class frmAutoUpdater2
             If objFile.Exists = False Then
                 WriteList(strPath, strVersion, strName, strSize)
                 Return
-            ElseIf objFile.Attributes = IO.FileAttributes.ReadOnly Then
+            ElseIf (objFile.Attributes And IO.FileAttributes.ReadOnly) = IO.FileAttributes.ReadOnly Then
                 objFile.Attributes = IO.FileAttributes.Normal
             End If
 
@@ -121,7 +121,7 @@ Public Class frmAutoUpdater2
             dtFileCreateDate = objFile.LastWriteTime
 
             '파일 버전이 틀리면 대상 추가-----------------------------------------------------------------------------------------------------
-            If (strVersion > strFileVersion) And (strType = "exe" Or strType = "dll") Then
+            If IsNewerVersion(strVersion, strFileVersion) And (strType = "exe" Or strType = "dll") Then
                 WriteList(strPath, strVersion, strName, strSize)
             ElseIf (strDate > dtFileCreateDate) And strType <> "exe" And strType <> "dll" Then
                 WriteList(strPath, strVersion, strName, strSize)
@@ -228,7 +228,7 @@ Public Class frmAutoUpdater2
                     PROC(0).Kill()
                     PROC(0).WaitForExit(5000)
 
-                    While (PROC(0).HasExited = False Or intCount < 5)
+                    While (PROC(0).HasExited = False And intCount < 5)
                         System.Threading.Thread.Sleep(500)
                         intCount += 1
                     End While
@@ -255,6 +255,15 @@ Public Class frmAutoUpdater2
         Dim strBaseFull As String = IO.Path.GetFullPath(strBase).TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
         Dim strTargetFull As String = IO.Path.GetFullPath(strTarget)
         Return strTargetFull.StartsWith(strBaseFull, StringComparison.OrdinalIgnoreCase)
+    End Function
+
+    Private Function IsNewerVersion(ByVal strNew As String, ByVal strOld As String) As Boolean
+        Dim verNew As Version = Nothing
+        Dim verOld As Version = Nothing
+        If Version.TryParse(strNew, verNew) AndAlso Version.TryParse(strOld, verOld) Then
+            Return verNew > verOld
+        End If
+        Return strNew > strOld
     End Function
 
     Private Sub EndUpdateProcess()
