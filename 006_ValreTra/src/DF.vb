@@ -404,7 +404,7 @@ Public NotInheritable Class DF
         For Each Ch As Char In Value.ToCharArray
             TempVal = Ch
             TempVal = Asc(TempVal) + Asc(ArrKey(Count))
-            Total &= TempVal.PadRight(3, "0")
+            Total &= TempVal.PadLeft(3, "0")
 
             Count += 1
         Next
@@ -506,17 +506,20 @@ Public NotInheritable Class DF
 
             Try
                 strIPAddress = "http://ip-check.example/index.php/welcome/myip"
-                Dim objWebClient As New WebClient()
-                strIPAddress = objWebClient.DownloadString(strIPAddress)
+                Using objWebClient As New WebClient()
+                    strIPAddress = objWebClient.DownloadString(strIPAddress)
+                End Using
             Catch ex As System.Exception
                 fnErrorReportNcontrol("DF:fnGetIPAddressOutside", ex, "IP확인사이트1 오류/" & strIPAddress & "=http://ip-check.example/index.php/welcome/myip")
+                strIPAddress = ""
             Finally
 
             End Try
             If strIPAddress.Length = 0 Then
                 Try
-                    Dim objWebClient As New WebClient()
-                    strIPAddress = objWebClient.DownloadString("http://www.cmyip.com/")
+                    Using objWebClient As New WebClient()
+                        strIPAddress = objWebClient.DownloadString("http://www.cmyip.com/")
+                    End Using
                     strIPAddress = strIPAddress.Split("-")(0).Replace(" ", "")
                     strIPAddress = strIPAddress.Replace(vbCrLf, "")
                     strIPAddress = strIPAddress.Replace("<html><head><title>MyIPAddressIs", "")
@@ -529,8 +532,9 @@ Public NotInheritable Class DF
 
             If strIPAddress.Length = 0 Then
                 Try
-                    Dim objWebClient As New WebClient()
-                    strIPAddress = objWebClient.DownloadString("http://x-y.net/ip/")
+                    Using objWebClient As New WebClient()
+                        strIPAddress = objWebClient.DownloadString("http://x-y.net/ip/")
+                    End Using
                     strIPAddress = strIPAddress.Replace(" ", "")
                     strIPAddress = strIPAddress.Replace("당신의아이피는", "")
                     strIPAddress = strIPAddress.Replace("입니다.", "")
@@ -883,7 +887,7 @@ Public NotInheritable Class DF
             Return False
         ElseIf strText.Length > intMaxLength And intMaxLength > 0 Then
             If strMessageBox.Length > 0 Then
-                If intMinLength > 1 Then
+                If intMaxLength > 0 Then
                     MsgBox(strMessageBox & strParticle & " " & intMaxLength & "자 이하로 입력하여 주세요.", MsgBoxStyle.Exclamation, "확인")
                 Else
                     MsgBox(strMessageBox & strParticle & " 입력하여 주세요.", MsgBoxStyle.Exclamation, "확인")
@@ -1371,7 +1375,7 @@ Public NotInheritable Class DF
             Case DF.DateFormat.yyyyMMddtthhmm
                 strDate = dtDate.ToString("yyyy-MM-dd tt hh:mm")
             Case DF.DateFormat.yyyyMMdd_dw
-                strDate = dtDate.ToString("yy-MM-dd") & "(" & fnFormatDateWeekday(dtDate, FormatWeek.Kor) & ")"
+                strDate = dtDate.ToString("yyyy-MM-dd") & "(" & fnFormatDateWeekday(dtDate, FormatWeek.Kor) & ")"
             Case DF.DateFormat.MMdd_dw
                 strDate = dtDate.ToString("MM-dd") & "(" & fnFormatDateWeekday(dtDate, FormatWeek.Kor) & ")"
         End Select
@@ -2957,7 +2961,7 @@ Public NotInheritable Class DF
                                     strFileVar = System.Diagnostics.FileVersionInfo.GetVersionInfo(drFile.FullName).FileVersion
                                     dtmFileTime = drFile.LastWriteTime
 
-                                    If (strObjectVar > strFileVar And (strObjectType = "exe" Or strObjectType = "dll")) Or _
+                                    If ((strObjectType = "exe" Or strObjectType = "dll") AndAlso IsNewerVersion(strObjectVar, strFileVar)) Or _
                                        (DateTime.Compare(CDate(strMakeDate), dtmFileTime) > 0 And strObjectType <> "exe" And strObjectType <> "dll") Then
                                         UpdateTF = True
                                         Exit For
@@ -3001,6 +3005,15 @@ Public NotInheritable Class DF
         If errLv <> 0 Then Result = errLv
 
         Return Result
+    End Function
+
+    Private Shared Function IsNewerVersion(ByVal strNew As String, ByVal strOld As String) As Boolean
+        Dim verNew As Version = Nothing
+        Dim verOld As Version = Nothing
+        If Version.TryParse(strNew, verNew) AndAlso Version.TryParse(strOld, verOld) Then
+            Return verNew > verOld
+        End If
+        Return strNew > strOld
     End Function
 
 
