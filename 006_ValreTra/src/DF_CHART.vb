@@ -634,6 +634,7 @@ Public Class DF_CHART
                     rectBar.Y = intBarContentY + 30
 
                     ' Gradient 색상 지정
+                    lgbBar(j Mod 6).Dispose()
                     lgbBar(j Mod 6) = New _
                     System.Drawing.Drawing2D.LinearGradientBrush( _
                     rectBar, colGradient(j Mod 6, 1), colGradient(j Mod 6, 2), _
@@ -691,9 +692,9 @@ Public Class DF_CHART
             ' 라인 값들 그리기
             If intYAxisLineCount > 0 Then
                 For i = 1 To intYAxisLineCount
-                    ' Gridlines split the baseline height into lineCount + 1 equal parts, measured
-                    ' down from the top padding.
-                    intYAxisLineY = intBarContentY / (intYAxisLineCount + 1) * i
+                    ' Gridlines split the height between the top padding and the baseline into
+                    ' lineCount + 1 equal parts, measured down from the top padding.
+                    intYAxisLineY = (intBarContentY - intBoardPadding) / (intYAxisLineCount + 1) * i
 
                     If blnYAxisLineDotTF Then
                         penChartSubLine.DashStyle = Drawing2D.DashStyle.Dash
@@ -736,6 +737,7 @@ Public Class DF_CHART
                     If intXAxisValue(i, j) <> 0 AndAlso Not (blnChartValueMinusValidTF = False And intXAxisValue(i, j) < 0) Then
                         ' The brush is rebuilt on the bar's own rectangle so the horizontal
                         ' gradient spans exactly one bar width instead of repeating every 20 px.
+                        lgbBar(j Mod 6).Dispose()
                         lgbBar(j Mod 6) = New _
                         System.Drawing.Drawing2D.LinearGradientBrush( _
                         rectBar, colGradient(j Mod 6, 1), colGradient(j Mod 6, 2), _
@@ -748,7 +750,9 @@ Public Class DF_CHART
                         g.DrawLine(penBarHighLight, rectBar.X + 2, rectBar.Y, rectBar.X + 2, rectBar.Y + rectBar.Height)
 
                         ' Draw Border
-                        g.DrawRectangle(New Pen(colGradient(j Mod 6, 0), 0.5), rectBar.X, rectBar.Y, rectBar.Width, rectBar.Height)
+                        Using penBorder As New Pen(colGradient(j Mod 6, 0), 0.5)
+                            g.DrawRectangle(penBorder, rectBar.X, rectBar.Y, rectBar.Width, rectBar.Height)
+                        End Using
                     End If
 
                     ' 차트 상단에 값 표시
@@ -864,7 +868,9 @@ Public Class DF_CHART
 
         ' A semi-transparent white fill is used instead of Clear so only the chart area is
         ' lightened and the rest of the page is left alone.
-        g.FillRectangle(New SolidBrush(Color.FromArgb(150, 255, 255, 255)), New Rectangle(0, 0, intBoardWidth, intBoardHeight))
+        Using sbWhite As New SolidBrush(Color.FromArgb(150, 255, 255, 255))
+            g.FillRectangle(sbWhite, New Rectangle(0, 0, intBoardWidth, intBoardHeight))
+        End Using
 
         intOldWidth = intBoardWidth
         intOldHeight = intBoardHeight
@@ -1246,14 +1252,18 @@ Public Class DF_CHART
                         rectLine.Height = intBarContentY - ((intXAxisValue(i + 1, j) / intYAxisMaxValue) * 100 * intYAxisRate)
 
                         ' Draw Line
-                        g.DrawLine(New Pen(colGradient(j Mod 6, 1), 1), rectLine.X, rectLine.Y, rectLine.Width, rectLine.Height)
+                        Using penSeries As New Pen(colGradient(j Mod 6, 1), 1)
+                            g.DrawLine(penSeries, rectLine.X, rectLine.Y, rectLine.Width, rectLine.Height)
+                        End Using
                     End If
 
                     ' The 8×8 marker is centred on the point.
                     If blnChartLineTopCheckTF Then
                         ' Draw Point
-                        g.FillRectangle(New SolidBrush(colGradient(j Mod 6, 0)), _
-                                        rectLine.X - 4, rectLine.Y - 4, 8, 8)
+                        Using sbPoint As New SolidBrush(colGradient(j Mod 6, 0))
+                            g.FillRectangle(sbPoint, _
+                                            rectLine.X - 4, rectLine.Y - 4, 8, 8)
+                        End Using
                     End If
 
                     ' 차트 상단에 값 표시
@@ -1393,7 +1403,9 @@ Public Class DF_CHART
             ' Bitmap from it. The panel therefore shows a snapshot, and drawing done on g later
             ' appears only after the next call here.
             Dim ip As IntPtr = mb.GetHbitmap
+            Dim imgOld As Image = picPanel.BackgroundImage
             picPanel.BackgroundImage = System.Drawing.Bitmap.FromHbitmap(ip)
+            If imgOld IsNot Nothing Then imgOld.Dispose()
             ' The handle from GetHbitmap is not released by the Bitmap built from it, so it must
             ' be deleted here or every redraw keeps one GDI object.
             DeleteObject(ip)
