@@ -52,8 +52,8 @@ Public Class DF_EMAIL
 
 
         Try
-            Dim email As New MailMessage(strFrom, strTo, strSubject, strBody)
-            Dim smtp As New SmtpClient(strPopServerURL, intPort) 'cafe24
+            Using email As New MailMessage(strFrom, strTo, strSubject, strBody)
+            Using smtp As New SmtpClient(strPopServerURL, intPort) 'cafe24
 
             smtp.DeliveryMethod = SmtpDeliveryMethod.Network
             smtp.Credentials = New System.Net.NetworkCredential(strUserID, strUserPWD)
@@ -65,7 +65,7 @@ Public Class DF_EMAIL
 
             If strAddAddress.Length > 0 Then
                 For Each str As String In strAddAddress.Split(";"c)
-                    email.Bcc.Add(str)
+                    If str.Trim.Length > 0 Then email.Bcc.Add(str)
                 Next
             End If
 
@@ -92,6 +92,8 @@ Public Class DF_EMAIL
                 DF.fnMessageBox(DF.MessageType.MsgEtcExclamation, "Email주소를 확인하세요.", "Email주소")
                 Return False
             End If
+            End Using
+            End Using
 
         Catch ex As Exception
             ' The error context joins server, recipient, sender and attachment path with "|".
