@@ -303,14 +303,16 @@ Public NotInheritable Class DF_NOTICE
 
             If bUse = True Then
                 If Now.ToString("yyyy-MM-dd") >= CDate(strRegDate).ToString("yyyy-MM-dd") Then
-                    ' There is no comparison with strFlagPgmSet here, so the program popup opens
-                    ' on every call inside its date window. The returned flag still records its
+                    ' The program popup is compared with strFlagPgmSet, so it opens at most once
+                    ' a day inside its date window. The returned flag still records its
                     ' index.
                     If Now.ToString("yyyy-MM-dd") <= CDate(strEndDate).ToString("yyyy-MM-dd") Then
+                        If strFlagPgmSet = strFlagPgm Then
+                        Else
+                            Dim frmWorkView As New frmWebBrowser(PopupUrl, intSizeX + 48, intSizeY + 109)
 
-                        Dim frmWorkView As New frmWebBrowser(PopupUrl, intSizeX + 48, intSizeY + 109)
-
-                        frmWorkView.Show()
+                            frmWorkView.Show()
+                        End If
                     Else
                         strFlagPgm = Now.ToString("yyyyMMdd") + "|" + "0"
                     End If
