@@ -168,8 +168,9 @@ Public Class DF_PRINT_TAXPAPER
         ' Attached before the preview, since the preview builds its pages by raising
         ' PrintPage.
         AddHandler pd.PrintPage, New PrintPageEventHandler(AddressOf Me.pd_PrintPage)
+        Dim printPreviewDlg As New System.Windows.Forms.PrintPreviewDialog
+        Dim icoPreview As Icon = Nothing
         Try
-            Dim printPreviewDlg As New System.Windows.Forms.PrintPreviewDialog
             pd.DocumentName = "세금계산서 출력"
             ' temp
             pd.DefaultPageSettings.Landscape = False  ' default: 가로. 세로방향
@@ -178,7 +179,8 @@ Public Class DF_PRINT_TAXPAPER
 
             Try
                 ' A missing icon.ico only leaves the default icon.
-                printPreviewDlg.Icon = New Icon(System.Windows.Forms.Application.StartupPath & "\icon.ico")
+                icoPreview = New Icon(System.Windows.Forms.Application.StartupPath & "\icon.ico")
+                printPreviewDlg.Icon = icoPreview
             Catch ex As Exception
             End Try
 
@@ -192,6 +194,10 @@ Public Class DF_PRINT_TAXPAPER
 
         Catch ex As Exception
             fnErrorReportNcontrol("clsAddTaxPaperPrint::sbPrintDocument()", ex)
+        Finally
+            printPreviewDlg.Dispose()
+            If icoPreview IsNot Nothing Then icoPreview.Dispose()
+            pd.Dispose()
         End Try
 
     End Sub
@@ -884,8 +890,8 @@ Public Class DF_PRINT_TAXPAPER
 
             ' And binds tighter than Or. So both copies get the note when intTarget is 3;
             ' otherwise only the copy picked by intTargetBigo (1 top, 2 bottom) gets it. With
-            ' intTarget 1 or 2 and intTargetBigo 3, no copy gets the note.
-            If intTarget = 3 OrElse (intTargetBigo = 1 And isTop) Or (intTargetBigo = 2 And Not isTop) Then
+            ' intTarget 1 or 2 and intTargetBigo 3, the printed copy gets the note.
+            If intTarget = 3 OrElse intTargetBigo = 3 OrElse (intTargetBigo = 1 And isTop) Or (intTargetBigo = 2 And Not isTop) Then
                 ' 1줄 네번째
                 ' 비고는 없을수도 있다.
                 If isTaxPaper = True Then
