@@ -50,6 +50,7 @@ Public Module DF_SOUND
     Private PlayStatus As Boolean = False
     Private CurrentFileName As String = ""
     Private intRepeatCount As Integer = 1
+    Private ReadOnly PlayLock As New Object
 
 #End Region
 
@@ -87,14 +88,15 @@ Public Module DF_SOUND
             ' As a background thread, it does not keep the process alive while playing.
             soundThread.IsBackground = True
             soundThread.Name = "Effect"
-            CurrentFileName = FileName
-            intRepeatCount = inRepeatCount
-
-            ' While a sound is playing, a new request is dropped, though the fields above are
-            ' already overwritten.
-            If PlayStatus = False Then
-                soundThread.Start()
-            End If
+            ' While a sound is playing, a new request is dropped and the fields are left as they are.
+            SyncLock PlayLock
+                If PlayStatus = False Then
+                    CurrentFileName = FileName
+                    intRepeatCount = inRepeatCount
+                    PlayStatus = True
+                    soundThread.Start()
+                End If
+            End SyncLock
 
         Catch ex As Exception
 
@@ -108,8 +110,8 @@ Public Module DF_SOUND
         Try
             If PlayStatus = True Then
                 PlayStatus = False
-                Dim str As String = ""
-                PlaySound(str, SND_NOSTOP)
+                Dim str As String = Nothing
+                PlaySound(str, 0)
             End If
             ' PlayerStop is raised even when nothing was playing.
             RaiseEvent PlayerStop()
@@ -130,6 +132,7 @@ Public Module DF_SOUND
                 PlayStatus = True
                 ' A repeat count below 1 plays nothing but still raises PlayerStop.
                 For intIndex = 1 To intRepeatCount
+                    If PlayStatus = False Then Exit For
 
                     ' Without SND_ASYNC, each call blocks until the file ends, so repeats play
                     ' back to back. SND_NODEFAULT stops the system default sound from playing in
