@@ -55,7 +55,7 @@ Public Class NControlBirthday
         intDay = fnCodeCurrentCode(cboBirthDay)
 
         strMonth = Me.fnGetMonth
-        Select Case strMonth
+        Select Case Val(strMonth)
             Case 2
                 ' Gregorian leap rule: 1900 is not leap (divisible by 100, not 400), 2000 is. With
                 ' no year chosen the code is 0, and 0 Mod 400 = 0, so day 29 passes.
