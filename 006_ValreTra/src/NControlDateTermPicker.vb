@@ -195,10 +195,6 @@ Public Class NControlDateTermPicker
 
     Private Sub ChangeViewTermButton()
 
-        ' ViewTermStatusChange raises DateValueChanged once loaded, so changing these properties
-        ' after Load fires that event.
-        ViewTermStatusChange()
-
         If blnViewTermEnabledTF = True Then
             btnViewTermTF.Visible = True
             If blnViewTermTF = True Then
@@ -212,6 +208,10 @@ Public Class NControlDateTermPicker
             dtpEndDate.Visible = False
             blnViewTermTF = False
         End If
+
+        ' ViewTermStatusChange raises DateValueChanged once loaded, so changing these properties
+        ' after Load fires that event.
+        ViewTermStatusChange()
 
     End Sub
 
@@ -372,7 +372,7 @@ Public Class NControlDateTermPicker
                 Case PreNextTermDiv.TermOneMonth
                     dtpEndDate.Value = dtpStartDate.Value
                 Case PreNextTermDiv.TermThreeMonth
-                    dtpEndDate.Value = dtpStartDate.Value.AddDays(2)
+                    dtpEndDate.Value = dtpStartDate.Value.AddMonths(2)
                 Case PreNextTermDiv.TermOneYear
                     dtpEndDate.Value = dtpStartDate.Value
             End Select
