@@ -250,11 +250,18 @@ Public Class NControlKeyboard
                     intCount += 1
                     strTemp = fnGethangle()
                 ' Initial and vowel are pending, so the consonant goes into slot 2 as the first
-                ' final.
+                ' final. A consonant that can't be a final commits the syllable and starts a new one.
                 Case 2  ': 종성입력
-                    strKeys(intCount) = strKeyCode
-                    intCount += 1
-                    strTemp = fnGethangle()
+                    If fnGetJong(strKeyCode, Chr(0)) > 0 Then
+                        strKeys(intCount) = strKeyCode
+                        intCount += 1
+                        strTemp = fnGethangle()
+                    Else
+                        strTemp = fnGetHangleWithInit()
+                        strKeys(intCount) = strKeyCode
+                        intCount += 1
+                        strTemp = fnGethangle()
+                    End If
 
                 ' A second final is kept only when fnGetJong knows the pair, e.g. ㄹ then ㄱ gives 9
                 ' (ㄺ). An unknown pair returns -1, so the pending syllable is committed and the
