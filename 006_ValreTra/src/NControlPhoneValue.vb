@@ -34,8 +34,8 @@ Public Class NControlPhoneValue
             blnLocalCodeDirectTF = blnValue
 
             ' Only one area-code field is visible at a time.
-            txtNum1.Visible = blnLocalCodeDirectTF
-            cboNum1.Visible = Not (blnLocalCodeDirectTF)
+            txtNum1.Visible = Not (isReadOnly) And blnLocalCodeDirectTF
+            cboNum1.Visible = Not (isReadOnly) And Not (blnLocalCodeDirectTF)
         End Set
     End Property
 #End Region
@@ -295,7 +295,7 @@ Public Class NControlPhoneValue
 
         ' A four-character code such as "1588" needs only 4 digits in the other fields; other
         ' codes need 6.
-        If cboNum1.Text.Length = 4 Then
+        If If(blnLocalCodeDirectTF, txtNum1.Text, cboNum1.Text).Length = 4 Then
             If (txtNum2.Text & txtNum3.Text).Length < 4 Then
                 blnComplate = False
 
