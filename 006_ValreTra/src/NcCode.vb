@@ -14,6 +14,7 @@ Public Class NcCode
     Public Sub New()
         strText = ""
         aryItem = New Hashtable
+        aryItemItemIndex = New Hashtable
     End Sub
 
     Public Sub New(ByVal Name As String, ByVal ParamArray pa() As Object)
