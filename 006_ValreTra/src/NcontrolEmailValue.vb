@@ -96,6 +96,8 @@ Public Class NcontrolEmailValue
                 Me.fnSetMailServer = Value.Split("@")(1)
             Else
                 SetUserID = Value
+                If cboEmail2.Items.Count > 0 Then cboEmail2.SelectedIndex = 0
+                Me.txtEmail3.Text = ""
             End If
         End Set
     End Property
@@ -133,7 +135,7 @@ Public Class NcontrolEmailValue
         If blnValid And fnSetMailServer.Length = 0 Then
             blnValid = False
             MsgBox(strName & strParticle & " 입력하여 주세요.", MsgBoxStyle.Exclamation, "확인")
-            txtEmail1.Focus()
+            If DF.fnCodeCurrentCode(cboEmail2) = "-" Then txtEmail3.Focus() Else cboEmail2.Focus()
             blnValid = False
         End If
 
