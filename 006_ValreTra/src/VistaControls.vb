@@ -390,7 +390,7 @@ Public Class VistaControls
                         TargetColor = Color.Aquamarine
                         CallThread()
                     Else
-                        If CC.ThreadState = System.Threading.ThreadState.Running Then
+                        If Not CC Is Nothing AndAlso CC.IsAlive Then
                             CC.Abort()
                         End If
                         Me.BackColor = Color.White
@@ -415,7 +415,7 @@ Public Class VistaControls
             Try
                 CC = New System.Threading.Thread(AddressOf ColorChange)
                 CC.Name = "AlphaColor"
-                CC.IsBackground = False
+                CC.IsBackground = True
                 CC.Start()
             Catch ex As Exception
             End Try
@@ -458,10 +458,10 @@ Public Class VistaControls
                         B -= Bx
                         If B < TargetColor.B Then B = TargetColor.B
                     End If
-                    Me.BackColor = Color.FromArgb(R, G, B)
-                    ' A step that lands exactly on White is shown as Aquamarine instead.
-                    If Me.BackColor.ToArgb = Color.White.ToArgb Then
-                        Me.BackColor = Color.Aquamarine
+                    If Me.IsHandleCreated Then
+                        Me.Invoke(New Action(Of Color)(AddressOf SetStepColor), Color.FromArgb(R, G, B))
+                    Else
+                        SetStepColor(Color.FromArgb(R, G, B))
                     End If
                     IX += 1
                     System.Threading.Thread.Sleep(10)
@@ -481,6 +481,14 @@ Public Class VistaControls
                 ' Each leg runs on a new thread, swapping the target between White and Aquamarine,
                 ' until ActPoint is cleared.
                 CallThread()
+            End If
+        End Sub
+
+        Private Sub SetStepColor(ByVal C As Color)
+            Me.BackColor = C
+            ' A step that lands exactly on White is shown as Aquamarine instead.
+            If Me.BackColor.ToArgb = Color.White.ToArgb Then
+                Me.BackColor = Color.Aquamarine
             End If
         End Sub
 
@@ -585,19 +593,23 @@ Public Class VistaControls
         End Property
 
         Protected Overrides Sub OnMouseEnter(ByVal e As System.EventArgs)
+            MyBase.OnMouseEnter(e)
             ' Each hover, move or focus change forces a repaint.
             Me.Invalidate()
         End Sub
 
         Protected Overrides Sub OnMouseLeave(ByVal e As System.EventArgs)
+            MyBase.OnMouseLeave(e)
             Me.Invalidate()
         End Sub
 
         Protected Overrides Sub OnMouseMove(ByVal mevent As System.Windows.Forms.MouseEventArgs)
+            MyBase.OnMouseMove(mevent)
             Me.Invalidate()
         End Sub
 
         Protected Overrides Sub OnLostFocus(ByVal e As System.EventArgs)
+            MyBase.OnLostFocus(e)
             Me.Invalidate()
         End Sub
 
@@ -771,6 +783,7 @@ Public Class VistaControls
 
             G_SolidBrush.Dispose()
             G_Pen.Dispose()
+            G_Pen2.Dispose()
             GP_LinearGradientBrush.Dispose()
 
         End Sub
