@@ -54,10 +54,15 @@ Public Class frm1MdiChildeParent
         Try
             ' Nothing is saved unless the file already exists; this class never creates it.
             If System.IO.File.Exists(XmlFileName) Then
+                dsFormSize.Clear()
+                dsFormSize.ReadXml(XmlFileName)
                 If Me.WindowState = FormWindowState.Maximized Then
                     dsFormSize.Tables("MaxForm").Rows(0).Item(0) = 1
                 Else
                     dsFormSize.Tables("MaxForm").Rows(0).Item(0) = 0
+                    For Each dr In dsFormSize.Tables("FormSize").Select("FormName='" & Me.Name & "'")
+                        dr.Delete()
+                    Next
                     dr = dsFormSize.Tables("FormSize").NewRow
                     With dr
                         .Item("FormName") = Me.Name
