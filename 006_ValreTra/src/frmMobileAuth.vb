@@ -31,6 +31,8 @@ Public Class frmMobileAuth
             If RemaindSecond = 0 Then
                 Timer1Second.Stop()
                 RemaindSecond = 180
+                SendAuthNumberTF = False
+                AuthNumber = ""
                 MsgBox("인증번호 입력 시간 초과하였습니다.", MsgBoxStyle.Exclamation)
                 txtPhone.Enabled = True
                 btnAuthSend.Enabled = True
