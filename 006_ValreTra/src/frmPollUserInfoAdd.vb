@@ -114,13 +114,16 @@ Public Class frmPollUserInfoAdd
 
         Try
 
-            Dim frm As frmZip = New frmZip(New SqlConnection(DBCONN.ConnectionString), "", "", "")
-            ' Zip and address change only when the search dialog returns OK.
-            If frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
-                Me.txtZip.Text = frm.fnGetZip
-                Me.txtAddress1.Text = frm.fnGetAddress
-                Me.txtAddress2.Focus()
-            End If
+            Using conZip As SqlConnection = New SqlConnection(DBCONN.ConnectionString)
+                Using frm As frmZip = New frmZip(conZip, "", "", "")
+                    ' Zip and address change only when the search dialog returns OK.
+                    If frm.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+                        Me.txtZip.Text = frm.fnGetZip
+                        Me.txtAddress1.Text = frm.fnGetAddress
+                        Me.txtAddress2.Focus()
+                    End If
+                End Using
+            End Using
 
         Catch ex As Exception
 
