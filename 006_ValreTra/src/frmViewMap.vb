@@ -36,7 +36,7 @@ Public Class frmViewMap
                 ' a separator.
                 Me.webMap.Url = New Uri("http://www.mapservice.example/MapService/Service/DaumMap.asp?Address=" & DF.fnGetUrlEncodeUtf8(txtAddress1.Text & txtAddress2.Text))
             ElseIf rdoViewDaumRoad.Checked = True Then
-                Me.webMap.Url = New Uri("http://www.mapservice.example/MapService/Service/DaumMap.asp?ViewDiv=R&Address=" & txtAddress1.Text & txtAddress2.Text)
+                Me.webMap.Url = New Uri("http://www.mapservice.example/MapService/Service/DaumMap.asp?ViewDiv=R&Address=" & DF.fnGetUrlEncodeUtf8(txtAddress1.Text & txtAddress2.Text))
             End If
         Catch ex As Exception
         Finally
@@ -54,11 +54,12 @@ Public Class frmViewMap
 
     Private Sub btnZip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZip.Click
         Try
-            Dim f As New frmZip(New Data.SqlClient.SqlConnection(DBCONN.ConnectionString), "", "", "")
-            ' Only OK replaces the first address line; the second is kept.
-            If f.ShowDialog = Windows.Forms.DialogResult.OK Then
-                Me.txtAddress1.Text = f.fnGetAddress
-            End If
+            Using conn As New Data.SqlClient.SqlConnection(DBCONN.ConnectionString), f As New frmZip(conn, "", "", "")
+                ' Only OK replaces the first address line; the second is kept.
+                If f.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    Me.txtAddress1.Text = f.fnGetAddress
+                End If
+            End Using
         Catch ex As Exception
 
         End Try
