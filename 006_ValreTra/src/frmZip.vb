@@ -227,7 +227,10 @@ Public Class frmZip
                             ' The building name is appended with no space before it.
                             strJibeon = strJibeon & dr("AptBuilding")
                         End If
-                        strJibeon = strJibeon.Replace("  ", " ").Trim()
+                        Do While strJibeon.Contains("  ")
+                            strJibeon = strJibeon.Replace("  ", " ")
+                        Loop
+                        strJibeon = strJibeon.Trim()
                     End If
 
                     lvItem = lvZip.Items.Add(strZip, 0)
@@ -288,6 +291,7 @@ Public Class frmZip
             ' Changing the type switches both the procedure and the row layout, so the list is
             ' rebuilt at once. With an empty name, this shows the warning instead.
             isNewAddress = DF.fnCodeCurrentCode(cboAddressType)
+            lvZip.Items.Clear()
             UpdateGridZip()
         End If
 
