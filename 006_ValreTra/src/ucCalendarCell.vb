@@ -62,10 +62,8 @@ Public Class ucCalendarCell
     End Sub
 
     Public Sub fnSetUnSelectedDay()
-        ' This compares only the first seven characters of the culture's short date. That amounts
-        ' to a year-and-month match only where the format starts with a four-digit year and a
-        ' two-digit month.
-        If CurrDate.ToShortDateString.Remove(7) = Now.ToShortDateString.Remove(7) Then
+        ' This compares the year and month of the cell's date with those of today.
+        If CurrDate.Year = Now.Year AndAlso CurrDate.Month = Now.Month Then
             ' Today's cell in the current month keeps the Moccasin highlight when it is
             ' deselected.
             If SelDay = Now.Day Then
