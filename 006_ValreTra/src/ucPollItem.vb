@@ -38,6 +38,10 @@ Public Class ucPollItem
                     txtPollNumber.Text = CStr(dr.Item("OrderNumber"))
                     txtPollQuestion.Text = CStr(dr.Item("QuestionText"))
                     If dr.Item("AnswerType") = "A" Then
+                        pnlAnswers.Enabled = True
+                        txtAnswerText.Enabled = rdoAnswerEtc.Checked
+                        pnlAnswerText.Location = New Point(pnlAnswerText.Location.X, 88)
+                        pnlAnswerText.Size = New Size(pnlAnswerText.Size.Width, 56)
                         ' For example, an AnswerCount of 3 shows answers 1 to 3 and hides 4 and 5.
                         rdoAnswer1.Visible = dr.Item("AnswerCount") > 0
                         rdoAnswer2.Visible = dr.Item("AnswerCount") > 1
