@@ -59,8 +59,7 @@ Public Class ucUpdateInfoDetail
             End With
             dr = cmdSQL.ExecuteReader()
             If dr.HasRows Then
-                ' With several rows the last one wins; with none, every field keeps the previous
-                ' entry.
+                ' With several rows the last one wins; with none, every field is cleared.
                 Do While dr.Read()
                     txtJobTitle.Text = dr("JobTitle")
                     txtProgramNameHan.Text = dr("ProgramNameHan")
@@ -81,6 +80,14 @@ Public Class ucUpdateInfoDetail
                     txtRegDate.Text = DF.fnFormatDate(CDate(dr("RegDate")))
                     txtUserName.Text = dr("UserName")
                 Loop
+            Else
+                txtJobTitle.Text = ""
+                txtProgramNameHan.Text = ""
+                txtFormNameHan.Text = ""
+                txtJobDiv.Text = ""
+                txtJobContents.Text = ""
+                txtRegDate.Text = ""
+                txtUserName.Text = ""
             End If
             dr.Close()
         Catch ex As Exception
