@@ -96,6 +96,7 @@ Public Class ucUpdateList
     Public Sub fnRefresh()
         Try
             Cursor = Cursors.WaitCursor
+            blnNewUpdateTF = False
 
             strConn.Open()
             cmdSQL.CommandType = CommandType.StoredProcedure
