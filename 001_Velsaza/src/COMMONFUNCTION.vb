@@ -497,7 +497,7 @@ Partial Module COMMONFUNCTION
                     ' skipped if its text appears anywhere inside strExcept, so a short header can
                     ' be dropped by a longer excluded name that contains it.
                     If InStr(strExcept, _listview.Columns(i).Text) = 0 Then
-                        sData = sData & _listview.Columns(i).Text & ","
+                        sData = sData & """" & _listview.Columns(i).Text.Replace("""", """""") & """" & ","
                     End If
                 Next
                 sData = sData.TrimEnd(",")
@@ -524,7 +524,7 @@ Partial Module COMMONFUNCTION
                                     ' Each cell is wrapped in quotes with inner quotes doubled, so
                                     ' commas and line breaks stay inside the cell. The ideographic
                                     ' space U+3000 becomes a line feed within the cell. The header
-                                    ' row is written unquoted.
+                                    ' row is quoted the same way.
                                     l_format = """" & li.SubItems(i).Text.Replace(ChrW(12288), vbLf).Replace("""", """""") & """"
                                     sData = sData & l_format & ","
                                 End If
