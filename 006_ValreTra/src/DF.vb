@@ -2514,8 +2514,10 @@ Public NotInheritable Class DF
 
             If objFileSave.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
+                FileName = objFileSave.FileName
                 Dim objFileStream As New FileStream(objFileSave.FileName, FileMode.Create)
                 Dim objWriterToLine As BinaryWriter = New BinaryWriter(objFileStream)
+                Try
 
                 Dim strTitle As String = ""
                 Dim strExcept As String = ""
@@ -2536,7 +2538,7 @@ Public NotInheritable Class DF
                     Next
                     If blnExcept And (ZeroWidthExceptTF = False Or _
                         (ZeroWidthExceptTF And TargetList.Columns(ColumnCount).Width > 0)) Then _
-                            strTitle = strTitle & TargetList.Columns(ColumnCount).Text & ","
+                            strTitle = strTitle & """" & TargetList.Columns(ColumnCount).Text.Replace("""", """""") & """" & ","
                 Next
                 strTitle = strTitle.TrimEnd(",")
                 strTitle &= vbLf
@@ -2564,9 +2566,10 @@ Public NotInheritable Class DF
                         Next
                 End Select
 
-                FileName = objFileSave.FileName
+                Finally
                 objWriterToLine.Close()
                 objFileStream.Close()
+                End Try
                 FormatSuccessTF = True
             Else
                 FileName = ""
