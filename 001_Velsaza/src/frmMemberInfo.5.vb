@@ -374,7 +374,7 @@ Partial Public Class frmMemberInfo
             ' selection, SubjectString becomes an empty string.
             Dim _selectSubjects As String = ""
             For Each item As String In UcSubjectTop._selectSubject
-                _selectSubjects &= "'" & item & "',"
+                _selectSubjects &= "'" & item.Replace("'", "''") & "',"
             Next
 
             SubjectString = _selectSubjects.TrimEnd(","c)
