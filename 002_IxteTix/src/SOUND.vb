@@ -9,7 +9,7 @@ Module SOUND
     Public Const SND_NODEFAULT As Integer = &H2
     Public HasSound As Boolean
 
-    Public Declare Function waveOutGetNumDevs Lib "winmm.dll" () As Long
+    Public Declare Function waveOutGetNumDevs Lib "winmm.dll" () As Integer
 
     Public Declare Function PlaySound Lib "winmm.dll" Alias "PlaySoundA" (ByVal lpszName As String, _
     ByVal hModule As IntPtr, ByVal dwFlags As Integer) As Integer
