@@ -84,6 +84,7 @@ Public Class frmUseVelsazaNet
                     ftp.Passive = True
                     ftp.Connect()
                     If ftp.IsConnected = True Then
+                        RemoveHandler ftp.pgbRefresh, AddressOf pgbRefreshCall
                         AddHandler ftp.pgbRefresh, AddressOf pgbRefreshCall
                         Dim strImageExt() As String = txtAcademyImageFile.Text.Split(".")
                         ' The extension is the text after the last dot, e.g. "logo.main.jpg" gives
