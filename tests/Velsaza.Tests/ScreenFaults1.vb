@@ -76,6 +76,23 @@ Public Class ScreenFaults1
         Assert.Equal("1000 0101", Ctl(Of TextBox)(frm, "txtEducard").Text)
     End Sub
 
+    Private Sub CancelBulkAttend(ByVal d As frmMemberAttendCheck)
+        d.DialogResult = DialogResult.Cancel
+    End Sub
+
+    <Fact>
+    Public Sub CancelledBulkAttendanceIsNotLoggedAsDone()
+        Dim frm As New frmMemberInfo
+        Ctl(Of TabControl)(frm, "tabList").SelectedTab = Ctl(Of TabPage)(frm, "tabAttendList")
+        Dim item As ListViewItem = Ctl(Of ListView)(frm, "lvAttendList").Items.Add(Tag)
+        item.SubItems.AddRange(New String() {"", "", "", "", CStr(Code)})
+        item.Checked = True
+        Dim count As String = "SELECT COUNT(*) FROM AddWorking WHERE Working='일괄 수동 출석 체크'"
+        Dim before As Integer = CInt(Sql(count))
+        WithDialog(Of frmMemberAttendCheck)(frm, "ucMemberAttend_Click", AddressOf CancelBulkAttend)
+        Assert.Equal(before, CInt(Sql(count)))
+    End Sub
+
     Private Sub SendMail(ByVal d As frmSendMail)
         Ctl(Of TextBox)(d, "txtMailSender").Text = "office@example.test"
         Ctl(Of TextBox)(d, "txtMailTitle").Text = Tag
