@@ -94,6 +94,14 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub PercentPointsWithAnEmptyRateTakeTheSavedRate()
+        Dim frm As New frmAcaConfiguration
+        CType(Member(frm, "txtEPPay0"), TextBox).Text = ""
+        CType(Member(frm, "cboEPPay0"), ComboBox).SelectedIndex = 1
+        Assert.Equal(CStr(App.GetType("Velsaza.VARS").GetField("POINT_PAY").GetValue(Nothing)), CType(Member(frm, "txtEPPay0"), TextBox).Text)
+    End Sub
+
+    <Fact>
     Public Sub SavedOptionsGoToTheRegistryKeysMainReads()
         Dim frm As New frmAcaConfiguration
         Dim rk As Microsoft.Win32.RegistryKey = CType(App.GetType("Velsaza.DBCONN").GetField("rk").GetValue(Nothing), Microsoft.Win32.RegistryKey)
