@@ -35,6 +35,7 @@ Public Class Session
                         Case 1 : Batch(w, msg)
                         Case 3 : Rpc(w, msg)
                         Case 6 : w.Done(&HFD, &H20, 0, 0)
+                        Case 14 : TransactionRequest(w, msg)
                         Case Else
                             Throw New NotSupportedException("TDS request " & type)
                     End Select
@@ -130,6 +131,27 @@ Public Class Session
         Dim sql As String = Encoding.Unicode.GetString(m, p, m.Length - p)
         RunStatements(w, sql, Nothing, &HFD)
         w.EndLastDone()
+    End Sub
+
+    Private Sub TransactionRequest(w As TdsWriter, m As Byte())
+        Dim p As Integer = SkipAllHeaders(m)
+        Dim req As Integer = BitConverter.ToUInt16(m, p)
+        Dim sql As String = If(req = 5, "START TRANSACTION", If(req = 7, "COMMIT", "ROLLBACK"))
+        Using c As New MySqlCommand(sql, _db)
+            c.ExecuteNonQuery()
+        End Using
+        Dim desc As Byte() = {1, 0, 0, 0, 0, 0, 0, 0}
+        w.Buf.WriteByte(&HE3)
+        Dim body As New MemoryStream
+        body.WriteByte(CByte(If(req = 5, 8, If(req = 7, 9, 10))))
+        If req = 5 Then
+            body.WriteByte(8) : body.Write(desc, 0, 8) : body.WriteByte(0)
+        Else
+            body.WriteByte(0) : body.WriteByte(8) : body.Write(desc, 0, 8)
+        End If
+        w.Buf.Write(BitConverter.GetBytes(CUShort(body.Length)), 0, 2)
+        w.Buf.Write(body.ToArray, 0, CInt(body.Length))
+        w.Done(&HFD, 0, 0, 0)
     End Sub
 
     ''' <summary>RPC: a stored procedure by name, or sp_executesql (id 10) for text with parameters.</summary>
