@@ -49,7 +49,11 @@ Public Class frmAcademyBoardWrite
 
         ' Bar width is the ratio of CodeData2 to CodeData scaled onto the 400 px track drawn by
         ' Label6; e.g. 1,000 of 4,000 gives 100 px.
-        lblUseGraph.Size = New Size(Int((clsMyList.CodeData2 / clsMyList.CodeData) * 400), 20)
+        If CDbl(clsMyList.CodeData) > 0 Then
+            lblUseGraph.Size = New Size(Int((clsMyList.CodeData2 / clsMyList.CodeData) * 400), 20)
+        Else
+            lblUseGraph.Size = New Size(0, 20)
+        End If
 
         'Label 작성자 설정
 
