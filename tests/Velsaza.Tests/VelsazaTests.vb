@@ -108,6 +108,24 @@ Public Class VelsazaTests
     End Sub
 
     <Fact>
+    Public Sub BoardScreensOpenForAnAcademyWithNoFileSpace()
+        Invoke("COMMONFUNCTION", "fnReturnFtpSize")
+        Dim total As Object = Sql("SELECT FtpTotalByte FROM Velsaza..Academy_PayInfo WHERE AdminCode='DemoAcademy'")
+        Sql("UPDATE Velsaza..Academy_PayInfo SET FtpTotalByte=0 WHERE AdminCode='DemoAcademy'")
+        Try
+            ' 첨부파일 관리 and 글쓰기 draw an empty space bar.
+            Dim files As New frmAcademyBoardFileList
+            Run(files, "frmLoad_Load")
+            Assert.Equal(0, CType(Member(files, "lblUseGraph"), Label).Width)
+            Dim write As New frmAcademyBoardWrite
+            Run(write, "frmLoad_Load")
+            Assert.Equal(0, CType(Member(write, "lblUseGraph"), Label).Width)
+        Finally
+            Sql("UPDATE Velsaza..Academy_PayInfo SET FtpTotalByte=" & CLng(total) & " WHERE AdminCode='DemoAcademy'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SecretPostOpensWithItsPassword()
         Sql("INSERT INTO Aca_Board_Article(ArticleTitle, ArticleContents, SecretTF, Password, UserID) VALUES('" & Tag & "', '본문', 1, 'pw-1', 'demoadmin')")
         Dim idx As Integer = CInt(Sql("SELECT ArticleIdx FROM Aca_Board_Article WHERE ArticleTitle='" & Tag & "'"))
