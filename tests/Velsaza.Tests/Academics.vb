@@ -49,7 +49,7 @@ Public Class AcademicsTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Sql("DELETE FROM Schedule WHERE sch_title='" & Tag & "'; DELETE FROM Member_Counsel WHERE c_counsel='" & Tag & "'; " &
             "DELETE FROM Member_Example WHERE ExampleName='" & Tag & "'; DELETE FROM Homepage_Message WHERE Title='" & Tag & "'; " &
-            "DELETE FROM Users_BizLog WHERE bizcontents='" & Tag & "'; DELETE FROM Member_License WHERE LicenseTitle='" & Tag & "'; " &
+            "DELETE FROM Users_BizLog WHERE bizcontents='" & Tag & "'; DELETE FROM Users WHERE id='" & Tag & "'; DELETE FROM Member_License WHERE LicenseTitle='" & Tag & "'; " &
             "DELETE FROM Member_Schedule WHERE ScheduleContents LIKE '" & Tag & "%'; UPDATE Member SET WebID=NULL WHERE WebID='" & Tag & "'")
     End Sub
 
@@ -73,6 +73,23 @@ Public Class AcademicsTests
         Run(agree, "btnOK_Click")
         r = Assert.Single(RowsWith(Rows(New frmBizLogList), "업무내용", Tag))
         Assert.NotEqual("미수신", r("확인").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub EditedPassedOnWorkGoesToEveryCheckedUser()
+        Sql("INSERT INTO Users(id, pw, name, status) VALUES('" & Tag & "', '1', '" & Tag & "', '재직')")
+        Sql("INSERT INTO Users_BizLog(id, bizdiv, bizid, bizdate, bizcontents, bizplan, bizrecogn) VALUES('demoadmin', '업무 전달', 'teacher1', GETDATE(), '" & Tag & "', '', '미수신')")
+        Dim frm As New frmBizLogAdd
+        frm.idx = CInt(Sql("SELECT no FROM Users_BizLog WHERE bizcontents='" & Tag & "'")) : frm.ActionCode = 1
+        Run(frm, "frmBizLogAdd_Load")
+        Dim users As Form = CType(Member(frm, "frmBizLogUserSelect"), Form)
+        Run(users, "frmBizLogUserSelect_Load")
+        For Each item As ListViewItem In CType(Member(users, "lvUser"), ListView).Items
+            item.Checked = item.Text = "teacher1" OrElse item.Text = Tag
+        Next
+        Run(frm, "btnOK_Click")
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Users_BizLog WHERE bizcontents='" & Tag & "' AND bizid='teacher1'")))
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Users_BizLog WHERE bizcontents='" & Tag & "' AND bizid='" & Tag & "'")))
     End Sub
 
     <Fact>
