@@ -93,6 +93,24 @@ Public Class ScreenFaults1
         Assert.Equal(before, CInt(Sql(count)))
     End Sub
 
+    <Fact>
+    Public Sub CardCheckRefusesACardAnotherStudentUses()
+        AddStudent("Jumin=''")
+        Dim cardCheck As Object = Var("DO_NOT_AUTH_CARD").GetValue(Nothing)
+        Var("DO_NOT_AUTH_CARD").SetValue(Nothing, True)
+        Try
+            Dim frm As New frmMemberCardModify
+            frm.MemberCode = CStr(Code)
+            Run(frm, "frmMemberCardModify_Load")
+            ' 이서연's card.
+            Ctl(Of TextBox)(frm, "txtEducard").Text = "1000 0002"
+            Assert.Equal(1, Answered(frm, "btnOk_Click"))
+            Assert.Equal("", Sql("SELECT ISNULL(EduCard, '') FROM Member WHERE Code=" & Code).ToString)
+        Finally
+            Var("DO_NOT_AUTH_CARD").SetValue(Nothing, cardCheck)
+        End Try
+    End Sub
+
     Private Sub SendMail(ByVal d As frmSendMail)
         Ctl(Of TextBox)(d, "txtMailSender").Text = "office@example.test"
         Ctl(Of TextBox)(d, "txtMailTitle").Text = Tag
