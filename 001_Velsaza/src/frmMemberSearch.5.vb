@@ -170,6 +170,11 @@ Partial Public Class frmMemberSearch
         Finally
             ' Runs on success and on error, so the connection is closed and the cursor restored
             ' either way.
+            If BeginUpdate Then
+                BeginUpdate = False
+                lvMember.EndUpdate()
+                lvMemberExt.EndUpdate()
+            End If
             strConn.Close()
             Cursor = Cursors.Default
         End Try
