@@ -109,7 +109,7 @@ Partial Public Class frmMemberSearch
                         End If
 
 
-                        .SubItems.Add(dr("email"))
+                        .SubItems.Add(dr("email").ToString)
                         .SubItems.Add(dr("jumin"))
                         .SubItems.Add(dr("address1"))
                         .SubItems.Add(dr("address2"))
@@ -144,7 +144,7 @@ Partial Public Class frmMemberSearch
                         .SubItems.Add(dr("Zip"))
                         .SubItems.Add(dr("Address1"))
                         .SubItems.Add(dr("Address2"))
-                        .SubItems.Add(dr("Email"))
+                        .SubItems.Add(dr("Email").ToString)
                         .SubItems.Add(dr("RegReason"))
                         .SubItems.Add(dr("Etc1"))
                         .SubItems.Add(dr("Etc2"))
