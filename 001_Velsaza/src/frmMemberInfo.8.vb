@@ -318,14 +318,13 @@ Partial Public Class frmMemberInfo
             End If
 
             ShowMsg("수강 등록 정보가 삭제 되었습니다.", 2)
+            fnAddWorking("수강과목 삭제(" & MemberCode & "/" & txtName.Text & ")")
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
             strConn.Close()
             Cursor = Cursors.Default
         End Try
-
-        fnAddWorking("수강과목 삭제(" & MemberCode & "/" & txtName.Text & ")")
 
         UpdateMemberInfo()
         UpdateMemberDetail()
@@ -507,6 +506,7 @@ Partial Public Class frmMemberInfo
             Next
 
             ShowMsg("결제 정보가 삭제 되었습니다.", 2)
+            fnAddWorking("수강생 결제 정보 삭제(" & MemberCode & "/" & txtName.Text & ")")
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally
@@ -515,7 +515,6 @@ Partial Public Class frmMemberInfo
         End Try
 
         UpdateMemberDetail()
-        fnAddWorking("수강생 결제 정보 삭제(" & MemberCode & "/" & txtName.Text & ")")
     End Sub
 
     Private Sub btnPayExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPayExcel.Click
