@@ -104,6 +104,36 @@ Public Class MemberTests
     End Sub
 
     <Fact>
+    Public Sub PaymentAndBookFeeRemovedTogetherAreBothGone()
+        AddStudent()
+        Invoke("MEMBERSTATUS", "MemberBookAdd", Code, "테스트교재", "판매", 12000, "완납", "현금 결제", "", Now, "", 0, False, 0)
+        Sql("INSERT INTO Member_Payment(Code, PriceTitle, Subject, Payment, PayDate) VALUES('" & Code & "', '수강료', '테스트반', 150000, NOW())")
+        Dim frm As New frmMemberInfo
+        frm.MemberCode = Code
+        Run(frm, "UpdateMemberDetail_Payment")
+        Dim lv As ListView = Ctl(Of ListView)(frm, "lvPayment")
+        Dim handle As IntPtr = lv.Handle ' the list's handle, which its items' selection needs
+        For Each item As ListViewItem In lv.Items
+            item.Selected = True
+        Next
+        Assert.Equal(2, lv.SelectedItems.Count)
+        Answered(frm, "btnPayRemove_Click", DialogResult.Yes)
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Member_Payment WHERE Code='" & Code & "'")))
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Member_BookLending WHERE Code='" & Code & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub CardNumberTypedInTheCardDialogIsSaved()
+        AddStudent()
+        Dim frm As New frmMemberTMoneyCardModify
+        frm.MemberCode = Code
+        Answered(frm, "frmMemberCardModify_Load")
+        Ctl(Of TextBox)(frm, "txtEducard").Text = "1234567890"
+        Answered(frm, "btnOk_Click")
+        Assert.Equal("1234567890", CStr(Sql("SELECT Educard FROM Member WHERE Code='" & Code & "'")))
+    End Sub
+
+    <Fact>
     Public Sub ManualAttendanceIsRecorded()
         AddStudent()
         Dim frm As New frmMemberAttendCheck
