@@ -149,6 +149,18 @@ Public Class AcademicsTests
     End Sub
 
     <Fact>
+    Public Sub StudentDiaryEntryDeletedIsNotSavedAgain()
+        Dim frm As New frmMemberScheduleAdd
+        frm.MemberCode = "02002" : frm.ScheduleDate = Today
+        Run(frm, "frmMemberScheduleAdd_Load")
+        CType(Member(frm, "txtScheduleContents"), TextBox).Text = Tag
+        Run(frm, "btnOK_Click")
+        Answered(frm, "btnRemoveSchedule_Click", DialogResult.Yes)
+        Answered(frm, "btnOK_Click")
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Member_Schedule WHERE ScheduleContents='" & Tag & "'")))
+    End Sub
+
+    <Fact>
     Public Sub LinkedStudentShowsInTheOnlineListUntilUnlinked()
         Sql("UPDATE Member SET WebID='" & Tag & "' WHERE Code=2003")
         Dim frm As New frmHomeschoolManager
