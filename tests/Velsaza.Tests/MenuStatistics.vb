@@ -21,4 +21,19 @@ Public Class MenuStatistics
         Assert.Equal("중2", row.SubItems(1).Text)
         Assert.Equal("1", row.SubItems(2).Text)
     End Sub
+
+    ' 예상 매출 with income in each of the last thirteen months: this month's row is listed, with the Income
+    ' entries and the payments of the month added up.
+    <Fact>
+    Public Sub ExpectedIncomeListsThisMonth()
+        For i As Integer = 0 To 12
+            Sql("INSERT INTO Income(Incomediv, Incometitle, Incomeprice, memo, regdate) VALUES('수입', '기타', 12340, '" & Tag & "', '" & Now.AddMonths(-i).ToString("yyyy-MM-dd") & "')")
+        Next
+        Dim total As Integer = CInt(Sql("SELECT (SELECT SUM(Incomeprice) FROM Income WHERE YEAR(regdate)=YEAR(GETDATE()) AND MONTH(regdate)=MONTH(GETDATE())) + " &
+                                        "(SELECT ISNULL(SUM(payment), 0) FROM Member_Payment WHERE YEAR(paydate)=YEAR(GETDATE()) AND MONTH(paydate)=MONTH(GETDATE()))"))
+        Dim frm As New frmSatPrePrice
+        Run(frm, "frmSatPrePrice_Load")
+        Dim row As ListViewItem = Assert.Single(ItemsWith(Ctl(Of ListView)(frm, "lvMonth").Items, 0, Now.Year & "년 " & Now.Month.ToString.PadLeft(2) & "월"))
+        Assert.Equal(total, CInt(row.SubItems(1).Text.Replace(",", "")))
+    End Sub
 End Class
