@@ -36,4 +36,26 @@ Public Class MenuStatistics
         Dim row As ListViewItem = Assert.Single(ItemsWith(Ctl(Of ListView)(frm, "lvMonth").Items, 0, Now.Year & "년 " & Now.Month.ToString.PadLeft(2) & "월"))
         Assert.Equal(total, CInt(row.SubItems(1).Text.Replace(",", "")))
     End Sub
+
+    ' 월별 출석/등록 현황: with classes on Tuesday and Thursday only, the date columns are those days.
+    <Fact>
+    Public Sub MonthlyAttendanceColumnsAreTheClassDays()
+        Sql("INSERT INTO Subject_Timetable(subject, d_weekday, d_timetable) VALUES('수학 기초반', '화요일', 1); " &
+            "INSERT INTO Subject_Timetable(subject, d_weekday, d_timetable) VALUES('수학 기초반', '목요일', 1)")
+        ' The administrator's subject list holds every subject.
+        App.GetType("Velsaza.VARS").GetField("IS_ADMIN_USER").SetValue(Nothing, True)
+        Try
+            Dim frm As New frmStaMonthlyAttendPay
+            Run(frm, "frmStaMonthlyAttendPay_Load")
+            Ctl(Of ComboBox)(frm, "cboSubject").Text = "수학 기초반"
+            Ctl(Of DateTimePicker)(frm, "dtpAttend").Value = New Date(2026, 3, 2)
+            Run(frm, "ucRefresh_Click")
+            Dim lv As ListView = Ctl(Of ListView)(frm, "lvMember")
+            Assert.Equal("3/3", lv.Columns(4).Text)
+            Assert.Equal("3/5", lv.Columns(5).Text)
+            Assert.Equal("3/10", lv.Columns(6).Text)
+        Finally
+            Sql("DELETE FROM Subject_Timetable WHERE subject='수학 기초반'")
+        End Try
+    End Sub
 End Class
