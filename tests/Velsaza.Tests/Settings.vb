@@ -43,7 +43,7 @@ Public Class SettingsTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Sql("DELETE FROM Class WHERE Class='" & Tag & "'; DELETE FROM Users WHERE id='" & Tag & "'; DELETE FROM Teacher WHERE name='" & Tag & "'; " &
-            "DELETE FROM Velsaza..Users_Used WHERE UserID='" & Tag & "'")
+            "DELETE FROM Velsaza..Users_Used WHERE UserID='" & Tag & "'; DELETE FROM Velsaza..Users_OutLogin WHERE UserID='" & Tag & "'")
     End Sub
 
     <Fact>
@@ -99,6 +99,26 @@ Public Class SettingsTests
         CType(Member(frm, "txtEPPay0"), TextBox).Text = ""
         CType(Member(frm, "cboEPPay0"), ComboBox).SelectedIndex = 1
         Assert.Equal(CStr(App.GetType("Velsaza.VARS").GetField("POINT_PAY").GetValue(Nothing)), CType(Member(frm, "txtEPPay0"), TextBox).Text)
+    End Sub
+
+    <Fact>
+    Public Sub BlockedOutsideLoginStaysOneRowWhenTheAccountIsSavedAgain()
+        Dim frm As New frmUserAdd2
+        Call_(frm, "frmUserAdd2_Load", Nothing, EventArgs.Empty)
+        CType(Member(frm, "txtName"), TextBox).Text = Tag
+        CType(Member(frm, "txtID"), TextBox).Text = Tag
+        CType(Member(frm, "txtPwd"), TextBox).Text = "pw12"
+        CType(Member(frm, "txtRePwd"), TextBox).Text = "pw12"
+        CType(Member(frm, "chkUserOutLogin"), CheckBox).Checked = True
+        Call_(frm, "btnOK_Click", Nothing, EventArgs.Empty)
+
+        Dim edit As New frmUserAdd2
+        edit.ActionCode = 1 : edit.UserId = Tag
+        Call_(edit, "frmUserAdd2_Load", Nothing, EventArgs.Empty)
+        Assert.True(CType(Member(edit, "chkUserOutLogin"), CheckBox).Checked)
+        Call_(edit, "btnOK_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(DialogResult.OK, edit.DialogResult)
+        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Velsaza..Users_OutLogin WHERE UserID='" & Tag & "'")))
     End Sub
 
     <Fact>
