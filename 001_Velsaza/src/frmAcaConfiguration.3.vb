@@ -159,7 +159,7 @@ Partial Public Class frmAcaConfiguration
                         txtZip.Text = dr("Zip")
                         txtAddress1.Text = dr("Address1")
                         txtAddress2.Text = dr("Address2")
-                        txtHomepage.Text = dr("Homepage")
+                        txtHomepage.Text = dr("Homepage").ToString
 
                         iErrCnt = 9
                         txtCompanyTitle.Text = dr("CompanyTitle").ToString
