@@ -8,8 +8,20 @@ Module DBCONN
     Public dbconnServer As String = CStr(If(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램", "DB_SERVER", Nothing), "203.0.113.10,32881"))
     Dim strHwan As String = "YOUR_DECRYPT_KEY"
 
-    Public rk As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE").CreateSubKey("cytalia").CreateSubKey("에듀그램")
-    Public rkAM As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE").CreateSubKey("cytalia").CreateSubKey("에듀그램AM")
+    Public rk As Microsoft.Win32.RegistryKey = OpenMachineKey("SOFTWARE\cytalia\에듀그램")
+    Public rkAM As Microsoft.Win32.RegistryKey = OpenMachineKey("SOFTWARE\cytalia\에듀그램AM")
+
+    ' CreateSubKey opens the key writable, which under LocalMachine needs administrator rights;
+    ' without them the key is opened read-only instead.
+    Private Function OpenMachineKey(ByVal path As String) As Microsoft.Win32.RegistryKey
+        Try
+            Return Microsoft.Win32.Registry.LocalMachine.CreateSubKey(path)
+        Catch ex As UnauthorizedAccessException
+            Return Microsoft.Win32.Registry.LocalMachine.OpenSubKey(path)
+        Catch ex As System.Security.SecurityException
+            Return Microsoft.Win32.Registry.LocalMachine.OpenSubKey(path)
+        End Try
+    End Function
 
     Public dbconnFingerDBServer As String = ".\data\FingerDB.mdb"
 
