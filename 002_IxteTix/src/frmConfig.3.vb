@@ -542,6 +542,7 @@ Partial Public Class frmConfig
 #Region "스킨주변색 : lstSkin_SelectedIndexChanged"
     Private Sub lstSkin_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstSkin.SelectedIndexChanged
         Try
+            Dim oldImage As Image = picPreviewSkin.Image
             If chkAcaSkin.Checked Then
                 picPreviewSkin.Image = Image.FromFile(txtAcaFile.Text)
             Else
@@ -552,6 +553,7 @@ Partial Public Class frmConfig
                     picPreviewSkin.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(Application.StartupPath & "\Skins\" & dtSkins.Rows(lstSkin.SelectedIndex).Item("File"))))
                 End If
             End If
+            If oldImage IsNot Nothing AndAlso oldImage IsNot picPreviewSkin.Image Then oldImage.Dispose()
 
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
