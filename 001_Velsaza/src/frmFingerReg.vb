@@ -134,7 +134,7 @@ Partial Public Class frmFingerReg
             tbxMessage.AppendText("Select a database file" & vbCrLf)
             ' The fingerprint store is a Jet/OLE DB data source named by
             ' DBCONN.dbconnFingerDBServer. It is opened below with an empty user and password.
-            Dim strConnectString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DBCONN.dbconnFingerDBServer & ";"
+            Dim strConnectString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, DBCONN.dbconnFingerDBServer) & ";"
 
             Dim ufdRes As UFD_STATUS = m_Database.Open(strConnectString, "", "")
             If (ufdRes <> UFD_STATUS.UFD_OK) Then
