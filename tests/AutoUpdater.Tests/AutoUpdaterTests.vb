@@ -113,6 +113,18 @@ Public Class AutoUpdaterTests
     End Sub
 
     <Fact>
+    Public Sub ListsAFileWhoseServedVersionHasMoreDigits()
+        ' System.Resources.Extensions.dll's file version is 8.0.x: 10.0.0.0 is newer.
+        File.Copy(GetType(System.Resources.Extensions.DeserializingResourceReader).Assembly.Location, Path.Combine(Local, "ext.dll"))
+        Dim address = Serve()
+        WriteList(address, Row("ext.dll", "dll", "AutoUpdater.Tests", "10.0.0.0"))
+        Using form = NewUpdater(address & "UpdateList.xml")
+            Assert.True(Invoke(form, "fnInitUpdateList"))
+            Assert.Equal({"ext.dll"}, Listed(form))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DownloadsAFileIntoUpdate()
         File.WriteAllText(Path.Combine(Served, "fetched.txt"), "new content")
         Invoke(Updater.GetType("AutoUpdater.COMMONFUNCTION"), "fnDownLoad", Serve(), "fetched.txt")
