@@ -238,6 +238,21 @@ Public Class IxteTixTests
     End Sub
 
     <Fact>
+    Public Sub MemberChoiceIgnoresTheKeyOfAnEmptySlot()
+        ' One student matches the number: keypad 2 names no one, and the choice stays open.
+        Dim choice As New frmMemberSelect
+        choice.UserTypeNumber = "3990001"
+        Try
+            choice.Show()
+            Run(choice, "frmMemberSelect_KeyDown", choice, New KeyEventArgs(Keys.NumPad2))
+            Assert.Equal("", choice.SelectedMemberCode)
+            Assert.Equal(DialogResult.None, choice.DialogResult)
+        Finally
+            choice.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ArrivalPopupFadesAndClosesByItself()
         Dim alert As New frmMemberAlert
         alert.Show()
