@@ -979,7 +979,7 @@ Public Class DF_CHART
             ' 라인 값들 그리기
             If intYAxisLineCount > 0 Then
                 For i = 1 To intYAxisLineCount
-                    intYAxisLineY = intBarContentY / (intYAxisLineCount + 1) * i
+                    intYAxisLineY = (intBarContentY - intBoardPadding) / (intYAxisLineCount + 1) * i
 
                     If blnYAxisLineDotTF Then
                         penChartSubLine.DashStyle = Drawing2D.DashStyle.Dash
@@ -1210,7 +1210,7 @@ Public Class DF_CHART
             ' 라인 값들 그리기
             If intYAxisLineCount > 0 Then
                 For i = 1 To intYAxisLineCount
-                    intYAxisLineY = intBarContentY / (intYAxisLineCount + 1) * i
+                    intYAxisLineY = (intBarContentY - intBoardPadding) / (intYAxisLineCount + 1) * i
 
                     If blnYAxisLineDotTF Then
                         penChartSubLine.DashStyle = Drawing2D.DashStyle.Dash
