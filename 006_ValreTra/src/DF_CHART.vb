@@ -643,7 +643,9 @@ Public Class DF_CHART
                     ' Draw Rectangle
                     g.FillRectangle(lgbBar(j Mod 6), rectBar)
 
-                    g.DrawRectangle(New Pen(colGradient(j Mod 6, 0), 0.5), rectBar.X, rectBar.Y, rectBar.Width, rectBar.Height)
+                    Using penBorder As New Pen(colGradient(j Mod 6, 0), 0.5)
+                        g.DrawRectangle(penBorder, rectBar.X, rectBar.Y, rectBar.Width, rectBar.Height)
+                    End Using
                     ' strXAxisColumn needs at least intXAxisItemGraphCount entries. A shorter
                     ' array raises an error that the Catch reports, and it ends the legend loop.
                     g.DrawString(strXAxisColumn(j), fntNormal, Brushes.Black, rectBar.X + 13, intBarContentY + 30, ALIGN_LEFT)
@@ -664,6 +666,7 @@ Public Class DF_CHART
                 rectBar.Width = intBoardWidth - BAR_START_GAP - intBoardPadding
                 rectBar.Height = (intBarContentY - intBoardPadding) - (intBarContentY / 2)
 
+                lgbBar(0).Dispose()
                 lgbBar(0) = New _
                 System.Drawing.Drawing2D.LinearGradientBrush( _
                 rectBar, Color.FromArgb(255, 255, 255), Color.FromArgb(240, 250, 255), _
@@ -928,6 +931,7 @@ Public Class DF_CHART
                     rectBar.Y = intBarContentY + 5
 
                     ' Gradient 색상 지정
+                    lgbBar(j Mod 6).Dispose()
                     lgbBar(j Mod 6) = New _
                     System.Drawing.Drawing2D.LinearGradientBrush( _
                     rectBar, colGradient(j Mod 6, 1), colGradient(j Mod 6, 2), _
@@ -936,7 +940,9 @@ Public Class DF_CHART
                     ' Draw Rectangle
                     g.FillRectangle(lgbBar(j Mod 6), rectBar)
 
-                    g.DrawRectangle(New Pen(colGradient(j Mod 6, 0), 0.1), rectBar.X, rectBar.Y, rectBar.Width, rectBar.Height)
+                    Using penBorder As New Pen(colGradient(j Mod 6, 0), 0.1)
+                        g.DrawRectangle(penBorder, rectBar.X, rectBar.Y, rectBar.Width, rectBar.Height)
+                    End Using
                     g.DrawString(strXAxisColumn(j), fntNormal, Brushes.Black, rectBar.X + 4, intBarContentY + 5, ALIGN_LEFT)
                 Next
             End If
@@ -953,6 +959,7 @@ Public Class DF_CHART
                 rectBar.Width = intBoardWidth - BAR_START_GAP - intBoardPadding
                 rectBar.Height = (intBarContentY - intBoardPadding) - (intBarContentY / 2)
 
+                lgbBar(0).Dispose()
                 lgbBar(0) = New _
                 System.Drawing.Drawing2D.LinearGradientBrush( _
                 rectBar, Color.FromArgb(255, 255, 255), Color.FromArgb(240, 250, 255), System.Drawing.Drawing2D.LinearGradientMode.Vertical)
@@ -1010,6 +1017,7 @@ Public Class DF_CHART
                     rectBar.Y = intBarContentY - rectBar.Height
 
                     If intXAxisValue(i, j) <> 0 AndAlso Not (blnChartValueMinusValidTF = False And intXAxisValue(i, j) < 0) Then
+                        lgbBar(j Mod 6).Dispose()
                         lgbBar(j Mod 6) = New _
                         System.Drawing.Drawing2D.LinearGradientBrush( _
                         rectBar, colGradient(j Mod 6, 1), colGradient(j Mod 6, 2), _
@@ -1019,7 +1027,9 @@ Public Class DF_CHART
                         g.FillRectangle(lgbBar(j Mod 6), rectBar)
 
                         ' Draw Border
-                        g.DrawRectangle(New Pen(colGradient(j Mod 6, 0), 0.1), rectBar.X, rectBar.Y, rectBar.Width, rectBar.Height)
+                        Using penBorder As New Pen(colGradient(j Mod 6, 0), 0.1)
+                            g.DrawRectangle(penBorder, rectBar.X, rectBar.Y, rectBar.Width, rectBar.Height)
+                        End Using
                     End If
 
                     ' 차트 상단에 값 표시
@@ -1158,6 +1168,7 @@ Public Class DF_CHART
                     rectLine.Y = intBarContentY + 30
 
                     ' Gradient 색상 지정
+                    lgbBar(j Mod 6).Dispose()
                     lgbBar(j Mod 6) = New _
                     System.Drawing.Drawing2D.LinearGradientBrush( _
                     rectLine, colGradient(j Mod 6, 1), colGradient(j Mod 6, 2), _
@@ -1166,7 +1177,9 @@ Public Class DF_CHART
                     ' Draw Rectangle
                     g.FillRectangle(lgbBar(j Mod 6), rectLine)
 
-                    g.DrawRectangle(New Pen(colGradient(j Mod 6, 0), 0.5), rectLine.X, rectLine.Y, rectLine.Width, rectLine.Height)
+                    Using penBorder As New Pen(colGradient(j Mod 6, 0), 0.5)
+                        g.DrawRectangle(penBorder, rectLine.X, rectLine.Y, rectLine.Width, rectLine.Height)
+                    End Using
                     g.DrawString(strXAxisColumn(j), fntNormal, Brushes.Black, rectLine.X + 13, intBarContentY + 30, ALIGN_LEFT)
                 Next
             End If
@@ -1183,6 +1196,7 @@ Public Class DF_CHART
                 rectLine.Width = intBoardWidth - BAR_START_GAP - intBoardPadding
                 rectLine.Height = (intBarContentY - intBoardPadding) - (intBarContentY / 2)
 
+                lgbBar(0).Dispose()
                 lgbBar(0) = New _
                 System.Drawing.Drawing2D.LinearGradientBrush( _
                 rectLine, Color.FromArgb(255, 255, 255), Color.FromArgb(240, 250, 255), _
