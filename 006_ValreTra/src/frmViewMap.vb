@@ -74,6 +74,6 @@ Public Class frmViewMap
     End Sub
 
     Private Sub btnViewDoad_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnViewDoad.Click
-        DF.fnViewWebPage("http://www.mapservice.example/MapService/Service/DaumMap.asp?ViewDiv=R&Address=" & txtAddress1.Text & txtAddress2.Text)
+        DF.fnViewWebPage("http://www.mapservice.example/MapService/Service/DaumMap.asp?ViewDiv=R&Address=" & DF.fnGetUrlEncodeUtf8(txtAddress1.Text & txtAddress2.Text))
     End Sub
 End Class

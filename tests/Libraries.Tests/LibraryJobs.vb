@@ -289,7 +289,7 @@ Public Class LibraryJobs
             frm.Show()
             frm.GetType().GetMethod("btnViewDoad_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
         End Using
-        Assert.Contains("DaumMap.asp?ViewDiv=R&Address=서울 동작구 사당동1번지", InternetExplorer.Application.LastAddress)
+        Assert.Contains("DaumMap.asp?ViewDiv=R&Address=%EC%84%9C%EC%9A%B8+%EB%8F%99%EC%9E%91%EA%B5%AC+%EC%82%AC%EB%8B%B9%EB%8F%991%EB%B2%88%EC%A7%80", InternetExplorer.Application.LastAddress)
     End Sub
 
     <Fact>
