@@ -523,12 +523,13 @@ Partial Public Class frmAcaConfiguration
     End Sub
 
     Private Sub btnSearchZip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchZip.Click
-        Dim frm As New frmZip(New SqlConnection(DBCONN.ConnectionString), Application.ProductName, "", txtZip.Text)
-        If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            txtZip.Text = frm.fnGetZip
-            txtAddress1.Text = frm.fnGetAddress
-            txtAddress2.Focus()
-        End If
+        Using conZip As New SqlConnection(DBCONN.ConnectionString), frm As New frmZip(conZip, Application.ProductName, "", txtZip.Text)
+            If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                txtZip.Text = frm.fnGetZip
+                txtAddress1.Text = frm.fnGetAddress
+                txtAddress2.Focus()
+            End If
+        End Using
     End Sub
 #End Region
 
