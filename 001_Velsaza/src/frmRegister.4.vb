@@ -237,11 +237,12 @@ Partial Public Class frmRegister
     End Sub
 
     Private Sub btnSearchZip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchZip.Click
-        Dim frm As New frmZip(strConn, Application.ProductName, "", txtZip.Text)
-        If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            txtZip.Text = frm.fnGetZip
-            txtAddress1.Text = frm.fnGetAddress
-            txtAddress2.Focus()
-        End If
+        Using frm As New frmZip(strConn, Application.ProductName, "", txtZip.Text)
+            If frm.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+                txtZip.Text = frm.fnGetZip
+                txtAddress1.Text = frm.fnGetAddress
+                txtAddress2.Focus()
+            End If
+        End Using
     End Sub
 End Class
