@@ -1,12 +1,13 @@
 Public Class frm0AllControl
 
     Private Sub btnAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddress.Click
-        Dim frm As New frmZip(New Data.SqlClient.SqlConnection(DBCONN.ConnectionString), Me.Text, "", txtAddress1.Text)
-        If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
-            txtZip.Text = frm.fnGetZip
-            txtAddress1.Text = frm.fnGetAddress
-            txtAddress2.Focus()
-        End If
+        Using conZip As New Data.SqlClient.SqlConnection(DBCONN.ConnectionString), frm As New frmZip(conZip, Me.Text, "", txtAddress1.Text)
+            If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                txtZip.Text = frm.fnGetZip
+                txtAddress1.Text = frm.fnGetAddress
+                txtAddress2.Focus()
+            End If
+        End Using
     End Sub
 
     Private Sub btnMap_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnMap.Click
