@@ -335,4 +335,22 @@ Public Class LibraryJobs
             Assert.InRange(heights(1), heights(0) * 3 - 3, heights(0) * 3 + 3)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ChoiceQuestionAfterAWrittenOneTakesAnAnswer()
+        Dim idx As Integer = CInt(Tag)
+        Sql("PJ_NgramServerDB", "INSERT INTO Poll_Question (PollIdx, QuestionNumber, OrderNumber, QuestionText, AnswerType) VALUES (" & idx & ", 1, '1', 'why', 'B')")
+        Sql("PJ_NgramServerDB", "INSERT INTO Poll_Question (PollIdx, QuestionNumber, OrderNumber, QuestionText, AnswerType, AnswerCount, Answer1, Answer2, Next2) " & _
+            "VALUES (" & idx & ", 2, '2', 'which', 'A', 2, 'yes', 'no', 5)")
+        Using host As New Form
+            Dim uc As New ucPollItem
+            host.Controls.Add(uc)
+            host.Show()
+            uc.fnSetPollQuestion(idx, 1)
+            uc.fnSetPollQuestion(idx, 2)
+            Find(Of RadioButton)(uc, "rdoAnswer2").Checked = True
+            Assert.True(uc.fnGetValidPass)
+            Assert.Equal(5, uc.fnGetNextQuestion)
+        End Using
+    End Sub
 End Class
