@@ -353,4 +353,16 @@ Public Class LibraryJobs
             Assert.Equal(5, uc.fnGetNextQuestion)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ThreeMonthTermCoversThreeMonths()
+        Using host As New Form
+            Dim picker As New NControlDateTermPicker
+            picker.SetPreNextTerm = NControlDateTermPicker.PreNextTermDiv.TermThreeMonth
+            host.Controls.Add(picker)
+            host.Show()
+            Find(Of DateTimePicker)(picker, "dtpStartDate").Value = New Date(2024, 3, 10)
+            Assert.Equal(New Date(2024, 5, 31), picker.fnGetEndDate().Date)
+        End Using
+    End Sub
 End Class
