@@ -365,4 +365,9 @@ Public Class LibraryJobs
             Assert.Equal(New Date(2024, 5, 31), picker.fnGetEndDate().Date)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub EncryptedDigitsDecryptBack()
+        Assert.Equal("2024", DF.fnReturnDecrypt(DF.fnReturnEncrypt("2024", "1234"), "1234"))
+    End Sub
 End Class
