@@ -90,6 +90,6 @@ END//
 
 -- ==== settings, staff (v-rest) ====
 
--- ==== main menu screens: SMS, mail, phone book, accounting, attendance, statistics, tools, help (v-menu-a) ====
+-- ==== main menu screens: SMS, mail, phone book, accounting, attendance, statistics, tools, help ====
 
 DELIMITER ;

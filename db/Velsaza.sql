@@ -381,7 +381,7 @@ BEGIN
   CLOSE procs;
 END//
 
--- ==== main menu screens: SMS, mail, phone book, accounting, attendance, statistics, tools, help (v-menu-a) ====
+-- ==== main menu screens: SMS, mail, phone book, accounting, attendance, statistics, tools, help ====
 -- Banks for CMS auto-debit (CMSFUNCTION.UpdateBankList).
 CREATE TABLE IF NOT EXISTS TB_Cms_BankCode (
   BankCode VARCHAR(10) NOT NULL PRIMARY KEY, BankName VARCHAR(50) NOT NULL, AccountLength VARCHAR(10) NOT NULL DEFAULT ''

@@ -972,7 +972,7 @@ BEGIN
   DEALLOCATE PREPARE s;
 END//
 
--- ==== main menu screens: SMS, mail, phone book, accounting, attendance, statistics, tools, help (v-menu-a) ====
+-- ==== main menu screens: SMS, mail, phone book, accounting, attendance, statistics, tools, help ====
 -- Work logs (frmBizLogAdd writes, frmBizLogAgree acknowledges, frmBizLogDetail and the main window's notice list read).
 CREATE TABLE IF NOT EXISTS Users_BizLog (
   no INT AUTO_INCREMENT PRIMARY KEY,
@@ -1084,7 +1084,7 @@ BEGIN
   END IF;
 END//
 
--- ==== academy work, student lists, study: menus of issues 9 and 10 (v-menu-b) ====
+-- ==== academy work, student lists, study menus ====
 -- Advertising records (frmAdverAdd).
 CREATE TABLE IF NOT EXISTS AcaAdver (
   Idx INT AUTO_INCREMENT PRIMARY KEY, AdverTitle VARCHAR(200) NOT NULL DEFAULT '', AdverDiv VARCHAR(50) NOT NULL DEFAULT '',

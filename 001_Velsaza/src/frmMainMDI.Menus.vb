@@ -103,7 +103,7 @@ End Class
 
 Partial Public Class frmMainMDI
 
-#Region " Messages, accounting, attendance, statistics, tools (issues 11, 12) "
+#Region " Messages, accounting, attendance, statistics, tools "
     ''' <summary>Opens a frmStaList on one list; statistics lists ask CheckPwdStatic first.</summary>
     Private Sub OpenStaList(ByVal kind As frmStaList.StaKind)
         Try

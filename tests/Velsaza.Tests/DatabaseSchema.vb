@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Velsaza
 
-' What the screens read from db/ (issue 21): student codes as the program writes them, and the tables, columns and
+' What the screens read from db/: student codes as the program writes them, and the tables, columns and
 ' procedures the screens name (the names the stand-in must quote: ScreenFaults1's staff attendance list). Uses MenuSupport's test student (Code 99071).
 Public Class DatabaseSchema
     Implements IDisposable

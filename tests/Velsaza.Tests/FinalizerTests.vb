@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Reflection.Emit
 
-' Issue 23: a dialog shown with an owner and never disposed is finalized on the garbage collector's thread; an
+' A dialog shown with an owner and never disposed is finalized on the garbage collector's thread; an
 ' exception there (Mono: Font.GetHeight's GDI+ InvalidParameter from Form.Dispose(False)) must not end the program.
 ' Mono reads that policy from the main program's configuration only, so the dialog runs in a child process whose
 ' configuration is Velsaza.exe.config as built.

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Velsaza
 
-' Issues 25, 29, 34: the sign-up wizard (frmRegister, which Velsaza.exe -REGISTER starts) through its own steps and handlers,
+' The sign-up wizard (frmRegister, which Velsaza.exe -REGISTER starts) through its own steps and handlers,
 ' its message boxes answered as a user would (MenuSupport.Answered); then the new administrator's login.
 ' The registry values the login writes are put back afterwards.
 Public Class RegisterTests

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports Velsaza
 
-' Faults found by use in the screens (issue 24, items 1-7; issue 40: 사용자 설정's card box), each through the screen's own
+' Faults found by use in the screens (사용자 설정's card box among them), each through the screen's own
 ' handlers. A dialog the screen opens modally is answered from Application.Idle, as a user would answer it.
 Public Class ScreenFaults1
     Implements IDisposable

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Velsaza
 
-' Screens mended after use (issue 24, items 8-12): equipment order price, the saved-message and class-move dialogs,
+' Screens mended after use: equipment order price, the saved-message and class-move dialogs,
 ' the update notes list, the timetable bulk change (the staff rule times are in Settings.vb's staff account test).
 ' Rows the tests add carry Tag.
 Public Class ScreenFaults2

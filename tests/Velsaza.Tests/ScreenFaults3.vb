@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Velsaza
 
-' Faults found by use (issue 30): the student search's status filter, staff rule times that a save of the user
+' Faults found by use: the student search's status filter, staff rule times that a save of the user
 ' kept, and the demo data and new students as the program stores them. Rows the tests add carry Tag or ScrT3.
 Public Class ScreenFaults3
     Implements IDisposable

@@ -1,6 +1,6 @@
 Imports Velsaza
 
-' Faults found by use (issue 36): 퇴원생 관리's first click and the caller pop-up's click, and (issue 40) 퇴원생 관리's grade,
+' Faults found by use: 퇴원생 관리's first click and the caller pop-up's click, and 퇴원생 관리's grade,
 ' through the screens' own handlers.
 Public Class ScreenFaults4
     Implements IDisposable
