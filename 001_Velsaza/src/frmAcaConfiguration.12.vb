@@ -389,8 +389,7 @@ Partial Public Class frmAcaConfiguration
     End Sub
 
     Private Sub btnCardAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCardAdd.Click
-        Dim frm As frmConfigItemAdd = NewCardEditor()
-        If ShowEditor(frm, 0) Then UpdateCreditGrid()
+        If ShowEditor(NewCardEditor(), 0) Then UpdateCreditGrid()
     End Sub
     Private Sub btnCardModify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCardModify.Click
         Dim idx As Integer = SelectedKey(lvCard, "카드")
