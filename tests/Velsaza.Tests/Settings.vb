@@ -22,7 +22,7 @@ Public Class SettingsTests
         End Using
     End Function
 
-    Private Shared Function Call_(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+    Private Shared Function CallMethod(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
         Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
     End Function
 
@@ -49,13 +49,13 @@ Public Class SettingsTests
     <Fact>
     Public Sub ClassAddedInItsDialogIsListed()
         Dim dlg As New frmConfigItemAdd("강의실", "Class", "no", "Class;강의실;T;1", "ClassDetail;강의실 설명;T;0")
-        Call_(dlg, "frmConfigItemAdd_Load", Nothing, EventArgs.Empty)
+        CallMethod(dlg, "frmConfigItemAdd_Load", Nothing, EventArgs.Empty)
         CType(Member(dlg, "Boxes"), List(Of Control))(0).Text = Tag
-        Call_(dlg, "btnOK_Click", Nothing, EventArgs.Empty)
+        CallMethod(dlg, "btnOK_Click", Nothing, EventArgs.Empty)
         Assert.Equal(DialogResult.OK, dlg.DialogResult)
 
         Dim frm As New frmAcaConfiguration
-        Call_(frm, "UpdateClassGrid")
+        CallMethod(frm, "UpdateClassGrid")
         Assert.NotEmpty(ItemsWith(CType(Member(frm, "lvClass"), ListView).Items, 0, Tag))
     End Sub
 
@@ -64,21 +64,21 @@ Public Class SettingsTests
         Dim frm As New frmAcaConfiguration
         Dim a As Integer = CInt(Sql("SELECT MIN(Idx) FROM CreditCard")), b As Integer = CInt(Sql("SELECT MAX(Idx) FROM CreditCard"))
         Dim oa As Object = Sql("SELECT OrderNumber FROM CreditCard WHERE Idx=" & a), ob As Object = Sql("SELECT OrderNumber FROM CreditCard WHERE Idx=" & b)
-        Assert.True(CBool(Call_(frm, "fnOrderUpAndDown", "CreditCard", "Idx", "OrderNumber", a, b)))
+        Assert.True(CBool(CallMethod(frm, "fnOrderUpAndDown", "CreditCard", "Idx", "OrderNumber", a, b)))
         Assert.Equal(ob, Sql("SELECT OrderNumber FROM CreditCard WHERE Idx=" & a))
         Assert.Equal(oa, Sql("SELECT OrderNumber FROM CreditCard WHERE Idx=" & b))
-        Call_(frm, "fnOrderUpAndDown", "CreditCard", "Idx", "OrderNumber", a, b)
+        CallMethod(frm, "fnOrderUpAndDown", "CreditCard", "Idx", "OrderNumber", a, b)
     End Sub
 
     <Fact>
     Public Sub StaffAccountIsMadeAndCanLogIn()
         Dim frm As New frmUserAdd2
-        Call_(frm, "frmUserAdd2_Load", Nothing, EventArgs.Empty)
+        CallMethod(frm, "frmUserAdd2_Load", Nothing, EventArgs.Empty)
         CType(Member(frm, "txtName"), TextBox).Text = Tag
         CType(Member(frm, "txtID"), TextBox).Text = Tag
         CType(Member(frm, "txtPwd"), TextBox).Text = "pw12"
         CType(Member(frm, "txtRePwd"), TextBox).Text = "pw12"
-        Call_(frm, "btnOK_Click", Nothing, EventArgs.Empty)
+        CallMethod(frm, "btnOK_Click", Nothing, EventArgs.Empty)
 
         Assert.Equal("DemoAcademy", CStr(Sql("SELECT AdminCode FROM Velsaza..Users_Used WHERE UserID='" & Tag & "'")))
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Teacher WHERE name='" & Tag & "' AND IsLogin=1")))
@@ -87,9 +87,9 @@ Public Class SettingsTests
         Dim login As New frmLogin
         CType(Member(login, "txtUserID"), TextBox).Text = Tag
         CType(Member(login, "txtUserPwd"), TextBox).Text = "pw1"
-        Assert.False(CBool(Call_(login, "LoginChecking")))
+        Assert.False(CBool(CallMethod(login, "LoginChecking")))
         CType(Member(login, "txtUserPwd"), TextBox).Text = "pw12"
-        Assert.True(CBool(Call_(login, "LoginChecking")))
+        Assert.True(CBool(CallMethod(login, "LoginChecking")))
         Assert.Equal(Tag, CStr(App.GetType("Velsaza.VARS").GetField("LOGIN_USER_NAME").GetValue(Nothing)))
     End Sub
 
@@ -104,19 +104,19 @@ Public Class SettingsTests
     <Fact>
     Public Sub BlockedOutsideLoginStaysOneRowWhenTheAccountIsSavedAgain()
         Dim frm As New frmUserAdd2
-        Call_(frm, "frmUserAdd2_Load", Nothing, EventArgs.Empty)
+        CallMethod(frm, "frmUserAdd2_Load", Nothing, EventArgs.Empty)
         CType(Member(frm, "txtName"), TextBox).Text = Tag
         CType(Member(frm, "txtID"), TextBox).Text = Tag
         CType(Member(frm, "txtPwd"), TextBox).Text = "pw12"
         CType(Member(frm, "txtRePwd"), TextBox).Text = "pw12"
         CType(Member(frm, "chkUserOutLogin"), CheckBox).Checked = True
-        Call_(frm, "btnOK_Click", Nothing, EventArgs.Empty)
+        CallMethod(frm, "btnOK_Click", Nothing, EventArgs.Empty)
 
         Dim edit As New frmUserAdd2
         edit.ActionCode = 1 : edit.UserId = Tag
-        Call_(edit, "frmUserAdd2_Load", Nothing, EventArgs.Empty)
+        CallMethod(edit, "frmUserAdd2_Load", Nothing, EventArgs.Empty)
         Assert.True(CType(Member(edit, "chkUserOutLogin"), CheckBox).Checked)
-        Call_(edit, "btnOK_Click", Nothing, EventArgs.Empty)
+        CallMethod(edit, "btnOK_Click", Nothing, EventArgs.Empty)
         Assert.Equal(DialogResult.OK, edit.DialogResult)
         Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM Velsaza..Users_OutLogin WHERE UserID='" & Tag & "'")))
     End Sub
@@ -129,7 +129,7 @@ Public Class SettingsTests
         CType(Member(frm, "chkStartLast"), CheckBox).Checked = Not CBool(old)
         CType(Member(frm, "rdoPaymentDiv2"), RadioButton).Checked = True
         CType(Member(frm, "cboPaymentDay"), ComboBox).SelectedIndex = 4
-        Call_(frm, "SaveOptions")
+        CallMethod(frm, "SaveOptions")
         Assert.Equal(Not CBool(old), CBool(rk.GetValue("StartLast")))
         ' The next start (MAIN) reads the payment-day rule back.
         SetVar("ETC_PAYMENT_MONTHDIV", 0S)
