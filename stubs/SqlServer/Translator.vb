@@ -24,7 +24,7 @@ Public Class Tok
     Public Sub New(k As TokKind, t As String)
         Kind = k : Text = t
     End Sub
-    Public Function Is_(word As String) As Boolean
+    Public Function IsWord(word As String) As Boolean
         Return Kind = TokKind.Ident AndAlso String.Equals(Text, word, StringComparison.OrdinalIgnoreCase)
     End Function
 End Class
@@ -192,11 +192,11 @@ Public Class Translator
                     cont = True
                 ElseIf w = "SELECT" Then
                     cont = (head = "INSERT" AndAlso Not seenValues AndAlso Not seenSelect) OrElse
-                           (prevSig IsNot Nothing AndAlso (prevSig.Is_("UNION") OrElse prevSig.Is_("ALL") OrElse prevSig.Is_("EXCEPT") OrElse prevSig.Is_("INTERSECT")))
+                           (prevSig IsNot Nothing AndAlso (prevSig.IsWord("UNION") OrElse prevSig.IsWord("ALL") OrElse prevSig.IsWord("EXCEPT") OrElse prevSig.IsWord("INTERSECT")))
                 ElseIf w = "SET" Then
                     cont = head = "UPDATE" AndAlso Not seenSet
                 ElseIf w = "UPDATE" OrElse w = "DELETE" Then
-                    cont = prevSig IsNot Nothing AndAlso (prevSig.Is_("ON") OrElse prevSig.Is_("FOR"))
+                    cont = prevSig IsNot Nothing AndAlso (prevSig.IsWord("ON") OrElse prevSig.IsWord("FOR"))
                 End If
                 If Not cont Then startNew = True
                 If startNew Then
@@ -211,7 +211,7 @@ Public Class Translator
                     If w = "SELECT" Then seenSelect = True
                 End If
             End If
-            If depth = 0 AndAlso tk.Is_("VALUES") Then seenValues = True
+            If depth = 0 AndAlso tk.IsWord("VALUES") Then seenValues = True
             cur.Add(tk)
             If tk.Kind <> TokKind.Ws Then prevSig = tk
         Next
@@ -300,9 +300,9 @@ Public Class Translator
             If t(j).Kind = TokKind.LParen Then depth += 1
             If t(j).Kind = TokKind.RParen Then depth -= 1
             If depth = 0 Then
-                If iSet < 0 AndAlso t(j).Is_("SET") Then iSet = j
-                If iSet >= 0 AndAlso iFrom < 0 AndAlso t(j).Is_("FROM") Then iFrom = j
-                If iFrom >= 0 AndAlso iWhere < 0 AndAlso t(j).Is_("WHERE") Then iWhere = j
+                If iSet < 0 AndAlso t(j).IsWord("SET") Then iSet = j
+                If iSet >= 0 AndAlso iFrom < 0 AndAlso t(j).IsWord("FROM") Then iFrom = j
+                If iFrom >= 0 AndAlso iWhere < 0 AndAlso t(j).IsWord("WHERE") Then iWhere = j
             End If
         Next
         If iSet < 0 OrElse iFrom < 0 Then Return t
@@ -321,9 +321,9 @@ Public Class Translator
     ''' <summary>DELETE t WHERE ... (no FROM) becomes DELETE FROM t WHERE ...</summary>
     Private Shared Function RewriteDelete(t As List(Of Tok), f As Integer) As List(Of Tok)
         Dim k As Integer = NextSig(t, f + 1)
-        If k < 0 OrElse t(k).Is_("FROM") OrElse t(k).Kind <> TokKind.Ident Then Return t
+        If k < 0 OrElse t(k).IsWord("FROM") OrElse t(k).Kind <> TokKind.Ident Then Return t
         For j As Integer = k + 1 To t.Count - 1
-            If t(j).Is_("FROM") Then Return t
+            If t(j).IsWord("FROM") Then Return t
         Next
         Dim r As New List(Of Tok)(t)
         r.Insert(k, New Tok(TokKind.Ws, " "))
@@ -341,7 +341,7 @@ Public Class Translator
         For j As Integer = i0 To i1 - 1
             If t(j).Kind = TokKind.LParen Then depth += 1
             If t(j).Kind = TokKind.RParen Then depth -= 1
-            If depth = 0 AndAlso t(j).Is_("UNION") Then cuts.Add(j)
+            If depth = 0 AndAlso t(j).IsWord("UNION") Then cuts.Add(j)
         Next
         If cuts.Count = 0 Then Return XlateBranch(t, i0, i1, Nothing)
         Dim sb As New StringBuilder
@@ -355,7 +355,7 @@ Public Class Translator
                 sb.Append(" UNION ")
                 s = c + 1
                 Dim k As Integer = NextSig(t, s, i1)
-                If k >= 0 AndAlso t(k).Is_("ALL") Then sb.Append("ALL ") : s = k + 1
+                If k >= 0 AndAlso t(k).IsWord("ALL") Then sb.Append("ALL ") : s = k + 1
             End If
         Next
         Return sb.ToString
@@ -399,9 +399,9 @@ Public Class Translator
                 Case TokKind.LParen
                     Dim close As Integer = MatchParen(t, i)
                     Dim inner As Integer = NextSig(t, i + 1, close)
-                    If inner >= 0 AndAlso IsHint(t(inner).Text) AndAlso lastSig IsNot Nothing AndAlso (lastSig.Is_("WITH") OrElse lastSig.Kind = TokKind.Ident) Then
+                    If inner >= 0 AndAlso IsHint(t(inner).Text) AndAlso lastSig IsNot Nothing AndAlso (lastSig.IsWord("WITH") OrElse lastSig.Kind = TokKind.Ident) Then
                         ' table hint: WITH (NOLOCK) / (NOLOCK)
-                        If lastSig.Is_("WITH") Then
+                        If lastSig.IsWord("WITH") Then
                             Dim txt As String = sb.ToString.TrimEnd
                             sb.Clear().Append(txt.Substring(0, txt.Length - 4))
                         End If
@@ -416,7 +416,7 @@ Public Class Translator
                 Case TokKind.Ident
                     Dim up As String = tk.Text.ToUpperInvariant
                     Dim nx As Integer = NextSig(t, i + 1, i1)
-                    If up = "TOP" AndAlso lastSig IsNot Nothing AndAlso (lastSig.Is_("SELECT") OrElse lastSig.Is_("DISTINCT") OrElse lastSig.Is_("ALL")) AndAlso nx >= 0 Then
+                    If up = "TOP" AndAlso lastSig IsNot Nothing AndAlso (lastSig.IsWord("SELECT") OrElse lastSig.IsWord("DISTINCT") OrElse lastSig.IsWord("ALL")) AndAlso nx >= 0 Then
                         Dim endTop As Integer
                         If t(nx).Kind = TokKind.LParen Then
                             endTop = MatchParen(t, nx)
@@ -426,7 +426,7 @@ Public Class Translator
                             limit = If(t(nx).Kind = TokKind.Var, Xlate(t, nx, nx + 1), t(nx).Text)
                         End If
                         Dim pc As Integer = NextSig(t, endTop + 1, i1)
-                        If pc >= 0 AndAlso t(pc).Is_("PERCENT") Then
+                        If pc >= 0 AndAlso t(pc).IsWord("PERCENT") Then
                             limit = Nothing : endTop = pc
                         End If
                         i = endTop + 1
@@ -443,13 +443,13 @@ Public Class Translator
                     End If
                     ' db..table, db.dbo.table, dbo.table; db..SYSOBJECTS lists the database's tables, sys.databases the databases
                     Dim d1 As Integer = i + 1
-                    If up = "SYS" AndAlso d1 + 1 < i1 AndAlso t(d1).Kind = TokKind.Dot AndAlso t(d1 + 1).Is_("DATABASES") Then
+                    If up = "SYS" AndAlso d1 + 1 < i1 AndAlso t(d1).Kind = TokKind.Dot AndAlso t(d1 + 1).IsWord("DATABASES") Then
                         sb.Append("(SELECT SCHEMA_NAME AS name FROM information_schema.SCHEMATA) AS `databases`")
                         i = d1 + 2
                         lastSig = t(d1 + 1)
                         Continue While
                     End If
-                    If d1 + 2 < i1 AndAlso t(d1).Kind = TokKind.Dot AndAlso t(d1 + 1).Kind = TokKind.Dot AndAlso t(d1 + 2).Is_("SYSOBJECTS") Then
+                    If d1 + 2 < i1 AndAlso t(d1).Kind = TokKind.Dot AndAlso t(d1 + 1).Kind = TokKind.Dot AndAlso t(d1 + 2).IsWord("SYSOBJECTS") Then
                         sb.Append("(SELECT TABLE_NAME AS NAME, 'U' AS TYPE FROM information_schema.TABLES WHERE TABLE_SCHEMA='" & Unquote(tk.Text).ToLowerInvariant & "') AS SYSOBJECTS")
                         i = d1 + 3
                         lastSig = t(d1 + 2)
