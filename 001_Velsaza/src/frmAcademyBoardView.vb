@@ -101,7 +101,7 @@ Public Class frmAcademyBoardView
         If sfd.ShowDialog <> DialogResult.OK Then Exit Sub
         Dim clsFile As New ClsFileUpDown(ClsFileUpDown.FtpSelect.AcademyBoard, Nothing)
         If clsFile.fnfileDownLoad(strFileFtpName, sfd.FileName) Then
-            COMMONFUNCTION.ShowMsg("첨부파일을 저장하였습니다.", 2)
+            COMMONFUNCTION.ShowMsg("첨부파일을 저장하였습니다.", MsgStyle.Success)
         Else
             MsgBox("첨부파일을 받지 못했습니다.", MsgBoxStyle.Exclamation)
         End If

@@ -93,7 +93,7 @@ Public Class frmCmsManager
             If CInt(CMSFUNCTION.fnInsertCmsPayment(item.Text, jobDate, CInt(price))) > 0 Then n += 1
         Next
         COMMONFUNCTION.fnAddWorking("CMS 출금 신청(" & n & "건, " & jobDate.ToShortDateString & ")")
-        COMMONFUNCTION.ShowMsg(n & "건의 출금이 " & jobDate.ToShortDateString & "에 신청되었습니다.", 2)
+        COMMONFUNCTION.ShowMsg(n & "건의 출금이 " & jobDate.ToShortDateString & "에 신청되었습니다.", MsgStyle.Success)
         GetList()
     End Sub
 

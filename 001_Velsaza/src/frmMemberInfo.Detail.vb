@@ -569,7 +569,7 @@ Partial Public Class frmMemberInfo
             cmdSQL.Parameters.Add("@AttendMemo", SqlDbType.VarChar).Value = txtAttendMemo.Text
             cmdSQL.Parameters.Add("@Code", SqlDbType.VarChar).Value = MemberCode
             cmdSQL.ExecuteNonQuery()
-            ShowMsg("학원 알림 사항이 저장되었습니다.", 2)
+            ShowMsg("학원 알림 사항이 저장되었습니다.", MsgStyle.Success)
         Catch ex As Exception
             ErrorReports(Me.Text, ex.Message, ex.StackTrace)
         Finally

@@ -66,7 +66,7 @@ Public Class frmPermission
         pa.Add("@p_name") : pa.Add(lstPermission.Text)
         If fnMemberExec(sql & " WHERE p_name=@p_name", pa.ToArray) >= 0 Then
             COMMONFUNCTION.fnAddWorking("권한 설정(" & lstPermission.Text & ")")
-            COMMONFUNCTION.ShowMsg("저장되었습니다.", 2)
+            COMMONFUNCTION.ShowMsg("저장되었습니다.", MsgStyle.Success)
         End If
     End Sub
 End Class

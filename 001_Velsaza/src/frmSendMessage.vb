@@ -59,7 +59,7 @@ Public Class frmSendMessage
             End With
             cmd.ExecuteNonQuery()
             COMMONFUNCTION.fnAddWorking("쪽지 보내기(" & target.CodeData & ")")
-            COMMONFUNCTION.ShowMsg("쪽지를 보냈습니다.", 2)
+            COMMONFUNCTION.ShowMsg("쪽지를 보냈습니다.", MsgStyle.Success)
             Me.DialogResult = DialogResult.OK
             Me.Close()
         Catch ex As Exception

@@ -88,7 +88,7 @@ Public Class frmSmsListSend
         Cursor = Cursors.WaitCursor
         Dim sent As Integer = SendToChecked()
         Cursor = Cursors.Default
-        COMMONFUNCTION.ShowMsg(sent & "건의 문자가 전송 되었습니다.", 2)
+        COMMONFUNCTION.ShowMsg(sent & "건의 문자가 전송 되었습니다.", MsgStyle.Success)
     End Sub
 
     ''' <summary>Queues the text for every checked student; returns how many messages were queued.</summary>

@@ -63,7 +63,7 @@ Public Class frmStaUncollect
             COMMONFUNCTION.fnAddWorking("미납 안내 문자(" & sent & "건)")
             COMMONFUNCTION.GenerateSMS(sent)
         End If
-        COMMONFUNCTION.ShowMsg(sent & "건의 문자가 전송 되었습니다.", 2)
+        COMMONFUNCTION.ShowMsg(sent & "건의 문자가 전송 되었습니다.", MsgStyle.Success)
     End Sub
 
     Private Sub btnExcel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExcel.Click
