@@ -6,11 +6,11 @@ ROOT=$(cd "$(dirname "$0")/.." && pwd)
 cd "$ROOT"
 name=${1:?usage: scripts/run.sh Velsaza|IxteTix|AutoUpdater [args]}; shift
 case "$name" in
-  Velsaza) proj=001_Velsaza/src/Velsaza.vbproj ;;
-  IxteTix) proj=002_IxteTix/src/IxteTix.vbproj ;;
+  Velsaza) proj=Velsaza/src/Velsaza.vbproj ;;
+  IxteTix) proj=IxteTix/src/IxteTix.vbproj ;;
   # The updater the programs use: the copy beside Velsaza.exe (-AM: beside IxteTix.exe), which it restarts.
-  AutoUpdater) proj=001_Velsaza/src/Velsaza.vbproj
-    case " ${*^^} " in *" -AM "*) proj=002_IxteTix/src/IxteTix.vbproj ;; esac ;;
+  AutoUpdater) proj=Velsaza/src/Velsaza.vbproj
+    case " ${*^^} " in *" -AM "*) proj=IxteTix/src/IxteTix.vbproj ;; esac ;;
   Showcase) proj=examples/Showcase/Showcase.vbproj ;;
   *) echo "unknown program: $name" >&2; exit 2 ;;
 esac

@@ -1,5 +1,5 @@
 ' Stand-in for the Internet Explorer ActiveX control (AxSHDocVw.AxWebBrowser).
-' 001 places it on frmAutoCredit and never drives it, so it is a plain control that keeps the
+' Velsaza places it on frmAutoCredit and never drives it, so it is a plain control that keeps the
 ' designer's OcxState and does nothing else.
 Namespace AxSHDocVw
     Public Class AxWebBrowser
