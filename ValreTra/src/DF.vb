@@ -819,7 +819,7 @@ Public NotInheritable Class DF
         Try
 
             UserJumin = UserJumin.Replace("-", "")
-            strUrl = "http://www.velsaza.example/VelsazaService/Service/VelsazaClientNameCheck.asp?Name=" & fnGetUrlEncodeDefault(UserName) & "&Jumin=" & UserJumin
+            strUrl = "http://www.velsaza.example/VelsazaService/Service/VelsazaClientNameCheck.asp?Name=" & fnGetUrlEncodeDefault(UserName) & "&Jumin=" & fnGetUrlEncodeDefault(UserJumin)
 
             Dim xmlSettings As New System.Xml.XmlReaderSettings()
             xmlSettings.DtdProcessing = System.Xml.DtdProcessing.Prohibit

@@ -556,7 +556,7 @@ Partial Public Class frmRegister
         Dim ds As New DataSet("ObjectList")
         Try
             Cursor = Cursors.WaitCursor
-            strURL = rk.GetValue("NAMECHECK_SERVER", "http://www.school-service.example").ToString & "/VelsazaService/Service/VelsazaClientNameCheck.asp?Name=" & HttpUtility.UrlEncode(strName, Encoding.Default) & "&Jumin=" & strJumin
+            strURL = rk.GetValue("NAMECHECK_SERVER", "http://www.school-service.example").ToString & "/VelsazaService/Service/VelsazaClientNameCheck.asp?Name=" & HttpUtility.UrlEncode(strName, Encoding.Default) & "&Jumin=" & HttpUtility.UrlEncode(strJumin, Encoding.Default)
             ds.ReadXml(strURL)
             strRetData = ds.Tables(0).Rows(0).Item(0).ToString
             If strRetData = CStr(0) Then
