@@ -56,10 +56,6 @@ Public Class DF_PRINT
     Private strNear As New StringFormat
     Private strAlign As New StringFormat
     Private ev As System.Drawing.Printing.PrintPageEventArgs
-    ''' <summary>
-    ''' There are six slots, 0 to 5. The level graph draws from slots 0 to 3.
-    ''' </summary>
-    Private GraphImage(5) As Image
 #End Region
 
 #End Region
@@ -475,7 +471,7 @@ Public Class DF_PRINT
                 intInputNum = CDbl(dtTable.Rows(intCount + 1).Item(1).ToString) - 1
                 ' Bar height is (level - 1) × 6 mm above the baseline, so level 4 gives 18 mm and
                 ' level 1 gives no bar. Bars are 3 mm wide and 15 mm apart.
-                ev.Graphics.DrawImage(GraphImage(intCount), intStartX + 15 + intGapX * intCount, intLineY - (intInputNum * intGapY), 3, intInputNum * intGapY)
+                ev.Graphics.FillRectangle(Brushes.Black, intStartX + 15 + intGapX * intCount, intLineY - (intInputNum * intGapY), 3, intInputNum * intGapY)
                 fnDrawString(ev.Graphics, strInputName, fnt_Contents, Brushes.Black, intStartX + 15 + intGapX * intCount + 1, intLineY + 5, strCenter)
             Next
         Catch ex As Exception

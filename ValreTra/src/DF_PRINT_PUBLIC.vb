@@ -204,7 +204,6 @@ Public Class DF_PRINT_PUBLIC
         Dim i As Integer
         Dim j As Integer
         Dim strTemp As String
-        Dim img(5) As System.Drawing.Image
         Dim penLine As Pen
         Dim fntText As Font
         Dim strformat As StringFormat
@@ -240,7 +239,7 @@ Public Class DF_PRINT_PUBLIC
                 ' of 4 gives a bar 18 tall, so a value of 1 gives no height.
                 intTemp = CInt(CDbl(dtTable.Rows(i + 1).Item(1).ToString) - 1)
                 ' Bars are 3 wide and placed every 15 units, starting 15 units in from the left.
-                ev.Graphics.DrawImage(img(i), intStartX + 15 + (sngBarWidth * i), sngBasicPoxY - (intTemp * sngPerHigh), 3, intTemp * sngPerHigh)
+                ev.Graphics.FillRectangle(Brushes.Black, intStartX + 15 + (sngBarWidth * i), sngBasicPoxY - (intTemp * sngPerHigh), 3, intTemp * sngPerHigh)
                 fnDrawString(ev.Graphics, strTemp, fntText, Brushes.Black, intStartX + 15 + (sngBarWidth * i) + 1, sngBasicPoxY + 5, strformat)
             Next
 

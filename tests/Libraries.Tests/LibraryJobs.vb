@@ -337,6 +337,27 @@ Public Class LibraryJobs
     End Sub
 
     <Fact>
+    Public Sub LevelGraphDrawsItsBars()
+        Dim table As New DataTable
+        table.Columns.Add("name")
+        table.Columns.Add("level")
+        For i As Integer = 0 To 4
+            table.Rows.Add("L" & i, "4")
+        Next
+        Using bmp As New Drawing.Bitmap(100, 80)
+            Using g As Drawing.Graphics = Drawing.Graphics.FromImage(bmp)
+                g.Clear(Drawing.Color.White)
+                Dim ev As New Drawing.Printing.PrintPageEventArgs(g, New Drawing.Rectangle(0, 0, 100, 80), New Drawing.Rectangle(0, 0, 100, 80), Nothing)
+                GetType(DF_PRINT_PUBLIC).GetMethod("fnPrintLevelGraph", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, {ev, table, 0.0F, 0.0F, 100.0F, 80.0F})
+            End Using
+            ' The baseline is 10 above the frame's bottom (y = 70); a level of 4 gives bars 18 tall, 3 wide, every 15 from x = 15.
+            For i As Integer = 0 To 3
+                Assert.Equal(Drawing.Color.Black.ToArgb, bmp.GetPixel(16 + 15 * i, 60).ToArgb)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ChoiceQuestionAfterAWrittenOneTakesAnAnswer()
         Dim idx As Integer = CInt(Tag)
         Sql("PJ_NgramServerDB", "INSERT INTO Poll_Question (PollIdx, QuestionNumber, OrderNumber, QuestionText, AnswerType) VALUES (" & idx & ", 1, '1', 'why', 'B')")
