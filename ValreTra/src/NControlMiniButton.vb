@@ -9,7 +9,7 @@ Public Class NControlMiniButton
 
         Call ButtonClick(Me, e)
     End Sub
-    Private Sub btnMiniButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Click
+    Private Sub btnMiniButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Call ButtonClick(Me, e)
     End Sub

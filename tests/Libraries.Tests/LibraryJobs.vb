@@ -22,7 +22,7 @@ Public Class LibraryJobs
     End Function
 
     ' The form a job waits on: its type, the job's own window (not taken), how it is read and what was read;
-    ' what the jobs work with; whether the calendar raised its click.
+    ' what the jobs work with; whether the calendar raised its click; how often the mini button raised its click.
     Private Waited As Type
     Private JobForm As Form
     Private Read As [Delegate]
@@ -30,6 +30,7 @@ Public Class LibraryJobs
     Private User As String
     Private Flag As String
     Private Clicked As Boolean
+    Private MiniClicks As Integer
 
     ' Runs a job that opens a modal form of type F; the form is read and closed once it is shown.
     Private Function WhileShown(Of F As Form)(ByVal job As Action, ByVal read As Func(Of F, String), Optional ByVal jobForm As Form = Nothing) As String
@@ -76,6 +77,10 @@ Public Class LibraryJobs
 
     Private Sub CellClicked()
         Clicked = True
+    End Sub
+
+    Private Sub MiniClicked()
+        MiniClicks += 1
     End Sub
 
     <Fact>
@@ -354,6 +359,23 @@ Public Class LibraryJobs
             For i As Integer = 0 To 3
                 Assert.Equal(Drawing.Color.Black.ToArgb, bmp.GetPixel(16 + 15 * i, 60).ToArgb)
             Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MiniButtonRaisesOneClickPerMouseClick()
+        Using host As New Form
+            Dim btn As New NControlMiniButton
+            AddHandler btn.Click, AddressOf MiniClicked
+            host.Controls.Add(btn)
+            host.Show()
+            ' A mouse click as WinForms raises it on the control: press, Click, release.
+            Dim flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+            Dim args As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+            GetType(Control).GetMethod("OnMouseDown", flags).Invoke(btn, {args})
+            GetType(Control).GetMethod("OnClick", flags).Invoke(btn, {args})
+            GetType(Control).GetMethod("OnMouseUp", flags).Invoke(btn, {args})
+            Assert.Equal(1, MiniClicks)
         End Using
     End Sub
 
