@@ -15,6 +15,7 @@ Module COMMONFUNCTION
     Private lngAllFileBytes As Long = 0         '모든 다운된 바이트 수
 
     Public Sub ErrorReports(ByVal sender As String, ByVal ex As Exception)
+        MsgBox(sender & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
     End Sub
 
     Public Function fnDownLoad(ByVal DownFilePath As String, ByVal DownFileName As String) As Integer
@@ -67,6 +68,7 @@ Module COMMONFUNCTION
             Thread.Sleep(50)
         Catch ex As Exception
             ErrorReports("mdCOMMONFUCTION::DownLoad", ex)
+            fnDownLoad = -1
         Finally
             If objFile IsNot Nothing Then objFile.Close()
             If objStream IsNot Nothing Then objStream.Close()

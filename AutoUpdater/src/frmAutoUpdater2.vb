@@ -187,7 +187,7 @@ Public Class frmAutoUpdater2
                 lblFileSize.Text = "0"
                 pgbFile.Value = 0
                 pgbFile.Maximum = intFileSize
-                fnDownLoad(DownloadPath, strFileName)
+                If fnDownLoad(DownloadPath, strFileName) <> 0 Then Continue For
 
                 '파일 이동
                 sbFileMove(strFolderName, strFileName)

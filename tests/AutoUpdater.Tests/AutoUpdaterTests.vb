@@ -131,6 +131,28 @@ Public Class AutoUpdaterTests
         Assert.Equal("new content", File.ReadAllText(Path.Combine(Program, "Update", "fetched.txt")))
     End Sub
 
+    ' Closes the message the updater shows, once it is shown.
+    Private Sub CloseMessage(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms
+            CType(sender, Timer).Stop()
+            f.Close()
+            Exit For
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DownloadOfAFileTheServerLacksFails()
+        ' The update server scripts/services.sh starts, as the registry value UPDATE_XML names it.
+        Dim server = CStr(Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램", "UPDATE_XML", "")).Replace("UpdateList.xml", "")
+        Dim tmr As New Timer
+        tmr.Interval = 200
+        AddHandler tmr.Tick, AddressOf CloseMessage
+        tmr.Start()
+        Dim result = Invoke(Updater.GetType("AutoUpdater.COMMONFUNCTION"), "fnDownLoad", server, "missing.txt")
+        tmr.Stop()
+        Assert.NotEqual(0, result)
+    End Sub
+
     <Fact>
     Public Sub ReplacesTheInstalledFileWithTheDownloadedOne()
         File.WriteAllText(Path.Combine(Local, "moved.txt"), "old")
