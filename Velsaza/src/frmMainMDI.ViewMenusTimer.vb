@@ -176,8 +176,7 @@ Partial Public Class frmMainMDI
     End Sub
     Private Sub mnuHelp_Click(ByVal sender As System.Object, _
                                    ByVal e As System.EventArgs) Handles mnuHelp.Click
-
-        SMSSEND.AdminSendSms("01000000000", "TEST")
+        fnViewWebPage("http://manual.school-service.example/")
     End Sub
 
     Private Sub mnuFaq_Click(ByVal sender As System.Object, _

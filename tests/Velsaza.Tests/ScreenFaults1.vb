@@ -176,6 +176,14 @@ Public Class ScreenFaults1
     End Sub
 
     <Fact>
+    Public Sub HelpMenuOpensTheManual()
+        Global.InternetExplorer.Application.LastAddress = ""
+        ' 도움말 > 도움말 (F1).
+        Run(New frmMainMDI, "mnuHelp_Click")
+        Assert.Equal("http://manual.school-service.example/", Global.InternetExplorer.Application.LastAddress)
+    End Sub
+
+    <Fact>
     Public Sub DueListLooksAheadTheDaysTheComboNames()
         AddStudent()
         Sql("INSERT INTO Member_Subject(Code, Status, Subject, PayDate) VALUES(" & Code & ", '정상', '" & Tag & "', DATEADD(dd, 6, GETDATE()))")
