@@ -358,15 +358,16 @@ Partial Public Class frmPayment
                 ErrorReports("Payment:Uncollect", ex.Message, ex.StackTrace)
             End Try
         Catch ex As Exception
-            ' An exception outside the inner Try blocks stops the remaining items, but SMS,
-            ' printing, points and status updates below still run.
+            ' An exception outside the inner Try blocks stops the remaining items. The SMS,
+            ' printing, points and status updates below run only when a payment row was written
+            ' (PromotionContent); otherwise a CMS request made above is withdrawn.
             ErrorReports(Me.Text + ":Step1", ex.Message, ex.StackTrace)
         Finally
             strConn.Close()
             Me.Cursor = Cursors.Default
         End Try
 
-        If chkSms.Checked = True Then
+        If chkSms.Checked = True AndAlso PromotionContent.Replace(";", "").Length > 0 Then
             ' When any CMS amount exists, the CMS notice is sent with the debit date as "MM월 dd일".
             ' Otherwise the general notice is sent with the total and subject list.
             If CMSMoney > 0 Then
@@ -416,6 +417,9 @@ Partial Public Class frmPayment
             fnAddWorking("수강료 납부(" & MemberCode & "/" & PriceRstTotal & "원)")
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Else
+            ' No payment row refers to the CMS request made in this click, so it is withdrawn
+            ' with the uncollected CMS amount it added.
+            If CMSPayReceiptIdx > 0 Then CMSFUNCTION.fnCmsDeleteRequest(MemberCode, CMSPayReceiptIdx)
             ShowMsg("수강료 납부가 취소되었습니다.", 2)
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         End If

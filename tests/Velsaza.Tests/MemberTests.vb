@@ -37,7 +37,8 @@ Public Class MemberTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Sql("DELETE FROM Member WHERE Code='" & Code & "'; DELETE FROM Member_Subject WHERE Code='" & Code & "'; " &
             "DELETE FROM Member_Payment WHERE Code='" & Code & "'; DELETE FROM Member_BookLending WHERE Code='" & Code & "'; " &
-            "DELETE FROM Member_EtcInfo WHERE Code='" & Code & "'; DELETE FROM Member_TimeTable WHERE Code='" & Code & "'; DELETE FROM Attend WHERE Code='" & Code & "'; DELETE FROM Income WHERE memo LIKE '%(" & Code & ")'")
+            "DELETE FROM Member_EtcInfo WHERE Code='" & Code & "'; DELETE FROM Member_TimeTable WHERE Code='" & Code & "'; DELETE FROM Attend WHERE Code='" & Code & "'; DELETE FROM Income WHERE memo LIKE '%(" & Code & ")'; " &
+            "DELETE FROM Emma..em_tran WHERE tran_etc4='" & Code & "'")
     End Sub
 
     Private Shared Sub AddStudent()
@@ -75,6 +76,24 @@ Public Class MemberTests
         Assert.Equal(150000, CInt(Sql("SELECT Payment FROM Member_Payment WHERE Code='" & Code & "' AND PriceTitle='수강료'")))
         Assert.Equal(0, CInt(Sql("SELECT Uncollect FROM Member_Subject WHERE Code='" & Code & "'")))
         Assert.Equal(Now.Date.AddMonths(1), CDate(Sql("SELECT PayDate FROM Member_Subject WHERE Code='" & Code & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub PaymentThatWritesNothingSendsNoPaymentSms()
+        Login() : AddStudent()
+        Run(New frmMainMDI, "LoadAcademyConfig")
+        ' Nothing to pay: both "continue?" questions answered Yes, with the payment SMS checked.
+        Dim frm As New frmPayment
+        frm.MemberCode = Code
+        Run(frm, "frmPayment_Load")
+        Ctl(Of CheckBox)(frm, "chkPrint").Checked = False
+        Ctl(Of CheckBox)(frm, "chkSms").Checked = True
+        ' SMS credit is paid for: the demo academy is given one message, and what is left of it is taken back.
+        Sql("UPDATE Velsaza..Academy SET SmsRemain = SmsRemain + 1 WHERE AdminCode='DemoAcademy'")
+        Answered(frm, "btnOK_Click", DialogResult.Yes)
+        Sql("UPDATE Velsaza..Academy SET SmsRemain = SmsRemain - 1 + (SELECT COUNT(*) FROM Emma..em_tran WHERE tran_etc4='" & Code & "') WHERE AdminCode='DemoAcademy'")
+        Assert.Equal(DialogResult.Cancel, frm.DialogResult)
+        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM Emma..em_tran WHERE tran_etc4='" & Code & "'")))
     End Sub
 
     <Fact>
