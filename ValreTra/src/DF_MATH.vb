@@ -83,11 +83,11 @@ Public Class ListViewColumnSorter
             ' Both cells must parse as numbers once commas are removed; otherwise dates are tried,
             ' then case-insensitive text.
             If IsNumeric(listviewX.SubItems(ColumnToSort).Text.Replace(",", "")) And IsNumeric(listviewY.SubItems(ColumnToSort).Text.Replace(",", "")) Then
-                ' Equal numbers return -1, never 0; "1,200" against "950" compares 1200 with 950.
-                compareResult = IIf(CDbl(listviewX.SubItems(ColumnToSort).Text.Replace(",", "")) > CDbl(listviewY.SubItems(ColumnToSort).Text.Replace(",", "")), 1, -1)
+                ' Equal numbers return 0; "1,200" against "950" compares 1200 with 950.
+                compareResult = CDbl(listviewX.SubItems(ColumnToSort).Text.Replace(",", "")).CompareTo(CDbl(listviewY.SubItems(ColumnToSort).Text.Replace(",", "")))
             ElseIf IsDate(listviewX.SubItems(ColumnToSort).Text) And IsDate(listviewY.SubItems(ColumnToSort).Text) Then
-                ' Equal dates also return -1.
-                compareResult = IIf(CDate(listviewX.SubItems(ColumnToSort).Text) > CDate(listviewY.SubItems(ColumnToSort).Text), 1, -1)
+                ' Equal dates also return 0.
+                compareResult = Date.Compare(CDate(listviewX.SubItems(ColumnToSort).Text), CDate(listviewY.SubItems(ColumnToSort).Text))
             Else
                 compareResult = ObjectCompare.Compare(listviewX.SubItems(ColumnToSort).Text, listviewY.SubItems(ColumnToSort).Text)
             End If

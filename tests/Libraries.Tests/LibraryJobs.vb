@@ -99,6 +99,13 @@ Public Class LibraryJobs
     End Sub
 
     <Fact>
+    Public Sub SorterGivesEqualNumbersZero()
+        Dim sorter As New ListViewColumnSorter
+        sorter.Order = Windows.Forms.SortOrder.Ascending
+        Assert.Equal(0, sorter.Compare(New ListViewItem("1,200"), New ListViewItem("1,200")))
+    End Sub
+
+    <Fact>
     Public Sub ZipSearchListsMatchingAddresses()
         Dim conn As New SqlConnection("Data Source=" & Microsoft.Win32.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\cytalia\에듀그램", "DB_SERVER", "") & ";User ID=sa;Password=test")
         Using frm As New frmZip(conn, "Test", "02", "사당")
