@@ -58,7 +58,7 @@ Public Module DF_DATE
         Return strSolar
     End Function
 
-    Public Function fnGetSun2Moon(ByVal dtDate As Date) As Date
+    Public Function fnGetSun2Moon(ByVal dtDate As Date) As String
         Return fnFormatDateSunMoon(dtDate, True)
     End Function
 
@@ -71,9 +71,9 @@ Public Module DF_DATE
     ''' its own index right after the month it repeats. If GetLeapMonth returns 5, index 5 is the
     ''' leap fourth month and index 6 is the ordinary fifth month.
     ''' </summary>
-    Private Function fnFormatDateSunMoon(ByVal dtDate As Date, ByVal blnSunTF As Boolean) As Date
+    Private Function fnFormatDateSunMoon(ByVal dtDate As Date, ByVal blnSunTF As Boolean) As Object
         Dim blnIsLeapMonth As Boolean
-        Dim dtReturn As Date
+        Dim dtReturn As Object
 
         Dim koreanCalendar As New KoreanLunisolarCalendar
         Dim intDay, intLeapMonth, intMonth, intYear As Integer
@@ -95,9 +95,9 @@ Public Module DF_DATE
                 End If
             End If
 
-            ' The returned Date holds the lunar year, month and day in ordinary Date fields; it is
-            ' not the solar date of the input.
-            dtReturn = CDate(CStr(intYear) & "-" & CStr(intMonth) & "-" & CStr(intDay))
+            ' The lunar year, month and day are returned as "yyyy-MM-dd" text, as fnGetSol2Lun gives
+            ' them; no Date holds a lunar 2/29 or 2/30.
+            dtReturn = CStr(intYear) & "-" & intMonth.ToString("00") & "-" & intDay.ToString("00")
         Else ' 음력을 양력으로   
             ' The input is always treated as an ordinary month, never as a leap month.
             blnIsLeapMonth = False

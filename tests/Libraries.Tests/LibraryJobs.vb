@@ -99,6 +99,12 @@ Public Class LibraryJobs
     End Sub
 
     <Fact>
+    Public Sub SolarDateOnLunarFebruary30ConvertsToLunar()
+        ' 2027-04-06 is lunar 2027-02-30, a day no solar February has.
+        Assert.Equal("2027-02-30", DF_DATE.fnGetSun2Moon(New Date(2027, 4, 6)))
+    End Sub
+
+    <Fact>
     Public Sub SorterGivesEqualNumbersZero()
         Dim sorter As New ListViewColumnSorter
         sorter.Order = Windows.Forms.SortOrder.Ascending
