@@ -353,7 +353,7 @@ Public Module DF_DATE
 
     ''' <summary>
     ''' In the solar branch only month and day are compared with dtTargetDate. The lunar branch
-    ''' compares with the lunar date of Now minus four hours, not with dtTargetDate.
+    ''' compares with the lunar date of dtTargetDate.
     ''' </summary>
     Public Function fnBirthDayTF(ByVal strBirthday As String, ByVal lbnSunTF As Boolean, ByVal dtTargetDate As DateTime) As Boolean
         Dim blnbirth As Boolean = False
@@ -379,19 +379,19 @@ Public Module DF_DATE
                                 ' The lunar date is expected as "y-m-d". An empty lookup result
                                 ' makes the index fail, and the catch below then leaves the result
                                 ' False.
-                                If CInt(strBirthday.Split("/")(1)) = CInt(DF_DATE.fnGetSol2Lun(Now.AddHours(-4)).Split("-")(1)) And CInt(strBirthday.Split("/")(2)) = CInt(DF_DATE.fnGetSol2Lun(Now.AddHours(-4)).Split("-")(2)) Then
+                                If CInt(strBirthday.Split("/")(1)) = CInt(DF_DATE.fnGetSol2Lun(dtTargetDate).Split("-")(1)) And CInt(strBirthday.Split("/")(2)) = CInt(DF_DATE.fnGetSol2Lun(dtTargetDate).Split("-")(2)) Then
                                     blnbirth = True
                                 End If
                             End If
                         Case 2
                             If IsNumeric(strBirthday.Split("/")(0)) And IsNumeric(strBirthday.Split("/")(1)) Then
-                                If CInt(strBirthday.Split("/")(0)) = CInt(DF_DATE.fnGetSol2Lun(Now.AddHours(-4)).Split("-")(1)) And CInt(strBirthday.Split("/")(1)) = CInt(DF_DATE.fnGetSol2Lun(Now.AddHours(-4)).Split("-")(2)) Then
+                                If CInt(strBirthday.Split("/")(0)) = CInt(DF_DATE.fnGetSol2Lun(dtTargetDate).Split("-")(1)) And CInt(strBirthday.Split("/")(1)) = CInt(DF_DATE.fnGetSol2Lun(dtTargetDate).Split("-")(2)) Then
                                     blnbirth = True
                                 End If
                             End If
                     End Select
                 Catch ex As Exception
-                    fnErrorReportNcontrol("fnBirthDayTF0", ex, DF_DATE.fnGetSol2Lun(Now.AddHours(-4)))
+                    fnErrorReportNcontrol("fnBirthDayTF0", ex, DF_DATE.fnGetSol2Lun(dtTargetDate))
                 End Try
             End If
         Catch ex As Exception

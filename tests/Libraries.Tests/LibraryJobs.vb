@@ -105,6 +105,12 @@ Public Class LibraryJobs
     End Sub
 
     <Fact>
+    Public Sub LunarBirthdayIsCheckedOnTheTargetDate()
+        ' 2024-09-17 is lunar 2024-08-15.
+        Assert.True(DF_DATE.fnBirthDayTF("2000/08/15", False, New Date(2024, 9, 17)))
+    End Sub
+
+    <Fact>
     Public Sub SorterGivesEqualNumbersZero()
         Dim sorter As New ListViewColumnSorter
         sorter.Order = Windows.Forms.SortOrder.Ascending
