@@ -1848,7 +1848,7 @@ Partial Class frmRegister
         'cboCardNum
         '
         Me.cboCardNum.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cboCardNum.Items.AddRange(New Object() {"500장", "300장", "200장", "100장"})
+        Me.cboCardNum.Items.AddRange(New Object() {"500장", "200장", "100장"})
         Me.cboCardNum.Location = New System.Drawing.Point(120, 41)
         Me.cboCardNum.Name = "cboCardNum"
         Me.cboCardNum.Size = New System.Drawing.Size(72, 20)

@@ -89,6 +89,16 @@ Public Class RegisterTests
     End Sub
 
     <Fact>
+    Public Sub EachCardCountOfferedOnStep7IsPricedAsItsCount()
+        Dim frm As New frmRegister
+        Run(frm, "frmRegister_Load")
+        Ctl(Of CheckBox)(frm, "chkIsRFcard").Checked = True
+        Ctl(Of ComboBox)(frm, "cboCardNum").SelectedItem = "100장"
+        Assert.Equal("200,000", Ctl(Of TextBox)(frm, "txtCardPrice").Text)
+        frm.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub IdNamingADatabaseIsRefusedAndAFailedRegistrationLeavesNothing()
         Dim frm As frmRegister = Wizard("velsazaguest")
         Assert.Equal(1, Answered(frm, "btnDuplicate_Click"))
