@@ -170,7 +170,8 @@ Public Class frmAutoUpdater2
 
         Try
             lblMent.Text = "업데이트 준비중입니다."
-            Timer_Display.Start()
+            ' This runs on gt: Timer_Display is started and stopped on the form's thread, whose message loop raises its Tick.
+            Me.Invoke(New MethodInvoker(AddressOf Timer_Display.Start))
 
             Dim itmCurFile As ListViewItem
             For Each itmCurFile In Me.lvUpdateFiles.Items
@@ -198,7 +199,7 @@ Public Class frmAutoUpdater2
                 System.Threading.Thread.Sleep(500)
             Next
 
-            Timer_Display.Stop()
+            Me.Invoke(New MethodInvoker(AddressOf Timer_Display.Stop))
             pgbFile.Refresh()
             pgbAll.Refresh()
             lblMent.Text = "업데이트가 완료되었습니다."
