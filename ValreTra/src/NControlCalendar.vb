@@ -24,8 +24,9 @@ Public Class NControlCalendar
         Me.pnlCalendarContents.Dock = DockStyle.Fill
         Call InitCarendalControl()
         ' Set only once the cells exist. InitCarendalDate and CelendarSizeChange return early
-        ' until then.
+        ' until then, so the month of the date stored before Load (or of Now) is drawn here.
         FormLoadComplete = True
+        Call InitCarendalDate()
     End Sub
 
     Public Property fnPopMenuCell() As ContextMenuStrip
