@@ -76,10 +76,11 @@ Public Class NControlPhoneValue
         End Get
         Set(ByVal value As String)
             ' Clearing selects the "없음" entry, so the fields are disabled through
-            ' cboNum1_SelectedIndexChanged.
+            ' cboNum1_SelectedIndexChanged. In direct-entry mode the combo is hidden, so it is
+            ' left as it is and the emptied fields stay open for a new number.
             If value.Length = 0 Then
                 FullNumber = ""
-                cboNum1.Text = "없음"
+                If blnLocalCodeDirectTF = False Then cboNum1.Text = "없음"
                 txtNum1.Text = ""
                 txtNum2.Text = ""
                 txtNum3.Text = ""

@@ -214,6 +214,21 @@ Public Class LibraryJobs
     End Sub
 
     <Fact>
+    Public Sub CalendarDrawsTheMonthSetBeforeItLoads()
+        Using host As New Form
+            Dim cal As New NControlCalendar
+            cal.fnSetDate = New Date(2023, 9, 1)
+            host.Controls.Add(cal)
+            host.Show()
+            Dim days As Integer = 0
+            For Each c As ucCalendarCell In Find(Of Panel)(cal, "pnlCalendarContents").Controls.OfType(Of ucCalendarCell)()
+                If c.fnGetDay > 0 Then days += 1
+            Next
+            Assert.Equal(30, days)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub MmsImagePickerListsTheAcademyImages()
         Using frm As New frmMmsImage
             frm.Show()
@@ -273,6 +288,23 @@ Public Class LibraryJobs
             Assert.Equal("LibTest", shown)
         End Using
         Assert.Contains("인증번호", CStr(Sql("Emma", "SELECT tran_msg FROM em_tran WHERE tran_phone = '" & phone & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub PhoneClearedInDirectEntryTakesATypedNumber()
+        Using host As New Form
+            Dim phone As New NControlPhoneValue
+            phone.NumberType = NControlPhoneValue.InputType.All
+            phone.fnSetLocalCodeDirectTF = True
+            host.Controls.Add(phone)
+            host.Show()
+            phone.Text = ""
+            Find(Of Control)(phone, "txtNum1").Text = "031"
+            Find(Of Control)(phone, "txtNum2").Text = "123"
+            Find(Of Control)(phone, "txtNum3").Text = "4567"
+            Assert.True(Find(Of Control)(phone, "txtNum2").Enabled)
+            Assert.Equal("031-123-4567", phone.Text)
+        End Using
     End Sub
 
     <Fact>
